@@ -1,0 +1,15 @@
+Partial Class TableCollection
+    
+    Partial Class OperationModesDataTable
+
+    End Class
+
+    Partial Class OperationModeResultsDataTable
+
+    End Class
+
+    Partial Class OperationModeResultsDisplayDataTable
+
+    End Class
+
+End Class

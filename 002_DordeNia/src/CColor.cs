@@ -1,0 +1,77 @@
+using System;
+using System.Collections.Generic;
+
+namespace DordeNia
+{
+   /// <summary>
+   /// Wraps a native CColor held in a 4-byte block.
+   /// </summary>
+   public class CColor : CWrapperHelper
+   {
+      public unsafe CalteVik.CColor* Reference;
+
+      public unsafe CColor(IntPtr Arg)
+      {
+         try
+         {
+            // 4 bytes matches the four unsigned chars of CColor1_Signature: 4 × 1 byte. Keep it
+            // equal to the native size.
+            Reference=(CalteVik.CColor*)CopyObject(Arg.ToPointer(),4UL);
+         }
+         catch
+         {
+            this.Dispose(true);
+            throw;
+         }
+      }
+
+      /// <summary>
+      /// CColor0 (three unsigned chars), CColor1 (four) and CColor2 (none) are constructor
+      /// overloads told apart by the suffix.
+      /// </summary>
+      private List<String> CColor0_Signature()
+      {
+         List<String> method=new List<String>();
+         method.Add("unsigned char");
+         method.Add("unsigned char");
+         method.Add("unsigned char");
+         return method;
+      }
+
+      private List<String> CColor1_Signature()
+      {
+         List<String> method=new List<String>();
+         method.Add("unsigned char");
+         method.Add("unsigned char");
+         method.Add("unsigned char");
+         method.Add("unsigned char");
+         return method;
+      }
+
+      private List<String> CColor2_Signature()
+      {
+         List<String> method=new List<String>();
+         return method;
+      }
+
+      private List<String> operator__equal__equal3_Signature()
+      {
+         List<String> method=new List<String>();
+         method.Add("CalteVik::CColor");
+         return method;
+      }
+
+      private List<String> operator__not__equal4_Signature()
+      {
+         List<String> method=new List<String>();
+         method.Add("CalteVik::CColor");
+         return method;
+      }
+
+      private List<String> GetColorAsInt5_Signature()
+      {
+         List<String> method=new List<String>();
+         return method;
+      }
+   }
+}

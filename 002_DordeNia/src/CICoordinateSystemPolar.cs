@@ -1,0 +1,102 @@
+using System;
+using System.Collections.Generic;
+
+namespace DordeNia
+{
+    /// <summary>
+    /// Wrapper for the native polar coordinate system. Reference is stored unchecked, exactly as in
+    /// the other wrappers, and is null after the parameterless constructor or after IntPtr.Zero.
+    /// </summary>
+    public class CICoordinateSystemPolar : CWrapperHelper, ICoordinateSystemPolar
+    {
+        public unsafe CalteVik.ICoordinateSystemPolar * Reference;
+        public unsafe CICoordinateSystemPolar()
+            : base(true)
+        {
+            Reference = null;
+        }
+        public unsafe CICoordinateSystemPolar(IntPtr Arg)
+            : base(true)
+        {
+            Reference = (CalteVik.ICoordinateSystemPolar *)Arg.ToPointer();
+        }
+        public unsafe CICoordinateSystemPolar(CalteVik.ICoordinateSystemPolar * Arg)
+            : base(true)
+        {
+            Reference = Arg;
+        }
+        public unsafe void SetIFReference(CalteVik.ICoordinateSystemPolar * Arg)
+        {
+            Reference = (CalteVik.ICoordinateSystemPolar *)Arg;
+        }
+
+    /// <summary>
+    /// An empty list means no parameters. Each setter below takes one value and its matching getter
+    /// takes none.
+    /// </summary>
+    private List<String> CoordinateSystem0_Signature()
+    {
+        List<String> Signature = new List<String>();
+
+        return Signature;
+    }
+    
+    private List<String> BaseObject1_Signature()
+    {
+        List<String> Signature = new List<String>();
+
+        return Signature;
+    }
+    
+    private List<String> SetRadiusAtCenter2_Signature()
+    {
+        List<String> Signature = new List<String>();
+
+        // The radius and the start angle are passed as double, unlike the float values in the 3D
+        // engine signatures.
+        Signature.Add("double");
+        
+        return Signature;
+    }
+    
+    private List<String> GetRadiusAtCenter3_Signature()
+    {
+        List<String> Signature = new List<String>();
+
+        return Signature;
+    }
+    
+    private List<String> SetStartAngle4_Signature()
+    {
+        List<String> Signature = new List<String>();
+
+        Signature.Add("double");
+        
+        return Signature;
+    }
+    
+    private List<String> GetStartAngle5_Signature()
+    {
+        List<String> Signature = new List<String>();
+
+        return Signature;
+    }
+    
+    private List<String> SetAnglesClockwise6_Signature()
+    {
+        List<String> Signature = new List<String>();
+
+        Signature.Add("bool");
+        
+        return Signature;
+    }
+    
+    private List<String> GetAnglesClockwise7_Signature()
+    {
+        List<String> Signature = new List<String>();
+
+        return Signature;
+    }
+    
+    }
+}

@@ -1,0 +1,92 @@
+using System;
+using System.Collections.Generic;
+                                        
+namespace DordeNia
+{
+	public unsafe partial class CIDataEquidistant_double : CWrapperHelper, IDataEquidistant_double
+	{
+		#region Members
+		/// <summary>
+		/// Raw pointer to the native interface. It is null after the parameterless constructor
+		/// until SetIFReference assigns it.
+		/// </summary>
+		public CalteVik.IDataEquidistant_double* Reference;
+		#endregion
+		
+		#region Construcion/Destruction
+
+		public CIDataEquidistant_double() : base()
+		{
+		}
+		public CIDataEquidistant_double(System.IntPtr Arg) : base()
+		{
+			// The pointer is taken without a check, so IntPtr.Zero gives a null Reference.
+			Reference = (CalteVik.IDataEquidistant_double*)Arg.ToPointer();
+		}
+		public CIDataEquidistant_double(CalteVik.IDataEquidistant_double* Arg) : base()
+		{
+			Reference = (CalteVik.IDataEquidistant_double*)Arg;
+		}
+		#endregion
+		
+		#region Methods
+		public void 
+		SetIFReference( CalteVik.IDataEquidistant_double* Arg)
+		{ 
+			// Overwrites the pointer and leaves the object it held before untouched.
+			Reference = Arg;
+		}
+		#endregion
+		
+		#region Members Function calls
+		/// <summary>
+		/// Each signature method builds a new list on every call. The entries name the native
+		/// parameter types in call order, and an empty list means the call takes none.
+		/// </summary>
+		List< String > SetStart0_Signature()
+		{
+			List< String > Signature = new List< String >();
+			Signature.Add("double");
+			return Signature;
+		}
+		List< String > SetDelta1_Signature()
+		{
+			List< String > Signature = new List< String >();
+			Signature.Add("double");
+			return Signature;
+		}
+		List< String > GetStart2_Signature()
+		{
+			List< String > Signature = new List< String >();
+			return Signature;
+		}
+		List< String > GetDelta3_Signature()
+		{
+			List< String > Signature = new List< String >();
+			return Signature;
+		}
+		List< String > SetAxisType4_Signature()
+		{
+			List< String > Signature = new List< String >();
+			Signature.Add("CalteVik::ICoreTypes::AxisType");
+			return Signature;
+		}
+		List< String > GetAxisType5_Signature()
+		{
+			List< String > Signature = new List< String >();
+			return Signature;
+		}
+		List< String > SetScaleType6_Signature()
+		{
+			List< String > Signature = new List< String >();
+			Signature.Add("CalteVik::ICoreTypes::ScaleType");
+			return Signature;
+		}
+		List< String > GetScaleType7_Signature()
+		{
+			List< String > Signature = new List< String >();
+			return Signature;
+		}
+		#endregion
+	}
+}

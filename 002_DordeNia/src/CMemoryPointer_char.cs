@@ -1,0 +1,93 @@
+using System;
+using System.Reflection;
+using System.Collections.Generic;
+
+namespace DordeNia
+{
+	/// <summary>
+	/// Wrapper for C++ definition 'CalteVik::CMemoryPointer<char>'
+	/// </summary>
+	public class CMemoryPointer_char: CWrapperHelper
+	{
+		/// <summary>
+		/// Damit der Zuweiser arbeiten kann
+		/// </summary>
+		unsafe public CalteVik.ba* Reference;
+		unsafe public CMemoryPointer_char(System.IntPtr Arg)
+		{
+			bool success = false;
+			try
+			{
+				// Copies 16 bytes of the native object so this wrapper owns its own copy rather
+				// than the caller's memory.
+				this.Reference = (CalteVik.ba*)CopyObject((void*)Arg, 16);
+				success = true;
+			}
+			finally
+			{
+				// Releases whatever the base class holds if the copy throws, since a failed
+				// constructor never returns an object to dispose.
+				if (!success)
+				{
+					base.Dispose(true);
+				}
+			}
+		}
+		private unsafe List<string> CMemoryPointer_char0_Signature()
+		{
+			List<string> requiredInterfaceList = new List<string>();
+			requiredInterfaceList.Add("CalteVik::CMemoryPointer<char>");
+			return requiredInterfaceList;
+		}
+		/// <summary>
+		/// Describes the native constructor taking a character pointer and an unsigned int.
+		/// </summary>
+		private unsafe List<string> CMemoryPointer_char1_Signature()
+		{
+			List<string> requiredInterfaceList = new List<string>();
+			requiredInterfaceList.Add("char*");
+			requiredInterfaceList.Add("unsigned int");
+			return requiredInterfaceList;
+		}
+		private unsafe List<string> CMemoryPointer_char2_Signature()
+		{
+			List<string> requiredInterfaceList = new List<string>();
+			return requiredInterfaceList;
+		}
+		public virtual unsafe string Values()
+		{
+			List<object> convargs = new List<object>();
+			List<string> signature = new List<string>();
+			convargs = new List<object>();
+			List<object> cargso = new List<object>();
+			System.IntPtr return_ptr;
+			cargso = ConvertArgs(convargs, MethodBase.GetCurrentMethod(), signature);
+			// The native object's first 8 bytes are read as the character pointer, so this assumes
+			// a 64-bit layout where that field comes first.
+			return_ptr = new System.IntPtr(*(long*)Reference);
+			string rv = (string)ConvertReturn(typeof(System.String), "char*", return_ptr);
+			ReConvertArgs(convargs, cargso, MethodBase.GetCurrentMethod(), signature);
+			// Frees conversion memory only after the return value has been turned into a managed
+			// string.
+			FreeMemory();
+			return rv;
+		}
+		private List<string> Values3_Signature()
+		{
+			List<string> requiredInterfaceList = new List<string>();
+			return requiredInterfaceList;
+		}
+		private List<string> Count4_Signature()
+		{
+			List<string> requiredInterfaceList = new List<string>();
+			return requiredInterfaceList;
+		}
+		private List<string> Set5_Signature()
+		{
+			List<string> requiredInterfaceList = new List<string>();
+			requiredInterfaceList.Add("char*");
+			requiredInterfaceList.Add("unsigned int");
+			return requiredInterfaceList;
+		}
+	}
+}

@@ -1,0 +1,95 @@
+using DordeNia;
+using System;
+using System.Reflection;
+using System.Collections.Generic;
+using System.Runtime.CompilerServices;
+namespace DordeNia
+    {
+    /// <summary>
+    /// Wraps a native memory pointer over unsigned ints. Unlike the interface wrappers, it holds
+    /// its own copy of the native object.
+    /// </summary>
+    public class CMemoryPointer_unsigned_int : CWrapperHelper
+        {
+        public unsafe CalteVik.ce* Reference;
+        public unsafe CMemoryPointer_unsigned_int(IntPtr Arg)
+            {
+            bool success = false;
+            try
+                {
+                // Copies 16 bytes from the given address instead of keeping the caller's pointer,
+                // so this wrapper owns a separate copy of the native object.
+                Reference = (CalteVik.ce*)CopyObject(Arg.ToPointer(), 16);
+                success = true;
+                }
+            finally
+                {
+                if (!success)
+                    {
+                    Dispose(true);
+                    }
+                }
+            }
+        List<String> CMemoryPointer_unsigned_int0_Signature()
+            {
+            List<String> args = new List<String>();
+            args.Add("CalteVik::CMemoryPointer<unsigned int>");
+            return args;
+            }
+        /// <summary>
+        /// This overload takes a pointer to the unsigned int data followed by an unsigned int.
+        /// </summary>
+        List<String> CMemoryPointer_unsigned_int1_Signature()
+            {
+            List<String> args = new List<String>();
+            args.Add("unsigned int*");
+            args.Add("unsigned int");
+            return args;
+            }
+        List<String> CMemoryPointer_unsigned_int2_Signature()
+            {
+            List<String> args = new List<String>();
+            return args;
+            }
+        /// <summary>
+        /// Reads the first 8 bytes of the copied object as a pointer and converts it through the
+        /// "unsigned int*" return rule. Steps run in order: convert arguments, read, convert
+        /// result, reconvert arguments, then FreeMemory.
+        /// </summary>
+        public virtual unsafe UInt32 Values()
+           {
+            List<object> methodArgs = new List<object>();
+            List<object> ReferenceArgs = new List<object>();
+            List<string> methodSignature = new List<string>();
+            IntPtr retVal;
+            List<object> TempArgs = ConvertArgs(methodArgs, MethodBase.GetCurrentMethod(), methodSignature);
+            // Reference must not be null here, because it is dereferenced directly.
+            retVal = new IntPtr(((long*)(Reference))[0]);
+            UInt32 voidStar = (UInt32)ConvertReturn(typeof(UInt32), "unsigned int*", retVal);
+
+            ReConvertArgs(methodArgs, TempArgs, MethodBase.GetCurrentMethod(), methodSignature);
+            FreeMemory();
+            return voidStar;
+            }
+        List<String> Values3_Signature()
+            {
+            List<String> args = new List<String>();
+            return args;
+            }
+        List<String> Count4_Signature()
+            {
+            List<String> args = new List<String>();
+            return args;
+            }
+        /// <summary>
+        /// Set takes the same pointer-then-unsigned-int pair as the second overload.
+        /// </summary>
+        List<String> Set5_Signature()
+            {
+            List<String> args = new List<String>();
+            args.Add("unsigned int*");
+            args.Add("unsigned int");
+            return args;
+            }
+    }
+}

@@ -1,0 +1,67 @@
+using System;
+using System.Collections.Generic;
+using System.Runtime.InteropServices;
+
+namespace DordeNia
+{
+    /// <summary>
+    /// The Guid is the COM identity for float series and must stay stable for bound clients.
+    /// </summary>
+    [ComVisible(true), Guid("2C1FE63C-6654-4250-B367-4B89A430269D"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+    public interface IDataArray_float
+    {
+        void SetValues(ref float[] Values, uint uOffset);
+
+        /// <summary>
+        /// A generic List cannot be seen by COM, so this overload is for .NET callers.
+        /// </summary>
+        void SetValues(ref List<float> Values, uint uOffset);
+
+        void SetValuesAndAdjustCount(ref float[] Values, uint uOffset);
+
+        void SetValuesAndAdjustCount(ref List<float> Values, uint uOffset);
+
+        void AppendValues(ref float[] Values);
+
+        void AppendValues(ref List<float> Values);
+
+        void SetEvaluationType(ParameterEvaluation Arg1);
+
+        /// <summary>
+        /// The bool is marshalled as one byte.
+        /// </summary>
+        void SetCount(uint Arg1, [MarshalAs(UnmanagedType.U1)] bool Arg2);
+
+        UInt32 GetCount();
+
+        void SetRingbufferMode([MarshalAs(UnmanagedType.U1)] bool Arg1);
+
+        /// <summary>
+        /// U1 means a one-byte bool is returned to native callers.
+        /// </summary>
+        [return: MarshalAs(UnmanagedType.U1)]
+        bool GetRingbufferMode();
+
+        void SetRingbufferCapacity(UInt32 Arg1);
+
+        UInt32 GetRingbufferCapacity();
+
+        void SetValue(UInt32 Arg1, float Arg2);
+
+        void SetAxisType(AxisType Arg1);
+
+        AxisType GetAxisType();
+
+        void SetScaleType(ScaleType Arg1);
+
+        ScaleType GetScaleType();
+
+        void SetNotANumberValue(float Arg1);
+
+        float GetNotANumberValue();
+
+        void SetDataStartIndex(UInt32 Arg1);
+
+        UInt32 GetDataStartIndex();
+    }
+}

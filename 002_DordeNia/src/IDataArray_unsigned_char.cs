@@ -1,0 +1,66 @@
+using System;
+using System.Collections.Generic;
+using System.Runtime.InteropServices;
+
+namespace DordeNia
+{
+    /// <summary>
+    /// The Guid is the COM identity for byte series and must stay stable for bound clients.
+    /// </summary>
+    [ComVisible(true), Guid("F9C5AB28-B7EE-4311-92C2-BFE606A64C14"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+    public interface IDataArray_unsigned_char
+    {
+        void SetValues(ref byte[] Values, uint uOffset);
+
+        /// <summary>
+        /// A generic List cannot be seen by COM, so this overload is for .NET callers.
+        /// </summary>
+        void SetValues(ref List<byte> Values, uint uOffset);
+
+        void SetValuesAndAdjustCount(ref byte[] Values, uint uOffset);
+
+        void SetValuesAndAdjustCount(ref List<byte> Values, uint uOffset);
+
+        void AppendValues(ref byte[] Values);
+
+        void AppendValues(ref List<byte> Values);
+
+        void SetEvaluationType(ParameterEvaluation Arg1);
+        /// <summary>
+        /// The bool is marshalled as one byte.
+        /// </summary>
+        void SetCount(uint Arg1, [MarshalAs(UnmanagedType.U1)] bool Arg2);
+
+        UInt32 GetCount();
+
+        void SetRingbufferMode([MarshalAs(UnmanagedType.U1)] bool Arg1);
+
+        /// <summary>
+        /// U1 means a one-byte bool is returned to native callers.
+        /// </summary>
+        [return: MarshalAs(UnmanagedType.U1)]
+        bool GetRingbufferMode();
+
+        void SetRingbufferCapacity(UInt32 Arg1);
+
+        UInt32 GetRingbufferCapacity();
+
+        void SetValue(UInt32 Arg1, byte Arg2);
+
+        void SetAxisType(AxisType Arg1);
+
+        AxisType GetAxisType();
+
+        void SetScaleType(ScaleType Arg1);
+
+        ScaleType GetScaleType();
+
+        void SetNotANumberValue(byte Arg1);
+
+        byte GetNotANumberValue();
+
+        void SetDataStartIndex(UInt32 Arg1);
+
+        UInt32 GetDataStartIndex();
+    }
+}

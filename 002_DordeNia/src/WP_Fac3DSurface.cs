@@ -1,0 +1,36 @@
+using System.Runtime.ExceptionServices;
+using System.Runtime.InteropServices;
+using CalteVik;
+
+namespace DordeNia
+{
+	public partial class WP_Fac3DSurface : CIFac3DSurface
+	{
+		public unsafe sj* pSPReference;
+
+		public CIFac3DSurface m_Object;
+
+		/// <summary>
+		/// Explicit disposal runs eri first and base disposal afterwards, even when eri throws.
+		/// </summary>
+		[HandleProcessCorruptedStateExceptions]
+		protected override void Dispose([MarshalAs(UnmanagedType.U1)] bool A_0)
+		{
+			if (A_0)
+			{
+				try
+				{
+					eri();
+				}
+				finally
+				{
+					base.Dispose(true);
+				}
+			}
+			else
+			{
+				base.Dispose(false);
+			}
+		}
+	}
+}

@@ -1,0 +1,33 @@
+using System.Runtime.InteropServices;
+namespace DordeNia
+{
+	public partial class WP_FacAnnotation : CIFacAnnotation
+	{
+		public unsafe CalteVik.sk* pSPReference;
+		public CIFacAnnotation m_Object;
+		/// <summary>
+		/// The attribute lets this method catch corrupted-state exceptions; the finally still runs
+		/// base disposal if esh throws.
+		/// </summary>
+		[System.Runtime.ExceptionServices.HandleProcessCorruptedStateExceptions]
+		protected override void Dispose([MarshalAs(UnmanagedType.U1)] bool a_bDisposing)
+		{
+			if (a_bDisposing)
+			{
+				try
+				{
+					esh();
+				}
+				finally
+				{
+					// Base disposal always follows esh, even when it fails.
+					base.Dispose(true);
+				}
+			}
+			else
+			{
+				base.Dispose(false);
+			}
+		}
+	}
+}

@@ -1,0 +1,36 @@
+using System.Runtime.ExceptionServices;
+using System.Runtime.InteropServices;
+using CalteVik;
+
+namespace DordeNia
+{
+	public partial class WP_FacData3DSurface : CWIFacData
+	{
+		public unsafe sj* pSPReference;
+
+		public CWIFacData m_Object;
+
+		/// <summary>
+		/// Explicit disposal runs erj first and base disposal afterwards, even when erj throws.
+		/// </summary>
+		[HandleProcessCorruptedStateExceptions]
+		protected override void Dispose([MarshalAs(UnmanagedType.U1)] bool A_0)
+		{
+			if (A_0)
+			{
+				try
+				{
+					erj();
+				}
+				finally
+				{
+					base.Dispose(true);
+				}
+			}
+			else
+			{
+				base.Dispose(false);
+			}
+		}
+	}
+}
