@@ -1,5 +1,5 @@
 Imports System.Threading
-Imports ChartDisplayWfc.RSMeasurementChart
+Imports NorteVan.RSMeasurementChart
 
 Public Class ChartContainer
     Private RSChartElements As New Collections.ObjectModel.Collection(Of RSMeasurementChart) 'RS charts in this collection

@@ -799,14 +799,12 @@ Public Class DistributionChart
         ptDevice = myGraphics.GetHdc()
         ptMemoryImage = GC.GetHdc()
 
-        ' Copies what is on screen in the form's area, so anything overlapping the window is
-        ' captured too.
-        BitBlt(ptMemoryImage, 0, 0, Me.Width, Me.Height, ptDevice, 0, 0, SRCCOPY)
-
         ' Both HDCs are released before the bitmap is used; the Graphics objects cannot be used
         ' while their HDC is held.
         myGraphics.ReleaseHdc(ptDevice)
         GC.ReleaseHdc(ptMemoryImage)
+        ' Chart1 fills the form from (0, 0) and draws itself into the bitmap.
+        Me.Chart1.DrawToBitmap(Bile, Me.Chart1.Bounds)
 
         'save image
         Select Case Extension
@@ -871,9 +869,9 @@ Public Class DistributionChart
         Dim GC As Graphics = Graphics.FromImage(Bile)
         Dim ptDevice As IntPtr = myGraphics.GetHdc()
         Dim ptMemoryImage As IntPtr = GC.GetHdc()
-        BitBlt(ptMemoryImage, 0, 0, Me.Chart1.Width, Me.Chart1.Height, ptDevice, 0, 0, SRCCOPY)
         myGraphics.ReleaseHdc(ptDevice)
         GC.ReleaseHdc(ptMemoryImage)
+        Me.Chart1.DrawToBitmap(Bile, Me.Chart1.Bounds)
         Clipboard.SetImage(Bile)
     End Sub
 
@@ -889,10 +887,9 @@ Public Class DistributionChart
             Dim ptDevice As IntPtr = myGraphics.GetHdc()
             Dim ptMemoryImage As IntPtr = GC.GetHdc()
 
-            BitBlt(ptMemoryImage, 0, 0, Me.Width - 4, Me.Height - 7, ptDevice, 0, 0, SRCCOPY)
-
             myGraphics.ReleaseHdc(ptDevice)
             GC.ReleaseHdc(ptMemoryImage)
+            Me.Chart1.DrawToBitmap(Bile, Me.Chart1.Bounds)
             Return Bile
         End Get
     End Property

@@ -588,6 +588,21 @@ Partial Public Class Form1
     Private Sub UpdateNGMVISAStatusLabel()
         Dim Builder As New System.Text.StringBuilder
 
+        Try
+            If NGx Is Nothing OrElse NGx.StatusLabel Is Nothing Then Return
+            ' e.g. "TORNETRA: NGU401 101234 at TCPIP0::host::inst0::INSTR (open)"
+            Builder.Append(NGx.Description).Append(": ")
+            If NGx.IDString <> "" Then Builder.Append(NGx.Type).Append(" ").Append(NGx.Serial).Append(" at ")
+            If String.IsNullOrEmpty(NGx.Resource) Then
+                Builder.Append("not connected")
+            Else
+                Builder.Append(NGx.Resource).Append(If(NGx.IsOpen, " (open)", " (closed)"))
+            End If
+            If NGx.Status < 0 Then Builder.Append("  VISA status 0x").Append(NGx.Status.ToString("X8"))
+            NGx.StatusLabel.Text = Builder.ToString
+        Catch ex As Exception
+            ProgramLogging(ex.ToString)
+        End Try
     End Sub
 
 

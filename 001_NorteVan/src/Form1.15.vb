@@ -827,13 +827,13 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ShowRSChartButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim MeasChart As New MivaLio With {.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi, .AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)}
+        Dim MeasChart As New RSMeasurementChart With {.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi, .AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)}
         MeasChart.Show()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
-        Dim Dodo As New MivaLio
+        Dim Dodo As New RSMeasurementChart
         Dodo.ShowDialog()
         Application.DoEvents()
 

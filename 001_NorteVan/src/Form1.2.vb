@@ -75,7 +75,6 @@ Partial Public Class Form1
 
     Private _PointCount(1) As Long
 
-    Private _DataCompression As CompressionMode = CompressionMode.PosPeak
 
     ' This is for sending all commands automatic to each TORNETRA202 under test
     Private AllCommands As Boolean = True
@@ -117,7 +116,6 @@ Partial Public Class Form1
     Private _ShowCDF As Boolean = False
     Private _ShowCCDF As Boolean = False
 
-    Private _ModesTable As New TableCollection.OperationModesDataTable
 
     Private DirectReceive As Boolean = True
 

@@ -58,7 +58,7 @@ Partial Public Class Form1
             ProgramLogging(ex.ToString)
         End Try
     End Function
-    Property DataCompression As CompressionMode
+    Property DataCompression As CompressionMode = CompressionMode.PosPeak
 
     Public Property ScreenshotFolder As String
 
@@ -125,7 +125,7 @@ Partial Public Class Form1
             _ShowCCDF = value
         End Set
     End Property
-    Public Property ModesTable As TableCollection.OperationModesDataTable
+    Public Property ModesTable As New TableCollection.OperationModesDataTable
 #End Region
 
 #End Region

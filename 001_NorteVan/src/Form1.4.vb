@@ -269,7 +269,7 @@ Partial Public Class Form1
             With AutorangeSettings
                 ' Any approach other than Percentage is saved as 1.
                 Select Case .UpshiftApproach
-                    Case NGUUpshiftApproach.Percentage
+                    Case NGUUpshiftApproach.Top
                         PrintLine(2, "0")
                     Case Else
                         PrintLine(2, "1")

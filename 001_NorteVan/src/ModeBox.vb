@@ -93,19 +93,18 @@ Public Class ModeBox
     Public Sub SaveImage(ImageFileName As String, Extension As String, Restore As Boolean)
         Try
             Dim g As Graphics = Me.CreateGraphics()
-            ' The bitmap covers both charts side by side with the grid below them. Pixels are
-            ' copied from the form as currently drawn, so the form must be visible and not
-            ' covered.
+            ' The bitmap covers both charts side by side with the grid below them; each control
+            ' draws itself into it at its place on the form.
             Dim Image As New Bitmap(Chart1.Width + Chart2.Width, Chart1.Height + DataGridView1.Height, g)
             Dim gr As Graphics = Graphics.FromImage(Image)
             Dim hdc As IntPtr = g.GetHdc()
             Dim hMemDC As IntPtr = gr.GetHdc()
 
-            BitBlt(hMemDC, 0, 0, Chart1.Width + Chart2.Width, Chart1.Height + DataGridView1.Height, hdc, 0, 0, SRCCOPY)
             ' Both handles must be released before the bitmap is saved or either Graphics is used
             ' again, because GDI+ locks a Graphics object while its HDC is held out.
             g.ReleaseHdc(hdc)
             gr.ReleaseHdc(hMemDC)
+            For Each Part As Control In Me.Controls : Part.DrawToBitmap(Image, Part.Bounds) : Next
 
             ' An extension not listed here writes no file.
             Select Case UCase(Extension)
@@ -217,9 +216,9 @@ Public Class ModeBox
             Dim hdc As IntPtr = g.GetHdc()
             Dim hMemDC As IntPtr = gr.GetHdc()
 
-            BitBlt(hMemDC, 0, 0, Chart1.Width + Chart2.Width, Chart1.Height + DataGridView1.Height, hdc, 0, 0, SRCCOPY)
             g.ReleaseHdc(hdc)
             gr.ReleaseHdc(hMemDC)
+            For Each Part As Control In Me.Controls : Part.DrawToBitmap(Image, Part.Bounds) : Next
             Clipboard.SetImage(Image)
 
         Catch ex As Exception

@@ -2,7 +2,6 @@ Imports System.Drawing.Printing
 Imports System.IO
 Imports System.Data.OleDb
 Imports System.Windows.Forms.VisualStyles.VisualStyleElement.TreeView
-Imports ChartDisplayWfc
 Partial Public Class RSMeasurementChart
     Inherits System.Windows.Forms.Form
 

@@ -66,20 +66,20 @@ Partial Public Class RSMeasurementChart
                                                    CInt(Location.Y + 0.5 * (Height - CS.Height)))
             If CS.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 If _ShowCurrent = True Then
-                    CurrentChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.LeftAxis, CS.Imin, _
+                    CurrentChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.FSO_VERTICAL, CS.Imin, _
                                                        CS.Imax)
-                    CurrentChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.BottomAxis, CS.Xmin, _
+                    CurrentChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.FSO_HORIZONTAL, CS.Xmin, _
                                                        CS.Xmax)
 
                 End If
                 If _ShowPower = True Then
-                    PowerChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.LeftAxis, CS.PMin, CS.PMax)
-                    PowerChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.BottomAxis, CS.Xmin, CS.Xmax)
+                    PowerChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.FSO_VERTICAL, CS.PMin, CS.PMax)
+                    PowerChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.FSO_HORIZONTAL, CS.Xmin, CS.Xmax)
 
                 End If
                 If _ShowVoltage = True Then
-                    VoltageChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.LeftAxis, CS.VMin, CS.VMax)
-                    VoltageChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.BottomAxis, CS.Xmin, CS.Xmax)
+                    VoltageChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.FSO_VERTICAL, CS.VMin, CS.VMax)
+                    VoltageChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.FSO_HORIZONTAL, CS.Xmin, CS.Xmax)
                 End If
             End If
             If _SectionVisible = True Then UpdateSection()
@@ -118,7 +118,7 @@ Partial Public Class RSMeasurementChart
                 ' Keeps the folder part of the chosen path, e.g. D:\Logs\run1.png gives D:\Logs. A
                 ' name without a backslash makes LastIndexOf return -1 and Substring throw; the
                 ' image is already written by then and the error is only logged.
-                Form1.ScreenshotFolder = SFD.FileName.Substring(0, SFD.FileName.LastIndexOf("\"c))
+                Form1.ScreenshotFolder = System.IO.Path.GetDirectoryName(SFD.FileName)
             End If
             SFD = Nothing
         Catch ex As Exception
@@ -870,7 +870,7 @@ Partial Public Class RSMeasurementChart
     '''  toggles the visibility of the X cursor
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub ShowX()
+    Private Sub ShowX() Handles ShowXToolStripMenuItem.Click
         If XCursor.GetVisible = True Then
             ShowX(False)
 

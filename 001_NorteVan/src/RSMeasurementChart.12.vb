@@ -68,7 +68,7 @@ Partial Public Class RSMeasurementChart
                 ' Only the X components of the returned corner points are used, to find the
                 ' visible range and its midpoint. For example, 2 and 10 give 6.
                 With PrimaryChart.GetSPCoordinateSystem.coordinateSystem
-                    .GetViewportScaled(OldPos, NewPos, AxisType.AxisType_YAxis, AxisType.AxisType_YAxis)
+                    .GetViewportScaled(OldPos, NewPos, AxisType.AT_YAXIS, AxisType.AT_YAXIS)
                 End With
 
                 X = 0.5 * (NewPos.X + OldPos.X)
@@ -77,28 +77,28 @@ Partial Public Class RSMeasurementChart
                 ' or outside it, is replaced by the midpoint.
                 If _XCursorPosition > OldPos.X And _XCursorPosition < NewPos.X Then
 
-                    XCursor.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, _XCursorPosition, 1.0)
+                    XCursor.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, _XCursorPosition, 1.0)
 
-                    XMarker1.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, _XCursorPosition, 1.0)
+                    XMarker1.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, _XCursorPosition, 1.0)
                     XMarker1.SetVisible(True)
                     XMarker1.SetSymbolVisible(True)
                     ' A second marker is placed only when both voltage and current are shown, or
                     ' when there is more than one power trace.
                     If (_ShowVoltage And _ShowCurrent) Or PowerTraceCount > 1 Then
-                        XMarker2.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, _XCursorPosition, 1.0)
+                        XMarker2.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, _XCursorPosition, 1.0)
                         XMarker2.SetVisible(True)
                         XMarker2.SetSymbolVisible(True)
                     End If
 
 
                 Else
-                    XCursor.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, X, 1.0)
+                    XCursor.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, X, 1.0)
 
-                    XMarker1.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, X, 1.0)
+                    XMarker1.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, X, 1.0)
                     XMarker1.SetVisible(True)
                     XMarker1.SetSymbolVisible(True)
                     If (_ShowVoltage And _ShowCurrent) Or PowerTraceCount > 1 Then
-                        XMarker2.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, X, 1.0)
+                        XMarker2.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, X, 1.0)
                         XMarker2.SetVisible(True)
                         XMarker2.SetSymbolVisible(True)
                     End If
@@ -149,7 +149,7 @@ Partial Public Class RSMeasurementChart
     ''' <summary>
     ''' Toggles the O cursor from its current visibility on the chart, not from any stored flag.
     ''' </summary>
-    Private Sub ShowO()
+    Private Sub ShowO() Handles ShowOToolStripMenuItem.Click
 
         If OCursor.GetVisible() = True Then
             ShowO(False)
@@ -202,7 +202,7 @@ Partial Public Class RSMeasurementChart
 
 
                 With PrimaryChart.GetSPCoordinateSystem.coordinateSystem
-                    .GetViewportScaled(OldPos, NewPos, AxisType.AxisType_YAxis, AxisType.AxisType_YAxis)
+                    .GetViewportScaled(OldPos, NewPos, AxisType.AT_YAXIS, AxisType.AT_YAXIS)
                 End With
 
                 X = 0.5 * (NewPos.X + OldPos.X)
@@ -212,25 +212,25 @@ Partial Public Class RSMeasurementChart
                 ' midpoint.
                 If _OCursorPosition > OldPos.X And _OCursorPosition < NewPos.X Then
 
-                    OCursor.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, _OCursorPosition, 1.0)
+                    OCursor.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, _OCursorPosition, 1.0)
 
-                    OMarker1.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, _OCursorPosition, 1.0)
+                    OMarker1.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, _OCursorPosition, 1.0)
                     OMarker1.SetVisible(True)
                     OMarker1.SetSymbolVisible(True)
                     If (_ShowVoltage And _ShowCurrent) Or PowerTraceCount > 1 Then
-                        OMarker2.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, _OCursorPosition, 1.0)
+                        OMarker2.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, _OCursorPosition, 1.0)
                         OMarker2.SetVisible(True)
                         OMarker2.SetSymbolVisible(True)
                     End If
 
                 Else
-                    OCursor.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, X, 1.0)
+                    OCursor.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, X, 1.0)
 
-                    OMarker1.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, X, 1.0)
+                    OMarker1.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, X, 1.0)
                     OMarker1.SetVisible(True)
                     OMarker1.SetSymbolVisible(True)
                     If (_ShowVoltage And _ShowCurrent) Or PowerTraceCount > 1 Then
-                        OMarker2.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, X, 1.0)
+                        OMarker2.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, X, 1.0)
                         OMarker2.SetVisible(True)
                         OMarker2.SetSymbolVisible(True)
                     End If
@@ -287,7 +287,7 @@ Partial Public Class RSMeasurementChart
 
     End Sub
 
-    Public Sub CenterX()
+    Public Sub CenterX() Handles CenterXToolStripMenuItem.Click
         Const TupleIndex As UInteger = 0
         Dim XMin As Double
         Dim XMax As Double
@@ -302,12 +302,12 @@ Partial Public Class RSMeasurementChart
 
             XPos = 0.5 * (XMax + XMin)
 
-            XCursor.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, XPos, 1)
+            XCursor.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, XPos, 1)
 
-            XMarker1.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, XPos, 1)
+            XMarker1.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, XPos, 1)
             ' XMarker2 moves even when it is hidden, so it is already in step if it is shown
             ' later.
-            XMarker2.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, XPos, 1)
+            XMarker2.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, XPos, 1)
 
             ' Kept in step so that a later ShowX restore test uses the new position.
             _XCursorPosition = XPos
@@ -320,7 +320,7 @@ Partial Public Class RSMeasurementChart
 
     End Sub
 
-    Public Sub CenterO()
+    Public Sub CenterO() Handles CenterOToolStripMenuItem.Click
         Const TupleIndex As UInteger = 0
         Dim XMin As Double
         Dim XMax As Double
@@ -331,10 +331,10 @@ Partial Public Class RSMeasurementChart
 
             XPos = 0.5 * (XMax + XMin)
 
-            OCursor.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, XPos, 1)
+            OCursor.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, XPos, 1)
 
-            OMarker1.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, XPos, 1)
-            OMarker2.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, XPos, 1)
+            OMarker1.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, XPos, 1)
+            OMarker2.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, XPos, 1)
 
             _OCursorPosition = XPos
             MyChartDisplay.Invalidate()
@@ -357,14 +357,14 @@ Partial Public Class RSMeasurementChart
             _XCursorEventEnable = False
             ' Uses the minimum of the chart's scale range, not the viewport midpoint source that
             ' CenterX uses.
-            PrimaryChart.GetScaleRange(FacScaleOrientation.WFR_VERT, XMin, XMax, ScaleType, Inverted)
+            PrimaryChart.GetScaleRange(FacScaleOrientation.FSO_HORIZONTAL, XMin, XMax, ScaleType, Inverted)
 
             XPos = XMin
 
-            XCursor.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, XPos, 1)
+            XCursor.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, XPos, 1)
 
-            XMarker1.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, XPos, 1)
-            XMarker2.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, XPos, 1)
+            XMarker1.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, XPos, 1)
+            XMarker2.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, XPos, 1)
 
             _XCursorPosition = XPos
             MyChartDisplay.Invalidate()
@@ -386,14 +386,14 @@ Partial Public Class RSMeasurementChart
         Try
             _OCursorEventEnable = False
             ' Same range call as XToLeft, but the O cursor takes the maximum.
-            PrimaryChart.GetScaleRange(FacScaleOrientation.WFR_VERT, XMin, XMax, ScaleType, Inverted)
+            PrimaryChart.GetScaleRange(FacScaleOrientation.FSO_HORIZONTAL, XMin, XMax, ScaleType, Inverted)
 
             XPos = XMax
 
-            OCursor.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, XPos, 1)
+            OCursor.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, XPos, 1)
 
-            OMarker1.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, XPos, 1)
-            OMarker2.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, XPos, 1)
+            OMarker1.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, XPos, 1)
+            OMarker2.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, XPos, 1)
 
             _OCursorPosition = XPos
             MyChartDisplay.Invalidate()
@@ -404,7 +404,7 @@ Partial Public Class RSMeasurementChart
 
     End Sub
 
-    Public Sub SetX()
+    Public Sub SetX() Handles ValueXToolStripMenuItem.Click
         Dim DecimalPlaces As Integer
         Const TupleIndex As UInteger = 0
         Try
@@ -432,9 +432,9 @@ Partial Public Class RSMeasurementChart
             ' Only OK moves the cursor. Cancel leaves the cursor and the stored position
             ' unchanged.
             If NewEntry.ShowDialog() = DialogResult.OK Then
-                XCursor.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, NewEntry.Value, 1.0)
-                XMarker1.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, NewEntry.Value, 1.0)
-                XMarker2.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, NewEntry.Value, 1.0)
+                XCursor.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, NewEntry.Value, 1.0)
+                XMarker1.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, NewEntry.Value, 1.0)
+                XMarker2.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, NewEntry.Value, 1.0)
                 _XCursorPosition = NewEntry.Value
                 MyChartDisplay.Invalidate()
             End If
@@ -445,7 +445,7 @@ Partial Public Class RSMeasurementChart
 
     End Sub
 
-    Public Sub SetO()
+    Public Sub SetO() Handles ValueOToolStripMenuItem.Click
         Dim DecimalPlaces As Integer
         Const TupleIndex As UInteger = 0
         Try
@@ -464,9 +464,9 @@ Partial Public Class RSMeasurementChart
 
             NewEntry.Value = OCursorDisplayObject.GetPosX()
             If NewEntry.ShowDialog() = DialogResult.OK Then
-                OCursor.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, NewEntry.Value, 1.0)
-                OMarker1.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, NewEntry.Value, 1.0)
-                OMarker2.Data.SetTuple(FacTupleDataAxes.AllGivenAxes, TupleIndex, NewEntry.Value, 1.0)
+                OCursor.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, NewEntry.Value, 1.0)
+                OMarker1.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, NewEntry.Value, 1.0)
+                OMarker2.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, NewEntry.Value, 1.0)
                 _OCursorPosition = NewEntry.Value
                 MyChartDisplay.Invalidate()
             End If

@@ -229,11 +229,6 @@ Partial Public Class RSMeasurementChart
         SD = Nothing
     End Sub
 
-    ''' <summary>
-    ''' This auto-property's backing field is _Y2AxisMax, so DoHist reads the same value under both
-    ''' names.
-    ''' </summary>
-    Public Property Y2AxisMax As Double
 
 
     ''' <summary>

@@ -1,6 +1,6 @@
 Option Strict Off
 Imports DordeNia
-Imports TableCollection
+Imports NorteVan.TableCollection
 Imports System.Data.Common
 Partial Public Class RSMeasurementChart
     Inherits System.Windows.Forms.Form
@@ -215,16 +215,16 @@ Partial Public Class RSMeasurementChart
             ' _XZoomingOut is True only while the scales are being changed inside this setter.
             _XZoomingOut = True
             If Not CurrentChart Is Nothing Then
-                CurrentChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.fsoAxisOrientationX, _XAxisMin, _XAxisMax,
-                                                       DordeNia.FacScaleType.fstLinear)
+                CurrentChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.FSO_HORIZONTAL, _XAxisMin, _XAxisMax,
+                                                       DordeNia.FacScaleType.FST_LIN)
             End If
             If Not VoltageChart Is Nothing Then
-                VoltageChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.fsoAxisOrientationX, _XAxisMin, _XAxisMax,
-                                                       DordeNia.FacScaleType.fstLinear)
+                VoltageChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.FSO_HORIZONTAL, _XAxisMin, _XAxisMax,
+                                                       DordeNia.FacScaleType.FST_LIN)
             End If
             If Not PowerChart Is Nothing Then
-                PowerChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.fsoAxisOrientationX, _XAxisMin, _XAxisMax,
-                                                       DordeNia.FacScaleType.fstLinear)
+                PowerChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.FSO_HORIZONTAL, _XAxisMin, _XAxisMax,
+                                                       DordeNia.FacScaleType.FST_LIN)
             End If
 
             ' Index 0 is the bottom of the zoom stack and holds the full axis, so _ZoomXLeft
@@ -244,16 +244,16 @@ Partial Public Class RSMeasurementChart
             _XZoomingOut = True
 
             If Not CurrentChart Is Nothing Then
-                CurrentChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.fsoAxisOrientationX, _XAxisMin, _XAxisMax,
-                                                       DordeNia.FacScaleType.fstLinear)
+                CurrentChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.FSO_HORIZONTAL, _XAxisMin, _XAxisMax,
+                                                       DordeNia.FacScaleType.FST_LIN)
             End If
             If Not VoltageChart Is Nothing Then
-                VoltageChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.fsoAxisOrientationX, _XAxisMin, _XAxisMax,
-                                                       DordeNia.FacScaleType.fstLinear)
+                VoltageChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.FSO_HORIZONTAL, _XAxisMin, _XAxisMax,
+                                                       DordeNia.FacScaleType.FST_LIN)
             End If
             If Not PowerChart Is Nothing Then
-                PowerChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.fsoAxisOrientationX, _XAxisMin, _XAxisMax,
-                                                       DordeNia.FacScaleType.fstLinear)
+                PowerChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.FSO_HORIZONTAL, _XAxisMin, _XAxisMax,
+                                                       DordeNia.FacScaleType.FST_LIN)
             End If
 
             ' Index 0 of the zoom stack holds the full axis maximum. The zoom arrays must
@@ -349,8 +349,8 @@ Partial Public Class RSMeasurementChart
             ' the value is stored but the chart and _YRange(0) keep their old range.
             If _YAxisMax > _YAxisMin Then
                 _YRange(0) = _YAxisMax - _YAxisMin
-                CurrentChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.fsoAxisOrientationY, _YAxisMin, _YAxisMax,
-                                                       DordeNia.FacScaleType.fstLinear)
+                CurrentChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.FSO_VERTICAL, _YAxisMin, _YAxisMax,
+                                                       DordeNia.FacScaleType.FST_LIN)
             End If
             If _YRange(0) > 0.0 And _YRange(1) > 0.0 Then
                 If _AutoYAxesEnabled = True Then
@@ -370,8 +370,8 @@ Partial Public Class RSMeasurementChart
 
             If _YAxisMax > _YAxisMin Then
                 _YRange(0) = _YAxisMax - _YAxisMin
-                CurrentChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.fsoAxisOrientationY, _YAxisMin, _YAxisMax,
-                                                       DordeNia.FacScaleType.fstLinear)
+                CurrentChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.FSO_VERTICAL, _YAxisMin, _YAxisMax,
+                                                       DordeNia.FacScaleType.FST_LIN)
             Else
 
             End If
@@ -396,8 +396,8 @@ Partial Public Class RSMeasurementChart
             End If
 
             _YRange(1) = _Y2AxisMax - _Y2AxisMin
-            VoltageChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.fsoAxisOrientationY, _Y2AxisMin, _Y2AxisMax,
-                                                   DordeNia.FacScaleType.fstLinear)
+            VoltageChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.FSO_VERTICAL, _Y2AxisMin, _Y2AxisMax,
+                                                   DordeNia.FacScaleType.FST_LIN)
             If _YRange(0) > 0.0 And _YRange(1) > 0.0 Then
                 If _AutoYAxesEnabled = True Then
                 End If
@@ -422,8 +422,8 @@ Partial Public Class RSMeasurementChart
             End If
 
             _YRange(1) = _Y2AxisMax - _Y2AxisMin
-            VoltageChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.fsoAxisOrientationY, _Y2AxisMin, _Y2AxisMax,
-                                                   DordeNia.FacScaleType.fstLinear)
+            VoltageChart.SetScaleRangeManually(DordeNia.FacScaleOrientation.FSO_VERTICAL, _Y2AxisMin, _Y2AxisMax,
+                                                   DordeNia.FacScaleType.FST_LIN)
             If _YRange(0) > 0.0 And _YRange(1) > 0.0 Then
                 If _AutoYAxesEnabled = True Then
                 End If
@@ -657,9 +657,9 @@ Partial Public Class RSMeasurementChart
                 PntIdx = 0
                 ' The cursor and both of its markers are moved to the same X at point 0.
                 ' _XCursorPosition is updated only if all three moves succeed.
-                XCursor.Data().SetTuple(DordeNia.FacTupleDataAxes.ftdaX, PntIdx, Value, 1.0)
-                XMarker1.Data().SetTuple(DordeNia.FacTupleDataAxes.ftdaX, PntIdx, Value, 1.0)
-                XMarker2.Data().SetTuple(DordeNia.FacTupleDataAxes.ftdaX, PntIdx, Value, 1.0)
+                XCursor.Data().SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, PntIdx, Value, 1.0)
+                XMarker1.Data().SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, PntIdx, Value, 1.0)
+                XMarker2.Data().SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, PntIdx, Value, 1.0)
                 _XCursorPosition = Value
                 MyChartDisplay.Invalidate()
             Catch ex As Exception
@@ -678,9 +678,9 @@ Partial Public Class RSMeasurementChart
                 PntIdx = 0
                 ' The cursor and both of its markers are moved together. _OCursorPosition is
                 ' updated only if all three moves succeed.
-                OCursor.Data().SetTuple(DordeNia.FacTupleDataAxes.ftdaX, PntIdx, Value, 1.0)
-                OMarker1.Data().SetTuple(DordeNia.FacTupleDataAxes.ftdaX, PntIdx, Value, 1.0)
-                OMarker2.Data().SetTuple(DordeNia.FacTupleDataAxes.ftdaX, PntIdx, Value, 1.0)
+                OCursor.Data().SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, PntIdx, Value, 1.0)
+                OMarker1.Data().SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, PntIdx, Value, 1.0)
+                OMarker2.Data().SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, PntIdx, Value, 1.0)
                 _OCursorPosition = Value
                 MyChartDisplay.Invalidate()
             Catch ex As Exception
@@ -696,9 +696,9 @@ Partial Public Class RSMeasurementChart
             ' The left axis label is taken from PowerChart when power is shown, because
             ' current and power share that side; see YAxisIsVisible.
             If _ShowPower Then
-                CType(PowerChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.fsoAxisOrientationY).LayoutableObject, CILayoutableObject).GetContentSize(tempwidth, tempheight)
+                CType(PowerChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_VERTICAL).LayoutableObject, CILayoutableObject).GetContentSize(tempwidth, tempheight)
             Else
-                CType(CurrentChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.fsoAxisOrientationY).LayoutableObject, CILayoutableObject).GetContentSize(tempwidth, tempheight)
+                CType(CurrentChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_VERTICAL).LayoutableObject, CILayoutableObject).GetContentSize(tempwidth, tempheight)
             End If
             Return tempwidth
         End Get
@@ -707,7 +707,7 @@ Partial Public Class RSMeasurementChart
         Get
             Dim tempwidth As Integer
             Dim tempheight As Integer
-            CType(VoltageChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.fsoAxisOrientationY).LayoutableObject, CILayoutableObject).GetContentSize(tempwidth, tempheight)
+            CType(VoltageChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_VERTICAL).LayoutableObject, CILayoutableObject).GetContentSize(tempwidth, tempheight)
             Return tempwidth
         End Get
     End Property
@@ -721,9 +721,9 @@ Partial Public Class RSMeasurementChart
 
             Try
                 If _ShowPower Then
-                    CType(PowerChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.fsoAxisOrientationY).LayoutableObject, CILayoutableObject).GetIndents(tempQuantity, tempQuantity1, tempQuantity2, tempQuantity3)
+                    CType(PowerChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_VERTICAL).LayoutableObject, CILayoutableObject).GetIndents(tempQuantity, tempQuantity1, tempQuantity2, tempQuantity3)
                 Else
-                    CType(CurrentChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.fsoAxisOrientationY).LayoutableObject, CILayoutableObject).GetIndents(tempQuantity, tempQuantity1, tempQuantity2, tempQuantity3)
+                    CType(CurrentChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_VERTICAL).LayoutableObject, CILayoutableObject).GetIndents(tempQuantity, tempQuantity1, tempQuantity2, tempQuantity3)
                 End If
                 ' CInt rounds the indent to the nearest integer, with halves going to the even
                 ' value.
@@ -746,13 +746,13 @@ Partial Public Class RSMeasurementChart
                     ' The indents are read first so that only the first indent changes and the
                     ' other three are written back unchanged. When power is shown, the left
                     ' label belongs to PowerChart, not CurrentChart.
-                    CType(PowerChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.fsoAxisOrientationY).LayoutableObject, CILayoutableObject).GetIndents(tempQuantity, tempQuantity1, tempQuantity2, tempQuantity3)
+                    CType(PowerChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_VERTICAL).LayoutableObject, CILayoutableObject).GetIndents(tempQuantity, tempQuantity1, tempQuantity2, tempQuantity3)
                     tempQuantity.SetValue(value)
-                    CType(PowerChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.fsoAxisOrientationY).LayoutableObject, CILayoutableObject).SetIndents(tempQuantity, tempQuantity1, tempQuantity2, tempQuantity3)
+                    CType(PowerChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_VERTICAL).LayoutableObject, CILayoutableObject).SetIndents(tempQuantity, tempQuantity1, tempQuantity2, tempQuantity3)
                 Else
-                    CType(CurrentChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.fsoAxisOrientationY).LayoutableObject, CILayoutableObject).GetIndents(tempQuantity, tempQuantity1, tempQuantity2, tempQuantity3)
+                    CType(CurrentChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_VERTICAL).LayoutableObject, CILayoutableObject).GetIndents(tempQuantity, tempQuantity1, tempQuantity2, tempQuantity3)
                     tempQuantity.SetValue(value)
-                    CType(CurrentChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.fsoAxisOrientationY).LayoutableObject, CILayoutableObject).SetIndents(tempQuantity, tempQuantity1, tempQuantity2, tempQuantity3)
+                    CType(CurrentChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_VERTICAL).LayoutableObject, CILayoutableObject).SetIndents(tempQuantity, tempQuantity1, tempQuantity2, tempQuantity3)
                 End If
 
             Catch ex As Exception
@@ -769,7 +769,7 @@ Partial Public Class RSMeasurementChart
 
             ' The right label indent is the third of the four indents. This getter does not
             ' catch errors, unlike the setter.
-            CType(VoltageChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.fsoAxisOrientationY).LayoutableObject, CILayoutableObject).GetIndents(tempQuantity, tempQuantity1, tempQuantity2, tempQuantity3)
+            CType(VoltageChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_VERTICAL).LayoutableObject, CILayoutableObject).GetIndents(tempQuantity, tempQuantity1, tempQuantity2, tempQuantity3)
             ' CInt rounds the indent to the nearest integer, with halves going to the even
             ' value.
             Return CInt(tempQuantity2.GetValue)
@@ -782,10 +782,10 @@ Partial Public Class RSMeasurementChart
             Dim tempQuantity3 As New CQuantity
 
             Try
-                CType(VoltageChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.fsoAxisOrientationY).LayoutableObject, CILayoutableObject).GetIndents(tempQuantity, tempQuantity1, tempQuantity2, tempQuantity3)
+                CType(VoltageChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_VERTICAL).LayoutableObject, CILayoutableObject).GetIndents(tempQuantity, tempQuantity1, tempQuantity2, tempQuantity3)
                 ' Only the third indent changes; the other three are written back as read.
                 tempQuantity2.SetValue(value)
-                CType(VoltageChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.fsoAxisOrientationY).LayoutableObject, CILayoutableObject).SetIndents(tempQuantity, tempQuantity1, tempQuantity2, tempQuantity3)
+                CType(VoltageChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_VERTICAL).LayoutableObject, CILayoutableObject).SetIndents(tempQuantity, tempQuantity1, tempQuantity2, tempQuantity3)
             Catch ex As Exception
 
                 Form1.ProgramLogging(ex.ToString)

@@ -55,7 +55,7 @@ Partial Public Class RSMeasurementChart
                     Curve.SetChartId(VoltageChartId)
                     TChartId = VoltageChartId
                     Curve.SetLegendTitle("Voltage Ch" & Channel.ToString)
-                    Curve.SetCurveDrawMode(DordeNia.FacCurveDrawMode.DATA_AND_CONNECTION_LINES)
+                    Curve.SetCurveDrawMode(DordeNia.FacCurveDrawMode.FCDM_BOTH)
                     Curve.GetSPCurveCartesian.SetData(0, TDatXRef.Id)
                     Curve.GetSPCurveCartesian.SetData(1, TDatYRef.Id)
 
@@ -70,12 +70,12 @@ Partial Public Class RSMeasurementChart
                         .SetLineStyleDefault("VoltageStyle")
                     End With
 
-                    VoltageChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.VERTICAL).SetUnitLabelVAlign(DordeNia.UnitLabelAlignmentVertical.BOTTOM)
-                    VoltageChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.VERTICAL).SetUnitLabelOrientation(DordeNia.UnitLabelOrientation.VERTICAL)
+                    VoltageChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_VERTICAL).SetUnitLabelVAlign(DordeNia.UnitLabelAlignmentVertical.ULAV_BOTTOM)
+                    VoltageChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_VERTICAL).SetUnitLabelOrientation(DordeNia.UnitLabelOrientation.ULO_BOTTOM_UP)
                     ' The offset is half the display height as read at the start of this call. It
                     ' is a fixed value and does not follow later resizes.
-                    VoltageChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.VERTICAL).SetUnitLabelYOffset(
-                        New DordeNia.CQuantity(-0.5 * Height, DordeNia.QuantityUnit.NONE, "UnitLabelPosition"))
+                    VoltageChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_VERTICAL).SetUnitLabelYOffset(
+                        New DordeNia.CQuantity(-0.5 * Height, DordeNia.QuantityUnit.QU_PIXEL, "UnitLabelPosition"))
 
                     VoltageChart.SetVisible(True)
                     VoltageChart.SetAxisTitle("", "Voltage Ch" & Channel.ToString & " / V")
@@ -114,7 +114,7 @@ Partial Public Class RSMeasurementChart
 
                     Curve.SetChartId(CurrentChartId)
 
-                    Curve.SetCurveDrawMode(DordeNia.FacCurveDrawMode.DATA_AND_CONNECTION_LINES)
+                    Curve.SetCurveDrawMode(DordeNia.FacCurveDrawMode.FCDM_BOTH)
                     Curve.GetSPCurveCartesian.SetData(0, TDatXRef.Id)
                     Curve.GetSPCurveCartesian.SetData(1, TDatYRef.Id)
 
@@ -131,20 +131,20 @@ Partial Public Class RSMeasurementChart
                     End With
 
                     With HorizontalGrid(CurrentChart)
-                        .SetGridVisible(DordeNia.GridType.MAJOR, True)
-                        .SetGridVisible(DordeNia.GridType.MINOR, True)
+                        .SetGridVisible(DordeNia.GridType.GT_MAJOR, True)
+                        .SetGridVisible(DordeNia.GridType.GT_MINOR, True)
                     End With
 
-                    CurrentChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.VERTICAL).SetUnitLabelVAlign(DordeNia.UnitLabelAlignmentVertical.BOTTOM)
-                    CurrentChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.VERTICAL).SetUnitLabelYOffset(
-                        New DordeNia.CQuantity(-0.5 * Height, DordeNia.QuantityUnit.NONE, "UnitLabelPosition"))
+                    CurrentChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_VERTICAL).SetUnitLabelVAlign(DordeNia.UnitLabelAlignmentVertical.ULAV_BOTTOM)
+                    CurrentChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_VERTICAL).SetUnitLabelYOffset(
+                        New DordeNia.CQuantity(-0.5 * Height, DordeNia.QuantityUnit.QU_PIXEL, "UnitLabelPosition"))
 
                     CurrentChart.SetVisible(True)
                     CurrentChart.SetAxisTitle("", "Current Ch" & Channel.ToString & " / A")
 
                     PrimaryChart = CurrentChart
 
-                    HorizontalAxisLabel(CurrentChart).SetLabelsVisible(DordeNia.GridType.MAJOR, True)
+                    HorizontalAxisLabel(CurrentChart).SetLabelsVisible(DordeNia.GridType.GT_MAJOR, True)
 
                     ' The horizontal cursors reference the most recently added current curve and
                     ' stay hidden until shown elsewhere.
@@ -185,7 +185,7 @@ Partial Public Class RSMeasurementChart
 
                     Curve.SetChartId(PowerChartId)
 
-                    Curve.SetCurveDrawMode(DordeNia.FacCurveDrawMode.DATA_AND_CONNECTION_LINES)
+                    Curve.SetCurveDrawMode(DordeNia.FacCurveDrawMode.FCDM_BOTH)
                     Curve.GetSPCurveCartesian.SetData(0, TDatXRef.Id)
                     Curve.GetSPCurveCartesian.SetData(1, TDatYRef.Id)
 
@@ -202,10 +202,10 @@ Partial Public Class RSMeasurementChart
                         StyleResource.SetForeground(TColor)
                         .SetLineStyleDefault(StyleResource.Id)
                     End With
-                    PowerChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.VERTICAL).SetUnitLabelVAlign(DordeNia.UnitLabelAlignmentVertical.BOTTOM)
+                    PowerChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_VERTICAL).SetUnitLabelVAlign(DordeNia.UnitLabelAlignmentVertical.ULAV_BOTTOM)
 
-                    PowerChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.VERTICAL).SetUnitLabelYOffset(
-                        New DordeNia.CQuantity(-0.5 * Height, DordeNia.QuantityUnit.NONE, "UnitLabelPosition"))
+                    PowerChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_VERTICAL).SetUnitLabelYOffset(
+                        New DordeNia.CQuantity(-0.5 * Height, DordeNia.QuantityUnit.QU_PIXEL, "UnitLabelPosition"))
                     PowerChart.SetVisible(True)
                     ' Only a single power trace names its channel in the axis title. Once several
                     ' channels share the chart, the title stays generic.
@@ -257,39 +257,39 @@ Partial Public Class RSMeasurementChart
             ' time axis title.
             PrimaryChart.GetAxisTitle(XLabel, YLabel)
             PrimaryChart.SetAxisTitle("Time / s", YLabel)
-            PrimaryChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.HORIZONTAL).SetUnitLabelHAlign(DordeNia.UnitLabelAlignmentHorizontal.ALIGNED_LEFT)
+            PrimaryChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_HORIZONTAL).SetUnitLabelHAlign(DordeNia.UnitLabelAlignmentHorizontal.ULAH_LEFT)
             ' Half the display width at call time, fixed the same way as the vertical offsets.
-            PrimaryChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.HORIZONTAL).SetUnitLabelXOffset(New DordeNia.CQuantity(-0.5 * MyChartDisplay.Width, DordeNia.QuantityUnit.NONE, "UnitLabelPosition"))
-            PrimaryChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.HORIZONTAL).SetBoundaryLabelsVisible(True)
+            PrimaryChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_HORIZONTAL).SetUnitLabelXOffset(New DordeNia.CQuantity(-0.5 * MyChartDisplay.Width, DordeNia.QuantityUnit.QU_PIXEL, "UnitLabelPosition"))
+            PrimaryChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_HORIZONTAL).SetBoundaryLabelsVisible(True)
 
             ' Time grid and labels are cleared on voltage and power first, then switched back on
             ' for the primary chart below. Keep this order so the time axis appears only on the
             ' primary chart even when that chart is voltage or power.
             With HorizontalGrid(VoltageChart)
-                .SetGridVisible(DordeNia.GridType.MAJOR, False)
-                .SetGridVisible(DordeNia.GridType.MINOR, False)
+                .SetGridVisible(DordeNia.GridType.GT_MAJOR, False)
+                .SetGridVisible(DordeNia.GridType.GT_MINOR, False)
             End With
             With HorizontalAxisLabel(VoltageChart)
-                .SetLabelsVisible(DordeNia.GridType.MAJOR, False)
-                .SetLabelsVisible(DordeNia.GridType.MINOR, False)
+                .SetLabelsVisible(DordeNia.GridType.GT_MAJOR, False)
+                .SetLabelsVisible(DordeNia.GridType.GT_MINOR, False)
             End With
 
             With HorizontalGrid(PowerChart)
-                .SetGridVisible(DordeNia.GridType.MAJOR, False)
-                .SetGridVisible(DordeNia.GridType.MINOR, False)
+                .SetGridVisible(DordeNia.GridType.GT_MAJOR, False)
+                .SetGridVisible(DordeNia.GridType.GT_MINOR, False)
             End With
             With HorizontalAxisLabel(PowerChart)
-                .SetLabelsVisible(DordeNia.GridType.MAJOR, False)
-                .SetLabelsVisible(DordeNia.GridType.MINOR, False)
+                .SetLabelsVisible(DordeNia.GridType.GT_MAJOR, False)
+                .SetLabelsVisible(DordeNia.GridType.GT_MINOR, False)
             End With
 
             Legend1.SetChartId(PrimaryChart.Id)
 
             With HorizontalGrid(PrimaryChart)
-                .SetGridVisible(DordeNia.GridType.MAJOR, True)
-                .SetGridVisible(DordeNia.GridType.MINOR, True)
+                .SetGridVisible(DordeNia.GridType.GT_MAJOR, True)
+                .SetGridVisible(DordeNia.GridType.GT_MINOR, True)
             End With
-            HorizontalAxisLabel(PrimaryChart).SetLabelsVisible(DordeNia.GridType.MAJOR, True)
+            HorizontalAxisLabel(PrimaryChart).SetLabelsVisible(DordeNia.GridType.GT_MAJOR, True)
 
             ' Only the very first trace (sum of all counts is 1) creates the X/O cursors and
             ' marker 1. Each later trace re-points marker 2 at itself, so marker 2 always follows
@@ -301,26 +301,26 @@ Partial Public Class RSMeasurementChart
                 XCursor.SetChartId(TChartId)
                 ' Places the cursor 40% of the way from _XAxisMin to _XAxisMax, e.g. min 0 and max
                 ' 10 give 4. The O cursor uses 60%, giving 6.
-                XCursor.Data.SetTuple(DordeNia.FacTupleDataAxes.X_AUTOSCALE, 0, 0.4 * _XAxisMax + 0.6 * _XAxisMin, 1)
+                XCursor.Data.SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, 0, 0.4 * _XAxisMax + 0.6 * _XAxisMin, 1)
                 XCursor.SetVisible(False)
 
                 OCursorDisplayObject = New DordeNia.WFacGuiDataDisplayObject(MyChartDisplay, OCursor.GetSPMarkerExt.Id)
 
                 OCursor.SetChartId(TChartId)
-                OCursor.Data.SetTuple(DordeNia.FacTupleDataAxes.X_AUTOSCALE, 0, 0.6 * _XAxisMax + 0.4 * _XAxisMin, 1)
+                OCursor.Data.SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, 0, 0.6 * _XAxisMax + 0.4 * _XAxisMin, 1)
                 OCursor.SetVisible(False)
 
                 XMarker1.GetSPMarkerExt.SetReferencedTrace(Curve.GetSPCurveCartesian.Id)
                 XMarker1DisplayObject = New DordeNia.WFacGuiDataDisplayObject(MyChartDisplay, XMarker1.GetSPMarkerExt.Id)
                 XMarker1.SetChartId(TChartId)
                 XMarker1.SetVisible(False)
-                XMarker1.Data.SetTuple(DordeNia.FacTupleDataAxes.X_AUTOSCALE, 0, 0.4 * _XAxisMax + 0.6 * _XAxisMin, 1)
+                XMarker1.Data.SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, 0, 0.4 * _XAxisMax + 0.6 * _XAxisMin, 1)
 
                 OMarker1.GetSPMarkerExt.SetReferencedTrace(Curve.GetSPCurveCartesian.Id)
                 OMarker1DisplayObject = New DordeNia.WFacGuiDataDisplayObject(MyChartDisplay, OMarker1.GetSPMarkerExt.Id)
                 OMarker1.SetChartId(TChartId)
                 OMarker1.SetVisible(False)
-                OMarker1.Data.SetTuple(DordeNia.FacTupleDataAxes.X_AUTOSCALE, 0, 0.6 * _XAxisMax + 0.4 * _XAxisMin, 1)
+                OMarker1.Data.SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, 0, 0.6 * _XAxisMax + 0.4 * _XAxisMin, 1)
 
             Else
 
@@ -328,12 +328,12 @@ Partial Public Class RSMeasurementChart
                 XMarker2DisplayObject = New DordeNia.WFacGuiDataDisplayObject(MyChartDisplay, XMarker2.GetSPMarkerExt.Id)
                 XMarker2.SetChartId(TChartId)
                 XMarker2.SetVisible(False)
-                XMarker2.Data.SetTuple(DordeNia.FacTupleDataAxes.X_AUTOSCALE, 0, 0.4 * _XAxisMax + 0.6 * _XAxisMin, 1)
+                XMarker2.Data.SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, 0, 0.4 * _XAxisMax + 0.6 * _XAxisMin, 1)
                 OMarker2.GetSPMarkerExt.SetReferencedTrace(Curve.GetSPCurveCartesian.Id)
                 OMarker2DisplayObject = New DordeNia.WFacGuiDataDisplayObject(MyChartDisplay, OMarker2.GetSPMarkerExt.Id)
                 OMarker2.SetChartId(TChartId)
                 OMarker2.SetVisible(False)
-                OMarker2.Data.SetTuple(DordeNia.FacTupleDataAxes.X_AUTOSCALE, 0, 0.6 * _XAxisMax + 0.4 * _XAxisMin, 1)
+                OMarker2.Data.SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, 0, 0.6 * _XAxisMax + 0.4 * _XAxisMin, 1)
 
             End If
 

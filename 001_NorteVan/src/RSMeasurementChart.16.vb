@@ -9,8 +9,6 @@ Imports System
 Imports System.Data
 Imports System.Windows.Forms
 Imports System.ComponentModel
-Imports DordeNia.SCIFacCurve
-Imports DordeNia.TaggingSetNET
 
 Partial Public Class RSMeasurementChart
     Inherits System.Windows.Forms.Form
@@ -53,8 +51,8 @@ Partial Public Class RSMeasurementChart
             HCursor2.SetVisible(True)
             ' The cursors are placed 10 % inside the visible Y range. With YMin 0 and YMax 10,
             ' HCursor1 goes to 9 and HCursor2 to 1.
-            HCursor1.Data().SetTuple(FacTupleDataAxes.facDataAxisY1, LineNumber, 1, YMax - 0.1 * (YMax - YMin))
-            HCursor2.Data().SetTuple(FacTupleDataAxes.facDataAxisY1, LineNumber, 1, YMin + 0.1 * (YMax - YMin))
+            HCursor1.Data().SetTuple(FacTupleDataAxes.FTDA_XY, LineNumber, 1, YMax - 0.1 * (YMax - YMin))
+            HCursor2.Data().SetTuple(FacTupleDataAxes.FTDA_XY, LineNumber, 1, YMin + 0.1 * (YMax - YMin))
             ShowHorizontalCursorsToolStripMenuItem.Checked = True
         End If
         MyChartDisplay.Invalidate()
@@ -213,8 +211,8 @@ Partial Public Class RSMeasurementChart
             CurrentGuiCoordinateSystem.GetViewportY(YMin, YMax)
             HCursor1.SetVisible(True)
             HCursor2.SetVisible(True)
-            HCursor1.Data().SetTuple(FacTupleDataAxes.facDataAxisY1, LineNumber, 1, YMax - 0.1 * (YMax - YMin))
-            HCursor2.Data().SetTuple(FacTupleDataAxes.facDataAxisY1, LineNumber, 1, YMin + 0.1 * (YMax - YMin))
+            HCursor1.Data().SetTuple(FacTupleDataAxes.FTDA_XY, LineNumber, 1, YMax - 0.1 * (YMax - YMin))
+            HCursor2.Data().SetTuple(FacTupleDataAxes.FTDA_XY, LineNumber, 1, YMin + 0.1 * (YMax - YMin))
             MyChartDisplay.Invalidate()
             ShowHorizontalCursorsToolStripMenuItem.Checked = True
             ' Cursors and the check mark are set up before the editor opens, so the editor starts
@@ -237,6 +235,38 @@ Partial Public Class RSMeasurementChart
                     OpenOpModeEditor.UpdateCells(HCursor2DisplayObject.GetPosY, HCursor1DisplayObject.GetPosY)
                 End If
             End If
+        Catch ex As Exception
+            ProgramLogging(ex.ToString())
+        End Try
+    End Sub
+
+    Private Sub XCursorDisplayObject_PosChanged(ByVal sender As Object, ByVal e As DordeNia.DOPosChangedArgs) Handles XCursorDisplayObject.PosChanged
+        Const TupleIndex As UInteger = 0
+        Dim XPos As Double
+        Try
+            ' The markers follow the cursor, wherever the move came from (drag or code).
+            XPos = XCursorDisplayObject.GetPosX
+            XMarker1.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, XPos, 1.0)
+            XMarker2.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, XPos, 1.0)
+            _XCursorPosition = XPos
+            ' Only moves made while events are enabled reach the listeners (a ChartContainer).
+            If _XCursorEventEnable Then RaiseEvent XCursorMoved(Me, XPos)
+            MyChartDisplay.Invalidate()
+        Catch ex As Exception
+            ProgramLogging(ex.ToString())
+        End Try
+    End Sub
+
+    Private Sub OCursorDisplayObject_PosChanged(ByVal sender As Object, ByVal e As DordeNia.DOPosChangedArgs) Handles OCursorDisplayObject.PosChanged
+        Const TupleIndex As UInteger = 0
+        Dim XPos As Double
+        Try
+            XPos = OCursorDisplayObject.GetPosX
+            OMarker1.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, XPos, 1.0)
+            OMarker2.Data.SetTuple(FacTupleDataAxes.FTDA_XY, TupleIndex, XPos, 1.0)
+            _OCursorPosition = XPos
+            If _OCursorEventEnable Then RaiseEvent OCursorMoved(Me, XPos)
+            MyChartDisplay.Invalidate()
         Catch ex As Exception
             ProgramLogging(ex.ToString())
         End Try
@@ -295,6 +325,26 @@ Partial Public Class RSMeasurementChart
     End Sub
     Private Sub RSMeasurementChart_Shown(sender As Object, e As EventArgs) Handles Me.Shown
 
+    End Sub
+
+    Private Sub RSMeasurementChart_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+        Try
+            ' A container sets Resizing while it places the chart; the layout must exist.
+            If _Resizing Or Not LayoutMade Then Exit Sub
+            If _ShowVoltage Then
+                LogoLabel.Location = New Point(Me.Width - LogoLabel.Width - 95, LogoLabel.Location.Y)
+            Else
+                LogoLabel.Location = New Point(Me.Width - LogoLabel.Width - 35, LogoLabel.Location.Y)
+            End If
+            ' The grid steps depend on the size in pixels.
+            If (VoltTraceCount + CurrentTraceCount + PowerTraceCount) > 0 Then
+                SetXAxis()
+                SetYAxes()
+                If _SectionVisible Then UpdateSection()
+            End If
+        Catch ex As Exception
+            ProgramLogging(ex.ToString())
+        End Try
     End Sub
 
 #Region "CursorNavigationMethods"

@@ -2,7 +2,6 @@ Imports System.Drawing
 Imports System.Windows.Forms
 Imports System.Windows.Forms.DataVisualization.Charting
 Imports System.Math
-Imports ChartDisplayWfc
 Imports DordeNia
 
 Partial Public Class RSMeasurementChart

@@ -10,24 +10,24 @@ Partial Public Class RSMeasurementChart
     Private Function HorizontalGrid(ByVal Chart As WP_FacChartCartesian) As CSmartPtr_CGridCartesian_IGridCartesian
         ' The grid is fetched from the passed chart on every call and nothing is cached, so
         ' the result always matches that chart's current grid.
-        Return Chart.GetSPGrid(FacScaleOrientation.Horizontal)
+        Return Chart.GetSPGrid(FacScaleOrientation.FSO_HORIZONTAL)
     End Function
 
     ''' <summary> Vertical principal grid object of the displayed data. </summary>
     Private Function VerticalGrid(ByVal Chart As WP_FacChartCartesian) As CSmartPtr_CGridCartesian_IGridCartesian
-        Return Chart.GetSPGrid(FacScaleOrientation.Vertical)
+        Return Chart.GetSPGrid(FacScaleOrientation.FSO_VERTICAL)
     End Function
 
     ''' <summary> Horizontal principal axis label object of the displayed data. </summary>
     Private Function HorizontalAxisLabel(ByVal Chart As WP_FacChartCartesian) As CSmartPtr_CAxisLabel_IAxisLabel
         ' Like the grids, the axis label is looked up anew on each call rather than stored in
         ' a field.
-        Return Chart.GetSPAxisLabel(FacScaleOrientation.Horizontal)
+        Return Chart.GetSPAxisLabel(FacScaleOrientation.FSO_HORIZONTAL)
     End Function
 
     ''' <summary> Vertical principal axis label object of the displayed data. </summary>
     Private Function VerticalAxisLabel(ByVal Chart As WP_FacChartCartesian) As CSmartPtr_CAxisLabel_IAxisLabel
-        Return Chart.GetSPAxisLabel(FacScaleOrientation.Vertical)
+        Return Chart.GetSPAxisLabel(FacScaleOrientation.FSO_VERTICAL)
     End Function
 
 

@@ -11,7 +11,8 @@ Partial Public Class RSMeasurementChart
     ''' grids, cursors, curve markers and a logo. Any exception is logged and swallowed, so callers
     ''' learn of failure only through LayoutMade staying unset.
     ''' </summary>
-    Private Sub MakeLayout()
+    Private Sub MakeLayout() Handles Me.Load
+        If LayoutMade Then Exit Sub
         Dim iEnumObjectType As New List(Of Integer)
         Dim mystringlst As New List(Of String)
         Dim VLogoShapesize As New CQuantity(0, 2, "")
@@ -24,7 +25,7 @@ Partial Public Class RSMeasurementChart
         Dim GridContextGroup As New WP_ContextGroup("ContextGroup_Grids", MyChartDisplay)
         Dim imggrid As CQuantity
         Try
-            MyChartDisplay.SetColorStyleSet(FacColorStyleSet.FacColorStyleSetOekh)
+            MyChartDisplay.SetColorStyleSet(FacColorStyleSet.FCSS_OEKH)
             ' Automatic form scaling is turned off so the fixed pixel sizes below (indents, the 32
             ' x 32 logo) are not rescaled by the form.
             MyChartDisplay.AutoScaleMode = Windows.Forms.AutoScaleMode.None
@@ -40,8 +41,8 @@ Partial Public Class RSMeasurementChart
             mystringlst.Add(PowerChartId)
 
             With CurrentChart
-                .SetAxisLabelPosition(FacAxisLabelPosition.FacAxisLabelPositionRight,
-                                        FacAxisLabelPosition.FacAxisLabelPositionRight)
+                .SetAxisLabelPosition(FacAxisLabelPosition.FALP_RIGHT,
+                                        FacAxisLabelPosition.FALP_RIGHT)
                 ' All three charts share cell (0, 0), so they are drawn on top of each other; the
                 ' identical indents keep their plot areas aligned.
                 .SetCellPos(0, 0)
@@ -53,16 +54,16 @@ Partial Public Class RSMeasurementChart
             ' Voltage is the only chart with its second label position set to Left, so its labels
             ' sit on the side opposite current and power.
             With VoltageChart
-                .SetAxisLabelPosition(FacAxisLabelPosition.FacAxisLabelPositionRight,
-                                      FacAxisLabelPosition.FacAxisLabelPositionLeft)
+                .SetAxisLabelPosition(FacAxisLabelPosition.FALP_RIGHT,
+                                      FacAxisLabelPosition.FALP_LEFT)
                 .SetCellPos(0, 0)
                 .SetVisible(False)
                 .SetIndents(coloredrectunit, indent5, indents, xcursorindent)
             End With
 
             With PowerChart
-                .SetAxisLabelPosition(FacAxisLabelPosition.FacAxisLabelPositionRight,
-                                      FacAxisLabelPosition.FacAxisLabelPositionRight)
+                .SetAxisLabelPosition(FacAxisLabelPosition.FALP_RIGHT,
+                                      FacAxisLabelPosition.FALP_RIGHT)
                 .SetCellPos(0, 0)
                 .SetVisible(False)
                 .SetIndents(coloredrectunit, indent5, indents, xcursorindent)
@@ -72,17 +73,17 @@ Partial Public Class RSMeasurementChart
             Dim styleresource As New WP_StyleResource("CStyleResource", "AxisLabel", MyChartDisplay)
             styleresource.SetBackground(New CColor(255, 255, 255))
             styleresource.SetForeground(New CColor(0, 0, 0))
-            styleresource.SetFillStyle(FillStyle.FillStyleNone)
+            styleresource.SetFillStyle(FillStyle.FS_NO_BRUSH)
 
             'Legend
             Legend1 = New WP_FacLegend("CFacLegend", "LegendObjectId", MyChartDisplay)
             ' Only legend-type layout objects are given to the legend.
-            iEnumObjectType.Add(FacLayoutObjectType.FacLayoutObjectTypeLegend)
+            iEnumObjectType.Add(FacLegendObjectType.FLOT_CURVE)
             With Legend1
                 .SetLegendChartIds(mystringlst)
                 .SetLegendObjectTypes(iEnumObjectType)
-                .SetHorizontalPosition(FacLegendHorizontalPosition.FacLegendHorizontalPositionRight)
-                .SetVerticalPosition(FacLegendVerticalPosition.FacLegendVerticalPositionUp)
+                .SetHorizontalPosition(FacLegendHorizontalPosition.FLHP_RIGHT)
+                .SetVerticalPosition(FacLegendVerticalPosition.FLVP_TOP)
                 .SetLegendTitle("")
                 .SetVisible(True)
                 With .GetSPLegend() 'S/P 1.1.5 2013-02-05
@@ -95,8 +96,8 @@ Partial Public Class RSMeasurementChart
             fontsize.SetValue(12.0)
             ' The size and family are applied to the font resource named by the current chart's X
             ' major labels, not to a font chosen here.
-            Dim FontResourcename As String = CurrentChart.GetSPAxisLabel(FacScaleOrientation.FacScaleOrientationX) _
-                                            .GetLabelFont(GridType.GridTypeMajor)
+            Dim FontResourcename As String = CurrentChart.GetSPAxisLabel(FacScaleOrientation.FSO_HORIZONTAL) _
+                                            .GetLabelFont(GridType.GT_MAJOR)
             Dim AxisLabelFont As New WP_FontResource(FontResourcename, MyChartDisplay)
             AxisLabelFont.SetSize(fontsize)
             AxisLabelFont.SetFamily("Microsoft Sans Serif")
@@ -113,23 +114,23 @@ Partial Public Class RSMeasurementChart
             CType(PowerChart, CIFacChartCartesian).SetZoomGroup(1)
 
             'axis label, graph style
-            CType(CurrentChart.GetSPAxisLabel(FacScaleOrientation.FacScaleOrientationX), CIAxisLabel).SetBoundaryLabelsVisible(False)
-            CType(CurrentChart.GetSPAxisLabel(FacScaleOrientation.FacScaleOrientationX), CIAxisLabel).SetLabelStyle(GridType.GridTypeMajor,
+            CType(CurrentChart.GetSPAxisLabel(FacScaleOrientation.FSO_HORIZONTAL), CIAxisLabel).SetBoundaryLabelsVisible(False)
+            CType(CurrentChart.GetSPAxisLabel(FacScaleOrientation.FSO_HORIZONTAL), CIAxisLabel).SetLabelStyle(GridType.GT_MAJOR,
                                                                                                    "AxisLabel")
-            CType(CurrentChart.GetSPAxisLabel(FacScaleOrientation.FacScaleOrientationY), CIAxisLabel).SetLabelStyle(GridType.GridTypeMajor,
+            CType(CurrentChart.GetSPAxisLabel(FacScaleOrientation.FSO_VERTICAL), CIAxisLabel).SetLabelStyle(GridType.GT_MAJOR,
                                                                                                    "AxisLabel")
 
-            CType(VoltageChart.GetSPAxisLabel(FacScaleOrientation.FacScaleOrientationX), CIAxisLabel).SetBoundaryLabelsVisible(False)
-            CType(VoltageChart.GetSPAxisLabel(FacScaleOrientation.FacScaleOrientationX), CIAxisLabel) _
-                .SetLabelStyle(GridType.GridTypeMajor, "AxisLabel")
-            CType(VoltageChart.GetSPAxisLabel(FacScaleOrientation.FacScaleOrientationY), CIAxisLabel) _
-                .SetLabelStyle(GridType.GridTypeMajor, "AxisLabel")
+            CType(VoltageChart.GetSPAxisLabel(FacScaleOrientation.FSO_HORIZONTAL), CIAxisLabel).SetBoundaryLabelsVisible(False)
+            CType(VoltageChart.GetSPAxisLabel(FacScaleOrientation.FSO_HORIZONTAL), CIAxisLabel) _
+                .SetLabelStyle(GridType.GT_MAJOR, "AxisLabel")
+            CType(VoltageChart.GetSPAxisLabel(FacScaleOrientation.FSO_VERTICAL), CIAxisLabel) _
+                .SetLabelStyle(GridType.GT_MAJOR, "AxisLabel")
 
-            CType(PowerChart.GetSPAxisLabel(FacScaleOrientation.FacScaleOrientationX), CIAxisLabel).SetBoundaryLabelsVisible(False)
-            CType(PowerChart.GetSPAxisLabel(FacScaleOrientation.FacScaleOrientationX), CIAxisLabel) _
-                .SetLabelStyle(GridType.GridTypeMajor, "AxisLabel")
-            CType(PowerChart.GetSPAxisLabel(FacScaleOrientation.FacScaleOrientationY), CIAxisLabel) _
-                .SetLabelStyle(GridType.GridTypeMajor, "AxisLabel")
+            CType(PowerChart.GetSPAxisLabel(FacScaleOrientation.FSO_HORIZONTAL), CIAxisLabel).SetBoundaryLabelsVisible(False)
+            CType(PowerChart.GetSPAxisLabel(FacScaleOrientation.FSO_HORIZONTAL), CIAxisLabel) _
+                .SetLabelStyle(GridType.GT_MAJOR, "AxisLabel")
+            CType(PowerChart.GetSPAxisLabel(FacScaleOrientation.FSO_VERTICAL), CIAxisLabel) _
+                .SetLabelStyle(GridType.GT_MAJOR, "AxisLabel")
 
             'grid
             imggrid = New CQuantity()
@@ -139,101 +140,101 @@ Partial Public Class RSMeasurementChart
             With HorizontalGrid(CurrentChart)
                 ' Horizontal grid lines are configured but both levels are hidden, so only the
                 ' vertical grid is drawn.
-                .SetGridDivisionMode(GridDivisionMode.GridDivisionModeFixedCount)
+                .SetGridDivisionMode(GridDivisionMode.GDM_FIX)
                 .SetReferenceValue(0.0)
                 .SetLineDistanceMin(imggrid)
                 .SetMinorDivisionCount(5)
-                .SetGridVisible(GridType.GridTypeMajor, False)
-                .SetGridVisible(GridType.GridTypeMinor, False)
+                .SetGridVisible(GridType.GT_MAJOR, False)
+                .SetGridVisible(GridType.GT_MINOR, False)
                 'Horizontal Grid not visible
             End With
 
             'vertical grid
             With VerticalGrid(CurrentChart)
-                .SetGridDivisionMode(GridDivisionMode.GridDivisionModeAdaptive)
+                .SetGridDivisionMode(GridDivisionMode.GDM_AUTOMATIC)
                 .SetReferenceValue(0.0)
                 .SetLineDistanceMin(imggrid)
                 .SetMinorDivisionCount(5)
-                .SetGridVisible(GridType.GridTypeMajor, True)
-                .SetGridVisible(GridType.GridTypeMinor, True)
+                .SetGridVisible(GridType.GT_MAJOR, True)
+                .SetGridVisible(GridType.GT_MINOR, True)
             End With
 
             'hori Axis label invisible
             With HorizontalAxisLabel(CurrentChart)
-                .SetLabelsVisible(GridType.GridTypeMajor, False)
-                .SetLabelsVisible(GridType.GridTypeMinor, False)
+                .SetLabelsVisible(GridType.GT_MAJOR, False)
+                .SetLabelsVisible(GridType.GT_MINOR, False)
             End With
 
             'vertical axis label
             With VerticalAxisLabel(CurrentChart)
-                .SetLabelsVisible(GridType.GridTypeMajor, True)
-                .SetLabelsVisible(GridType.GridTypeMinor, False)
+                .SetLabelsVisible(GridType.GT_MAJOR, True)
+                .SetLabelsVisible(GridType.GT_MINOR, False)
             End With
 
             'horiz grid
             With HorizontalGrid(VoltageChart)
-                .SetGridDivisionMode(GridDivisionMode.GridDivisionModeFixedCount)
+                .SetGridDivisionMode(GridDivisionMode.GDM_FIX)
                 .SetReferenceValue(0.0)
                 .SetLineDistanceMin(imggrid)
                 .SetMinorDivisionCount(5)
-                .SetGridVisible(GridType.GridTypeMajor, False)
-                .SetGridVisible(GridType.GridTypeMinor, False)
+                .SetGridVisible(GridType.GT_MAJOR, False)
+                .SetGridVisible(GridType.GT_MINOR, False)
                 'Horizontal Grid not visible
             End With
 
             'vertical grid
             With VerticalGrid(VoltageChart)
-                .SetGridDivisionMode(GridDivisionMode.GridDivisionModeAdaptive)
+                .SetGridDivisionMode(GridDivisionMode.GDM_AUTOMATIC)
                 .SetReferenceValue(0.0)
                 .SetLineDistanceMin(imggrid)
                 .SetMinorDivisionCount(5)
-                .SetGridVisible(GridType.GridTypeMajor, True)
-                .SetGridVisible(GridType.GridTypeMinor, True)
+                .SetGridVisible(GridType.GT_MAJOR, True)
+                .SetGridVisible(GridType.GT_MINOR, True)
             End With
 
             'hori Axis label invisible
             With HorizontalAxisLabel(VoltageChart)
-                .SetLabelsVisible(GridType.GridTypeMajor, False)
-                .SetLabelsVisible(GridType.GridTypeMinor, False)
+                .SetLabelsVisible(GridType.GT_MAJOR, False)
+                .SetLabelsVisible(GridType.GT_MINOR, False)
             End With
 
             'vertical axis label
             With VerticalAxisLabel(VoltageChart)
-                .SetLabelsVisible(GridType.GridTypeMajor, True)
-                .SetLabelsVisible(GridType.GridTypeMinor, False)
+                .SetLabelsVisible(GridType.GT_MAJOR, True)
+                .SetLabelsVisible(GridType.GT_MINOR, False)
             End With
 
             'horiz grid
             With HorizontalGrid(PowerChart)
-                .SetGridDivisionMode(GridDivisionMode.GridDivisionModeFixedCount)
+                .SetGridDivisionMode(GridDivisionMode.GDM_FIX)
                 .SetReferenceValue(0.0)
                 .SetLineDistanceMin(imggrid)
                 .SetMinorDivisionCount(5)
-                .SetGridVisible(GridType.GridTypeMajor, False)
-                .SetGridVisible(GridType.GridTypeMinor, False)
+                .SetGridVisible(GridType.GT_MAJOR, False)
+                .SetGridVisible(GridType.GT_MINOR, False)
                 'Horizontal Grid not visible
             End With
 
             'vertical grid
             With VerticalGrid(PowerChart)
-                .SetGridDivisionMode(GridDivisionMode.GridDivisionModeAdaptive)
+                .SetGridDivisionMode(GridDivisionMode.GDM_AUTOMATIC)
                 .SetReferenceValue(0.0)
                 .SetLineDistanceMin(imggrid)
                 .SetMinorDivisionCount(5)
-                .SetGridVisible(GridType.GridTypeMajor, True)
-                .SetGridVisible(GridType.GridTypeMinor, True)
+                .SetGridVisible(GridType.GT_MAJOR, True)
+                .SetGridVisible(GridType.GT_MINOR, True)
             End With
 
             'hori Axis label invisible
             With HorizontalAxisLabel(PowerChart)
-                .SetLabelsVisible(GridType.GridTypeMajor, False)
-                .SetLabelsVisible(GridType.GridTypeMinor, False)
+                .SetLabelsVisible(GridType.GT_MAJOR, False)
+                .SetLabelsVisible(GridType.GT_MINOR, False)
             End With
 
             'vertical axis label
             With VerticalAxisLabel(PowerChart)
-                .SetLabelsVisible(GridType.GridTypeMajor, True)
-                .SetLabelsVisible(GridType.GridTypeMinor, False)
+                .SetLabelsVisible(GridType.GT_MAJOR, True)
+                .SetLabelsVisible(GridType.GT_MINOR, False)
             End With
 
 
@@ -243,7 +244,7 @@ Partial Public Class RSMeasurementChart
             With styleresource1
                 .SetBackground(New CColor(255, 255, 255))
                 .SetForeground(New CColor(0, 0, 0))
-                .SetFillStyle(FillStyle.FillStyleColor)
+                .SetFillStyle(FillStyle.FS_SOLID_BRUSH)
             End With
             '**************************************************************************************************************
             'x Marker
@@ -251,12 +252,13 @@ Partial Public Class RSMeasurementChart
             XCursorData = New WP_FacDataMarker(XCursorId, MyChartDisplay)
 
             With XCursor
-                .SetMarkerType(FacMarkerType.FacMarkerTypeVertical)
-                .SetSymbolType(FacSymbolType.FacSymbolTypeNoSymbol)
+                .SetMarkerType(FacMarkerType.FMT_CURSOR)
+                .SetLineOrientation(FacLineOrientation.FLO_VLINE)
+                .SetSymbolType(FacSymbolType.FSYT_NONE)
                 .SetSymbolVisible(False)
                 .SetFollowYData(False)
-                .SetTextAlignment(0, FacTextHorizontalAlignment.FacTextHorizontalAlignmentCenter, _
-                                   FacTextVerticalAlignment.FacTextVerticalAlignmentBottom)
+                .SetTextAlignment(0, FacTextHorizontalAlignment.FTHA_ON_LINE, _
+                                   FacTextVerticalAlignment.FTVA_VIEWMIN_INSIDE)
                 .GetSPHotSpotText(0).SetStyleResource("LabelStyle")
 
             End With
@@ -265,12 +267,13 @@ Partial Public Class RSMeasurementChart
             OCursorData = New WP_FacDataMarker(OCursorId, MyChartDisplay)
 
             With OCursor
-                .SetMarkerType(FacMarkerType.FacMarkerTypeVertical)
-                .SetSymbolType(FacSymbolType.FacSymbolTypeNoSymbol)
+                .SetMarkerType(FacMarkerType.FMT_CURSOR)
+                .SetLineOrientation(FacLineOrientation.FLO_VLINE)
+                .SetSymbolType(FacSymbolType.FSYT_NONE)
                 .SetSymbolVisible(False)
                 .SetFollowYData(False)
-                .SetTextAlignment(0, FacTextHorizontalAlignment.FacTextHorizontalAlignmentCenter, _
-                                   FacTextVerticalAlignment.FacTextVerticalAlignmentBottom)
+                .SetTextAlignment(0, FacTextHorizontalAlignment.FTHA_ON_LINE, _
+                                   FacTextVerticalAlignment.FTVA_VIEWMIN_INSIDE)
                 .GetSPHotSpotText(0).SetStyleResource("LabelStyle")
 
             End With
@@ -278,22 +281,24 @@ Partial Public Class RSMeasurementChart
             ' at the top left of the line.
             HCursor1 = New WP_FacMarker("CFacMarker", HCursor1Id, MyChartDisplay)
             With HCursor1
-                .SetMarkerType(FacMarkerType.FacMarkerTypeHorizontal)
-                .SetSymbolType(FacSymbolType.FacSymbolTypeNoSymbol)
+                .SetMarkerType(FacMarkerType.FMT_CURSOR)
+                .SetLineOrientation(FacLineOrientation.FLO_HLINE)
+                .SetSymbolType(FacSymbolType.FSYT_NONE)
                 .SetSymbolVisible(False)
-                .SetTextAlignment(0, FacTextHorizontalAlignment.FacTextHorizontalAlignmentLeft, _
-                                  FacTextVerticalAlignment.FacTextVerticalAlignmentTop)
+                .SetTextAlignment(0, FacTextHorizontalAlignment.FTHA_VIEWMIN_INSIDE, _
+                                  FacTextVerticalAlignment.FTVA_ABOVE_LINE)
                 .GetSPHotSpotText(0).SetStyleResource("LabelStyle")
                 .SetText(0, "<y_value/>")
             End With
             HCursor1Data = New WP_FacDataMarker(HCursor1Id, MyChartDisplay)
             HCursor2 = New WP_FacMarker("CFacMarker", HCursor2Id, MyChartDisplay)
             With HCursor2
-                .SetMarkerType(FacMarkerType.FacMarkerTypeHorizontal)
-                .SetSymbolType(FacSymbolType.FacSymbolTypeNoSymbol)
+                .SetMarkerType(FacMarkerType.FMT_CURSOR)
+                .SetLineOrientation(FacLineOrientation.FLO_HLINE)
+                .SetSymbolType(FacSymbolType.FSYT_NONE)
                 .SetSymbolVisible(False)
-                .SetTextAlignment(0, FacTextHorizontalAlignment.FacTextHorizontalAlignmentLeft, _
-                                FacTextVerticalAlignment.FacTextVerticalAlignmentTop)
+                .SetTextAlignment(0, FacTextHorizontalAlignment.FTHA_VIEWMIN_INSIDE, _
+                                FacTextVerticalAlignment.FTVA_ABOVE_LINE)
                 .GetSPHotSpotText(0).SetStyleResource("LabelStyle")
                 .SetText(0, "<y_value/>")
             End With
@@ -304,7 +309,7 @@ Partial Public Class RSMeasurementChart
             Dim markerresource As New WP_StyleResource("CStyleResource", "Style", MyChartDisplay)
             With markerresource
                 .SetBackground(New CColor(0, 0, 0, 0))
-                .SetFillStyle(FillStyle.FillStyleNone)
+                .SetFillStyle(FillStyle.FS_NO_BRUSH)
             End With
 
             ' One symbol size (xmarker) serves both resources: crosses for the X markers and
@@ -312,7 +317,7 @@ Partial Public Class RSMeasurementChart
             Dim markerresource_XM As New WP_SymbolResource("CSymbolResource", "XMResource", MyChartDisplay)
             With markerresource_XM
                 .SetSize(xmarker)
-                .SetSymbolType(SymbolType.SymbolTypeCross)
+                .SetSymbolType(SymbolType.ST_CROSS_45)
                 .SetDrawSymbolCentered(True)
             End With
 
@@ -320,7 +325,7 @@ Partial Public Class RSMeasurementChart
             With XMarker1
                 ' Curve markers follow the Y data and take their values, but not their colours,
                 ' from the reference trace.
-                .SetMarkerType(FacMarkerType.FacMarkerTypeCurve)
+                .SetMarkerType(FacMarkerType.FMT_SYMBOLMARKER)
                 .GetSPHotSpotSymbol().SetSymbolResource("XMResource")
                 .SetSymbolVisible(False)
                 .SetFollowYData(True)
@@ -335,7 +340,7 @@ Partial Public Class RSMeasurementChart
 
             XMarker2 = New WP_FacMarker("CFacMarker", XMarker2Id, MyChartDisplay)
             With XMarker2
-                .SetMarkerType(FacMarkerType.FacMarkerTypeCurve)
+                .SetMarkerType(FacMarkerType.FMT_SYMBOLMARKER)
                 .GetSPHotSpotSymbol().SetSymbolResource("XMResource")
                 .SetSymbolVisible(False)
                 .SetFollowYData(True)
@@ -350,7 +355,7 @@ Partial Public Class RSMeasurementChart
             Dim markerresource_OM As New WP_SymbolResource("CSymbolResource", "OMResource", MyChartDisplay)
             With markerresource_OM
                 .SetSize(xmarker)
-                .SetSymbolType(SymbolType.SymbolTypeCircle)
+                .SetSymbolType(SymbolType.ST_CIRCLE)
                 .SetDrawSymbolCentered(True)
             End With
 
@@ -359,7 +364,7 @@ Partial Public Class RSMeasurementChart
             OMarker1 = New WP_FacMarker("CFacMarker", OMarker1Id, MyChartDisplay)
             Dim FillResource_OM As String
             With OMarker1
-                .SetMarkerType(FacMarkerType.FacMarkerTypeCurve)
+                .SetMarkerType(FacMarkerType.FMT_SYMBOLMARKER)
                 .GetSPHotSpotSymbol().SetSymbolResource("OMResource")
                 .GetSPHotSpotSymbol().SetFillStyle(markerresource.Id)
 
@@ -376,7 +381,7 @@ Partial Public Class RSMeasurementChart
 
             OMarker2 = New WP_FacMarker("CFacMarker", OMarker2Id, MyChartDisplay)
             With OMarker2
-                .SetMarkerType(FacMarkerType.FacMarkerTypeCurve)
+                .SetMarkerType(FacMarkerType.FMT_SYMBOLMARKER)
                 .GetSPHotSpotSymbol().SetSymbolResource("OMResource")
                 .GetSPHotSpotSymbol().SetFillStyle(markerresource.Id)
                 .SetSymbolVisible(False)
@@ -418,7 +423,7 @@ Partial Public Class RSMeasurementChart
             Dim DPData As WP_ImageData = New WP_ImageData("CImageData", "LogoImageData", MyChartDisplay)
 
             With DPData
-                .SetFormat(False, ImageSourceFormat.ImageSourceFormatBmp)
+                .SetFormat(False, ImageSourceFormat.ISF_ARGB32)
                 .SetSize(32, 32)
                 ' The char array is turned into one string for the image data; the length passed
                 ' is the full stream length, header included.
@@ -430,8 +435,8 @@ Partial Public Class RSMeasurementChart
                 .SetData(DPData.Id())
                 .DisplayObject.SetLayerDescription("Layer1")
                 .SetDestinationSize(32, 32)
-                .LayoutableObject.SetAlignment(DordeNia.HorizontalAlignment.HorizontalAlignmentRight, _
-                                               DordeNia.VerticalAlignment.VerticalAlignmentTop)
+                .LayoutableObject.SetAlignment(DordeNia.HorizontalAlignment.HA_RIGHT, _
+                                               DordeNia.VerticalAlignment.VA_TOP)
                 ' The logo sits in the current chart's diagram-area cell, aligned top right with
                 ' 10-unit indents on all sides.
                 .LayoutableObject.SetLayoutCell(CurrentChart.GetSPDiagramArea.LayoutableObject.GetLayoutCell())
@@ -443,12 +448,12 @@ Partial Public Class RSMeasurementChart
             Image.DisplayObject.SetLayerDescription(HorizontalGrid(CurrentChart).DisplayObject().GetLayerDescription)
             ' In the object order, the logo is placed above the current chart's Y axis label.
             MyChartDisplay.ObjectManager.AddObject(Image.Id(), CurrentChart.GetSPAxisLabel _
-                                                        (FacScaleOrientation.FacScaleOrientationY).Id(), _
-                                                        ZPosition.ZPositionAbove)
+                                                        (FacScaleOrientation.FSO_VERTICAL).Id(), _
+                                                        ZPosition.ZP_ABOVE)
 
             ' The logo joins the "ContextGroup_Curves" group, above the objects already in it.
             With (New WP_ContextGroup("ContextGroup_Curves", MyChartDisplay))
-                .Add(Image.Id, "", ZPosition.ZPositionAbove)
+                .Add(Image.Id, "", ZPosition.ZP_ABOVE)
             End With
 
             ' Both flags are set only after every step above has succeeded; an exception leaves

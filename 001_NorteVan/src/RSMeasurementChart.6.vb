@@ -32,7 +32,7 @@ Partial Public Class RSMeasurementChart
             ' Nothing is reported before the layout exists or while no trace is shown.
             If LayoutMade And (CurrentTraceCount + VoltTraceCount + PowerTraceCount) > 0 Then
                 Me.PrimaryGuiCoordinateSystem.GetViewportX(CurrentLeft, CurrentRight)
-                PrimaryChart.GetScaleRange(FacScaleOrientation.FacScaleHorizontal, SectionMinimumValue, SectionMaximumValue, FacScaleType.FacScaleAbsolute, False)
+                PrimaryChart.GetScaleRange(FacScaleOrientation.FSO_HORIZONTAL, SectionMinimumValue, SectionMaximumValue, FacScaleType.FST_LIN, False)
                 If _XLowest < _XHighest Then
                     SectionRangeValue = _XHighest - _XLowest
                     CurrentValue = _XLowest
@@ -541,8 +541,8 @@ Partial Public Class RSMeasurementChart
                     YaxisDivision(0) = ((YaxisMaximum(0) - YaxisMinimum(0)) / Quantization(0))
                     YaxisDivision(1) = ((YaxisMaximum(1) - YaxisMinimum(1)) / Quantization(1))
 
-                    CurrentChart.SetScaleRangeManually(FacScaleOrientation.FacScaleVertical, YaxisMinimum(0), YaxisMaximum(0), FacScaleType.FacScaleAbsolute)
-                    VoltageChart.SetScaleRangeManually(FacScaleOrientation.FacScaleVertical, YaxisMinimum(1), YaxisMaximum(1), FacScaleType.FacScaleAbsolute)
+                    CurrentChart.SetScaleRangeManually(FacScaleOrientation.FSO_VERTICAL, YaxisMinimum(0), YaxisMaximum(0), FacScaleType.FST_LIN)
+                    VoltageChart.SetScaleRangeManually(FacScaleOrientation.FSO_VERTICAL, YaxisMinimum(1), YaxisMaximum(1), FacScaleType.FST_LIN)
 
                     CType(VerticalGrid(CurrentChart), CIGridCartesian).SetDivisionCount(YaxisDivision(0))
                     CType(VerticalGrid(VoltageChart), CIGridCartesian).SetDivisionCount(YaxisDivision(1))
@@ -555,7 +555,7 @@ Partial Public Class RSMeasurementChart
                     YaxisMinimum(0) = Math.Round(YaxisMinimum(0), DecimalPlaces(0) + 3)
                     YaxisMaximum(0) = Math.Round(YaxisMaximum(0), DecimalPlaces(0) + 3)
                     YaxisDivision(0) = (YaxisMaximum(0) - YaxisMinimum(0)) / Quantization(0)
-                    CurrentChart.SetScaleRangeManually(FacScaleOrientation.FacScaleVertical, YaxisMinimum(0), YaxisMaximum(0), FacScaleType.FacScaleAbsolute)
+                    CurrentChart.SetScaleRangeManually(FacScaleOrientation.FSO_VERTICAL, YaxisMinimum(0), YaxisMaximum(0), FacScaleType.FST_LIN)
                     CType(VerticalGrid(CurrentChart), CIGridCartesian).SetDivisionCount(YaxisDivision(0))
                 End If
             ElseIf _ShowVoltage Then
@@ -565,7 +565,7 @@ Partial Public Class RSMeasurementChart
                 YaxisMinimum(1) = Math.Round(YaxisMinimum(1), DecimalPlaces(1) + 3)
                 YaxisMaximum(1) = Math.Round(YaxisMaximum(1), DecimalPlaces(1) + 3)
 
-                VoltageChart.SetScaleRangeManually(FacScaleOrientation.FacScaleVertical, YaxisMinimum(1), YaxisMaximum(1), FacScaleType.FacScaleAbsolute)
+                VoltageChart.SetScaleRangeManually(FacScaleOrientation.FSO_VERTICAL, YaxisMinimum(1), YaxisMaximum(1), FacScaleType.FST_LIN)
 
                 YaxisDivision(1) = (YaxisMaximum(1) - YaxisMinimum(1)) / Quantization(1)
                 CType(VerticalGrid(VoltageChart), CIGridCartesian).SetDivisionCount(YaxisDivision(1))
@@ -597,7 +597,7 @@ Partial Public Class RSMeasurementChart
             YaxisMinimum = Math.Round(YaxisMinimum, DecimalPlaces + 3)
             YaxisMaximum = Math.Round(YaxisMaximum, DecimalPlaces + 3)
 
-            PowerChart.SetScaleRangeManually(FacScaleOrientation.FacScaleVertical, YaxisMinimum, YaxisMaximum, FacScaleType.FacScaleAbsolute)
+            PowerChart.SetScaleRangeManually(FacScaleOrientation.FSO_VERTICAL, YaxisMinimum, YaxisMaximum, FacScaleType.FST_LIN)
             YaxisDivision = (YaxisMaximum - YaxisMinimum) / Quantization
             CType(VerticalGrid(PowerChart), CIGridCartesian).SetDivisionCount(YaxisDivision)
 
@@ -625,7 +625,7 @@ Partial Public Class RSMeasurementChart
         If _XRange > 0 Then
             Quantization = Next125((100 * _XRange) / Me.Width, DecimalPlaces)
             If PrimaryChart IsNot Nothing Then
-                PrimaryChart.SetScaleRangeManually(FacScaleOrientation.FacScaleHorizontal, _XAxisMin, _XAxisMax, FacScaleType.FacScaleAbsolute)
+                PrimaryChart.SetScaleRangeManually(FacScaleOrientation.FSO_HORIZONTAL, _XAxisMin, _XAxisMax, FacScaleType.FST_LIN)
                 CType(HorizontalGrid(PrimaryChart), CIGridCartesian).SetPerDivisionSpan(Quantization)
             End If
             MyChartDisplay.Invalidate()

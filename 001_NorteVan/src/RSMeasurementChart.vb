@@ -4,7 +4,6 @@ Option Strict On
 Imports System.Drawing.Graphics
 Imports System.ObjectModel
 Imports DordeNia
-Imports DordeNia.WP_FacBaseTypes
 Imports DordeNia.WChartDisplay
 Imports System.ComponentModel
 

@@ -840,20 +840,18 @@ Public Class StatisticsChart
             End Select
         Next
         Chart1.Update()
-        ' Lets the repaint reach the screen before BitBlt reads it.
+        ' Lets the repaint run before the chart is drawn into the bitmap.
         Delay(10)
 
         ChartGraphics = Me.CreateGraphics
         ChartImage = New Bitmap(Chart1.Width, Chart1.Height, ChartGraphics)
         Dim memorygraph As Graphics = Graphics.FromImage(ChartImage)
-        ' BitBlt copies the pixels shown on screen in the form's client area, so anything covering
-        ' the window ends up in the image. Chart1 fills the client area from (0, 0), so the same
-        ' rectangle is the chart.
+        ' Chart1 fills the client area from (0, 0) and draws itself into the bitmap.
         hSrcDC = ChartGraphics.GetHdc
         hDestDC = memorygraph.GetHdc
-        BitBlt(hDestDC, 0, 0, Chart1.Width, Chart1.Height, hSrcDC, 0, 0, SRCCOPY)
         ChartGraphics.ReleaseHdc(hSrcDC)
         memorygraph.ReleaseHdc(hDestDC)
+        Chart1.DrawToBitmap(ChartImage, Chart1.Bounds)
 
         ' Matches upper-case three-letter endings only; any other extension writes no file.
         Select Case Extension
@@ -914,10 +912,10 @@ Public Class StatisticsChart
         Dim hDestDC As IntPtr         ' Destination pixel (bitmap)
         hSrcDC = ChartGraphics.GetHdc
         hDestDC = memorygraph.GetHdc
-        BitBlt(hDestDC, 0, 0, Chart1.Width, Chart1.Height, hSrcDC, 0, 0, SRCCOPY)
         ChartGraphics.ReleaseHdc(hSrcDC)
         memorygraph.ReleaseHdc(hDestDC)
-        ' Copies what is on screen now, in the display colors, unlike SaveImage.
+        Chart1.DrawToBitmap(ChartImage, Chart1.Bounds)
+        ' Copies the chart as it is now, in the display colors, unlike SaveImage.
         Clipboard.SetImage(ChartImage)
     End Sub
 
@@ -936,9 +934,9 @@ Public Class StatisticsChart
             Dim hDestDC As IntPtr         ' Destination pixel (bitmap)
             hSrcDC = ChartGraphics.GetHdc
             hDestDC = memorygraph.GetHdc
-            BitBlt(hDestDC, 0, 0, Width - 4, Height - 7, hSrcDC, 0, 0, SRCCOPY)
             ChartGraphics.ReleaseHdc(hSrcDC)
             memorygraph.ReleaseHdc(hDestDC)
+            Chart1.DrawToBitmap(ChartImage, Chart1.Bounds)
             Return ChartImage
         End Get
     End Property

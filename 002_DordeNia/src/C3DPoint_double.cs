@@ -218,5 +218,80 @@ namespace DordeNia
 			return Signature;
 		}
 
+		/// <summary>
+		/// A zeroed native point.
+		/// </summary>
+		public unsafe C3DPoint_double()
+		{
+			try
+			{
+				Reference = (CalteVik.bd*)CopyObject(null, 0x18);
+			}
+			catch
+			{
+				Dispose(true);
+				throw;
+			}
+		}
+
+		public unsafe C3DPoint_double(double x, double y, double z)
+		{
+			try
+			{
+				Reference = (CalteVik.bd*)CopyObject(null, 0x18);
+				object[] __Args = new object[] { x, y, z };
+				CallNative(Reference, "C3DPoint_double", C3DPoint_double2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			}
+			catch
+			{
+				Dispose(true);
+				throw;
+			}
+		}
+
+		public virtual unsafe double X()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "X", X4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+			return (double)__RetVal;
+		}
+
+		public virtual unsafe double Y()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "Y", Y5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+			return (double)__RetVal;
+		}
+
+		public virtual unsafe double Z()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "Z", Z6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+			return (double)__RetVal;
+		}
+
+		public virtual unsafe void Set(double x, double y, double z)
+		{
+			object[] __Args = new object[] { x, y, z };
+			CallNative(Reference, "Set", Set7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void SetX(double x)
+		{
+			object[] __Args = new object[] { x };
+			CallNative(Reference, "SetX", SetX9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void SetY(double y)
+		{
+			object[] __Args = new object[] { y };
+			CallNative(Reference, "SetY", SetY10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void SetZ(double z)
+		{
+			object[] __Args = new object[] { z };
+			CallNative(Reference, "SetZ", SetZ11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
 	}
 }

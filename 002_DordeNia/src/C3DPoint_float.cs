@@ -270,5 +270,81 @@ namespace DordeNia
       parameters.Add("float");
       return parameters;
     }
+
+    /// <summary>
+    /// A zeroed native point.
+    /// </summary>
+    public unsafe C3DPoint_float()
+    {
+      try
+      {
+        Reference = (CalteVik.C3DPoint<float>*)CopyObject(null, 12);
+      }
+      catch
+      {
+        Dispose(true);
+        throw;
+      }
+    }
+
+    public unsafe C3DPoint_float(float x, float y, float z)
+    {
+      try
+      {
+        Reference = (CalteVik.C3DPoint<float>*)CopyObject(null, 12);
+        object[] __Args = new object[] { x, y, z };
+        CallNative(Reference, "C3DPoint_float", C3DPoint_float2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+      catch
+      {
+        Dispose(true);
+        throw;
+      }
+    }
+
+    public virtual unsafe float X()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "X", X4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+      return (float)__RetVal;
+    }
+
+    public virtual unsafe float Y()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "Y", Y5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+      return (float)__RetVal;
+    }
+
+    public virtual unsafe float Z()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "Z", Z6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+      return (float)__RetVal;
+    }
+
+    public virtual unsafe void Set(float x, float y, float z)
+    {
+      object[] __Args = new object[] { x, y, z };
+      CallNative(Reference, "Set", Set7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void SetX(float x)
+    {
+      object[] __Args = new object[] { x };
+      CallNative(Reference, "SetX", SetX9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void SetY(float y)
+    {
+      object[] __Args = new object[] { y };
+      CallNative(Reference, "SetY", SetY10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void SetZ(float z)
+    {
+      object[] __Args = new object[] { z };
+      CallNative(Reference, "SetZ", SetZ11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
   }
 }

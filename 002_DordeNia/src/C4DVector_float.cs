@@ -89,5 +89,42 @@ namespace DordeNia
 	 var Signature = new System.Collections.Generic.List<string>();
 	 Signature.Add("int");
 	 return Signature; }
+
+		 /// <summary>
+		 /// A zeroed native vector.
+		 /// </summary>
+		 public unsafe C4DVector_float()
+		 {
+		 	try
+		 	{
+		 		Reference = (CalteVik.cp*)CopyObject(null, 16);
+		 	}
+		 	catch
+		 	{
+		 		Dispose(true);
+		 		throw;
+		 	}
+		 }
+
+		 public unsafe C4DVector_float(float x, float y, float z, float w)
+		 {
+		 	try
+		 	{
+		 		Reference = (CalteVik.cp*)CopyObject(null, 16);
+		 		object[] __Args = new object[] { x, y, z, w };
+		 		CallNative(Reference, "C4DVector_float", C4DVector_float2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		 	}
+		 	catch
+		 	{
+		 		Dispose(true);
+		 		throw;
+		 	}
+		 }
+
+		 public virtual unsafe void Set(float x, float y, float z, float w)
+		 {
+		 	object[] __Args = new object[] { x, y, z, w };
+		 	CallNative(Reference, "Set", Set4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		 }
 	}
 }

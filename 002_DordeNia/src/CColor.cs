@@ -73,5 +73,54 @@ namespace DordeNia
          List<String> method=new List<String>();
          return method;
       }
+
+      /// <summary>
+      /// A zeroed native colour (black, transparent).
+      /// </summary>
+      public unsafe CColor()
+      {
+         try
+         {
+            Reference = (CalteVik.CColor*)CopyObject(null, 4UL);
+         }
+         catch
+         {
+            Dispose(true);
+            throw;
+         }
+      }
+
+      /// <summary>
+      /// Opaque colour.
+      /// </summary>
+      public unsafe CColor(byte red, byte green, byte blue)
+      {
+         try
+         {
+            Reference = (CalteVik.CColor*)CopyObject(null, 4UL);
+            object[] __Args = new object[] { red, green, blue };
+            CallNative(Reference, "CColor", CColor0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+         }
+         catch
+         {
+            Dispose(true);
+            throw;
+         }
+      }
+
+      public unsafe CColor(byte red, byte green, byte blue, byte alpha)
+      {
+         try
+         {
+            Reference = (CalteVik.CColor*)CopyObject(null, 4UL);
+            object[] __Args = new object[] { red, green, blue, alpha };
+            CallNative(Reference, "CColor", CColor1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+         }
+         catch
+         {
+            Dispose(true);
+            throw;
+         }
+      }
    }
 }

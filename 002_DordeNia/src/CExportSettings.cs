@@ -310,6 +310,188 @@ namespace DordeNia
 
             return lSignature;
         }
+
+        public virtual unsafe void SetDrawSymbol(bool bValue)
+        {
+            object[] __Args = new object[] { bValue };
+            CallNative(Reference, "SetDrawSymbol", SetDrawSymbol2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool DrawSymbol()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "DrawSymbol", DrawSymbol3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetDrawText(bool bValue)
+        {
+            object[] __Args = new object[] { bValue };
+            CallNative(Reference, "SetDrawText", SetDrawText4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool DrawText()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "DrawText", DrawText5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetDrawLine(bool bValue)
+        {
+            object[] __Args = new object[] { bValue };
+            CallNative(Reference, "SetDrawLine", SetDrawLine6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool DrawLine()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "DrawLine", DrawLine7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetDrawRange(bool bValue)
+        {
+            object[] __Args = new object[] { bValue };
+            CallNative(Reference, "SetDrawRange", SetDrawRange8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool DrawRange()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "DrawRange", DrawRange9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetUseCurveLineForegroundAsFillColor(bool bValue)
+        {
+            object[] __Args = new object[] { bValue };
+            CallNative(Reference, "SetUseCurveLineForegroundAsFillColor", SetUseCurveLineForegroundAsFillColor10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool UseCurveLineForegroundAsFillColor()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "UseCurveLineForegroundAsFillColor", UseCurveLineForegroundAsFillColor11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetAutoBorderSize(int Value)
+        {
+            object[] __Args = new object[] { Value };
+            CallNative(Reference, "SetAutoBorderSize", SetAutoBorderSize12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe int GetAutoBorderSize()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetAutoBorderSize", GetAutoBorderSize13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+            return (int)__RetVal;
+        }
+
+        public virtual unsafe void SetBackgroundColor(CColor Value)
+        {
+            object[] __Args = new object[] { Value };
+            CallNative(Reference, "SetBackgroundColor", SetBackgroundColor14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe CColor GetBackgroundColor()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetBackgroundColor", GetBackgroundColor15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CColor), "CalteVik::CColor", __Args);
+            return (CColor)__RetVal;
+        }
+
+        public virtual unsafe void SetBlueboxColor(CColor Value)
+        {
+            object[] __Args = new object[] { Value };
+            CallNative(Reference, "SetBlueboxColor", SetBlueboxColor16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe CColor GetBlueboxColor()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetBlueboxColor", GetBlueboxColor17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CColor), "CalteVik::CColor", __Args);
+            return (CColor)__RetVal;
+        }
+
+        public virtual unsafe void SetFillStyleIndex(int Value)
+        {
+            object[] __Args = new object[] { Value };
+            CallNative(Reference, "SetFillStyleIndex", SetFillStyleIndex18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe int GetFillStyleIndex()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetFillStyleIndex", GetFillStyleIndex19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+            return (int)__RetVal;
+        }
+
+        public virtual unsafe void SetLineStyleIndex(int Value)
+        {
+            object[] __Args = new object[] { Value };
+            CallNative(Reference, "SetLineStyleIndex", SetLineStyleIndex20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe int GetLineStyleIndex()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetLineStyleIndex", GetLineStyleIndex21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+            return (int)__RetVal;
+        }
+
+        public virtual unsafe void SetCurveExportMode(CurveExportMode Value)
+        {
+            object[] __Args = new object[] { Value };
+            CallNative(Reference, "SetCurveExportMode", SetCurveExportMode22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe CurveExportMode GetCurveExportMode()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetCurveExportMode", GetCurveExportMode23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CurveExportMode), "CalteVik::CExportSettings::CurveExportMode", __Args);
+            return (CurveExportMode)__RetVal;
+        }
+
+        public virtual unsafe void SetOtherSymbolResource(string Value)
+        {
+            object[] __Args = new object[] { Value };
+            CallNative(Reference, "SetOtherSymbolResource", SetOtherSymbolResource24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe string GetOtherSymbolResource()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetOtherSymbolResource", GetOtherSymbolResource25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe void SetOtherBorderStyle(string Value)
+        {
+            object[] __Args = new object[] { Value };
+            CallNative(Reference, "SetOtherBorderStyle", SetOtherBorderStyle26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe string GetOtherBorderStyle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetOtherBorderStyle", GetOtherBorderStyle27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe void SetOtherFillStyle(string Value)
+        {
+            object[] __Args = new object[] { Value };
+            CallNative(Reference, "SetOtherFillStyle", SetOtherFillStyle28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe string GetOtherFillStyle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetOtherFillStyle", GetOtherFillStyle29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
     }
 }
 #pragma warning restore 1692, 1591

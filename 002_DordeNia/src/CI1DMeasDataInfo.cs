@@ -257,5 +257,191 @@ namespace DordeNia
 			var lResult = new List<string>();
 			return lResult;
 		}
+
+		public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+			return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+		}
+
+		public virtual unsafe void SetCount(uint uCount)
+		{
+			object[] __Args = new object[] { uCount };
+			CallNative(Reference, "SetCount", SetCount1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe uint GetCount()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetCount", GetCount2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+			return (uint)__RetVal;
+		}
+
+		public virtual unsafe void SetEquidistant(bool bEquidistant)
+		{
+			object[] __Args = new object[] { bEquidistant };
+			CallNative(Reference, "SetEquidistant", SetEquidistant3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe bool GetEquidistant()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetEquidistant", GetEquidistant4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool SetStart(float fStart)
+		{
+			object[] __Args = new object[] { fStart };
+			object __RetVal = CallNative(Reference, "SetStart", SetStart5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe float GetStart()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetStart", GetStart6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+			return (float)__RetVal;
+		}
+
+		public virtual unsafe bool SetDelta(float fDelta)
+		{
+			object[] __Args = new object[] { fDelta };
+			object __RetVal = CallNative(Reference, "SetDelta", SetDelta7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe float GetDelta()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetDelta", GetDelta8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+			return (float)__RetVal;
+		}
+
+		public virtual unsafe void SetData(List<float> pData)
+		{
+			object[] __Args = new object[] { pData };
+			CallNative(Reference, "SetData", SetData9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe List<float> GetData()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetData", GetData10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(List<float>), "std::vector<float,std::allocator<float> >", __Args);
+			return (List<float>)__RetVal;
+		}
+
+		public virtual unsafe void SetIndexData(CMemoryPointer_unsigned_int pIndexData)
+		{
+			object[] __Args = new object[] { pIndexData };
+			CallNative(Reference, "SetIndexData", SetIndexData11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe CMemoryPointer_unsigned_int GetIndexData()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetIndexData", GetIndexData12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CMemoryPointer_unsigned_int), "CalteVik::CMemoryPointer<unsigned int>", __Args);
+			return (CMemoryPointer_unsigned_int)__RetVal;
+		}
+
+		public virtual unsafe void SetBackToFront(bool bBackToFront)
+		{
+			object[] __Args = new object[] { bBackToFront };
+			CallNative(Reference, "SetBackToFront", SetBackToFront13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe bool GetBackToFront()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetBackToFront", GetBackToFront14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void SetAxisType(AxisType eAxisType)
+		{
+			object[] __Args = new object[] { eAxisType };
+			CallNative(Reference, "SetAxisType", SetAxisType15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe AxisType GetAxisType()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetAxisType", GetAxisType16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(AxisType), "CalteVik::ICoreTypes::AxisType", __Args);
+			return (AxisType)__RetVal;
+		}
+
+		public virtual unsafe void SetDrawMesh(bool bDrawMesh)
+		{
+			object[] __Args = new object[] { bDrawMesh };
+			CallNative(Reference, "SetDrawMesh", SetDrawMesh17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe bool GetDrawMesh()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetDrawMesh", GetDrawMesh18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void SetMeshLineStyle(ref IStyleResource pIStyleResource)
+		{
+			object[] __Args = new object[] { pIStyleResource };
+			CallNative(Reference, "SetMeshLineStyle", SetMeshLineStyle19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			pIStyleResource = (IStyleResource)__Args[0];
+		}
+
+		public virtual unsafe IStyleResource GetMeshLineStyle()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetMeshLineStyle", GetMeshLineStyle20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIStyleResource), "CalteVik::IStyleResource*", __Args);
+			return (IStyleResource)__RetVal;
+		}
+
+		public virtual unsafe void SetUseSeparateMeshData(bool bUseSeparateMeshData)
+		{
+			object[] __Args = new object[] { bUseSeparateMeshData };
+			CallNative(Reference, "SetUseSeparateMeshData", SetUseSeparateMeshData21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe bool GetUseSeparateMeshData()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetUseSeparateMeshData", GetUseSeparateMeshData22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void SetMeshLineSkip(uint uLinesToSkip)
+		{
+			object[] __Args = new object[] { uLinesToSkip };
+			CallNative(Reference, "SetMeshLineSkip", SetMeshLineSkip23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe uint GetMeshLineSkip()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetMeshLineSkip", GetMeshLineSkip24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+			return (uint)__RetVal;
+		}
+
+		public virtual unsafe void SetMeshData(List<float> pMeshData)
+		{
+			object[] __Args = new object[] { pMeshData };
+			CallNative(Reference, "SetMeshData", SetMeshData25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe List<float> GetMeshData()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetMeshData", GetMeshData26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(List<float>), "std::vector<float,std::allocator<float> >", __Args);
+			return (List<float>)__RetVal;
+		}
+
+		public virtual unsafe uint GetChangeCounter()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetChangeCounter", GetChangeCounter27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+			return (uint)__RetVal;
+		}
 	}
 }

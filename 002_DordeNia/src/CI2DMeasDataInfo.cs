@@ -307,5 +307,169 @@ namespace DordeNia
     {
       return new List<string>();
     }
+
+    public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+      return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+    }
+
+    public virtual unsafe void SetCount(uint uXCount, uint uYCount, uint uPadByteCount)
+    {
+      object[] __Args = new object[] { uXCount, uYCount, uPadByteCount };
+      CallNative(Reference, "SetCount", SetCount1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void GetCount(ref uint uXCount, ref uint uYCount, ref uint uPadByteCount)
+    {
+      object[] __Args = new object[] { uXCount, uYCount, uPadByteCount };
+      CallNative(Reference, "GetCount", GetCount2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      uXCount = (uint)__Args[0]; uYCount = (uint)__Args[1]; uPadByteCount = (uint)__Args[2];
+    }
+
+    public virtual unsafe uint GetPadByteCount()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetPadByteCount", GetPadByteCount3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+      return (uint)__RetVal;
+    }
+
+    public virtual unsafe void SetDataType(DataType eDataType)
+    {
+      object[] __Args = new object[] { eDataType };
+      CallNative(Reference, "SetDataType", SetDataType4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe DataType GetDataType()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetDataType", GetDataType5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(DataType), "CalteVik::IMeasData::DataType", __Args);
+      return (DataType)__RetVal;
+    }
+
+    public virtual unsafe void SetData(CMemoryPointer_unsigned_char pData)
+    {
+      object[] __Args = new object[] { pData };
+      CallNative(Reference, "SetData", SetData6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe CMemoryPointer_unsigned_char GetData()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetData", GetData7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CMemoryPointer_unsigned_char), "CalteVik::CMemoryPointer<unsigned char>", __Args);
+      return (CMemoryPointer_unsigned_char)__RetVal;
+    }
+
+    public virtual unsafe void SetDataContext(DataContext eDataContext)
+    {
+      object[] __Args = new object[] { eDataContext };
+      CallNative(Reference, "SetDataContext", SetDataContext8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe DataContext GetDataContext()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetDataContext", GetDataContext9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(DataContext), "CalteVik::I3DRenderEngine::DataContext", __Args);
+      return (DataContext)__RetVal;
+    }
+
+    public virtual unsafe void SetLinearConversion(bool bHasLinearConversion)
+    {
+      object[] __Args = new object[] { bHasLinearConversion };
+      CallNative(Reference, "SetLinearConversion", SetLinearConversion10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetLinearConversion()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetLinearConversion", GetLinearConversion11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetLinearCoeffs(float fSlope, float fOffset)
+    {
+      object[] __Args = new object[] { fSlope, fOffset };
+      CallNative(Reference, "SetLinearCoeffs", SetLinearCoeffs12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void GetLinearCoeffs(ref float fSlope, ref float fOffset)
+    {
+      object[] __Args = new object[] { fSlope, fOffset };
+      CallNative(Reference, "GetLinearCoeffs", GetLinearCoeffs13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      fSlope = (float)__Args[0]; fOffset = (float)__Args[1];
+    }
+
+    public virtual unsafe void SetWorldOffset(C3DPoint_float worldOffset)
+    {
+      object[] __Args = new object[] { worldOffset };
+      CallNative(Reference, "SetWorldOffset", SetWorldOffset14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe C3DPoint_float GetWorldOffset()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetWorldOffset", GetWorldOffset15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(C3DPoint_float), "CalteVik::C3DPoint<float>", __Args);
+      return (C3DPoint_float)__RetVal;
+    }
+
+    public virtual unsafe void SetWorldScaleFactor(C3DPoint_float worldScaleFactor)
+    {
+      object[] __Args = new object[] { worldScaleFactor };
+      CallNative(Reference, "SetWorldScaleFactor", SetWorldScaleFactor16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe C3DPoint_float GetWorldScaleFactor()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetWorldScaleFactor", GetWorldScaleFactor17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(C3DPoint_float), "CalteVik::C3DPoint<float>", __Args);
+      return (C3DPoint_float)__RetVal;
+    }
+
+    public virtual unsafe void SetColorInterpolation(bool bColorInterpolation)
+    {
+      object[] __Args = new object[] { bColorInterpolation };
+      CallNative(Reference, "SetColorInterpolation", SetColorInterpolation18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetColorInterpolation()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetColorInterpolation", GetColorInterpolation19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetDotSize(uint uDotSize)
+    {
+      object[] __Args = new object[] { uDotSize };
+      CallNative(Reference, "SetDotSize", SetDotSize20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe uint GetDotSize()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetDotSize", GetDotSize21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+      return (uint)__RetVal;
+    }
+
+    public virtual unsafe void SetClipPlanes(uint uScaleIndex, bool bMin, double dMinVal, bool bMax, double dMaxVal)
+    {
+      object[] __Args = new object[] { uScaleIndex, bMin, dMinVal, bMax, dMaxVal };
+      CallNative(Reference, "SetClipPlanes", SetClipPlanes22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void GetClipPlanes(uint uScaleIndex, ref bool bMin, ref double dMinVal, ref bool bMax, ref double dMaxVal)
+    {
+      object[] __Args = new object[] { uScaleIndex, bMin, dMinVal, bMax, dMaxVal };
+      CallNative(Reference, "GetClipPlanes", GetClipPlanes23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      bMin = (bool)__Args[1]; dMinVal = (double)__Args[2]; bMax = (bool)__Args[3]; dMaxVal = (double)__Args[4];
+    }
+
+    public virtual unsafe uint GetChangeCounter()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetChangeCounter", GetChangeCounter24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+      return (uint)__RetVal;
+    }
   }
 }

@@ -542,5 +542,311 @@ namespace DordeNia
 			return Typelist;
 		}
 
+		public virtual unsafe void DrawPolyline(ref List<float> vertices, ref IStyleResource pIStyleResource, LineJoinStyle eJoinStyle)
+		{
+			object[] __Args = new object[] { vertices, pIStyleResource, eJoinStyle };
+			CallNative(Reference, "DrawPolyline", DrawPolyline0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			vertices = (List<float>)__Args[0]; pIStyleResource = (IStyleResource)__Args[1];
+		}
+
+		public virtual unsafe void DrawLine(ref CLine_float line, ref IStyleResource pIStyleResource)
+		{
+			object[] __Args = new object[] { line, pIStyleResource };
+			CallNative(Reference, "DrawLine", DrawLine1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			line = (CLine_float)__Args[0]; pIStyleResource = (IStyleResource)__Args[1];
+		}
+
+		public virtual unsafe void DrawLines(ref List<float> vertices, ref IStyleResource pIStyleResource)
+		{
+			object[] __Args = new object[] { vertices, pIStyleResource };
+			CallNative(Reference, "DrawLines", DrawLines2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			vertices = (List<float>)__Args[0]; pIStyleResource = (IStyleResource)__Args[1];
+		}
+
+		public virtual unsafe void DrawPoint(ref CPoint_float point, ref IStyleResource pIStyleResource)
+		{
+			object[] __Args = new object[] { point, pIStyleResource };
+			CallNative(Reference, "DrawPoint", DrawPoint3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			point = (CPoint_float)__Args[0]; pIStyleResource = (IStyleResource)__Args[1];
+		}
+
+		public virtual unsafe void DrawPoints(ref List<float> vertices, ref IStyleResource pIStyleResource)
+		{
+			object[] __Args = new object[] { vertices, pIStyleResource };
+			CallNative(Reference, "DrawPoints", DrawPoints4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			vertices = (List<float>)__Args[0]; pIStyleResource = (IStyleResource)__Args[1];
+		}
+
+		public virtual unsafe void DrawRect(ref CRect_float rect, ref IStyleResource pIBorderStyle, ref IStyleResource pIFillStyle)
+		{
+			object[] __Args = new object[] { rect, pIBorderStyle, pIFillStyle };
+			CallNative(Reference, "DrawRect", DrawRect5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			rect = (CRect_float)__Args[0]; pIBorderStyle = (IStyleResource)__Args[1]; pIFillStyle = (IStyleResource)__Args[2];
+		}
+
+		public virtual unsafe void DrawRectInside(ref CRect_float rect, ref IStyleResource pIBorderStyle, ref IStyleResource pIFillStyle)
+		{
+			object[] __Args = new object[] { rect, pIBorderStyle, pIFillStyle };
+			CallNative(Reference, "DrawRectInside", DrawRectInside6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			rect = (CRect_float)__Args[0]; pIBorderStyle = (IStyleResource)__Args[1]; pIFillStyle = (IStyleResource)__Args[2];
+		}
+
+		public virtual unsafe void DrawRectInverted(ref CRect_float rOuterRect, ref CRect_float rInnerRect, ref IStyleResource pIOuterBorderStyle, ref IStyleResource pIInnerBorderStyle, ref IStyleResource pIFillStyle)
+		{
+			object[] __Args = new object[] { rOuterRect, rInnerRect, pIOuterBorderStyle, pIInnerBorderStyle, pIFillStyle };
+			CallNative(Reference, "DrawRectInverted", DrawRectInverted7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			rOuterRect = (CRect_float)__Args[0]; rInnerRect = (CRect_float)__Args[1]; pIOuterBorderStyle = (IStyleResource)__Args[2]; pIInnerBorderStyle = (IStyleResource)__Args[3]; pIFillStyle = (IStyleResource)__Args[4];
+		}
+
+		public virtual unsafe void DrawEllipse(ref CRect_float rect, ref IStyleResource pIBorderStyle, ref IStyleResource pIFillStyle)
+		{
+			object[] __Args = new object[] { rect, pIBorderStyle, pIFillStyle };
+			CallNative(Reference, "DrawEllipse", DrawEllipse8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			rect = (CRect_float)__Args[0]; pIBorderStyle = (IStyleResource)__Args[1]; pIFillStyle = (IStyleResource)__Args[2];
+		}
+
+		public virtual unsafe void DrawArc(ref CRect_float rect, float startAngle, float spanAngle, ref IStyleResource pIBorderStyle, ref IStyleResource pIFillStyle, ref CRect_float pAdjustedRect)
+		{
+			object[] __Args = new object[] { rect, startAngle, spanAngle, pIBorderStyle, pIFillStyle, pAdjustedRect };
+			CallNative(Reference, "DrawArc", DrawArc9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			rect = (CRect_float)__Args[0]; pIBorderStyle = (IStyleResource)__Args[3]; pIFillStyle = (IStyleResource)__Args[4]; pAdjustedRect = (CRect_float)__Args[5];
+		}
+
+		public virtual unsafe void DrawArcSegment(ref CRect_float innerRect, ref CRect_float outerRect, float startAngle, float spanAngle, ref IStyleResource pIBorderStyle, ref IStyleResource pIFillStyle)
+		{
+			object[] __Args = new object[] { innerRect, outerRect, startAngle, spanAngle, pIBorderStyle, pIFillStyle };
+			CallNative(Reference, "DrawArcSegment", DrawArcSegment10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			innerRect = (CRect_float)__Args[0]; outerRect = (CRect_float)__Args[1]; pIBorderStyle = (IStyleResource)__Args[4]; pIFillStyle = (IStyleResource)__Args[5];
+		}
+
+		public virtual unsafe void DrawPolygon(ref List<float> vertices, ref IStyleResource pIBorderStyle, ref IStyleResource pIFillStyle, PolygonMode ePolygonMode)
+		{
+			object[] __Args = new object[] { vertices, pIBorderStyle, pIFillStyle, ePolygonMode };
+			CallNative(Reference, "DrawPolygon", DrawPolygon11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			vertices = (List<float>)__Args[0]; pIBorderStyle = (IStyleResource)__Args[1]; pIFillStyle = (IStyleResource)__Args[2];
+		}
+
+		public virtual unsafe void DrawText(ref string text, ref CRect_float rect, ref IFontResource pIFontResource, ref IStyleResource pIStyleResource, RenderTextAlignment eTextAlignment, bool bWrap, bool bClip)
+		{
+			object[] __Args = new object[] { text, rect, pIFontResource, pIStyleResource, eTextAlignment, bWrap, bClip };
+			CallNative(Reference, "DrawText", DrawText12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			text = (string)__Args[0]; rect = (CRect_float)__Args[1]; pIFontResource = (IFontResource)__Args[2]; pIStyleResource = (IStyleResource)__Args[3];
+		}
+
+		public virtual unsafe void DrawTexts(ref List<string> texts, ref List<CRect_float> rects, ref IFontResource pIFontResource, ref IStyleResource pIStyleResource, RenderTextAlignment eTextAlignment, bool bWrap, bool bClip)
+		{
+			object[] __Args = new object[] { texts, rects, pIFontResource, pIStyleResource, eTextAlignment, bWrap, bClip };
+			CallNative(Reference, "DrawTexts", DrawTexts13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			texts = (List<string>)__Args[0]; rects = (List<CRect_float>)__Args[1]; pIFontResource = (IFontResource)__Args[2]; pIStyleResource = (IStyleResource)__Args[3];
+		}
+
+		public virtual unsafe void DrawTextWithOffsets(ref string text, ref CRect_float rect, ref CPoint_float offset, ref IFontResource pIFontResource, ref IStyleResource pIStyleResource, RenderTextAlignment eTextAlignment, bool bWrap, bool bClip, RenderTextOrientation eTextOrientation)
+		{
+			object[] __Args = new object[] { text, rect, offset, pIFontResource, pIStyleResource, eTextAlignment, bWrap, bClip, eTextOrientation };
+			CallNative(Reference, "DrawTextWithOffsets", DrawTextWithOffsets15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			text = (string)__Args[0]; rect = (CRect_float)__Args[1]; offset = (CPoint_float)__Args[2]; pIFontResource = (IFontResource)__Args[3]; pIStyleResource = (IStyleResource)__Args[4];
+		}
+
+		public virtual unsafe void DrawTextWithOffsets(ref string text, ref CRect_float rect, ref CPoint_float offset, ref IFontResource pIFontResource, ref IStyleResource pIMainStyleResource, ref IStyleResource pIBackStyleResource, RenderTextAlignment eTextAlignment, bool bWrap, bool bClip, RenderTextOrientation eTextOrientation)
+		{
+			object[] __Args = new object[] { text, rect, offset, pIFontResource, pIMainStyleResource, pIBackStyleResource, eTextAlignment, bWrap, bClip, eTextOrientation };
+			CallNative(Reference, "DrawTextWithOffsets", DrawTextWithOffsets14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			text = (string)__Args[0]; rect = (CRect_float)__Args[1]; offset = (CPoint_float)__Args[2]; pIFontResource = (IFontResource)__Args[3]; pIMainStyleResource = (IStyleResource)__Args[4]; pIBackStyleResource = (IStyleResource)__Args[5];
+		}
+
+		public virtual unsafe void DrawTextsWithOffsets(ref List<string> texts, ref List<CRect_float> rects, ref List<CPoint_float> offsets, ref IFontResource pIFontResource, ref IStyleResource pIStyleResource, RenderTextAlignment eTextAlignment, bool bWrap, bool bClip, RenderTextOrientation eTextOrientation)
+		{
+			object[] __Args = new object[] { texts, rects, offsets, pIFontResource, pIStyleResource, eTextAlignment, bWrap, bClip, eTextOrientation };
+			CallNative(Reference, "DrawTextsWithOffsets", DrawTextsWithOffsets17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			texts = (List<string>)__Args[0]; rects = (List<CRect_float>)__Args[1]; offsets = (List<CPoint_float>)__Args[2]; pIFontResource = (IFontResource)__Args[3]; pIStyleResource = (IStyleResource)__Args[4];
+		}
+
+		public virtual unsafe void DrawTextsWithOffsets(ref List<string> texts, ref List<CRect_float> rects, ref List<CPoint_float> offsets, ref IFontResource pIFontResource, ref IStyleResource pIMainStyleResource, ref IStyleResource pIBackStyleResource, RenderTextAlignment eTextAlignment, bool bWrap, bool bClip, RenderTextOrientation eTextOrientation)
+		{
+			object[] __Args = new object[] { texts, rects, offsets, pIFontResource, pIMainStyleResource, pIBackStyleResource, eTextAlignment, bWrap, bClip, eTextOrientation };
+			CallNative(Reference, "DrawTextsWithOffsets", DrawTextsWithOffsets16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			texts = (List<string>)__Args[0]; rects = (List<CRect_float>)__Args[1]; offsets = (List<CPoint_float>)__Args[2]; pIFontResource = (IFontResource)__Args[3]; pIMainStyleResource = (IStyleResource)__Args[4]; pIBackStyleResource = (IStyleResource)__Args[5];
+		}
+
+		public virtual unsafe void DrawTextInParallelogram(ref string text, ref CPoint_float TopLeft, ref CPoint_float TopRight, ref CPoint_float BottomLeft, ref IFontResource pIFontResource, ref IStyleResource pIStyleResource)
+		{
+			object[] __Args = new object[] { text, TopLeft, TopRight, BottomLeft, pIFontResource, pIStyleResource };
+			CallNative(Reference, "DrawTextInParallelogram", DrawTextInParallelogram18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			text = (string)__Args[0]; TopLeft = (CPoint_float)__Args[1]; TopRight = (CPoint_float)__Args[2]; BottomLeft = (CPoint_float)__Args[3]; pIFontResource = (IFontResource)__Args[4]; pIStyleResource = (IStyleResource)__Args[5];
+		}
+
+		public virtual unsafe void GetTextExtent(ref CSize_float size, ref string text, ref IFontResource pIFontResource)
+		{
+			object[] __Args = new object[] { size, text, pIFontResource };
+			CallNative(Reference, "GetTextExtent", GetTextExtent19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			size = (CSize_float)__Args[0]; text = (string)__Args[1]; pIFontResource = (IFontResource)__Args[2];
+		}
+
+		public virtual unsafe void GetTextExtents(ref List<CSize_float> sizes, ref List<string> texts, ref IFontResource pIFontResource)
+		{
+			object[] __Args = new object[] { sizes, texts, pIFontResource };
+			CallNative(Reference, "GetTextExtents", GetTextExtents20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			sizes = (List<CSize_float>)__Args[0]; texts = (List<string>)__Args[1]; pIFontResource = (IFontResource)__Args[2];
+		}
+
+		public virtual unsafe void GetTextFullExtent(ref CSize_float size, ref string text, ref IFontResource pIFontResource, ref float fLeftOffset, ref float fRightOffset)
+		{
+			object[] __Args = new object[] { size, text, pIFontResource, fLeftOffset, fRightOffset };
+			CallNative(Reference, "GetTextFullExtent", GetTextFullExtent21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			size = (CSize_float)__Args[0]; text = (string)__Args[1]; pIFontResource = (IFontResource)__Args[2]; fLeftOffset = (float)__Args[3]; fRightOffset = (float)__Args[4];
+		}
+
+		public virtual unsafe void GetTextFullExtents(ref List<CSize_float> sizes, ref List<string> texts, ref IFontResource pIFontResource, ref List<float> leftOffsets, ref List<float> rightOffsets)
+		{
+			object[] __Args = new object[] { sizes, texts, pIFontResource, leftOffsets, rightOffsets };
+			CallNative(Reference, "GetTextFullExtents", GetTextFullExtents22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			sizes = (List<CSize_float>)__Args[0]; texts = (List<string>)__Args[1]; pIFontResource = (IFontResource)__Args[2]; leftOffsets = (List<float>)__Args[3]; rightOffsets = (List<float>)__Args[4];
+		}
+
+		public virtual unsafe void DrawSymbol(ref CPoint_float point, ref ISymbolResource pISymbolResource, ref IStyleResource pIBorderStyle, ref IStyleResource pIFillStyle, ref string Token, ref IFontResource pIFontResource, ref IStyleResource pITokenStyle, double dAngle)
+		{
+			object[] __Args = new object[] { point, pISymbolResource, pIBorderStyle, pIFillStyle, Token, pIFontResource, pITokenStyle, dAngle };
+			CallNative(Reference, "DrawSymbol", DrawSymbol23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			point = (CPoint_float)__Args[0]; pISymbolResource = (ISymbolResource)__Args[1]; pIBorderStyle = (IStyleResource)__Args[2]; pIFillStyle = (IStyleResource)__Args[3]; Token = (string)__Args[4]; pIFontResource = (IFontResource)__Args[5]; pITokenStyle = (IStyleResource)__Args[6];
+		}
+
+		public virtual unsafe void DrawSymbols(ref List<float> vertices, ref ISymbolResource pISymbolResource, ref IStyleResource pIBorderStyle, ref IStyleResource pIFillStyle, ref string Token, ref IFontResource pIFontResource, ref IStyleResource pITokenStyle, double dAngle)
+		{
+			object[] __Args = new object[] { vertices, pISymbolResource, pIBorderStyle, pIFillStyle, Token, pIFontResource, pITokenStyle, dAngle };
+			CallNative(Reference, "DrawSymbols", DrawSymbols24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			vertices = (List<float>)__Args[0]; pISymbolResource = (ISymbolResource)__Args[1]; pIBorderStyle = (IStyleResource)__Args[2]; pIFillStyle = (IStyleResource)__Args[3]; Token = (string)__Args[4]; pIFontResource = (IFontResource)__Args[5]; pITokenStyle = (IStyleResource)__Args[6];
+		}
+
+		public virtual unsafe void GetSymbolExtent(ref float dLeft, ref float dRight, ref float dTop, ref float dBottom, ref ISymbolResource pISymbolResource, ref IStyleResource pILineStyleResource, double dAngle)
+		{
+			object[] __Args = new object[] { dLeft, dRight, dTop, dBottom, pISymbolResource, pILineStyleResource, dAngle };
+			CallNative(Reference, "GetSymbolExtent", GetSymbolExtent25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			dLeft = (float)__Args[0]; dRight = (float)__Args[1]; dTop = (float)__Args[2]; dBottom = (float)__Args[3]; pISymbolResource = (ISymbolResource)__Args[4]; pILineStyleResource = (IStyleResource)__Args[5];
+		}
+
+		public virtual unsafe void GetBoundingRect(ref CRect_float boundingRect, ref string text, ref CRect_float rect, ref IFontResource pIFontResource, RenderTextAlignment eTextAlignment, bool bWrap, bool bClip)
+		{
+			object[] __Args = new object[] { boundingRect, text, rect, pIFontResource, eTextAlignment, bWrap, bClip };
+			CallNative(Reference, "GetBoundingRect", GetBoundingRect26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			boundingRect = (CRect_float)__Args[0]; text = (string)__Args[1]; rect = (CRect_float)__Args[2]; pIFontResource = (IFontResource)__Args[3];
+		}
+
+		public virtual unsafe void GetBoundingRects(ref List<CRect_float> boundingRects, ref List<string> texts, ref List<CRect_float> rects, ref IFontResource pIFontResource, RenderTextAlignment eTextAlignment, bool bWrap, bool bClip)
+		{
+			object[] __Args = new object[] { boundingRects, texts, rects, pIFontResource, eTextAlignment, bWrap, bClip };
+			CallNative(Reference, "GetBoundingRects", GetBoundingRects27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			boundingRects = (List<CRect_float>)__Args[0]; texts = (List<string>)__Args[1]; rects = (List<CRect_float>)__Args[2]; pIFontResource = (IFontResource)__Args[3];
+		}
+
+		public virtual unsafe void DrawImage(ref CRect_float destRect, ref CImageSettings destSettings, bool bPremultiplied, ImageSourceFormat eImageSourceFormat, int iWidth, int iHeight, CMemoryPointer_char pData)
+		{
+			object[] __Args = new object[] { destRect, destSettings, bPremultiplied, eImageSourceFormat, iWidth, iHeight, pData };
+			CallNative(Reference, "DrawImage", DrawImage28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			destRect = (CRect_float)__Args[0]; destSettings = (CImageSettings)__Args[1];
+		}
+
+		public virtual unsafe void SetClipRect(ref CRect_float rect, ClippingOperation eClippingOperation)
+		{
+			object[] __Args = new object[] { rect, eClippingOperation };
+			CallNative(Reference, "SetClipRect", SetClipRect29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			rect = (CRect_float)__Args[0];
+		}
+
+		public virtual unsafe void SetClipInversRectZones(ref CRect_float rect, ref List<CRect_float> rects)
+		{
+			object[] __Args = new object[] { rect, rects };
+			CallNative(Reference, "SetClipInversRectZones", SetClipInversRectZones30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			rect = (CRect_float)__Args[0]; rects = (List<CRect_float>)__Args[1];
+		}
+
+		public virtual unsafe void SetClipEllipse(ref CRect_float ellipserect, ClippingOperation eClippingOperation)
+		{
+			object[] __Args = new object[] { ellipserect, eClippingOperation };
+			CallNative(Reference, "SetClipEllipse", SetClipEllipse31_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			ellipserect = (CRect_float)__Args[0];
+		}
+
+		public virtual unsafe void ClearClipRegion()
+		{
+			object[] __Args = new object[] { };
+			CallNative(Reference, "ClearClipRegion", ClearClipRegion32_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void ClearClipInversRectZones()
+		{
+			object[] __Args = new object[] { };
+			CallNative(Reference, "ClearClipInversRectZones", ClearClipInversRectZones33_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe bool SaveState()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "SaveState", SaveState34_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool RestoreState()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "RestoreState", RestoreState35_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool SetTransform(ref List<float> vMatrix)
+		{
+			object[] __Args = new object[] { vMatrix };
+			object __RetVal = CallNative(Reference, "SetTransform", SetTransform36_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			vMatrix = (List<float>)__Args[0];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool ResetTransform()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "ResetTransform", ResetTransform37_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void Blit(ref CRect_float destinationRect, ref IChartDisplaySurface pIChartDisplaySurface, ref CRect_float sourceRect)
+		{
+			object[] __Args = new object[] { destinationRect, pIChartDisplaySurface, sourceRect };
+			CallNative(Reference, "Blit", Blit38_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			destinationRect = (CRect_float)__Args[0]; pIChartDisplaySurface = (IChartDisplaySurface)__Args[1]; sourceRect = (CRect_float)__Args[2];
+		}
+
+		public virtual unsafe void GetMaxImageDataSize(ref int iMaxWidth, ref int iMaxHeight)
+		{
+			object[] __Args = new object[] { iMaxWidth, iMaxHeight };
+			CallNative(Reference, "GetMaxImageDataSize", GetMaxImageDataSize39_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			iMaxWidth = (int)__Args[0]; iMaxHeight = (int)__Args[1];
+		}
+
+		public virtual unsafe bool CanHandleIndexedImageData()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "CanHandleIndexedImageData", CanHandleIndexedImageData40_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool CanHandleFloatIndexedImageData()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "CanHandleFloatIndexedImageData", CanHandleFloatIndexedImageData41_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool IsVectorGraphic()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "IsVectorGraphic", IsVectorGraphic42_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool CanBitmapExport()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "CanBitmapExport", CanBitmapExport43_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
 	}
 }

@@ -349,5 +349,237 @@ namespace DordeNia {
             List<string> l = new List<string>();
             return l;
         }
+
+        public virtual unsafe IRenderer Renderer()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "Renderer", Renderer0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIRenderer), "CalteVik::IRenderer*", __Args);
+            return (IRenderer)__RetVal;
+        }
+
+        public virtual unsafe void DrawPolyline(ref List<float> vertices, ref IStyleResource pIStyleResource, LineJoinStyle eJoinStyle)
+        {
+            object[] __Args = new object[] { vertices, pIStyleResource, eJoinStyle };
+            CallNative(Reference, "DrawPolyline", DrawPolyline1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vertices = (List<float>)__Args[0]; pIStyleResource = (IStyleResource)__Args[1];
+        }
+
+        public virtual unsafe void DrawLines(ref List<float> vertices, ref IStyleResource pIStyleResource)
+        {
+            object[] __Args = new object[] { vertices, pIStyleResource };
+            CallNative(Reference, "DrawLines", DrawLines2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vertices = (List<float>)__Args[0]; pIStyleResource = (IStyleResource)__Args[1];
+        }
+
+        public virtual unsafe void DrawPoints(ref List<float> vertices, ref IStyleResource pIStyleResource)
+        {
+            object[] __Args = new object[] { vertices, pIStyleResource };
+            CallNative(Reference, "DrawPoints", DrawPoints3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vertices = (List<float>)__Args[0]; pIStyleResource = (IStyleResource)__Args[1];
+        }
+
+        public virtual unsafe void DrawRect(ref CRect_float rect, ref IStyleResource pIBorderStyle, ref IStyleResource pIFillStyle)
+        {
+            object[] __Args = new object[] { rect, pIBorderStyle, pIFillStyle };
+            CallNative(Reference, "DrawRect", DrawRect5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            rect = (CRect_float)__Args[0]; pIBorderStyle = (IStyleResource)__Args[1]; pIFillStyle = (IStyleResource)__Args[2];
+        }
+
+        public virtual unsafe void DrawRect(ref CRect_float rect, ref IStyleResource pIBorderStyle, ref IStyleResource pIFillStyle, Int32 iPenWidth)
+        {
+            object[] __Args = new object[] { rect, pIBorderStyle, pIFillStyle, iPenWidth };
+            CallNative(Reference, "DrawRect", DrawRect4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            rect = (CRect_float)__Args[0]; pIBorderStyle = (IStyleResource)__Args[1]; pIFillStyle = (IStyleResource)__Args[2];
+        }
+
+        public virtual unsafe void DrawEllipse(ref CRect_float rect, ref IStyleResource pIBorderStyle, ref IStyleResource pIFillStyle)
+        {
+            object[] __Args = new object[] { rect, pIBorderStyle, pIFillStyle };
+            CallNative(Reference, "DrawEllipse", DrawEllipse6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            rect = (CRect_float)__Args[0]; pIBorderStyle = (IStyleResource)__Args[1]; pIFillStyle = (IStyleResource)__Args[2];
+        }
+
+        public virtual unsafe void DrawArc(ref CRect_float rect, float startAngle, float spanAngle, ref IStyleResource pIBorderStyle, ref IStyleResource pIFillStyle, ref CRect_float pAdjustedRect)
+        {
+            object[] __Args = new object[] { rect, startAngle, spanAngle, pIBorderStyle, pIFillStyle, pAdjustedRect };
+            CallNative(Reference, "DrawArc", DrawArc7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            rect = (CRect_float)__Args[0]; pIBorderStyle = (IStyleResource)__Args[3]; pIFillStyle = (IStyleResource)__Args[4]; pAdjustedRect = (CRect_float)__Args[5];
+        }
+
+        public virtual unsafe void DrawArcSegment(ref CRect_float innerRect, ref CRect_float outerRect, float startAngle, float spanAngle, ref IStyleResource pIBorderStyle, ref IStyleResource pIFillStyle)
+        {
+            object[] __Args = new object[] { innerRect, outerRect, startAngle, spanAngle, pIBorderStyle, pIFillStyle };
+            CallNative(Reference, "DrawArcSegment", DrawArcSegment8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            innerRect = (CRect_float)__Args[0]; outerRect = (CRect_float)__Args[1]; pIBorderStyle = (IStyleResource)__Args[4]; pIFillStyle = (IStyleResource)__Args[5];
+        }
+
+        public virtual unsafe void DrawPolygon(ref List<float> vertices, ref IStyleResource pIBorderStyle, ref IStyleResource pIFillStyle, PolygonMode ePolygonMode)
+        {
+            object[] __Args = new object[] { vertices, pIBorderStyle, pIFillStyle, ePolygonMode };
+            CallNative(Reference, "DrawPolygon", DrawPolygon9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vertices = (List<float>)__Args[0]; pIBorderStyle = (IStyleResource)__Args[1]; pIFillStyle = (IStyleResource)__Args[2];
+        }
+
+        public virtual unsafe void DrawSymbol(ref CPoint_float point, ref ISymbolResource pISymbolResource, ref IStyleResource pIBorderStyle, ref IStyleResource pIFillStyle, ref String Token, ref IFontResource pIFontResource, ref IStyleResource pITokenStyle, Double dAngle)
+        {
+            object[] __Args = new object[] { point, pISymbolResource, pIBorderStyle, pIFillStyle, Token, pIFontResource, pITokenStyle, dAngle };
+            CallNative(Reference, "DrawSymbol", DrawSymbol10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            point = (CPoint_float)__Args[0]; pISymbolResource = (ISymbolResource)__Args[1]; pIBorderStyle = (IStyleResource)__Args[2]; pIFillStyle = (IStyleResource)__Args[3]; Token = (String)__Args[4]; pIFontResource = (IFontResource)__Args[5]; pITokenStyle = (IStyleResource)__Args[6];
+        }
+
+        public virtual unsafe void DrawSymbols(ref List<float> vertices, ref ISymbolResource pISymbolResource, ref IStyleResource pIBorderStyle, ref IStyleResource pIFillStyle, ref String Token, ref IFontResource pIFontResource, ref IStyleResource pITokenStyle, double dAngle)
+        {
+            object[] __Args = new object[] { vertices, pISymbolResource, pIBorderStyle, pIFillStyle, Token, pIFontResource, pITokenStyle, dAngle };
+            CallNative(Reference, "DrawSymbols", DrawSymbols11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vertices = (List<float>)__Args[0]; pISymbolResource = (ISymbolResource)__Args[1]; pIBorderStyle = (IStyleResource)__Args[2]; pIFillStyle = (IStyleResource)__Args[3]; Token = (String)__Args[4]; pIFontResource = (IFontResource)__Args[5]; pITokenStyle = (IStyleResource)__Args[6];
+        }
+
+        public virtual unsafe void GetSymbolExtent(ref float dLeft, ref float dRight, ref float dTop, ref float dBottom, ref ISymbolResource pISymbolResource, ref IStyleResource pILineStyleResource, Double dAngle)
+        {
+            object[] __Args = new object[] { dLeft, dRight, dTop, dBottom, pISymbolResource, pILineStyleResource, dAngle };
+            CallNative(Reference, "GetSymbolExtent", GetSymbolExtent12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            dLeft = (float)__Args[0]; dRight = (float)__Args[1]; dTop = (float)__Args[2]; dBottom = (float)__Args[3]; pISymbolResource = (ISymbolResource)__Args[4]; pILineStyleResource = (IStyleResource)__Args[5];
+        }
+
+        public virtual unsafe void DrawTexts(ref List<string> texts, ref List<CRect_float> rects, ref IFontResource pIFontResource, ref IStyleResource pIStyleResource, RenderTextAlignment eTextAlignment, bool bWrap, bool bClip)
+        {
+            object[] __Args = new object[] { texts, rects, pIFontResource, pIStyleResource, eTextAlignment, bWrap, bClip };
+            CallNative(Reference, "DrawTexts", DrawTexts13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            texts = (List<string>)__Args[0]; rects = (List<CRect_float>)__Args[1]; pIFontResource = (IFontResource)__Args[2]; pIStyleResource = (IStyleResource)__Args[3];
+        }
+
+        public virtual unsafe void DrawTextsWithOffsets(ref List<string> texts, ref List<CRect_float> rects, ref List<CPoint_float> offsets, ref IFontResource pIFontResource, ref IStyleResource pIMainStyleResource, ref IStyleResource pIBackStyleResource, RenderTextAlignment eTextAlignment, bool bWrap, bool bClip, RenderTextOrientation eTextOrientation)
+        {
+            object[] __Args = new object[] { texts, rects, offsets, pIFontResource, pIMainStyleResource, pIBackStyleResource, eTextAlignment, bWrap, bClip, eTextOrientation };
+            CallNative(Reference, "DrawTextsWithOffsets", DrawTextsWithOffsets14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            texts = (List<string>)__Args[0]; rects = (List<CRect_float>)__Args[1]; offsets = (List<CPoint_float>)__Args[2]; pIFontResource = (IFontResource)__Args[3]; pIMainStyleResource = (IStyleResource)__Args[4]; pIBackStyleResource = (IStyleResource)__Args[5];
+        }
+
+        public virtual unsafe void DrawTextInParallelogram(ref string text, ref CPoint_float TopLeft, ref CPoint_float TopRight, ref CPoint_float BottomLeft, ref IFontResource pIFontResource, ref IStyleResource pIStyleResource)
+        {
+            object[] __Args = new object[] { text, TopLeft, TopRight, BottomLeft, pIFontResource, pIStyleResource };
+            CallNative(Reference, "DrawTextInParallelogram", DrawTextInParallelogram15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            text = (string)__Args[0]; TopLeft = (CPoint_float)__Args[1]; TopRight = (CPoint_float)__Args[2]; BottomLeft = (CPoint_float)__Args[3]; pIFontResource = (IFontResource)__Args[4]; pIStyleResource = (IStyleResource)__Args[5];
+        }
+
+        public virtual unsafe void GetTextExtents(ref List<CSize_float> sizes, ref List<string> texts, ref IFontResource pIFontResource)
+        {
+            object[] __Args = new object[] { sizes, texts, pIFontResource };
+            CallNative(Reference, "GetTextExtents", GetTextExtents16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            sizes = (List<CSize_float>)__Args[0]; texts = (List<string>)__Args[1]; pIFontResource = (IFontResource)__Args[2];
+        }
+
+        public virtual unsafe void GetTextFullExtents(ref List<CSize_float> sizes, ref List<string> texts, ref IFontResource pIFontResource, ref List<float> leftOffsets, ref List<float> rightOffsets)
+        {
+            object[] __Args = new object[] { sizes, texts, pIFontResource, leftOffsets, rightOffsets };
+            CallNative(Reference, "GetTextFullExtents", GetTextFullExtents17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            sizes = (List<CSize_float>)__Args[0]; texts = (List<string>)__Args[1]; pIFontResource = (IFontResource)__Args[2]; leftOffsets = (List<float>)__Args[3]; rightOffsets = (List<float>)__Args[4];
+        }
+
+        public virtual unsafe void GetBoundingRects(ref List<CRect_float> boundingRects, ref List<string> texts, ref List<CRect_float> rects, ref IFontResource pIFontResource, RenderTextAlignment eTextAlignment, bool bWrap, bool bClip)
+        {
+            object[] __Args = new object[] { boundingRects, texts, rects, pIFontResource, eTextAlignment, bWrap, bClip };
+            CallNative(Reference, "GetBoundingRects", GetBoundingRects18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            boundingRects = (List<CRect_float>)__Args[0]; texts = (List<string>)__Args[1]; rects = (List<CRect_float>)__Args[2]; pIFontResource = (IFontResource)__Args[3];
+        }
+
+        public virtual unsafe void DrawImage(ref CRect_float destRect, ref CImageSettings destSettings, bool bPremultiplied, ImageSourceFormat eImageSourceFormat, Int32 iWidth, Int32 iHeight, CMemoryPointer_char pData)
+        {
+            object[] __Args = new object[] { destRect, destSettings, bPremultiplied, eImageSourceFormat, iWidth, iHeight, pData };
+            CallNative(Reference, "DrawImage", DrawImage19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            destRect = (CRect_float)__Args[0]; destSettings = (CImageSettings)__Args[1];
+        }
+
+        public virtual unsafe void SetClipRect(ref CRect_float rect, ClippingOperation eClippingOperation)
+        {
+            object[] __Args = new object[] { rect, eClippingOperation };
+            CallNative(Reference, "SetClipRect", SetClipRect20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            rect = (CRect_float)__Args[0];
+        }
+
+        public virtual unsafe void SetClipInversRectZones(ref CRect_float rect, ref List<CRect_float> rects, ClippingOperation eClippingOperation)
+        {
+            object[] __Args = new object[] { rect, rects, eClippingOperation };
+            CallNative(Reference, "SetClipInversRectZones", SetClipInversRectZones21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            rect = (CRect_float)__Args[0]; rects = (List<CRect_float>)__Args[1];
+        }
+
+        public virtual unsafe void SetClipEllipse(ref CRect_float ellipserect, ClippingOperation eClippingOperation)
+        {
+            object[] __Args = new object[] { ellipserect, eClippingOperation };
+            CallNative(Reference, "SetClipEllipse", SetClipEllipse22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            ellipserect = (CRect_float)__Args[0];
+        }
+
+        public virtual unsafe bool SaveState()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "SaveState", SaveState23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool RestoreState()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "RestoreState", RestoreState24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetTransform(ref List<float> vMatrix)
+        {
+            object[] __Args = new object[] { vMatrix };
+            object __RetVal = CallNative(Reference, "SetTransform", SetTransform25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            vMatrix = (List<float>)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool ResetTransform()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "ResetTransform", ResetTransform26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void Blit(ref CRect_float destinationRect, ref IChartDisplaySurface pIChartDisplaySurface, ref CRect_float sourceRect)
+        {
+            object[] __Args = new object[] { destinationRect, pIChartDisplaySurface, sourceRect };
+            CallNative(Reference, "Blit", Blit27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            destinationRect = (CRect_float)__Args[0]; pIChartDisplaySurface = (IChartDisplaySurface)__Args[1]; sourceRect = (CRect_float)__Args[2];
+        }
+
+        public virtual unsafe void GetMaxImageDataSize(ref int iMaxWidth, ref int iMaxHeight)
+        {
+            object[] __Args = new object[] { iMaxWidth, iMaxHeight };
+            CallNative(Reference, "GetMaxImageDataSize", GetMaxImageDataSize28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            iMaxWidth = (int)__Args[0]; iMaxHeight = (int)__Args[1];
+        }
+
+        public virtual unsafe bool CanHandleIndexedImageData()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "CanHandleIndexedImageData", CanHandleIndexedImageData29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool CanHandleFloatIndexedImageData()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "CanHandleFloatIndexedImageData", CanHandleFloatIndexedImageData30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool IsVectorGraphic()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "IsVectorGraphic", IsVectorGraphic31_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool CanBitmapExport()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "CanBitmapExport", CanBitmapExport32_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
     }
 }

@@ -98,5 +98,32 @@ namespace DordeNia
 			};
 		}
 
+		public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+			return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+			return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CDisplayObject_IDisplayObject DisplayObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "DisplayObject", DisplayObject2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CDisplayObject_IDisplayObject), "CalteVik::CSmartPtr<CalteVik::CDisplayObject,CalteVik::IDisplayObject>", __Args);
+			return (CSmartPtr_CDisplayObject_IDisplayObject)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CAxisLabel_IAxisLabel AxisLabel()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "AxisLabel", AxisLabel3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CAxisLabel_IAxisLabel), "CalteVik::CSmartPtr<CalteVik::CAxisLabel,CalteVik::IAxisLabel>", __Args);
+			return (CSmartPtr_CAxisLabel_IAxisLabel)__RetVal;
+		}
 	}
 }

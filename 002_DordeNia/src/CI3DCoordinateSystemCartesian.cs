@@ -86,5 +86,19 @@ namespace DordeNia
             System.Collections.Generic.List<string> ret = new System.Collections.Generic.List<string>();
             return ret;
         }
+
+        public virtual unsafe CSmartPtr_C3DCoordinateSystem_I3DCoordinateSystem sp3DCoordinateSystem()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "sp3DCoordinateSystem", sp3DCoordinateSystem0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_C3DCoordinateSystem_I3DCoordinateSystem), "CalteVik::CSmartPtr<CalteVik::C3DCoordinateSystem,CalteVik::I3DCoordinateSystem>", __Args);
+            return (CSmartPtr_C3DCoordinateSystem_I3DCoordinateSystem)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
     }
 }

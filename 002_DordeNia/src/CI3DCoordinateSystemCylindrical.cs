@@ -97,5 +97,32 @@ namespace DordeNia
             System.Collections.Generic.List<string> ret = new System.Collections.Generic.List<string>();
             return ret;
         }
+
+        public virtual unsafe CSmartPtr_C3DCoordinateSystem_I3DCoordinateSystem sp3DCoordinateSystem()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "sp3DCoordinateSystem", sp3DCoordinateSystem0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_C3DCoordinateSystem_I3DCoordinateSystem), "CalteVik::CSmartPtr<CalteVik::C3DCoordinateSystem,CalteVik::I3DCoordinateSystem>", __Args);
+            return (CSmartPtr_C3DCoordinateSystem_I3DCoordinateSystem)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe void SetRadiusAtCenter(double dRadiusAtCenter)
+        {
+            object[] __Args = new object[] { dRadiusAtCenter };
+            CallNative(Reference, "SetRadiusAtCenter", SetRadiusAtCenter2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe double GetRadiusAtCenter()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetRadiusAtCenter", GetRadiusAtCenter3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+            return (double)__RetVal;
+        }
     }
 }

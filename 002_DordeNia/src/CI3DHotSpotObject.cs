@@ -236,5 +236,127 @@ namespace DordeNia
 			};
 		}
 
+		public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+			return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+			return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CDisplayObject_IDisplayObject DisplayObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "DisplayObject", DisplayObject2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CDisplayObject_IDisplayObject), "CalteVik::CSmartPtr<CalteVik::CDisplayObject,CalteVik::IDisplayObject>", __Args);
+			return (CSmartPtr_CDisplayObject_IDisplayObject)__RetVal;
+		}
+
+		public virtual unsafe bool AddSubElement(string pSubElementId)
+		{
+			object[] __Args = new object[] { pSubElementId };
+			object __RetVal = CallNative(Reference, "AddSubElement", AddSubElement3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void RemoveSubElements()
+		{
+			object[] __Args = new object[] { };
+			CallNative(Reference, "RemoveSubElements", RemoveSubElements4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void GetSubElementList(ref List<string> subElementVector)
+		{
+			object[] __Args = new object[] { subElementVector };
+			CallNative(Reference, "GetSubElementList", GetSubElementList6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			subElementVector = (List<string>)__Args[0];
+		}
+
+		public virtual unsafe void GetSubElementList(ref List<string> subElementVector, int iHitId)
+		{
+			object[] __Args = new object[] { subElementVector, iHitId };
+			CallNative(Reference, "GetSubElementList", GetSubElementList5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			subElementVector = (List<string>)__Args[0];
+		}
+
+		public virtual unsafe bool SetMeasData(uint uIndex, string pMeasDataId)
+		{
+			object[] __Args = new object[] { uIndex, pMeasDataId };
+			object __RetVal = CallNative(Reference, "SetMeasData", SetMeasData7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void RemoveMeasData()
+		{
+			object[] __Args = new object[] { };
+			CallNative(Reference, "RemoveMeasData", RemoveMeasData8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void GetMeasDataList(ref List<string> measDataVector)
+		{
+			object[] __Args = new object[] { measDataVector };
+			CallNative(Reference, "GetMeasDataList", GetMeasDataList9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			measDataVector = (List<string>)__Args[0];
+		}
+
+		public virtual unsafe bool SetXGrid(string pXGridId)
+		{
+			object[] __Args = new object[] { pXGridId };
+			object __RetVal = CallNative(Reference, "SetXGrid", SetXGrid10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe string GetXGrid()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetXGrid", GetXGrid11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+			return (string)__RetVal;
+		}
+
+		public virtual unsafe bool SetYGrid(string pYGridId)
+		{
+			object[] __Args = new object[] { pYGridId };
+			object __RetVal = CallNative(Reference, "SetYGrid", SetYGrid12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe string GetYGrid()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetYGrid", GetYGrid13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+			return (string)__RetVal;
+		}
+
+		public virtual unsafe bool SetZGrid(string pZGridId)
+		{
+			object[] __Args = new object[] { pZGridId };
+			object __RetVal = CallNative(Reference, "SetZGrid", SetZGrid14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe string GetZGrid()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetZGrid", GetZGrid15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+			return (string)__RetVal;
+		}
+
+		public virtual unsafe void SetGroundMarkHitIds(int iHitIdX, int iHitIdY, int iHitIdZ)
+		{
+			object[] __Args = new object[] { iHitIdX, iHitIdY, iHitIdZ };
+			CallNative(Reference, "SetGroundMarkHitIds", SetGroundMarkHitIds16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void GetGroundMarkHitIds(ref int iHitIdX, ref int iHitIdY, ref int iHitIdZ)
+		{
+			object[] __Args = new object[] { iHitIdX, iHitIdY, iHitIdZ };
+			CallNative(Reference, "GetGroundMarkHitIds", GetGroundMarkHitIds17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			iHitIdX = (int)__Args[0]; iHitIdY = (int)__Args[1]; iHitIdZ = (int)__Args[2];
+		}
 	}
 }

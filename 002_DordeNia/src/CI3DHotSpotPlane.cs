@@ -207,5 +207,111 @@ namespace DordeNia
 			};
 		}
 
+		public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+			return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+			return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+		}
+
+		public virtual unsafe bool SetFillStyle(string pStyleId)
+		{
+			object[] __Args = new object[] { pStyleId };
+			object __RetVal = CallNative(Reference, "SetFillStyle", SetFillStyle2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe string GetFillStyle()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetFillStyle", GetFillStyle3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+			return (string)__RetVal;
+		}
+
+		public virtual unsafe bool SetEdgeLineStyle(string pStyleId)
+		{
+			object[] __Args = new object[] { pStyleId };
+			object __RetVal = CallNative(Reference, "SetEdgeLineStyle", SetEdgeLineStyle4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe string GetEdgeLineStyle()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetEdgeLineStyle", GetEdgeLineStyle5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+			return (string)__RetVal;
+		}
+
+		public virtual unsafe void SetCoordinateType(CoordinateType eCoordinateType)
+		{
+			object[] __Args = new object[] { eCoordinateType };
+			CallNative(Reference, "SetCoordinateType", SetCoordinateType6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe CoordinateType GetCoordinateType()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetCoordinateType", GetCoordinateType7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CoordinateType), "CalteVik::ICoreTypes::CoordinateType", __Args);
+			return (CoordinateType)__RetVal;
+		}
+
+		public virtual unsafe void SetDrawXDir(bool bDrawXDir)
+		{
+			object[] __Args = new object[] { bDrawXDir };
+			CallNative(Reference, "SetDrawXDir", SetDrawXDir8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe bool GetDrawXDir()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetDrawXDir", GetDrawXDir9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void SetDrawYDir(bool bDrawYDir)
+		{
+			object[] __Args = new object[] { bDrawYDir };
+			CallNative(Reference, "SetDrawYDir", SetDrawYDir10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe bool GetDrawYDir()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetDrawYDir", GetDrawYDir11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void SetDrawZDir(bool bDrawZDir)
+		{
+			object[] __Args = new object[] { bDrawZDir };
+			CallNative(Reference, "SetDrawZDir", SetDrawZDir12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe bool GetDrawZDir()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetDrawZDir", GetDrawZDir13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void SetHitId(int iHitId)
+		{
+			object[] __Args = new object[] { iHitId };
+			CallNative(Reference, "SetHitId", SetHitId14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe int GetHitId()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetHitId", GetHitId15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+			return (int)__RetVal;
+		}
 	}
 }

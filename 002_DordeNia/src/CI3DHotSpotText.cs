@@ -521,5 +521,354 @@ namespace DordeNia
             return Params;
         }
     
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+            return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+        }
+
+        public virtual unsafe bool SetText(ref string hotSpotText)
+        {
+            object[] __Args = new object[] { hotSpotText };
+            object __RetVal = CallNative(Reference, "SetText", SetText2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            hotSpotText = (string)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe string GetText()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetText", GetText3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe bool SetOutsideLimitsTexts(ref string wsAboveLimitText, ref string wsBelowLimitText)
+        {
+            object[] __Args = new object[] { wsAboveLimitText, wsBelowLimitText };
+            object __RetVal = CallNative(Reference, "SetOutsideLimitsTexts", SetOutsideLimitsTexts4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            wsAboveLimitText = (string)__Args[0]; wsBelowLimitText = (string)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetOutsideLimitsTexts(ref string wsAboveLimitText, ref string wsBelowLimitText)
+        {
+            object[] __Args = new object[] { wsAboveLimitText, wsBelowLimitText };
+            object __RetVal = CallNative(Reference, "GetOutsideLimitsTexts", GetOutsideLimitsTexts5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            wsAboveLimitText = (string)__Args[0]; wsBelowLimitText = (string)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetTextFont(string pFontId)
+        {
+            object[] __Args = new object[] { pFontId };
+            object __RetVal = CallNative(Reference, "SetTextFont", SetTextFont6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe string GetTextFont()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetTextFont", GetTextFont7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe bool SetTextStyle(string pStyleId)
+        {
+            object[] __Args = new object[] { pStyleId };
+            object __RetVal = CallNative(Reference, "SetTextStyle", SetTextStyle8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe string GetTextStyle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetTextStyle", GetTextStyle9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe void SetCoordinateType(CoordinateType eCoordinateType)
+        {
+            object[] __Args = new object[] { eCoordinateType };
+            CallNative(Reference, "SetCoordinateType", SetCoordinateType10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe CoordinateType GetCoordinateType()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetCoordinateType", GetCoordinateType11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CoordinateType), "CalteVik::ICoreTypes::CoordinateType", __Args);
+            return (CoordinateType)__RetVal;
+        }
+
+        public virtual unsafe bool SetXValueFormatter(string pLabelFormatterId)
+        {
+            object[] __Args = new object[] { pLabelFormatterId };
+            object __RetVal = CallNative(Reference, "SetXValueFormatter", SetXValueFormatter12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe string GetXValueFormatter()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetXValueFormatter", GetXValueFormatter13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe bool SetYValueFormatter(string pLabelFormatterId)
+        {
+            object[] __Args = new object[] { pLabelFormatterId };
+            object __RetVal = CallNative(Reference, "SetYValueFormatter", SetYValueFormatter14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe string GetYValueFormatter()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetYValueFormatter", GetYValueFormatter15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe bool SetZValueFormatter(string pLabelFormatterId)
+        {
+            object[] __Args = new object[] { pLabelFormatterId };
+            object __RetVal = CallNative(Reference, "SetZValueFormatter", SetZValueFormatter16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe string GetZValueFormatter()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetZValueFormatter", GetZValueFormatter17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe void SetAlignment(TextAlignment3D eTextAlignment)
+        {
+            object[] __Args = new object[] { eTextAlignment };
+            CallNative(Reference, "SetAlignment", SetAlignment18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe TextAlignment3D GetAlignment()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetAlignment", GetAlignment19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(TextAlignment3D), "CalteVik::I3DHotSpotText::TextAlignment3D", __Args);
+            return (TextAlignment3D)__RetVal;
+        }
+
+        public virtual unsafe bool SetAlignmentSubElement(string pSubElement)
+        {
+            object[] __Args = new object[] { pSubElement };
+            object __RetVal = CallNative(Reference, "SetAlignmentSubElement", SetAlignmentSubElement20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe string GetAlignmentSubElement()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetAlignmentSubElement", GetAlignmentSubElement21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe void SetRelativePositionHorizontal(RelativePositionHorizontal3D eRelPosHorizontal)
+        {
+            object[] __Args = new object[] { eRelPosHorizontal };
+            CallNative(Reference, "SetRelativePositionHorizontal", SetRelativePositionHorizontal22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe RelativePositionHorizontal3D GetRelativePositionHorizontal()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetRelativePositionHorizontal", GetRelativePositionHorizontal23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(RelativePositionHorizontal3D), "CalteVik::I3DHotSpotText::RelativePositionHorizontal3D", __Args);
+            return (RelativePositionHorizontal3D)__RetVal;
+        }
+
+        public virtual unsafe void SetRelativePositionVertical(RelativePositionVertical3D eRelPosVertical)
+        {
+            object[] __Args = new object[] { eRelPosVertical };
+            CallNative(Reference, "SetRelativePositionVertical", SetRelativePositionVertical24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe RelativePositionVertical3D GetRelativePositionVertical()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetRelativePositionVertical", GetRelativePositionVertical25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(RelativePositionVertical3D), "CalteVik::I3DHotSpotText::RelativePositionVertical3D", __Args);
+            return (RelativePositionVertical3D)__RetVal;
+        }
+
+        public virtual unsafe void SetOffsetHorizontal(ref CQuantity offset)
+        {
+            object[] __Args = new object[] { offset };
+            CallNative(Reference, "SetOffsetHorizontal", SetOffsetHorizontal26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            offset = (CQuantity)__Args[0];
+        }
+
+        public virtual unsafe CQuantity GetOffsetHorizontal()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetOffsetHorizontal", GetOffsetHorizontal27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+            return (CQuantity)__RetVal;
+        }
+
+        public virtual unsafe void SetOffsetVertical(ref CQuantity offset)
+        {
+            object[] __Args = new object[] { offset };
+            CallNative(Reference, "SetOffsetVertical", SetOffsetVertical28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            offset = (CQuantity)__Args[0];
+        }
+
+        public virtual unsafe CQuantity GetOffsetVertical()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetOffsetVertical", GetOffsetVertical29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+            return (CQuantity)__RetVal;
+        }
+
+        public virtual unsafe bool SetGroundMarkText(int iIndex, ref string text)
+        {
+            object[] __Args = new object[] { iIndex, text };
+            object __RetVal = CallNative(Reference, "SetGroundMarkText", SetGroundMarkText30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            text = (string)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe string GetGroundMarkText(int iIndex)
+        {
+            object[] __Args = new object[] { iIndex };
+            object __RetVal = CallNative(Reference, "GetGroundMarkText", GetGroundMarkText31_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe bool SetGroundMarkTextFont(string pFontId)
+        {
+            object[] __Args = new object[] { pFontId };
+            object __RetVal = CallNative(Reference, "SetGroundMarkTextFont", SetGroundMarkTextFont32_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe string GetGroundMarkTextFont()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetGroundMarkTextFont", GetGroundMarkTextFont33_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe bool SetGroundMarkTextStyle(string pStyleId)
+        {
+            object[] __Args = new object[] { pStyleId };
+            object __RetVal = CallNative(Reference, "SetGroundMarkTextStyle", SetGroundMarkTextStyle34_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe string GetGroundMarkTextStyle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetGroundMarkTextStyle", GetGroundMarkTextStyle35_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe bool SetGroundMarkTextFontOutsideLimits(string pFontId)
+        {
+            object[] __Args = new object[] { pFontId };
+            object __RetVal = CallNative(Reference, "SetGroundMarkTextFontOutsideLimits", SetGroundMarkTextFontOutsideLimits36_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe string GetGroundMarkTextFontOutsideLimits()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetGroundMarkTextFontOutsideLimits", GetGroundMarkTextFontOutsideLimits37_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe bool SetGroundMarkTextStyleOutsideLimits(string pStyleId)
+        {
+            object[] __Args = new object[] { pStyleId };
+            object __RetVal = CallNative(Reference, "SetGroundMarkTextStyleOutsideLimits", SetGroundMarkTextStyleOutsideLimits38_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe string GetGroundMarkTextStyleOutsideLimits()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetGroundMarkTextStyleOutsideLimits", GetGroundMarkTextStyleOutsideLimits39_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe bool SetGroundMarkOutsideBehaviour(int iIndex, OutsideBehaviourGroundmarks3D eOutsideBehaviour)
+        {
+            object[] __Args = new object[] { iIndex, eOutsideBehaviour };
+            object __RetVal = CallNative(Reference, "SetGroundMarkOutsideBehaviour", SetGroundMarkOutsideBehaviour40_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe OutsideBehaviourGroundmarks3D GetGroundMarkOutsideBehaviour(int iIndex)
+        {
+            object[] __Args = new object[] { iIndex };
+            object __RetVal = CallNative(Reference, "GetGroundMarkOutsideBehaviour", GetGroundMarkOutsideBehaviour41_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(OutsideBehaviourGroundmarks3D), "CalteVik::I3DHotSpotText::OutsideBehaviourGroundmarks3D", __Args);
+            return (OutsideBehaviourGroundmarks3D)__RetVal;
+        }
+
+        public virtual unsafe bool SetTickLineStyle(string pStyleId)
+        {
+            object[] __Args = new object[] { pStyleId };
+            object __RetVal = CallNative(Reference, "SetTickLineStyle", SetTickLineStyle42_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe string GetTickLineStyle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetTickLineStyle", GetTickLineStyle43_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe void SetTickLineLength(ref CQuantity length)
+        {
+            object[] __Args = new object[] { length };
+            CallNative(Reference, "SetTickLineLength", SetTickLineLength44_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            length = (CQuantity)__Args[0];
+        }
+
+        public virtual unsafe CQuantity GetTickLineLength()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetTickLineLength", GetTickLineLength45_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+            return (CQuantity)__RetVal;
+        }
+
+        public virtual unsafe bool SetUncoverFactor(int iUncoverFactor)
+        {
+            object[] __Args = new object[] { iUncoverFactor };
+            object __RetVal = CallNative(Reference, "SetUncoverFactor", SetUncoverFactor46_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe int GetUncoverFactor()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetUncoverFactor", GetUncoverFactor47_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+            return (int)__RetVal;
+        }
+
+        public virtual unsafe void SetHitId(int iHitId)
+        {
+            object[] __Args = new object[] { iHitId };
+            CallNative(Reference, "SetHitId", SetHitId48_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe int GetHitId()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetHitId", GetHitId49_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+            return (int)__RetVal;
+        }
     }
 }

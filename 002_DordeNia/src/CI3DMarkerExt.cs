@@ -187,5 +187,148 @@ using CalteVik;
             ParameterTypes.Add("double");
             return ParameterTypes;
         }
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+            return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CDisplayObject_IDisplayObject DisplayObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "DisplayObject", DisplayObject2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CDisplayObject_IDisplayObject), "CalteVik::CSmartPtr<CalteVik::CDisplayObject,CalteVik::IDisplayObject>", __Args);
+            return (CSmartPtr_CDisplayObject_IDisplayObject)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_C3DHotSpotObject_I3DHotSpotObject sp3DHotSpotObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "sp3DHotSpotObject", sp3DHotSpotObject3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_C3DHotSpotObject_I3DHotSpotObject), "CalteVik::CSmartPtr<CalteVik::C3DHotSpotObject,CalteVik::I3DHotSpotObject>", __Args);
+            return (CSmartPtr_C3DHotSpotObject_I3DHotSpotObject)__RetVal;
+        }
+
+        public virtual unsafe void SetNeedsRefTrace(bool bNeedsRefTrace)
+        {
+            object[] __Args = new object[] { bNeedsRefTrace };
+            CallNative(Reference, "SetNeedsRefTrace", SetNeedsRefTrace4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetNeedsRefTrace()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetNeedsRefTrace", GetNeedsRefTrace5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetReferencedTrace(string cTraceId)
+        {
+            object[] __Args = new object[] { cTraceId };
+            object __RetVal = CallNative(Reference, "SetReferencedTrace", SetReferencedTrace6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe string GetReferencedTrace()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetReferencedTrace", GetReferencedTrace7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe bool SetTakeValuesFromRefTrace(bool bFollowXPoints, bool bFollowYPoints, bool bFollowZValues)
+        {
+            object[] __Args = new object[] { bFollowXPoints, bFollowYPoints, bFollowZValues };
+            object __RetVal = CallNative(Reference, "SetTakeValuesFromRefTrace", SetTakeValuesFromRefTrace8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetTakeValuesFromRefTrace(ref bool bFollowXPoints, ref bool bFollowYPoints, ref bool bFollowZValues)
+        {
+            object[] __Args = new object[] { bFollowXPoints, bFollowYPoints, bFollowZValues };
+            object __RetVal = CallNative(Reference, "GetTakeValuesFromRefTrace", GetTakeValuesFromRefTrace9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            bFollowXPoints = (bool)__Args[0]; bFollowYPoints = (bool)__Args[1]; bFollowZValues = (bool)__Args[2];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetMarkerZZMode(GetNearestYYMode eMarkerZZMode)
+        {
+            object[] __Args = new object[] { eMarkerZZMode };
+            CallNative(Reference, "SetMarkerZZMode", SetMarkerZZMode10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe GetNearestYYMode GetMarkerZZMode()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetMarkerZZMode", GetMarkerZZMode11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(GetNearestYYMode), "CalteVik::IDisplayObject::GetNearestYYMode", __Args);
+            return (GetNearestYYMode)__RetVal;
+        }
+
+        public virtual unsafe void SetMarkerNearestMouseMode(NearestMouseMode3D eMarkerNearestMouseMode)
+        {
+            object[] __Args = new object[] { eMarkerNearestMouseMode };
+            CallNative(Reference, "SetMarkerNearestMouseMode", SetMarkerNearestMouseMode12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe NearestMouseMode3D GetMarkerNearestMouseMode()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetMarkerNearestMouseMode", GetMarkerNearestMouseMode13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(NearestMouseMode3D), "CalteVik::I3DMarkerExt::NearestMouseMode3D", __Args);
+            return (NearestMouseMode3D)__RetVal;
+        }
+
+        public virtual unsafe void SetEditableValues(bool bEditableValScale0, bool bEditableValScale1, bool bEditableValScale2)
+        {
+            object[] __Args = new object[] { bEditableValScale0, bEditableValScale1, bEditableValScale2 };
+            CallNative(Reference, "SetEditableValues", SetEditableValues14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void GetEditableValues(ref bool bEditableValScale0, ref bool bEditableValScale1, ref bool bEditableValScale2)
+        {
+            object[] __Args = new object[] { bEditableValScale0, bEditableValScale1, bEditableValScale2 };
+            CallNative(Reference, "GetEditableValues", GetEditableValues15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            bEditableValScale0 = (bool)__Args[0]; bEditableValScale1 = (bool)__Args[1]; bEditableValScale2 = (bool)__Args[2];
+        }
+
+        public virtual unsafe bool SetAdditionalHSObject(string cHSObjectId)
+        {
+            object[] __Args = new object[] { cHSObjectId };
+            object __RetVal = CallNative(Reference, "SetAdditionalHSObject", SetAdditionalHSObject16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe string GetAdditionalHSObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetAdditionalHSObject", GetAdditionalHSObject17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe bool DoUpdateDataDependencies()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "DoUpdateDataDependencies", DoUpdateDataDependencies18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetXYLimits(double dXLimitMin, double dXLimitMax, double dYLimitMin, double dYLimitMax)
+        {
+            object[] __Args = new object[] { dXLimitMin, dXLimitMax, dYLimitMin, dYLimitMax };
+            CallNative(Reference, "SetXYLimits", SetXYLimits19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void GetXYLimits(ref double dXLimitMin, ref double dXLimitMax, ref double dYLimitMin, ref double dYLimitMax)
+        {
+            object[] __Args = new object[] { dXLimitMin, dXLimitMax, dYLimitMin, dYLimitMax };
+            CallNative(Reference, "GetXYLimits", GetXYLimits20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            dXLimitMin = (double)__Args[0]; dXLimitMax = (double)__Args[1]; dYLimitMin = (double)__Args[2]; dYLimitMax = (double)__Args[3];
+        }
     }
 }

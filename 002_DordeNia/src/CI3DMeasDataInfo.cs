@@ -206,5 +206,124 @@ namespace DordeNia
             List<string> functionSignature = new List<string>();
             return functionSignature;
         }
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe void SetCount(uint uCount)
+        {
+            object[] __Args = new object[] { uCount };
+            CallNative(Reference, "SetCount", SetCount1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe uint GetCount()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetCount", GetCount2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+            return (uint)__RetVal;
+        }
+
+        public virtual unsafe void SetData(List<float> pData)
+        {
+            object[] __Args = new object[] { pData };
+            CallNative(Reference, "SetData", SetData3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe List<float> GetData()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetData", GetData4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(List<float>), "std::vector<float,std::allocator<float> >", __Args);
+            return (List<float>)__RetVal;
+        }
+
+        public virtual unsafe void SetWorldOffset(C3DPoint_float worldOffset)
+        {
+            object[] __Args = new object[] { worldOffset };
+            CallNative(Reference, "SetWorldOffset", SetWorldOffset5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe C3DPoint_float GetWorldOffset()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetWorldOffset", GetWorldOffset6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(C3DPoint_float), "CalteVik::C3DPoint<float>", __Args);
+            return (C3DPoint_float)__RetVal;
+        }
+
+        public virtual unsafe void SetWorldScaleFactor(C3DPoint_float worldScaleFactor)
+        {
+            object[] __Args = new object[] { worldScaleFactor };
+            CallNative(Reference, "SetWorldScaleFactor", SetWorldScaleFactor7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe C3DPoint_float GetWorldScaleFactor()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetWorldScaleFactor", GetWorldScaleFactor8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(C3DPoint_float), "CalteVik::C3DPoint<float>", __Args);
+            return (C3DPoint_float)__RetVal;
+        }
+
+        public virtual unsafe void SetDotSize(uint uDotSize)
+        {
+            object[] __Args = new object[] { uDotSize };
+            CallNative(Reference, "SetDotSize", SetDotSize9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe uint GetDotSize()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetDotSize", GetDotSize10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+            return (uint)__RetVal;
+        }
+
+        public virtual unsafe void SetBackToFront(bool bBackToFront)
+        {
+            object[] __Args = new object[] { bBackToFront };
+            CallNative(Reference, "SetBackToFront", SetBackToFront11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetBackToFront()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetBackToFront", GetBackToFront12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetClipPlanes(uint uScaleIndex, ClipOrBlock eMinClip, double dMinVal, ClipOrBlock eMaxClip, double dMaxVal)
+        {
+            object[] __Args = new object[] { uScaleIndex, eMinClip, dMinVal, eMaxClip, dMaxVal };
+            CallNative(Reference, "SetClipPlanes", SetClipPlanes13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void GetClipPlanes(uint uScaleIndex, ref ClipOrBlock eMinClip, ref double dMinVal, ref ClipOrBlock eMaxClip, ref double dMaxVal)
+        {
+            object[] __Args = new object[] { uScaleIndex, eMinClip, dMinVal, eMaxClip, dMaxVal };
+            CallNative(Reference, "GetClipPlanes", GetClipPlanes14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            eMinClip = (ClipOrBlock)__Args[1]; dMinVal = (double)__Args[2]; eMaxClip = (ClipOrBlock)__Args[3]; dMaxVal = (double)__Args[4];
+        }
+
+        public virtual unsafe void SetConnectedPointCounts(ref List<int> vConnectedPointCounts)
+        {
+            object[] __Args = new object[] { vConnectedPointCounts };
+            CallNative(Reference, "SetConnectedPointCounts", SetConnectedPointCounts15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vConnectedPointCounts = (List<int>)__Args[0];
+        }
+
+        public virtual unsafe void GetConnectedPointCounts(ref List<int> vConnectedPointCounts)
+        {
+            object[] __Args = new object[] { vConnectedPointCounts };
+            CallNative(Reference, "GetConnectedPointCounts", GetConnectedPointCounts16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vConnectedPointCounts = (List<int>)__Args[0];
+        }
+
+        public virtual unsafe uint GetChangeCounter()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetChangeCounter", GetChangeCounter17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+            return (uint)__RetVal;
+        }
     }
 }

@@ -165,6 +165,90 @@ namespace DordeNia
             return Ret;
         }
 
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe bool GetProjectionMatrix(ref List<float> ProjectionMatrix)
+        {
+            object[] __Args = new object[] { ProjectionMatrix };
+            object __RetVal = CallNative(Reference, "GetProjectionMatrix", GetProjectionMatrix1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            ProjectionMatrix = (List<float>)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetProjectionMatrixBillboard(BillboardMode eBillboardMode, ref List<float> ProjectionMatrix)
+        {
+            object[] __Args = new object[] { eBillboardMode, ProjectionMatrix };
+            object __RetVal = CallNative(Reference, "GetProjectionMatrixBillboard", GetProjectionMatrixBillboard2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            ProjectionMatrix = (List<float>)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetBillboardFixpointOffset(BillboardMode eBillboardMode, ref C3DPoint_float worldFixpoint, ref C3DPoint_float worldFixpointOffset)
+        {
+            object[] __Args = new object[] { eBillboardMode, worldFixpoint, worldFixpointOffset };
+            object __RetVal = CallNative(Reference, "GetBillboardFixpointOffset", GetBillboardFixpointOffset3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            worldFixpoint = (C3DPoint_float)__Args[1]; worldFixpointOffset = (C3DPoint_float)__Args[2];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetCameraDirectionVector(ref C3DPoint_float CameraDirection)
+        {
+            object[] __Args = new object[] { CameraDirection };
+            object __RetVal = CallNative(Reference, "GetCameraDirectionVector", GetCameraDirectionVector4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            CameraDirection = (C3DPoint_float)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetCameraDirectionNormalized(ref C3DPoint_float CameraDirection)
+        {
+            object[] __Args = new object[] { CameraDirection };
+            object __RetVal = CallNative(Reference, "GetCameraDirectionNormalized", GetCameraDirectionNormalized5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            CameraDirection = (C3DPoint_float)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetProjectionViewport(ref CRect_int Viewport)
+        {
+            object[] __Args = new object[] { Viewport };
+            object __RetVal = CallNative(Reference, "GetProjectionViewport", GetProjectionViewport6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            Viewport = (CRect_int)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe float GetPixelResolutionWorld()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetPixelResolutionWorld", GetPixelResolutionWorld7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+            return (float)__RetVal;
+        }
+
+        public virtual unsafe uint Get3DProjectionChangeCounter()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "Get3DProjectionChangeCounter", Get3DProjectionChangeCounter8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+            return (uint)__RetVal;
+        }
+
+        public virtual unsafe float GetZDepthFromWorld(ref C3DPoint_float worldRefPoint)
+        {
+            object[] __Args = new object[] { worldRefPoint };
+            object __RetVal = CallNative(Reference, "GetZDepthFromWorld", GetZDepthFromWorld9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+            worldRefPoint = (C3DPoint_float)__Args[0];
+            return (float)__RetVal;
+        }
+
+        public virtual unsafe bool GetPixelPositionFromWorld(C3DPoint_float world, ref CPoint_float pos)
+        {
+            object[] __Args = new object[] { world, pos };
+            object __RetVal = CallNative(Reference, "GetPixelPositionFromWorld", GetPixelPositionFromWorld10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            pos = (CPoint_float)__Args[1];
+            return (bool)__RetVal;
+        }
     } // end of class CI3DProjection
 
 } // end of namespace DordeNia

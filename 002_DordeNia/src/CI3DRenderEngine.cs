@@ -344,5 +344,123 @@ namespace DordeNia
         return Signature;
     }
     
+
+    public virtual unsafe IRenderer Renderer3D()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "Renderer3D", Renderer3D0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIRenderer), "CalteVik::IRenderer*", __Args);
+       return (IRenderer)__RetVal;
+    }
+
+    public virtual unsafe void SetProjection(CSmartPtr_CBaseObject_IBaseObject sp3DProjection)
+    {
+       object[] __Args = new object[] { sp3DProjection };
+       CallNative(Reference, "SetProjection", SetProjection1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void DrawPoints3D(DrawHint eDrawHint, ref List<float> vertices, ref IStyleResource pIStyleResource, ref IColorPalette pIColorPalette, float fDepthOffset)
+    {
+       object[] __Args = new object[] { eDrawHint, vertices, pIStyleResource, pIColorPalette, fDepthOffset };
+       CallNative(Reference, "DrawPoints3D", DrawPoints3D2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+       vertices = (List<float>)__Args[1]; pIStyleResource = (IStyleResource)__Args[2]; pIColorPalette = (IColorPalette)__Args[3];
+    }
+
+    public virtual unsafe void DrawLines3D(DrawHint eDrawHint, LineMode eLineMode, ref List<float> vertices, ref IStyleResource pIStyleResource, ref List<ushort> pVertexIndices, ref IColorPalette pIColorPalette, float fDepthOffset)
+    {
+       object[] __Args = new object[] { eDrawHint, eLineMode, vertices, pIStyleResource, pVertexIndices, pIColorPalette, fDepthOffset };
+       CallNative(Reference, "DrawLines3D", DrawLines3D3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+       vertices = (List<float>)__Args[2]; pIStyleResource = (IStyleResource)__Args[3]; pVertexIndices = (List<ushort>)__Args[4]; pIColorPalette = (IColorPalette)__Args[5];
+    }
+
+    public virtual unsafe void DrawTriangles3D(DrawHint eDrawHint, TriangleMode eTriangleMode, ref List<float> vertices, ref IStyleResource pIStyleResource, ref List<ushort> pVertexIndices, float fDepthOffset)
+    {
+       object[] __Args = new object[] { eDrawHint, eTriangleMode, vertices, pIStyleResource, pVertexIndices, fDepthOffset };
+       CallNative(Reference, "DrawTriangles3D", DrawTriangles3D4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+       vertices = (List<float>)__Args[2]; pIStyleResource = (IStyleResource)__Args[3]; pVertexIndices = (List<ushort>)__Args[4];
+    }
+
+    public virtual unsafe void DrawUserDefinedShape3D(DrawHint eDrawHint, ref CSmartPtr_CBaseObject_IBaseObject sp3DShape, bool bForceGLLegacyMode, TriangleMode eTriangleMode, ref List<float> vertices, ref List<ushort> vertexIndices, ref CSmartPtr_CBaseObject_IBaseObject TextureData, ref CImageSettings pImageSettings, ref List<float> pTexCoords, ref IStyleResource pIStyleResource, ref IColorPalette pIColorPalette, ref List<sbyte> pColorIndices, bool bColorInterpolation)
+    {
+       object[] __Args = new object[] { eDrawHint, sp3DShape, bForceGLLegacyMode, eTriangleMode, vertices, vertexIndices, TextureData, pImageSettings, pTexCoords, pIStyleResource, pIColorPalette, pColorIndices, bColorInterpolation };
+       CallNative(Reference, "DrawUserDefinedShape3D", DrawUserDefinedShape3D5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+       sp3DShape = (CSmartPtr_CBaseObject_IBaseObject)__Args[1]; vertices = (List<float>)__Args[4]; vertexIndices = (List<ushort>)__Args[5]; TextureData = (CSmartPtr_CBaseObject_IBaseObject)__Args[6]; pImageSettings = (CImageSettings)__Args[7]; pTexCoords = (List<float>)__Args[8]; pIStyleResource = (IStyleResource)__Args[9]; pIColorPalette = (IColorPalette)__Args[10]; pColorIndices = (List<sbyte>)__Args[11];
+    }
+
+    public virtual unsafe void DrawQuads3D(DrawHint eDrawHint, QuadMode eQuadMode, ref List<float> vertices, ref IStyleResource pIStyleResource, float fDepthOffset)
+    {
+       object[] __Args = new object[] { eDrawHint, eQuadMode, vertices, pIStyleResource, fDepthOffset };
+       CallNative(Reference, "DrawQuads3D", DrawQuads3D6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+       vertices = (List<float>)__Args[2]; pIStyleResource = (IStyleResource)__Args[3];
+    }
+
+    public virtual unsafe void DrawEllipse3D(DrawHint eDrawHint, C3DPoint_float worldCenter, C3DPoint_float worldVectorAxis1, C3DPoint_float worldVectorAxis2, ref IStyleResource pIBorderStyle, ref IStyleResource pIFillStyle, BillboardMode eBillboardMode)
+    {
+       object[] __Args = new object[] { eDrawHint, worldCenter, worldVectorAxis1, worldVectorAxis2, pIBorderStyle, pIFillStyle, eBillboardMode };
+       CallNative(Reference, "DrawEllipse3D", DrawEllipse3D7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+       pIBorderStyle = (IStyleResource)__Args[4]; pIFillStyle = (IStyleResource)__Args[5];
+    }
+
+    public virtual unsafe void DrawArc3D(DrawHint eDrawHint, C3DPoint_float worldCenter, C3DPoint_float worldVectorAxis1, C3DPoint_float worldVectorAxis2, float fStartAngle, float fSpanAngle, ref IStyleResource pIBorderStyle, ref IStyleResource pIFillStyle, BillboardMode eBillboardMode)
+    {
+       object[] __Args = new object[] { eDrawHint, worldCenter, worldVectorAxis1, worldVectorAxis2, fStartAngle, fSpanAngle, pIBorderStyle, pIFillStyle, eBillboardMode };
+       CallNative(Reference, "DrawArc3D", DrawArc3D8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+       pIBorderStyle = (IStyleResource)__Args[6]; pIFillStyle = (IStyleResource)__Args[7];
+    }
+
+    public virtual unsafe void DrawSymbol3D(DrawHint Arg1, ref C3DPoint_float Arg2, ref ISymbolResource Arg3, ref IStyleResource Arg4, ref IStyleResource Arg5, ref string Arg6, ref IFontResource Arg7, ref IStyleResource Arg8, DefaultPlane Arg9, BillboardMode Arg10, C3DPoint_float Arg11, ref IColorPalette Arg12)
+    {
+       object[] __Args = new object[] { Arg1, Arg2, Arg3, Arg4, Arg5, Arg6, Arg7, Arg8, Arg9, Arg10, Arg11, Arg12 };
+       CallNative(Reference, "DrawSymbol3D", DrawSymbol3D9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+       Arg2 = (C3DPoint_float)__Args[1]; Arg3 = (ISymbolResource)__Args[2]; Arg4 = (IStyleResource)__Args[3]; Arg5 = (IStyleResource)__Args[4]; Arg6 = (string)__Args[5]; Arg7 = (IFontResource)__Args[6]; Arg8 = (IStyleResource)__Args[7]; Arg12 = (IColorPalette)__Args[11];
+    }
+
+    public virtual unsafe void DrawTexts3D(DrawHint Arg1, ref List<string> Arg2, ref List<CRect_float> Arg3, ref List<C3DPoint_float> Arg4, ref IFontResource Arg5, ref IStyleResource Arg6, RenderTextAlignment Arg7, bool Arg8, bool Arg9)
+    {
+       object[] __Args = new object[] { Arg1, Arg2, Arg3, Arg4, Arg5, Arg6, Arg7, Arg8, Arg9 };
+       CallNative(Reference, "DrawTexts3D", DrawTexts3D10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+       Arg2 = (List<string>)__Args[1]; Arg3 = (List<CRect_float>)__Args[2]; Arg4 = (List<C3DPoint_float>)__Args[3]; Arg5 = (IFontResource)__Args[4]; Arg6 = (IStyleResource)__Args[5];
+    }
+
+    public virtual unsafe void DrawTextsWithOffsets3D(DrawHint Arg1, ref List<string> Arg2, ref List<CRect_float> Arg3, ref List<C3DPoint_float> Arg4, ref List<CPoint_float> Arg5, ref IFontResource Arg6, ref IStyleResource Arg7, ref IStyleResource Arg8, RenderTextAlignment Arg9, bool Arg10, bool Arg11, RenderTextOrientation Arg12)
+    {
+       object[] __Args = new object[] { Arg1, Arg2, Arg3, Arg4, Arg5, Arg6, Arg7, Arg8, Arg9, Arg10, Arg11, Arg12 };
+       CallNative(Reference, "DrawTextsWithOffsets3D", DrawTextsWithOffsets3D11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+       Arg2 = (List<string>)__Args[1]; Arg3 = (List<CRect_float>)__Args[2]; Arg4 = (List<C3DPoint_float>)__Args[3]; Arg5 = (List<CPoint_float>)__Args[4]; Arg6 = (IFontResource)__Args[5]; Arg7 = (IStyleResource)__Args[6]; Arg8 = (IStyleResource)__Args[7];
+    }
+
+    public virtual unsafe void DrawSurface3D(DrawHint Arg1, ref CSmartPtr_CBaseObject_IBaseObject Arg2, ref CSmartPtr_CBaseObject_IBaseObject Arg3, ref CSmartPtr_CBaseObject_IBaseObject Arg4, ref CSmartPtr_CBaseObject_IBaseObject Arg5, ref CSmartPtr_CBaseObject_IBaseObject Arg6, ref IColorPalette Arg7, ref IStyleResource Arg8, ref IStyleResource Arg9, int Arg10, bool Arg11, bool Arg12)
+    {
+       object[] __Args = new object[] { Arg1, Arg2, Arg3, Arg4, Arg5, Arg6, Arg7, Arg8, Arg9, Arg10, Arg11, Arg12 };
+       CallNative(Reference, "DrawSurface3D", DrawSurface3D12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+       Arg2 = (CSmartPtr_CBaseObject_IBaseObject)__Args[1]; Arg3 = (CSmartPtr_CBaseObject_IBaseObject)__Args[2]; Arg4 = (CSmartPtr_CBaseObject_IBaseObject)__Args[3]; Arg5 = (CSmartPtr_CBaseObject_IBaseObject)__Args[4]; Arg6 = (CSmartPtr_CBaseObject_IBaseObject)__Args[5]; Arg7 = (IColorPalette)__Args[6]; Arg8 = (IStyleResource)__Args[7]; Arg9 = (IStyleResource)__Args[8];
+    }
+
+    public virtual unsafe void DrawSlices3D(DrawHint Arg1, ref CSmartPtr_CBaseObject_IBaseObject Arg2, ref CSmartPtr_CBaseObject_IBaseObject Arg3, ref CSmartPtr_CBaseObject_IBaseObject Arg4, ref CSmartPtr_CBaseObject_IBaseObject Arg5, ref CSmartPtr_CBaseObject_IBaseObject Arg6, ref CSmartPtr_CBaseObject_IBaseObject Arg7, ref CSmartPtr_CBaseObject_IBaseObject Arg8, ref IColorPalette Arg9, ref IStyleResource Arg10, bool Arg11)
+    {
+       object[] __Args = new object[] { Arg1, Arg2, Arg3, Arg4, Arg5, Arg6, Arg7, Arg8, Arg9, Arg10, Arg11 };
+       CallNative(Reference, "DrawSlices3D", DrawSlices3D13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+       Arg2 = (CSmartPtr_CBaseObject_IBaseObject)__Args[1]; Arg3 = (CSmartPtr_CBaseObject_IBaseObject)__Args[2]; Arg4 = (CSmartPtr_CBaseObject_IBaseObject)__Args[3]; Arg5 = (CSmartPtr_CBaseObject_IBaseObject)__Args[4]; Arg6 = (CSmartPtr_CBaseObject_IBaseObject)__Args[5]; Arg7 = (CSmartPtr_CBaseObject_IBaseObject)__Args[6]; Arg8 = (CSmartPtr_CBaseObject_IBaseObject)__Args[7]; Arg9 = (IColorPalette)__Args[8]; Arg10 = (IStyleResource)__Args[9];
+    }
+
+    public virtual unsafe void DrawSurface3DIndexed(DrawHint Arg1, ref CSmartPtr_CBaseObject_IBaseObject Arg2, ref CSmartPtr_CBaseObject_IBaseObject Arg3, ref CSmartPtr_CBaseObject_IBaseObject Arg4, ref CSmartPtr_CBaseObject_IBaseObject Arg5, ref CSmartPtr_CBaseObject_IBaseObject Arg6, ref IColorPalette Arg7, ref IStyleResource Arg8, ref IStyleResource Arg9, int Arg10, bool Arg11)
+    {
+       object[] __Args = new object[] { Arg1, Arg2, Arg3, Arg4, Arg5, Arg6, Arg7, Arg8, Arg9, Arg10, Arg11 };
+       CallNative(Reference, "DrawSurface3DIndexed", DrawSurface3DIndexed14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+       Arg2 = (CSmartPtr_CBaseObject_IBaseObject)__Args[1]; Arg3 = (CSmartPtr_CBaseObject_IBaseObject)__Args[2]; Arg4 = (CSmartPtr_CBaseObject_IBaseObject)__Args[3]; Arg5 = (CSmartPtr_CBaseObject_IBaseObject)__Args[4]; Arg6 = (CSmartPtr_CBaseObject_IBaseObject)__Args[5]; Arg7 = (IColorPalette)__Args[6]; Arg8 = (IStyleResource)__Args[7]; Arg9 = (IStyleResource)__Args[8];
+    }
+
+    public virtual unsafe void DrawCurve3D(DrawHint Arg1, ref CSmartPtr_CBaseObject_IBaseObject Arg2, ref CSmartPtr_CBaseObject_IBaseObject Arg3, ref CSmartPtr_CBaseObject_IBaseObject Arg4, ref IColorPalette Arg5, ref IStyleResource Arg6, ref ISymbolResource Arg7, ref IStyleResource Arg8, ref IStyleResource Arg9)
+    {
+       object[] __Args = new object[] { Arg1, Arg2, Arg3, Arg4, Arg5, Arg6, Arg7, Arg8, Arg9 };
+       CallNative(Reference, "DrawCurve3D", DrawCurve3D15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+       Arg2 = (CSmartPtr_CBaseObject_IBaseObject)__Args[1]; Arg3 = (CSmartPtr_CBaseObject_IBaseObject)__Args[2]; Arg4 = (CSmartPtr_CBaseObject_IBaseObject)__Args[3]; Arg5 = (IColorPalette)__Args[4]; Arg6 = (IStyleResource)__Args[5]; Arg7 = (ISymbolResource)__Args[6]; Arg8 = (IStyleResource)__Args[7]; Arg9 = (IStyleResource)__Args[8];
+    }
+
+    public virtual unsafe void GetSymbolExtent3D(ref float Arg1, ref float Arg2, ref float Arg3, ref float Arg4, ref C3DPoint_float Arg5, ref ISymbolResource Arg6, ref IStyleResource Arg7, CSmartPtr_CBaseObject_IBaseObject Arg8, DefaultPlane Arg9, BillboardMode Arg10, C3DPoint_float Arg11)
+    {
+       object[] __Args = new object[] { Arg1, Arg2, Arg3, Arg4, Arg5, Arg6, Arg7, Arg8, Arg9, Arg10, Arg11 };
+       CallNative(Reference, "GetSymbolExtent3D", GetSymbolExtent3D16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+       Arg1 = (float)__Args[0]; Arg2 = (float)__Args[1]; Arg3 = (float)__Args[2]; Arg4 = (float)__Args[3]; Arg5 = (C3DPoint_float)__Args[4]; Arg6 = (ISymbolResource)__Args[5]; Arg7 = (IStyleResource)__Args[6];
+    }
     }
 }

@@ -293,5 +293,160 @@ namespace DordeNia
 			};
 		}
 
+		public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+			return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+			return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CDisplayObject_IDisplayObject DisplayObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "DisplayObject", DisplayObject2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CDisplayObject_IDisplayObject), "CalteVik::CSmartPtr<CalteVik::CDisplayObject,CalteVik::IDisplayObject>", __Args);
+			return (CSmartPtr_CDisplayObject_IDisplayObject)__RetVal;
+		}
+
+		public virtual unsafe void SetGeometricalShape(GeometricalShape eGeometricalShape)
+		{
+			object[] __Args = new object[] { eGeometricalShape };
+			CallNative(Reference, "SetGeometricalShape", SetGeometricalShape3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe GeometricalShape GetGeometricalShape()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetGeometricalShape", GetGeometricalShape4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(GeometricalShape), "CalteVik::I3DShapeGeometrical::GeometricalShape", __Args);
+			return (GeometricalShape)__RetVal;
+		}
+
+		public virtual unsafe void SetValuesInWorldCoordinates(bool bWorldCoordinates)
+		{
+			object[] __Args = new object[] { bWorldCoordinates };
+			CallNative(Reference, "SetValuesInWorldCoordinates", SetValuesInWorldCoordinates5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe bool GetValuesInWorldCoordinates()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetValuesInWorldCoordinates", GetValuesInWorldCoordinates6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void SetPosition(ref C3DPoint_float position)
+		{
+			object[] __Args = new object[] { position };
+			CallNative(Reference, "SetPosition", SetPosition7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			position = (C3DPoint_float)__Args[0];
+		}
+
+		public virtual unsafe C3DPoint_float GetPosition()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetPosition", GetPosition8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(C3DPoint_float), "CalteVik::C3DPoint<float>", __Args);
+			return (C3DPoint_float)__RetVal;
+		}
+
+		public virtual unsafe void SetRotation(float fAngle, ref C3DPoint_float rotation)
+		{
+			object[] __Args = new object[] { fAngle, rotation };
+			CallNative(Reference, "SetRotation", SetRotation9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			rotation = (C3DPoint_float)__Args[1];
+		}
+
+		public virtual unsafe void GetRotation(ref float fAngle, ref C3DPoint_float rotation)
+		{
+			object[] __Args = new object[] { fAngle, rotation };
+			CallNative(Reference, "GetRotation", GetRotation10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			fAngle = (float)__Args[0]; rotation = (C3DPoint_float)__Args[1];
+		}
+
+		public virtual unsafe void SetRotationByAngles(float fAngleTheta, float fAnglePhi)
+		{
+			object[] __Args = new object[] { fAngleTheta, fAnglePhi };
+			CallNative(Reference, "SetRotationByAngles", SetRotationByAngles11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void GetRotationByAngles(ref float fAngleTheta, ref float fAnglePhi)
+		{
+			object[] __Args = new object[] { fAngleTheta, fAnglePhi };
+			CallNative(Reference, "GetRotationByAngles", GetRotationByAngles12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			fAngleTheta = (float)__Args[0]; fAnglePhi = (float)__Args[1];
+		}
+
+		public virtual unsafe void SetExtents(float fA, float fB, float fC)
+		{
+			object[] __Args = new object[] { fA, fB, fC };
+			CallNative(Reference, "SetExtents", SetExtents13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void GetExtents(ref float fA, ref float fB, ref float fC)
+		{
+			object[] __Args = new object[] { fA, fB, fC };
+			CallNative(Reference, "GetExtents", GetExtents14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			fA = (float)__Args[0]; fB = (float)__Args[1]; fC = (float)__Args[2];
+		}
+
+		public virtual unsafe bool SetShapeFillStyle(string pStyleId)
+		{
+			object[] __Args = new object[] { pStyleId };
+			object __RetVal = CallNative(Reference, "SetShapeFillStyle", SetShapeFillStyle15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe string GetShapeFillStyle()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetShapeFillStyle", GetShapeFillStyle16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+			return (string)__RetVal;
+		}
+
+		public virtual unsafe bool SetShapeLineStyle(string pStyleId)
+		{
+			object[] __Args = new object[] { pStyleId };
+			object __RetVal = CallNative(Reference, "SetShapeLineStyle", SetShapeLineStyle17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe string GetShapeLineStyle()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetShapeLineStyle", GetShapeLineStyle18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+			return (string)__RetVal;
+		}
+
+		public virtual unsafe bool SetTextureData(string pImageData)
+		{
+			object[] __Args = new object[] { pImageData };
+			object __RetVal = CallNative(Reference, "SetTextureData", SetTextureData19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe string GetTextureData()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetTextureData", GetTextureData20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+			return (string)__RetVal;
+		}
+
+		public virtual unsafe void SetForceGLLegacyMode(bool bForceGLLegacyMode)
+		{
+			object[] __Args = new object[] { bForceGLLegacyMode };
+			CallNative(Reference, "SetForceGLLegacyMode", SetForceGLLegacyMode21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe bool GetForceGLLegacyMode()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetForceGLLegacyMode", GetForceGLLegacyMode22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
 	}
 }

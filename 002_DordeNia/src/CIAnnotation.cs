@@ -132,5 +132,99 @@ namespace DordeNia
          return Signature;
       }
 
+      public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+         return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+      }
+
+      public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+         return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+      }
+
+      public virtual unsafe CSmartPtr_CDisplayObject_IDisplayObject DisplayObject()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "DisplayObject", DisplayObject2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CDisplayObject_IDisplayObject), "CalteVik::CSmartPtr<CalteVik::CDisplayObject,CalteVik::IDisplayObject>", __Args);
+         return (CSmartPtr_CDisplayObject_IDisplayObject)__RetVal;
+      }
+
+      public virtual unsafe CSmartPtr_CHotSpotObject_IHotSpotObject HotSpotObject()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "HotSpotObject", HotSpotObject3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CHotSpotObject_IHotSpotObject), "CalteVik::CSmartPtr<CalteVik::CHotSpotObject,CalteVik::IHotSpotObject>", __Args);
+         return (CSmartPtr_CHotSpotObject_IHotSpotObject)__RetVal;
+      }
+
+      public virtual unsafe bool SetUsedMeasData(AnnotationMeasDataUsage eMeasDataUsage, string pMeasDataId)
+      {
+         object[] __Args = new object[] { eMeasDataUsage, pMeasDataId };
+         object __RetVal = CallNative(Reference, "SetUsedMeasData", SetUsedMeasData4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe void RemoveUsedMeasData()
+      {
+         object[] __Args = new object[] { };
+         CallNative(Reference, "RemoveUsedMeasData", RemoveUsedMeasData5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe string GetUsedMeasData(AnnotationMeasDataUsage eMeasDataUsage)
+      {
+         object[] __Args = new object[] { eMeasDataUsage };
+         object __RetVal = CallNative(Reference, "GetUsedMeasData", GetUsedMeasData6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+         return (string)__RetVal;
+      }
+
+      public virtual unsafe void GetUsedMeasDataList(ref System.Collections.Generic.List<string> measDataVector)
+      {
+         object[] __Args = new object[] { measDataVector };
+         CallNative(Reference, "GetUsedMeasDataList", GetUsedMeasDataList7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+         measDataVector = (System.Collections.Generic.List<string>)__Args[0];
+      }
+
+      public virtual unsafe void SetMeasDataIndex(uint uObjectIndex, int iDataIndex)
+      {
+         object[] __Args = new object[] { uObjectIndex, iDataIndex };
+         CallNative(Reference, "SetMeasDataIndex", SetMeasDataIndex8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe int GetMeasDataIndex(uint uObjectIndex)
+      {
+         object[] __Args = new object[] { uObjectIndex };
+         object __RetVal = CallNative(Reference, "GetMeasDataIndex", GetMeasDataIndex9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+         return (int)__RetVal;
+      }
+
+      public virtual unsafe void SetDataDistanceMode(AnnotationDataDistanceMode eDataDistanceMode)
+      {
+         object[] __Args = new object[] { eDataDistanceMode };
+         CallNative(Reference, "SetDataDistanceMode", SetDataDistanceMode10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe AnnotationDataDistanceMode GetDataDistanceMode()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetDataDistanceMode", GetDataDistanceMode11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(AnnotationDataDistanceMode), "CalteVik::IAnnotation::AnnotationDataDistanceMode", __Args);
+         return (AnnotationDataDistanceMode)__RetVal;
+      }
+
+      public virtual unsafe bool SetSecondCoordinateSystem(string pCoordId)
+      {
+         object[] __Args = new object[] { pCoordId };
+         object __RetVal = CallNative(Reference, "SetSecondCoordinateSystem", SetSecondCoordinateSystem12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe string GetSecondCoordinateSystem()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetSecondCoordinateSystem", GetSecondCoordinateSystem13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+         return (string)__RetVal;
+      }
    } // CIAnnotation
 }

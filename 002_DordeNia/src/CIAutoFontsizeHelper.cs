@@ -134,5 +134,78 @@ public class CIAutoFontsizeHelper : CWrapperHelper, IAutoFontsizeHelper{
 ;
 
          }
+
+		 public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+		 {
+		 	object[] __Args = new object[] { };
+		 	object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+		 	return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+		 }
+
+		 public virtual unsafe void SetChartDisplay(ref CChartDisplay pCD)
+		 {
+		 	object[] __Args = new object[] { pCD };
+		 	CallNative(Reference, "SetChartDisplay", SetChartDisplay1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		 	pCD = (CChartDisplay)__Args[0];
+		 }
+
+		 public virtual unsafe void SetRefLayoutCell(string cLayoutCellId)
+		 {
+		 	object[] __Args = new object[] { cLayoutCellId };
+		 	CallNative(Reference, "SetRefLayoutCell", SetRefLayoutCell2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		 }
+
+		 public virtual unsafe string GetRefLayoutCell()
+		 {
+		 	object[] __Args = new object[] { };
+		 	object __RetVal = CallNative(Reference, "GetRefLayoutCell", GetRefLayoutCell3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+		 	return (string)__RetVal;
+		 }
+
+		 public virtual unsafe void SetEnableFontAutosize(bool bEnableFontAutosize)
+		 {
+		 	object[] __Args = new object[] { bEnableFontAutosize };
+		 	CallNative(Reference, "SetEnableFontAutosize", SetEnableFontAutosize4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		 }
+
+		 public virtual unsafe bool GetEnableFontAutosize()
+		 {
+		 	object[] __Args = new object[] { };
+		 	object __RetVal = CallNative(Reference, "GetEnableFontAutosize", GetEnableFontAutosize5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		 	return (bool)__RetVal;
+		 }
+
+		 public virtual unsafe void SetEnableSymbolAutosize(bool bEnableSymbolAutosize)
+		 {
+		 	object[] __Args = new object[] { bEnableSymbolAutosize };
+		 	CallNative(Reference, "SetEnableSymbolAutosize", SetEnableSymbolAutosize6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		 }
+
+		 public virtual unsafe bool GetEnableSymbolAutosize()
+		 {
+		 	object[] __Args = new object[] { };
+		 	object __RetVal = CallNative(Reference, "GetEnableSymbolAutosize", GetEnableSymbolAutosize7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		 	return (bool)__RetVal;
+		 }
+
+		 public virtual unsafe void SetPreferredSize(ref CQuantity qPreferredWidth, ref CQuantity qPreferredHeight)
+		 {
+		 	object[] __Args = new object[] { qPreferredWidth, qPreferredHeight };
+		 	CallNative(Reference, "SetPreferredSize", SetPreferredSize8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		 	qPreferredWidth = (CQuantity)__Args[0]; qPreferredHeight = (CQuantity)__Args[1];
+		 }
+
+		 public virtual unsafe void GetPreferredSize(ref CQuantity qPreferredWidth, ref CQuantity qPreferredHeight)
+		 {
+		 	object[] __Args = new object[] { qPreferredWidth, qPreferredHeight };
+		 	CallNative(Reference, "GetPreferredSize", GetPreferredSize9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		 	qPreferredWidth = (CQuantity)__Args[0]; qPreferredHeight = (CQuantity)__Args[1];
+		 }
+
+		 public virtual unsafe void UpdateScalingFactors()
+		 {
+		 	object[] __Args = new object[] { };
+		 	CallNative(Reference, "UpdateScalingFactors", UpdateScalingFactors10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		 }
 	}
 }

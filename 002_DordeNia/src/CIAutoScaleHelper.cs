@@ -136,5 +136,25 @@ namespace DordeNia
         }
 
         #endregion
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe void CalculateAutoScale()
+        {
+            object[] __Args = new object[] { };
+            CallNative(Reference, "CalculateAutoScale", CalculateAutoScale1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void SetChartDisplaySupplierCallback(ref IChartDisplaySupplierCallback pChartDisplaySupplierCallback)
+        {
+            object[] __Args = new object[] { pChartDisplaySupplierCallback };
+            CallNative(Reference, "SetChartDisplaySupplierCallback", SetChartDisplaySupplierCallback2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            pChartDisplaySupplierCallback = (IChartDisplaySupplierCallback)__Args[0];
+        }
     }
 }

@@ -741,5 +741,669 @@ namespace DordeNia
          return Signature;
       }
 
+      public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+         return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+      }
+
+      public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+         return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+      }
+
+      public virtual unsafe CSmartPtr_CDisplayObject_IDisplayObject DisplayObject()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "DisplayObject", DisplayObject2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CDisplayObject_IDisplayObject), "CalteVik::CSmartPtr<CalteVik::CDisplayObject,CalteVik::IDisplayObject>", __Args);
+         return (CSmartPtr_CDisplayObject_IDisplayObject)__RetVal;
+      }
+
+      public virtual unsafe CSmartPtr_CLayoutableObject_ILayoutableObject LayoutableObject()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "LayoutableObject", LayoutableObject3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLayoutableObject_ILayoutableObject), "CalteVik::CSmartPtr<CalteVik::CLayoutableObject,CalteVik::ILayoutableObject>", __Args);
+         return (CSmartPtr_CLayoutableObject_ILayoutableObject)__RetVal;
+      }
+
+      public virtual unsafe bool SetLabelFont(GridType eType, string pFontId)
+      {
+         object[] __Args = new object[] { eType, pFontId };
+         object __RetVal = CallNative(Reference, "SetLabelFont", SetLabelFont4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe string GetLabelFont(GridType eType)
+      {
+         object[] __Args = new object[] { eType };
+         object __RetVal = CallNative(Reference, "GetLabelFont", GetLabelFont5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+         return (string)__RetVal;
+      }
+
+      public virtual unsafe bool SetBoundaryLabelFont(string pFontId)
+      {
+         object[] __Args = new object[] { pFontId };
+         object __RetVal = CallNative(Reference, "SetBoundaryLabelFont", SetBoundaryLabelFont6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe string GetBoundaryLabelFont()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetBoundaryLabelFont", GetBoundaryLabelFont7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+         return (string)__RetVal;
+      }
+
+      public virtual unsafe bool SetGapLabelFont(string pFontId)
+      {
+         object[] __Args = new object[] { pFontId };
+         object __RetVal = CallNative(Reference, "SetGapLabelFont", SetGapLabelFont8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe string GetGapLabelFont()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetGapLabelFont", GetGapLabelFont9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+         return (string)__RetVal;
+      }
+
+      public virtual unsafe bool SetLabelStyle(GridType eType, string pStyleId)
+      {
+         object[] __Args = new object[] { eType, pStyleId };
+         object __RetVal = CallNative(Reference, "SetLabelStyle", SetLabelStyle10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe string GetLabelStyle(GridType eType)
+      {
+         object[] __Args = new object[] { eType };
+         object __RetVal = CallNative(Reference, "GetLabelStyle", GetLabelStyle11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+         return (string)__RetVal;
+      }
+
+      public virtual unsafe bool SetBoundaryLabelStyle(string pStyleId)
+      {
+         object[] __Args = new object[] { pStyleId };
+         object __RetVal = CallNative(Reference, "SetBoundaryLabelStyle", SetBoundaryLabelStyle12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe string GetBoundaryLabelStyle()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetBoundaryLabelStyle", GetBoundaryLabelStyle13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+         return (string)__RetVal;
+      }
+
+      public virtual unsafe bool SetGapLabelStyle(string pStyleId)
+      {
+         object[] __Args = new object[] { pStyleId };
+         object __RetVal = CallNative(Reference, "SetGapLabelStyle", SetGapLabelStyle14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe string GetGapLabelStyle()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetGapLabelStyle", GetGapLabelStyle15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+         return (string)__RetVal;
+      }
+
+      public virtual unsafe void SetLabelExtendedBackground(GridType eType, ref CQuantity left, ref CQuantity top, ref CQuantity right, ref CQuantity bottom)
+      {
+         object[] __Args = new object[] { eType, left, top, right, bottom };
+         CallNative(Reference, "SetLabelExtendedBackground", SetLabelExtendedBackground16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+         left = (CQuantity)__Args[1]; top = (CQuantity)__Args[2]; right = (CQuantity)__Args[3]; bottom = (CQuantity)__Args[4];
+      }
+
+      public virtual unsafe void GetLabelExtendedBackground(GridType eType, ref CQuantity left, ref CQuantity top, ref CQuantity right, ref CQuantity bottom)
+      {
+         object[] __Args = new object[] { eType, left, top, right, bottom };
+         CallNative(Reference, "GetLabelExtendedBackground", GetLabelExtendedBackground17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+         left = (CQuantity)__Args[1]; top = (CQuantity)__Args[2]; right = (CQuantity)__Args[3]; bottom = (CQuantity)__Args[4];
+      }
+
+      public virtual unsafe void SetLabelOffsetToTicks(GridType eType, ref CQuantity offset)
+      {
+         object[] __Args = new object[] { eType, offset };
+         CallNative(Reference, "SetLabelOffsetToTicks", SetLabelOffsetToTicks18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+         offset = (CQuantity)__Args[1];
+      }
+
+      public virtual unsafe CQuantity GetLabelOffsetToTicks(GridType eType)
+      {
+         object[] __Args = new object[] { eType };
+         object __RetVal = CallNative(Reference, "GetLabelOffsetToTicks", GetLabelOffsetToTicks19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+         return (CQuantity)__RetVal;
+      }
+
+      public virtual unsafe bool SetLabelFormatter(GridType eType, string pFormatterId)
+      {
+         object[] __Args = new object[] { eType, pFormatterId };
+         object __RetVal = CallNative(Reference, "SetLabelFormatter", SetLabelFormatter20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe string GetLabelFormatter(GridType eType)
+      {
+         object[] __Args = new object[] { eType };
+         object __RetVal = CallNative(Reference, "GetLabelFormatter", GetLabelFormatter21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+         return (string)__RetVal;
+      }
+
+      public virtual unsafe void SetLabelResolution(double dLabelResolution)
+      {
+         object[] __Args = new object[] { dLabelResolution };
+         CallNative(Reference, "SetLabelResolution", SetLabelResolution22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe double GetLabelResolution()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetLabelResolution", GetLabelResolution23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+         return (double)__RetVal;
+      }
+
+      public virtual unsafe void SetAlignmentReference(GridType eType, AlignmentReference eAlignmentReference)
+      {
+         object[] __Args = new object[] { eType, eAlignmentReference };
+         CallNative(Reference, "SetAlignmentReference", SetAlignmentReference24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe AlignmentReference GetAlignmentReference(GridType eType)
+      {
+         object[] __Args = new object[] { eType };
+         object __RetVal = CallNative(Reference, "GetAlignmentReference", GetAlignmentReference25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(AlignmentReference), "CalteVik::IAxisLabel::AlignmentReference", __Args);
+         return (AlignmentReference)__RetVal;
+      }
+
+      public virtual unsafe void SetDecimalAlignment(bool bDecimalAlignment)
+      {
+         object[] __Args = new object[] { bDecimalAlignment };
+         CallNative(Reference, "SetDecimalAlignment", SetDecimalAlignment26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe bool GetDecimalAlignment()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetDecimalAlignment", GetDecimalAlignment27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe void SetForceSign(bool bForceSign)
+      {
+         object[] __Args = new object[] { bForceSign };
+         CallNative(Reference, "SetForceSign", SetForceSign28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe bool GetForceSign()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetForceSign", GetForceSign29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe void SetExponentSubst(ExponentSubst eExponentSubst)
+      {
+         object[] __Args = new object[] { eExponentSubst };
+         CallNative(Reference, "SetExponentSubst", SetExponentSubst30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe ExponentSubst GetExponentSubst()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetExponentSubst", GetExponentSubst31_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(ExponentSubst), "CalteVik::IAxisLabel::ExponentSubst", __Args);
+         return (ExponentSubst)__RetVal;
+      }
+
+      public virtual unsafe void SetHideGridLinesWithoutLabels(bool bHide)
+      {
+         object[] __Args = new object[] { bHide };
+         CallNative(Reference, "SetHideGridLinesWithoutLabels", SetHideGridLinesWithoutLabels32_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe bool GetHideGridLinesWithoutLabels()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetHideGridLinesWithoutLabels", GetHideGridLinesWithoutLabels33_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe void SetHideTickLinesWithoutLabels(bool bHide)
+      {
+         object[] __Args = new object[] { bHide };
+         CallNative(Reference, "SetHideTickLinesWithoutLabels", SetHideTickLinesWithoutLabels34_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe bool GetHideTickLinesWithoutLabels()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetHideTickLinesWithoutLabels", GetHideTickLinesWithoutLabels35_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe bool SetTickLineStyle(GridType eType, string pStyleId)
+      {
+         object[] __Args = new object[] { eType, pStyleId };
+         object __RetVal = CallNative(Reference, "SetTickLineStyle", SetTickLineStyle36_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe string GetTickLineStyle(GridType eType)
+      {
+         object[] __Args = new object[] { eType };
+         object __RetVal = CallNative(Reference, "GetTickLineStyle", GetTickLineStyle37_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+         return (string)__RetVal;
+      }
+
+      public virtual unsafe void SetTickLineSize(GridType eType, ref CQuantity tickLineSize)
+      {
+         object[] __Args = new object[] { eType, tickLineSize };
+         CallNative(Reference, "SetTickLineSize", SetTickLineSize38_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+         tickLineSize = (CQuantity)__Args[1];
+      }
+
+      public virtual unsafe CQuantity GetTickLineSize(GridType eType)
+      {
+         object[] __Args = new object[] { eType };
+         object __RetVal = CallNative(Reference, "GetTickLineSize", GetTickLineSize39_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+         return (CQuantity)__RetVal;
+      }
+
+      public virtual unsafe bool SetTickLinePos(GridType eType, TickLinePos eTickLinePos)
+      {
+         object[] __Args = new object[] { eType, eTickLinePos };
+         object __RetVal = CallNative(Reference, "SetTickLinePos", SetTickLinePos40_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe TickLinePos GetTickLinePos(GridType eType)
+      {
+         object[] __Args = new object[] { eType };
+         object __RetVal = CallNative(Reference, "GetTickLinePos", GetTickLinePos41_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(TickLinePos), "CalteVik::IAxisLabel::TickLinePos", __Args);
+         return (TickLinePos)__RetVal;
+      }
+
+      public virtual unsafe void SetTickLinesVisible(GridType eType, bool bVisible)
+      {
+         object[] __Args = new object[] { eType, bVisible };
+         CallNative(Reference, "SetTickLinesVisible", SetTickLinesVisible42_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe bool GetTickLinesVisible(GridType eType)
+      {
+         object[] __Args = new object[] { eType };
+         object __RetVal = CallNative(Reference, "GetTickLinesVisible", GetTickLinesVisible43_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe void SetBoundaryTickLinesVisible(bool bVisible)
+      {
+         object[] __Args = new object[] { bVisible };
+         CallNative(Reference, "SetBoundaryTickLinesVisible", SetBoundaryTickLinesVisible44_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe bool GetBoundaryTickLinesVisible()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetBoundaryTickLinesVisible", GetBoundaryTickLinesVisible45_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe bool SetAxisLineStyle(string pStyleId)
+      {
+         object[] __Args = new object[] { pStyleId };
+         object __RetVal = CallNative(Reference, "SetAxisLineStyle", SetAxisLineStyle46_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe string GetAxisLineStyle()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetAxisLineStyle", GetAxisLineStyle47_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+         return (string)__RetVal;
+      }
+
+      public virtual unsafe bool SetAxisRegionBackgroundStyle(string pStyleId)
+      {
+         object[] __Args = new object[] { pStyleId };
+         object __RetVal = CallNative(Reference, "SetAxisRegionBackgroundStyle", SetAxisRegionBackgroundStyle48_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe string GetAxisRegionBackgroundStyle()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetAxisRegionBackgroundStyle", GetAxisRegionBackgroundStyle49_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+         return (string)__RetVal;
+      }
+
+      public virtual unsafe void SetAxisPos(AxisPos Arg1)
+      {
+         object[] __Args = new object[] { Arg1 };
+         CallNative(Reference, "SetAxisPos", SetAxisPos50_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe AxisPos GetAxisPos()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetAxisPos", GetAxisPos51_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(AxisPos), "CalteVik::IAxisLabel::AxisPos", __Args);
+         return (AxisPos)__RetVal;
+      }
+
+      public virtual unsafe void SetAxisLabelPosition(double Arg1)
+      {
+         object[] __Args = new object[] { Arg1 };
+         CallNative(Reference, "SetAxisLabelPosition", SetAxisLabelPosition52_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe double GetAxisLabelPosition()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetAxisLabelPosition", GetAxisLabelPosition53_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+         return (double)__RetVal;
+      }
+
+      public virtual unsafe bool SetGapTickLineStyle(string pStyleId)
+      {
+         object[] __Args = new object[] { pStyleId };
+         object __RetVal = CallNative(Reference, "SetGapTickLineStyle", SetGapTickLineStyle54_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe string GetGapTickLineStyle()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetGapTickLineStyle", GetGapTickLineStyle55_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+         return (string)__RetVal;
+      }
+
+      public virtual unsafe void SetGapTickLineSize(ref CQuantity gapTickLineSize)
+      {
+         object[] __Args = new object[] { gapTickLineSize };
+         CallNative(Reference, "SetGapTickLineSize", SetGapTickLineSize56_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+         gapTickLineSize = (CQuantity)__Args[0];
+      }
+
+      public virtual unsafe CQuantity GetGapTickLineSize()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetGapTickLineSize", GetGapTickLineSize57_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+         return (CQuantity)__RetVal;
+      }
+
+      public virtual unsafe void SetLabelsVisible(GridType eType, bool bVisible)
+      {
+         object[] __Args = new object[] { eType, bVisible };
+         CallNative(Reference, "SetLabelsVisible", SetLabelsVisible58_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe bool GetLabelsVisible(GridType eType)
+      {
+         object[] __Args = new object[] { eType };
+         object __RetVal = CallNative(Reference, "GetLabelsVisible", GetLabelsVisible59_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe void SetBoundaryLabelsVisible(bool bVisible)
+      {
+         object[] __Args = new object[] { bVisible };
+         CallNative(Reference, "SetBoundaryLabelsVisible", SetBoundaryLabelsVisible60_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe bool GetBoundaryLabelsVisible()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetBoundaryLabelsVisible", GetBoundaryLabelsVisible61_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe void SetPerDivisionLabelVisible(bool bVisible)
+      {
+         object[] __Args = new object[] { bVisible };
+         CallNative(Reference, "SetPerDivisionLabelVisible", SetPerDivisionLabelVisible62_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe bool GetPerDivisionLabelVisible()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetPerDivisionLabelVisible", GetPerDivisionLabelVisible63_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe void SetAllowLabelsOnBoundary(bool bAllowLabelsOnBoundary)
+      {
+         object[] __Args = new object[] { bAllowLabelsOnBoundary };
+         CallNative(Reference, "SetAllowLabelsOnBoundary", SetAllowLabelsOnBoundary64_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe bool GetAllowLabelsOnBoundary()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetAllowLabelsOnBoundary", GetAllowLabelsOnBoundary65_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe void SetZoomUpperText(ref string zoomUpperText)
+      {
+         object[] __Args = new object[] { zoomUpperText };
+         CallNative(Reference, "SetZoomUpperText", SetZoomUpperText66_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+         zoomUpperText = (string)__Args[0];
+      }
+
+      public virtual unsafe string GetZoomUpperText()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetZoomUpperText", GetZoomUpperText67_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+         return (string)__RetVal;
+      }
+
+      public virtual unsafe void SetZoomLowerText(ref string zoomLowerText)
+      {
+         object[] __Args = new object[] { zoomLowerText };
+         CallNative(Reference, "SetZoomLowerText", SetZoomLowerText68_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+         zoomLowerText = (string)__Args[0];
+      }
+
+      public virtual unsafe string GetZoomLowerText()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetZoomLowerText", GetZoomLowerText69_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+         return (string)__RetVal;
+      }
+
+      public virtual unsafe bool SetZoomstateLabelFont(string pFontId)
+      {
+         object[] __Args = new object[] { pFontId };
+         object __RetVal = CallNative(Reference, "SetZoomstateLabelFont", SetZoomstateLabelFont70_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe string GetZoomstateLabelFont()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetZoomstateLabelFont", GetZoomstateLabelFont71_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+         return (string)__RetVal;
+      }
+
+      public virtual unsafe bool SetZoomstateLabelStyle(string pStyleId)
+      {
+         object[] __Args = new object[] { pStyleId };
+         object __RetVal = CallNative(Reference, "SetZoomstateLabelStyle", SetZoomstateLabelStyle72_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe string GetZoomstateLabelStyle()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetZoomstateLabelStyle", GetZoomstateLabelStyle73_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+         return (string)__RetVal;
+      }
+
+      public virtual unsafe void SetUnitLabelVisible(bool bVisible)
+      {
+         object[] __Args = new object[] { bVisible };
+         CallNative(Reference, "SetUnitLabelVisible", SetUnitLabelVisible74_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe bool GetUnitLabelVisible()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetUnitLabelVisible", GetUnitLabelVisible75_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe void SetUnitLabelText(ref string unitLabelText)
+      {
+         object[] __Args = new object[] { unitLabelText };
+         CallNative(Reference, "SetUnitLabelText", SetUnitLabelText76_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+         unitLabelText = (string)__Args[0];
+      }
+
+      public virtual unsafe string GetUnitLabelText()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetUnitLabelText", GetUnitLabelText77_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+         return (string)__RetVal;
+      }
+
+      public virtual unsafe void SetUnitLabelPosition(UnitLabelPosition eUnitLabelPosition)
+      {
+         object[] __Args = new object[] { eUnitLabelPosition };
+         CallNative(Reference, "SetUnitLabelPosition", SetUnitLabelPosition78_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe UnitLabelPosition GetUnitLabelPosition()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetUnitLabelPosition", GetUnitLabelPosition79_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(UnitLabelPosition), "CalteVik::IAxisLabel::UnitLabelPosition", __Args);
+         return (UnitLabelPosition)__RetVal;
+      }
+
+      public virtual unsafe void SetUnitLabelXOffset(ref CQuantity xOffset)
+      {
+         object[] __Args = new object[] { xOffset };
+         CallNative(Reference, "SetUnitLabelXOffset", SetUnitLabelXOffset80_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+         xOffset = (CQuantity)__Args[0];
+      }
+
+      public virtual unsafe CQuantity GetUnitLabelXOffset()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetUnitLabelXOffset", GetUnitLabelXOffset81_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+         return (CQuantity)__RetVal;
+      }
+
+      public virtual unsafe void SetUnitLabelYOffset(ref CQuantity yOffset)
+      {
+         object[] __Args = new object[] { yOffset };
+         CallNative(Reference, "SetUnitLabelYOffset", SetUnitLabelYOffset82_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+         yOffset = (CQuantity)__Args[0];
+      }
+
+      public virtual unsafe CQuantity GetUnitLabelYOffset()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetUnitLabelYOffset", GetUnitLabelYOffset83_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+         return (CQuantity)__RetVal;
+      }
+
+      public virtual unsafe void SetUnitLabelHAlign(UnitLabelAlignmentHorizontal eUnitLabelHAlign)
+      {
+         object[] __Args = new object[] { eUnitLabelHAlign };
+         CallNative(Reference, "SetUnitLabelHAlign", SetUnitLabelHAlign84_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe UnitLabelAlignmentHorizontal GetUnitLabelHAlign()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetUnitLabelHAlign", GetUnitLabelHAlign85_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(UnitLabelAlignmentHorizontal), "CalteVik::IAxisLabel::UnitLabelAlignmentHorizontal", __Args);
+         return (UnitLabelAlignmentHorizontal)__RetVal;
+      }
+
+      public virtual unsafe void SetUnitLabelVAlign(UnitLabelAlignmentVertical eUnitLabelVAlign)
+      {
+         object[] __Args = new object[] { eUnitLabelVAlign };
+         CallNative(Reference, "SetUnitLabelVAlign", SetUnitLabelVAlign86_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe UnitLabelAlignmentVertical GetUnitLabelVAlign()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetUnitLabelVAlign", GetUnitLabelVAlign87_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(UnitLabelAlignmentVertical), "CalteVik::IAxisLabel::UnitLabelAlignmentVertical", __Args);
+         return (UnitLabelAlignmentVertical)__RetVal;
+      }
+
+      public virtual unsafe void SetUnitLabelOrientation(UnitLabelOrientation eUnitLabelOrientation)
+      {
+         object[] __Args = new object[] { eUnitLabelOrientation };
+         CallNative(Reference, "SetUnitLabelOrientation", SetUnitLabelOrientation88_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe UnitLabelOrientation GetUnitLabelOrientation()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetUnitLabelOrientation", GetUnitLabelOrientation89_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(UnitLabelOrientation), "CalteVik::IAxisLabel::UnitLabelOrientation", __Args);
+         return (UnitLabelOrientation)__RetVal;
+      }
+
+      public virtual unsafe void SetUnitLabelOutsideBehaviour(UnitLabelOutsideBehaviour eUnitLabelOutsideBehaviour)
+      {
+         object[] __Args = new object[] { eUnitLabelOutsideBehaviour };
+         CallNative(Reference, "SetUnitLabelOutsideBehaviour", SetUnitLabelOutsideBehaviour90_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe UnitLabelOutsideBehaviour GetUnitLabelOutsideBehaviour()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetUnitLabelOutsideBehaviour", GetUnitLabelOutsideBehaviour91_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(UnitLabelOutsideBehaviour), "CalteVik::IAxisLabel::UnitLabelOutsideBehaviour", __Args);
+         return (UnitLabelOutsideBehaviour)__RetVal;
+      }
+
+      public virtual unsafe bool SetUnitLabelFont(string pFontId)
+      {
+         object[] __Args = new object[] { pFontId };
+         object __RetVal = CallNative(Reference, "SetUnitLabelFont", SetUnitLabelFont92_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe string GetUnitLabelFont()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetUnitLabelFont", GetUnitLabelFont93_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+         return (string)__RetVal;
+      }
+
+      public virtual unsafe bool SetUnitLabelStyle(string pStyleId)
+      {
+         object[] __Args = new object[] { pStyleId };
+         object __RetVal = CallNative(Reference, "SetUnitLabelStyle", SetUnitLabelStyle94_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe string GetUnitLabelStyle()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetUnitLabelStyle", GetUnitLabelStyle95_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+         return (string)__RetVal;
+      }
+
+      public virtual unsafe void GetUnitLabelContentSize(ref int iWidth, ref int iHeight)
+      {
+         object[] __Args = new object[] { iWidth, iHeight };
+         CallNative(Reference, "GetUnitLabelContentSize", GetUnitLabelContentSize96_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+         iWidth = (int)__Args[0]; iHeight = (int)__Args[1];
+      }
+
+      public virtual unsafe void GetUnitLabelExtendedContentSize(ref int iWidth, ref int iHeight, UnitLabelPosition eQuadrant)
+      {
+         object[] __Args = new object[] { iWidth, iHeight, eQuadrant };
+         CallNative(Reference, "GetUnitLabelExtendedContentSize", GetUnitLabelExtendedContentSize97_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+         iWidth = (int)__Args[0]; iHeight = (int)__Args[1];
+      }
    } // CIAxisLabel
 }

@@ -71,5 +71,11 @@ namespace DordeNia
             functionSignature.Add("bool");
             return functionSignature;
         }
+
+        public virtual unsafe void NewDataNeeded(bool bResize, bool bScaleChange, bool bZoom, bool bNewBuffer)
+        {
+            object[] __Args = new object[] { bResize, bScaleChange, bZoom, bNewBuffer };
+            CallNative(Reference, "NewDataNeeded", NewDataNeeded0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
     }
 }

@@ -166,5 +166,105 @@ namespace DordeNia
             functionSignature.Add("CalteVik::IBufferCallback*");
             return functionSignature;
         }
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+            return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CDisplayObject_IDisplayObject DisplayObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "DisplayObject", DisplayObject2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CDisplayObject_IDisplayObject), "CalteVik::CSmartPtr<CalteVik::CDisplayObject,CalteVik::IDisplayObject>", __Args);
+            return (CSmartPtr_CDisplayObject_IDisplayObject)__RetVal;
+        }
+
+        public virtual unsafe void SetViewChangeAction(ViewChangeAction eViewChangeAction)
+        {
+            object[] __Args = new object[] { eViewChangeAction };
+            CallNative(Reference, "SetViewChangeAction", SetViewChangeAction3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe ViewChangeAction GetViewChangeAction()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetViewChangeAction", GetViewChangeAction4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(ViewChangeAction), "CalteVik::IBufferDisplayObject::ViewChangeAction", __Args);
+            return (ViewChangeAction)__RetVal;
+        }
+
+        public virtual unsafe void SetDecayFreeze(bool bFreeze)
+        {
+            object[] __Args = new object[] { bFreeze };
+            CallNative(Reference, "SetDecayFreeze", SetDecayFreeze5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetDecayFreeze()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetDecayFreeze", GetDecayFreeze6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetFreeze(bool bFreeze)
+        {
+            object[] __Args = new object[] { bFreeze };
+            CallNative(Reference, "SetFreeze", SetFreeze7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetFreeze()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetFreeze", GetFreeze8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void DrawToBuffer()
+        {
+            object[] __Args = new object[] { };
+            CallNative(Reference, "DrawToBuffer", DrawToBuffer9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void FinalizeDrawToBuffer()
+        {
+            object[] __Args = new object[] { };
+            CallNative(Reference, "FinalizeDrawToBuffer", FinalizeDrawToBuffer10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void ClearBuffer()
+        {
+            object[] __Args = new object[] { };
+            CallNative(Reference, "ClearBuffer", ClearBuffer11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void TriggerColorAutoscale()
+        {
+            object[] __Args = new object[] { };
+            CallNative(Reference, "TriggerColorAutoscale", TriggerColorAutoscale12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool RegisterCallback(ref IBufferCallback pBufferCallback)
+        {
+            object[] __Args = new object[] { pBufferCallback };
+            object __RetVal = CallNative(Reference, "RegisterCallback", RegisterCallback13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            pBufferCallback = (IBufferCallback)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool UnregisterCallback(ref IBufferCallback pBufferCallback)
+        {
+            object[] __Args = new object[] { pBufferCallback };
+            object __RetVal = CallNative(Reference, "UnregisterCallback", UnregisterCallback14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            pBufferCallback = (IBufferCallback)__Args[0];
+            return (bool)__RetVal;
+        }
     }
 }

@@ -3,7 +3,6 @@ using System.Collections.Generic;
 using System.Linq;
 using System.Windows.Forms;
 using System.Drawing;
-using SolriTia;
 using CalteVik;
 
 namespace DordeNia
@@ -1844,6 +1843,875 @@ namespace DordeNia
  	    ModifyByIncrement128_Argument.Add("float");
 	    ModifyByIncrement128_Argument.Add("float");      
       return ModifyByIncrement128_Argument;
+    }
+
+    public virtual unsafe global::DordeNia.CSmartPtr_CBaseObject_IBaseObject BaseObject()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+      return (global::DordeNia.CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+    }
+
+    public virtual unsafe void SetChartDisplay(ref global::DordeNia.CChartDisplay pCD)
+    {
+      object[] __Args = new object[] { pCD };
+      CallNative(Reference, "SetChartDisplay", SetChartDisplay1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      pCD = (global::DordeNia.CChartDisplay)__Args[0];
+    }
+
+    public virtual unsafe void SetIChartDisplaySupplierCallback(ref global::DordeNia.IChartDisplaySupplierCallback pICDSupplierCallback)
+    {
+      object[] __Args = new object[] { pICDSupplierCallback };
+      CallNative(Reference, "SetIChartDisplaySupplierCallback", SetIChartDisplaySupplierCallback2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      pICDSupplierCallback = (global::DordeNia.IChartDisplaySupplierCallback)__Args[0];
+    }
+
+    public virtual unsafe global::DordeNia.IInputDeviceEventHandling GetInputDeviceEventHandling()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetInputDeviceEventHandling", GetInputDeviceEventHandling3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIInputDeviceEventHandling), "CalteVik::IInputDeviceEventHandling*", __Args);
+      return (global::DordeNia.IInputDeviceEventHandling)__RetVal;
+    }
+
+    public virtual unsafe global::DordeNia.IDragDropHandling GetDragDropHandling()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetDragDropHandling", GetDragDropHandling4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIDragDropHandling), "CalteVik::IDragDropHandling*", __Args);
+      return (global::DordeNia.IDragDropHandling)__RetVal;
+    }
+
+    public virtual unsafe bool doPinchGesture(ref global::DordeNia.CPoint_float centerPoint, ref float fScaleFactor, ref global::DordeNia.GestureState eGestureState, ref global::DordeNia.ModifierKey eModifierKey)
+    {
+      object[] __Args = new object[] { centerPoint, fScaleFactor, eGestureState, eModifierKey };
+      object __RetVal = CallNative(Reference, "doPinchGesture", doPinchGesture5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      centerPoint = (global::DordeNia.CPoint_float)__Args[0]; fScaleFactor = (float)__Args[1]; eGestureState = (global::DordeNia.GestureState)__Args[2]; eModifierKey = (global::DordeNia.ModifierKey)__Args[3];
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetSupplierState(global::DordeNia.SupplierState eSupplierState)
+    {
+      object[] __Args = new object[] { eSupplierState };
+      CallNative(Reference, "SetSupplierState", SetSupplierState6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe global::DordeNia.SupplierState GetSupplierState()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetSupplierState", GetSupplierState7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.SupplierState), "CalteVik::IChartDisplaySupplier::SupplierState", __Args);
+      return (global::DordeNia.SupplierState)__RetVal;
+    }
+
+    public virtual unsafe global::DordeNia.CSmartPtr_CBaseObject_IBaseObject FindBestObject(global::DordeNia.CPoint_float fPos, ref bool bCanHandleMouseMove, ref int iItemIdx)
+    {
+      object[] __Args = new object[] { fPos, bCanHandleMouseMove, iItemIdx };
+      object __RetVal = CallNative(Reference, "FindBestObject", FindBestObject8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+      bCanHandleMouseMove = (bool)__Args[1]; iItemIdx = (int)__Args[2];
+      return (global::DordeNia.CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+    }
+
+    public virtual unsafe global::DordeNia.CSmartPtr_CBaseObject_IBaseObject FindAndStoreBestObject(global::DordeNia.CPoint_float fPos, ref bool bCanHandleMouseMove, ref int iItemIdx)
+    {
+      object[] __Args = new object[] { fPos, bCanHandleMouseMove, iItemIdx };
+      object __RetVal = CallNative(Reference, "FindAndStoreBestObject", FindAndStoreBestObject9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+      bCanHandleMouseMove = (bool)__Args[1]; iItemIdx = (int)__Args[2];
+      return (global::DordeNia.CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+    }
+
+    public virtual unsafe global::DordeNia.CSmartPtr_CBaseObject_IBaseObject GetActiveObject(ref int iItemIdx)
+    {
+      object[] __Args = new object[] { iItemIdx };
+      object __RetVal = CallNative(Reference, "GetActiveObject", GetActiveObject10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+      iItemIdx = (int)__Args[0];
+      return (global::DordeNia.CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+    }
+
+    public virtual unsafe bool FindCoordSystem(ref global::DordeNia.CSmartPtr_CCoordinateSystem_ICoordinateSystem spCoordSys, global::DordeNia.CPoint_float fPos)
+    {
+      object[] __Args = new object[] { spCoordSys, fPos };
+      object __RetVal = CallNative(Reference, "FindCoordSystem", FindCoordSystem11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      spCoordSys = (global::DordeNia.CSmartPtr_CCoordinateSystem_ICoordinateSystem)__Args[0];
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetDefaultMouseMoveAction(global::DordeNia.MouseMoveAction eMouseMoveAction)
+    {
+      object[] __Args = new object[] { eMouseMoveAction };
+      CallNative(Reference, "SetDefaultMouseMoveAction", SetDefaultMouseMoveAction12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe global::DordeNia.MouseMoveAction GetDefaultMouseMoveAction()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetDefaultMouseMoveAction", GetDefaultMouseMoveAction13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.MouseMoveAction), "CalteVik::IChartDisplaySupplier::MouseMoveAction", __Args);
+      return (global::DordeNia.MouseMoveAction)__RetVal;
+    }
+
+    public virtual unsafe void SetMouseMoveAction(global::DordeNia.MouseMoveAction eMouseMoveAction)
+    {
+      object[] __Args = new object[] { eMouseMoveAction };
+      CallNative(Reference, "SetMouseMoveAction", SetMouseMoveAction14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe global::DordeNia.MouseMoveAction GetMouseMoveAction()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetMouseMoveAction", GetMouseMoveAction15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.MouseMoveAction), "CalteVik::IChartDisplaySupplier::MouseMoveAction", __Args);
+      return (global::DordeNia.MouseMoveAction)__RetVal;
+    }
+
+    public virtual unsafe void SetMouseWheelAction(global::DordeNia.MouseWheelAction eMouseWheelAction)
+    {
+      object[] __Args = new object[] { eMouseWheelAction };
+      CallNative(Reference, "SetMouseWheelAction", SetMouseWheelAction16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe global::DordeNia.MouseWheelAction GetMouseWheelAction()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetMouseWheelAction", GetMouseWheelAction17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.MouseWheelAction), "CalteVik::IChartDisplaySupplier::MouseWheelAction", __Args);
+      return (global::DordeNia.MouseWheelAction)__RetVal;
+    }
+
+    public virtual unsafe void SetPinchGestureAction(global::DordeNia.PinchGestureAction ePinchGestureAction)
+    {
+      object[] __Args = new object[] { ePinchGestureAction };
+      CallNative(Reference, "SetPinchGestureAction", SetPinchGestureAction18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe global::DordeNia.PinchGestureAction GetPinchGestureAction()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetPinchGestureAction", GetPinchGestureAction19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.PinchGestureAction), "CalteVik::IChartDisplaySupplier::PinchGestureAction", __Args);
+      return (global::DordeNia.PinchGestureAction)__RetVal;
+    }
+
+    public virtual unsafe void SetEnableDoubleClickUndoZoom(bool bEnableDoubleClickUndoZoom)
+    {
+      object[] __Args = new object[] { bEnableDoubleClickUndoZoom };
+      CallNative(Reference, "SetEnableDoubleClickUndoZoom", SetEnableDoubleClickUndoZoom20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetEnableDoubleClickUndoZoom()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetEnableDoubleClickUndoZoom", GetEnableDoubleClickUndoZoom21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetSelectionAlgorithm(global::DordeNia.SelectionAlgorithm eSelectionAlgorithm)
+    {
+      object[] __Args = new object[] { eSelectionAlgorithm };
+      CallNative(Reference, "SetSelectionAlgorithm", SetSelectionAlgorithm22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe global::DordeNia.SelectionAlgorithm GetSelectionAlgorithm()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetSelectionAlgorithm", GetSelectionAlgorithm23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.SelectionAlgorithm), "CalteVik::IChartDisplaySupplier::SelectionAlgorithm", __Args);
+      return (global::DordeNia.SelectionAlgorithm)__RetVal;
+    }
+
+    public virtual unsafe void SetSelectPositionTolerance(int iSelectPositionTolerance)
+    {
+      object[] __Args = new object[] { iSelectPositionTolerance };
+      CallNative(Reference, "SetSelectPositionTolerance", SetSelectPositionTolerance24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe int GetSelectPositionTolerance()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetSelectPositionTolerance", GetSelectPositionTolerance25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+      return (int)__RetVal;
+    }
+
+    public virtual unsafe void SetCaptureDistance(int iCaptureDistance)
+    {
+      object[] __Args = new object[] { iCaptureDistance };
+      CallNative(Reference, "SetCaptureDistance", SetCaptureDistance26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe int GetCaptureDistance()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetCaptureDistance", GetCaptureDistance27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+      return (int)__RetVal;
+    }
+
+    public virtual unsafe void SetTraceAssignDecisionTime(int iTraceAssignDecisionTime)
+    {
+      object[] __Args = new object[] { iTraceAssignDecisionTime };
+      CallNative(Reference, "SetTraceAssignDecisionTime", SetTraceAssignDecisionTime28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe int GetTraceAssignDecisionTime()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetTraceAssignDecisionTime", GetTraceAssignDecisionTime29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+      return (int)__RetVal;
+    }
+
+    public virtual unsafe void SetMinPixelDistanceForMove(uint uMinPixelDistanceForMoveX, uint uMinPixelDistanceForMoveY)
+    {
+      object[] __Args = new object[] { uMinPixelDistanceForMoveX, uMinPixelDistanceForMoveY };
+      CallNative(Reference, "SetMinPixelDistanceForMove", SetMinPixelDistanceForMove30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void GetMinPixelDistanceForMove(ref uint uMinPixelDistanceForMoveX, ref uint uMinPixelDistanceForMoveY)
+    {
+      object[] __Args = new object[] { uMinPixelDistanceForMoveX, uMinPixelDistanceForMoveY };
+      CallNative(Reference, "GetMinPixelDistanceForMove", GetMinPixelDistanceForMove31_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      uMinPixelDistanceForMoveX = (uint)__Args[0]; uMinPixelDistanceForMoveY = (uint)__Args[1];
+    }
+
+    public virtual unsafe void SetPixelDistanceForDetachMarker(uint uMaxPixelDistanceForDetachX, uint uMinPixelDistanceForDetachY)
+    {
+      object[] __Args = new object[] { uMaxPixelDistanceForDetachX, uMinPixelDistanceForDetachY };
+      CallNative(Reference, "SetPixelDistanceForDetachMarker", SetPixelDistanceForDetachMarker32_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void GetPixelDistanceForDetachMarker(ref uint uMaxPixelDistanceForDetachX, ref uint uMinPixelDistanceForDetachY)
+    {
+      object[] __Args = new object[] { uMaxPixelDistanceForDetachX, uMinPixelDistanceForDetachY };
+      CallNative(Reference, "GetPixelDistanceForDetachMarker", GetPixelDistanceForDetachMarker33_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      uMaxPixelDistanceForDetachX = (uint)__Args[0]; uMinPixelDistanceForDetachY = (uint)__Args[1];
+    }
+
+    public virtual unsafe void SetMinMagnifyForZoom(double dMinMagnifyForZoom)
+    {
+      object[] __Args = new object[] { dMinMagnifyForZoom };
+      CallNative(Reference, "SetMinMagnifyForZoom", SetMinMagnifyForZoom34_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe double GetMinMagnifyForZoom()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetMinMagnifyForZoom", GetMinMagnifyForZoom35_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+      return (double)__RetVal;
+    }
+
+    public virtual unsafe void SetMaxMagnifyLimit(double dMaxMagnifyLimit)
+    {
+      object[] __Args = new object[] { dMaxMagnifyLimit };
+      CallNative(Reference, "SetMaxMagnifyLimit", SetMaxMagnifyLimit36_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe double GetMaxMagnifyLimit()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetMaxMagnifyLimit", GetMaxMagnifyLimit37_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+      return (double)__RetVal;
+    }
+
+    public virtual unsafe void SetWheelMagnifyFactor(double dWheelMagnifyFactor)
+    {
+      object[] __Args = new object[] { dWheelMagnifyFactor };
+      CallNative(Reference, "SetWheelMagnifyFactor", SetWheelMagnifyFactor38_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe double GetWheelMagnifyFactor()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetWheelMagnifyFactor", GetWheelMagnifyFactor39_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+      return (double)__RetVal;
+    }
+
+    public virtual unsafe void SetZoomStartPolicy(global::DordeNia.ZoomStartPolicy eZoomStartPolicy)
+    {
+      object[] __Args = new object[] { eZoomStartPolicy };
+      CallNative(Reference, "SetZoomStartPolicy", SetZoomStartPolicy40_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe global::DordeNia.ZoomStartPolicy GetZoomStartPolicy()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetZoomStartPolicy", GetZoomStartPolicy41_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.ZoomStartPolicy), "CalteVik::IChartDisplaySupplier::ZoomStartPolicy", __Args);
+      return (global::DordeNia.ZoomStartPolicy)__RetVal;
+    }
+
+    public virtual unsafe void SetMaxEventsPerSecond(uint uMaxEventsPerSecond)
+    {
+      object[] __Args = new object[] { uMaxEventsPerSecond };
+      CallNative(Reference, "SetMaxEventsPerSecond", SetMaxEventsPerSecond42_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe uint GetMaxEventsPerSecond()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetMaxEventsPerSecond", GetMaxEventsPerSecond43_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+      return (uint)__RetVal;
+    }
+
+    public virtual unsafe void SetButtonUpDoesAccept(bool bButtonUpDoesAccept)
+    {
+      object[] __Args = new object[] { bButtonUpDoesAccept };
+      CallNative(Reference, "SetButtonUpDoesAccept", SetButtonUpDoesAccept44_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetButtonUpDoesAccept()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetButtonUpDoesAccept", GetButtonUpDoesAccept45_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetLimitViewportToScale(bool bLimitViewportToScale)
+    {
+      object[] __Args = new object[] { bLimitViewportToScale };
+      CallNative(Reference, "SetLimitViewportToScale", SetLimitViewportToScale46_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetLimitViewportToScale()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetLimitViewportToScale", GetLimitViewportToScale47_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetScalesAlwaysZoom(bool bScalesAlwaysZoom)
+    {
+      object[] __Args = new object[] { bScalesAlwaysZoom };
+      CallNative(Reference, "SetScalesAlwaysZoom", SetScalesAlwaysZoom48_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetScalesAlwaysZoom()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetScalesAlwaysZoom", GetScalesAlwaysZoom49_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetScalingDisablesAutoscale(bool bScalingDisablesAutoscale)
+    {
+      object[] __Args = new object[] { bScalingDisablesAutoscale };
+      CallNative(Reference, "SetScalingDisablesAutoscale", SetScalingDisablesAutoscale50_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetScalingDisablesAutoscale()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetScalingDisablesAutoscale", GetScalingDisablesAutoscale51_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetScalingMoveAxisRegion(bool bScalingMoveAxisRegionX, bool bScalingMoveAxisRegionY)
+    {
+      object[] __Args = new object[] { bScalingMoveAxisRegionX, bScalingMoveAxisRegionY };
+      CallNative(Reference, "SetScalingMoveAxisRegion", SetScalingMoveAxisRegion52_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void GetScalingMoveAxisRegion(ref bool bScalingMoveAxisRegionX, ref bool bScalingMoveAxisRegionY)
+    {
+      object[] __Args = new object[] { bScalingMoveAxisRegionX, bScalingMoveAxisRegionY };
+      CallNative(Reference, "GetScalingMoveAxisRegion", GetScalingMoveAxisRegion53_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      bScalingMoveAxisRegionX = (bool)__Args[0]; bScalingMoveAxisRegionY = (bool)__Args[1];
+    }
+
+    public virtual unsafe void SetZoomRect(string cZoomRectId)
+    {
+      object[] __Args = new object[] { cZoomRectId };
+      CallNative(Reference, "SetZoomRect", SetZoomRect54_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe string GetZoomRect()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetZoomRect", GetZoomRect55_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
+
+    public virtual unsafe void SetZoomDirection(global::DordeNia.ZoomDirection eZoomDirection)
+    {
+      object[] __Args = new object[] { eZoomDirection };
+      CallNative(Reference, "SetZoomDirection", SetZoomDirection56_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe global::DordeNia.ZoomDirection GetZoomDirection()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetZoomDirection", GetZoomDirection57_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.ZoomDirection), "CalteVik::IChartDisplaySupplier::ZoomDirection", __Args);
+      return (global::DordeNia.ZoomDirection)__RetVal;
+    }
+
+    public virtual unsafe void SetZoomMultipleDiagrams(global::DordeNia.ZoomMultipleDiagrams eZoomMultipleDiagrams)
+    {
+      object[] __Args = new object[] { eZoomMultipleDiagrams };
+      CallNative(Reference, "SetZoomMultipleDiagrams", SetZoomMultipleDiagrams58_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe global::DordeNia.ZoomMultipleDiagrams GetZoomMultipleDiagrams()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetZoomMultipleDiagrams", GetZoomMultipleDiagrams59_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.ZoomMultipleDiagrams), "CalteVik::IChartDisplaySupplier::ZoomMultipleDiagrams", __Args);
+      return (global::DordeNia.ZoomMultipleDiagrams)__RetVal;
+    }
+
+    public virtual unsafe void SetZoomOverviewObjects(ref global::System.Collections.Generic.List<string> vZoomOverviewObjects)
+    {
+      object[] __Args = new object[] { vZoomOverviewObjects };
+      CallNative(Reference, "SetZoomOverviewObjects", SetZoomOverviewObjects60_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      vZoomOverviewObjects = (global::System.Collections.Generic.List<string>)__Args[0];
+    }
+
+    public virtual unsafe void GetZoomOverviewObjects(ref global::System.Collections.Generic.List<string> vZoomOverviewObjects)
+    {
+      object[] __Args = new object[] { vZoomOverviewObjects };
+      CallNative(Reference, "GetZoomOverviewObjects", GetZoomOverviewObjects61_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      vZoomOverviewObjects = (global::System.Collections.Generic.List<string>)__Args[0];
+    }
+
+    public virtual unsafe void SetClickZoomOverviewMovesViewport(bool bClickZoomOverviewMovesViewport)
+    {
+      object[] __Args = new object[] { bClickZoomOverviewMovesViewport };
+      CallNative(Reference, "SetClickZoomOverviewMovesViewport", SetClickZoomOverviewMovesViewport62_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetClickZoomOverviewMovesViewport()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetClickZoomOverviewMovesViewport", GetClickZoomOverviewMovesViewport63_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetAlignScalingSymbolsWithAxis(bool bAlignWithAxis)
+    {
+      object[] __Args = new object[] { bAlignWithAxis };
+      CallNative(Reference, "SetAlignScalingSymbolsWithAxis", SetAlignScalingSymbolsWithAxis64_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetAlignScalingSymbolsWithAxis()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetAlignScalingSymbolsWithAxis", GetAlignScalingSymbolsWithAxis65_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetScalingSymbolsX(ref global::System.Collections.Generic.List<string> vScalingSymbolsX)
+    {
+      object[] __Args = new object[] { vScalingSymbolsX };
+      CallNative(Reference, "SetScalingSymbolsX", SetScalingSymbolsX66_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      vScalingSymbolsX = (global::System.Collections.Generic.List<string>)__Args[0];
+    }
+
+    public virtual unsafe void GetScalingSymbolsX(ref global::System.Collections.Generic.List<string> vScalingSymbolsX)
+    {
+      object[] __Args = new object[] { vScalingSymbolsX };
+      CallNative(Reference, "GetScalingSymbolsX", GetScalingSymbolsX67_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      vScalingSymbolsX = (global::System.Collections.Generic.List<string>)__Args[0];
+    }
+
+    public virtual unsafe void SetViewportSymbolsX(ref global::System.Collections.Generic.List<string> vViewportSymbolsX)
+    {
+      object[] __Args = new object[] { vViewportSymbolsX };
+      CallNative(Reference, "SetViewportSymbolsX", SetViewportSymbolsX68_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      vViewportSymbolsX = (global::System.Collections.Generic.List<string>)__Args[0];
+    }
+
+    public virtual unsafe void GetViewportSymbolsX(ref global::System.Collections.Generic.List<string> vViewportSymbolsX)
+    {
+      object[] __Args = new object[] { vViewportSymbolsX };
+      CallNative(Reference, "GetViewportSymbolsX", GetViewportSymbolsX69_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      vViewportSymbolsX = (global::System.Collections.Generic.List<string>)__Args[0];
+    }
+
+    public virtual unsafe void SetScalingSymbolsY(ref global::System.Collections.Generic.List<string> vScalingSymbolsY)
+    {
+      object[] __Args = new object[] { vScalingSymbolsY };
+      CallNative(Reference, "SetScalingSymbolsY", SetScalingSymbolsY70_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      vScalingSymbolsY = (global::System.Collections.Generic.List<string>)__Args[0];
+    }
+
+    public virtual unsafe void GetScalingSymbolsY(ref global::System.Collections.Generic.List<string> vScalingSymbolsY)
+    {
+      object[] __Args = new object[] { vScalingSymbolsY };
+      CallNative(Reference, "GetScalingSymbolsY", GetScalingSymbolsY71_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      vScalingSymbolsY = (global::System.Collections.Generic.List<string>)__Args[0];
+    }
+
+    public virtual unsafe void SetViewportSymbolsY(ref global::System.Collections.Generic.List<string> vViewportSymbolsY)
+    {
+      object[] __Args = new object[] { vViewportSymbolsY };
+      CallNative(Reference, "SetViewportSymbolsY", SetViewportSymbolsY72_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      vViewportSymbolsY = (global::System.Collections.Generic.List<string>)__Args[0];
+    }
+
+    public virtual unsafe void GetViewportSymbolsY(ref global::System.Collections.Generic.List<string> vViewportSymbolsY)
+    {
+      object[] __Args = new object[] { vViewportSymbolsY };
+      CallNative(Reference, "GetViewportSymbolsY", GetViewportSymbolsY73_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      vViewportSymbolsY = (global::System.Collections.Generic.List<string>)__Args[0];
+    }
+
+    public virtual unsafe void SetScalingSymbolsRadius(ref global::System.Collections.Generic.List<string> vScalingSymbolsRadius)
+    {
+      object[] __Args = new object[] { vScalingSymbolsRadius };
+      CallNative(Reference, "SetScalingSymbolsRadius", SetScalingSymbolsRadius74_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      vScalingSymbolsRadius = (global::System.Collections.Generic.List<string>)__Args[0];
+    }
+
+    public virtual unsafe void GetScalingSymbolsRadius(ref global::System.Collections.Generic.List<string> vScalingSymbolsRadius)
+    {
+      object[] __Args = new object[] { vScalingSymbolsRadius };
+      CallNative(Reference, "GetScalingSymbolsRadius", GetScalingSymbolsRadius75_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      vScalingSymbolsRadius = (global::System.Collections.Generic.List<string>)__Args[0];
+    }
+
+    public virtual unsafe void SetPanSymbol(string cPanSymbol)
+    {
+      object[] __Args = new object[] { cPanSymbol };
+      CallNative(Reference, "SetPanSymbol", SetPanSymbol76_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe string GetPanSymbol()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetPanSymbol", GetPanSymbol77_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
+
+    public virtual unsafe void SetPanSymbolHorizontal(string cPanSymbol)
+    {
+      object[] __Args = new object[] { cPanSymbol };
+      CallNative(Reference, "SetPanSymbolHorizontal", SetPanSymbolHorizontal78_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe string GetPanSymbolHorizontal()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetPanSymbolHorizontal", GetPanSymbolHorizontal79_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
+
+    public virtual unsafe void SetPanSymbolVertical(string cPanSymbol)
+    {
+      object[] __Args = new object[] { cPanSymbol };
+      CallNative(Reference, "SetPanSymbolVertical", SetPanSymbolVertical80_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe string GetPanSymbolVertical()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetPanSymbolVertical", GetPanSymbolVertical81_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
+
+    public virtual unsafe void SetAdditionalHSObject(string cHSObjectId)
+    {
+      object[] __Args = new object[] { cHSObjectId };
+      CallNative(Reference, "SetAdditionalHSObject", SetAdditionalHSObject82_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe string GetAdditionalHSObject()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetAdditionalHSObject", GetAdditionalHSObject83_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
+
+    public virtual unsafe void SetAdditionalTracePointMarker(string cHSObjectId)
+    {
+      object[] __Args = new object[] { cHSObjectId };
+      CallNative(Reference, "SetAdditionalTracePointMarker", SetAdditionalTracePointMarker84_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe string GetAdditionalTracePointMarker()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetAdditionalTracePointMarker", GetAdditionalTracePointMarker85_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
+
+    public virtual unsafe void SetAdditionalMarkerMoveHandle(string cHSObjectId)
+    {
+      object[] __Args = new object[] { cHSObjectId };
+      CallNative(Reference, "SetAdditionalMarkerMoveHandle", SetAdditionalMarkerMoveHandle86_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe string GetAdditionalMarkerMoveHandle()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetAdditionalMarkerMoveHandle", GetAdditionalMarkerMoveHandle87_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
+
+    public virtual unsafe void SetEnableMarkerMoveHandleOnHover(bool bEnableMarkerMoveHandleOnHover)
+    {
+      object[] __Args = new object[] { bEnableMarkerMoveHandleOnHover };
+      CallNative(Reference, "SetEnableMarkerMoveHandleOnHover", SetEnableMarkerMoveHandleOnHover88_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetEnableMarkerMoveHandleOnHover()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetEnableMarkerMoveHandleOnHover", GetEnableMarkerMoveHandleOnHover89_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetMarkerMoveHandleShowTime(int iMarkerMoveHandleShowTime)
+    {
+      object[] __Args = new object[] { iMarkerMoveHandleShowTime };
+      CallNative(Reference, "SetMarkerMoveHandleShowTime", SetMarkerMoveHandleShowTime90_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe int GetMarkerMoveHandleShowTime()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetMarkerMoveHandleShowTime", GetMarkerMoveHandleShowTime91_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+      return (int)__RetVal;
+    }
+
+    public virtual unsafe void SetExternalMarkerMoveHandle(string cHSObjectId, bool bVisible, bool bStartFading)
+    {
+      object[] __Args = new object[] { cHSObjectId, bVisible, bStartFading };
+      CallNative(Reference, "SetExternalMarkerMoveHandle", SetExternalMarkerMoveHandle92_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe string GetActiveMarkerMoveHandle()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetActiveMarkerMoveHandle", GetActiveMarkerMoveHandle93_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
+
+    public virtual unsafe bool HasActiveTimer()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "HasActiveTimer", HasActiveTimer94_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool HasActiveMoveAction()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "HasActiveMoveAction", HasActiveMoveAction95_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetLegendCurveUseOwnSymbol(bool bLegendCurveUseOwnSymbol)
+    {
+      object[] __Args = new object[] { bLegendCurveUseOwnSymbol };
+      CallNative(Reference, "SetLegendCurveUseOwnSymbol", SetLegendCurveUseOwnSymbol96_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetLegendCurveUseOwnSymbol()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetLegendCurveUseOwnSymbol", GetLegendCurveUseOwnSymbol97_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetLegendDrawCurveOtherSymbol(string cSymbolResource)
+    {
+      object[] __Args = new object[] { cSymbolResource };
+      CallNative(Reference, "SetLegendDrawCurveOtherSymbol", SetLegendDrawCurveOtherSymbol98_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe string GetLegendDrawCurveOtherSymbol()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetLegendDrawCurveOtherSymbol", GetLegendDrawCurveOtherSymbol99_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
+
+    public virtual unsafe void SetLegendDrawCurveMode(global::DordeNia.CurveExportMode eCurveExportMode)
+    {
+      object[] __Args = new object[] { eCurveExportMode };
+      CallNative(Reference, "SetLegendDrawCurveMode", SetLegendDrawCurveMode100_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe global::DordeNia.CurveExportMode GetLegendDrawCurveMode()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetLegendDrawCurveMode", GetLegendDrawCurveMode101_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.CurveExportMode), "CalteVik::CurveExportMode", __Args);
+      return (global::DordeNia.CurveExportMode)__RetVal;
+    }
+
+    public virtual unsafe void SetDragIconSize(ref global::DordeNia.CQuantity qDragIconSize)
+    {
+      object[] __Args = new object[] { qDragIconSize };
+      CallNative(Reference, "SetDragIconSize", SetDragIconSize102_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      qDragIconSize = (global::DordeNia.CQuantity)__Args[0];
+    }
+
+    public virtual unsafe global::DordeNia.CQuantity GetDragIconSize()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetDragIconSize", GetDragIconSize103_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.CQuantity), "CalteVik::CQuantity", __Args);
+      return (global::DordeNia.CQuantity)__RetVal;
+    }
+
+    public virtual unsafe void SetLegendBackgroundColor(ref global::DordeNia.CColor backgroundColor)
+    {
+      object[] __Args = new object[] { backgroundColor };
+      CallNative(Reference, "SetLegendBackgroundColor", SetLegendBackgroundColor104_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      backgroundColor = (global::DordeNia.CColor)__Args[0];
+    }
+
+    public virtual unsafe global::DordeNia.CColor GetLegendBackgroundColor()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetLegendBackgroundColor", GetLegendBackgroundColor105_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.CColor), "CalteVik::CColor", __Args);
+      return (global::DordeNia.CColor)__RetVal;
+    }
+
+    public virtual unsafe void SetUseScalingHelperRegions(bool bUseScalingHelperRegions)
+    {
+      object[] __Args = new object[] { bUseScalingHelperRegions };
+      CallNative(Reference, "SetUseScalingHelperRegions", SetUseScalingHelperRegions106_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetUseScalingHelperRegions()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetUseScalingHelperRegions", GetUseScalingHelperRegions107_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetScalingHelperRegions(ref global::DordeNia.CQuantity qLeft, ref global::DordeNia.CQuantity qTop, ref global::DordeNia.CQuantity qRight, ref global::DordeNia.CQuantity qBottom, bool bMidRegionDoesPan)
+    {
+      object[] __Args = new object[] { qLeft, qTop, qRight, qBottom, bMidRegionDoesPan };
+      CallNative(Reference, "SetScalingHelperRegions", SetScalingHelperRegions108_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      qLeft = (global::DordeNia.CQuantity)__Args[0]; qTop = (global::DordeNia.CQuantity)__Args[1]; qRight = (global::DordeNia.CQuantity)__Args[2]; qBottom = (global::DordeNia.CQuantity)__Args[3];
+    }
+
+    public virtual unsafe void GetScalingHelperRegions(ref global::DordeNia.CQuantity qLeft, ref global::DordeNia.CQuantity qTop, ref global::DordeNia.CQuantity qRight, ref global::DordeNia.CQuantity qBottom, ref bool bMidRegionDoesPan)
+    {
+      object[] __Args = new object[] { qLeft, qTop, qRight, qBottom, bMidRegionDoesPan };
+      CallNative(Reference, "GetScalingHelperRegions", GetScalingHelperRegions109_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      qLeft = (global::DordeNia.CQuantity)__Args[0]; qTop = (global::DordeNia.CQuantity)__Args[1]; qRight = (global::DordeNia.CQuantity)__Args[2]; qBottom = (global::DordeNia.CQuantity)__Args[3]; bMidRegionDoesPan = (bool)__Args[4];
+    }
+
+    public virtual unsafe bool SetScalingHelperSections(double dSectionXMin, double dSectionXMax, double dSectionYMin, double dSectionYMax)
+    {
+      object[] __Args = new object[] { dSectionXMin, dSectionXMax, dSectionYMin, dSectionYMax };
+      object __RetVal = CallNative(Reference, "SetScalingHelperSections", SetScalingHelperSections110_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool GetScalingHelperSections(ref double dSectionXMin, ref double dSectionXMax, ref double dSectionYMin, ref double dSectionYMax)
+    {
+      object[] __Args = new object[] { dSectionXMin, dSectionXMax, dSectionYMin, dSectionYMax };
+      object __RetVal = CallNative(Reference, "GetScalingHelperSections", GetScalingHelperSections111_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      dSectionXMin = (double)__Args[0]; dSectionXMax = (double)__Args[1]; dSectionYMin = (double)__Args[2]; dSectionYMax = (double)__Args[3];
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void GetPossibleContextActions(ref global::DordeNia.CPoint_float MousePos, bool bIsInDropEvent, ref global::System.Collections.Generic.List<bool> vCA, ref global::System.Collections.Generic.List<string> vPossibleTraces, ref global::DordeNia.CSmartPtr_CBaseObject_IBaseObject pAlternateActiveObject)
+    {
+      object[] __Args = new object[] { MousePos, bIsInDropEvent, vCA, vPossibleTraces, pAlternateActiveObject };
+      CallNative(Reference, "GetPossibleContextActions", GetPossibleContextActions112_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      MousePos = (global::DordeNia.CPoint_float)__Args[0]; vCA = (global::System.Collections.Generic.List<bool>)__Args[2]; vPossibleTraces = (global::System.Collections.Generic.List<string>)__Args[3]; pAlternateActiveObject = (global::DordeNia.CSmartPtr_CBaseObject_IBaseObject)__Args[4];
+    }
+
+    public virtual unsafe bool TriggerContextAction(global::DordeNia.ContextMenuActions eContextMenuAction, ref global::System.Collections.Generic.List<string> vPossibleTraces, int iTraceNumber)
+    {
+      object[] __Args = new object[] { eContextMenuAction, vPossibleTraces, iTraceNumber };
+      object __RetVal = CallNative(Reference, "TriggerContextAction", TriggerContextAction113_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      vPossibleTraces = (global::System.Collections.Generic.List<string>)__Args[1];
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetDragObjectsUseTextData(bool bDragObjectsUseTextData)
+    {
+      object[] __Args = new object[] { bDragObjectsUseTextData };
+      CallNative(Reference, "SetDragObjectsUseTextData", SetDragObjectsUseTextData114_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetDragObjectsUseTextData()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetDragObjectsUseTextData", GetDragObjectsUseTextData115_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetUseKeyboardFocus(bool bUseKeyboardFocus)
+    {
+      object[] __Args = new object[] { bUseKeyboardFocus };
+      CallNative(Reference, "SetUseKeyboardFocus", SetUseKeyboardFocus116_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetUseKeyboardFocus()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetUseKeyboardFocus", GetUseKeyboardFocus117_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool SetKeyboardFocusObject(string pId, int iItemIdx)
+    {
+      object[] __Args = new object[] { pId, iItemIdx };
+      object __RetVal = CallNative(Reference, "SetKeyboardFocusObject", SetKeyboardFocusObject118_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void GetKeyboardFocusObject(ref global::DordeNia.CSmartPtr_CBaseObject_IBaseObject spBaseObject, ref int iItemIdx)
+    {
+      object[] __Args = new object[] { spBaseObject, iItemIdx };
+      CallNative(Reference, "GetKeyboardFocusObject", GetKeyboardFocusObject119_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      spBaseObject = (global::DordeNia.CSmartPtr_CBaseObject_IBaseObject)__Args[0]; iItemIdx = (int)__Args[1];
+    }
+
+    public virtual unsafe bool SetObjectForPrepareMove(string pId, int iItemIdx, ref global::DordeNia.CPoint_float fPos)
+    {
+      object[] __Args = new object[] { pId, iItemIdx, fPos };
+      object __RetVal = CallNative(Reference, "SetObjectForPrepareMove", SetObjectForPrepareMove120_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      fPos = (global::DordeNia.CPoint_float)__Args[2];
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool SetObjectForMove(string pId, int iItemIdx)
+    {
+      object[] __Args = new object[] { pId, iItemIdx };
+      object __RetVal = CallNative(Reference, "SetObjectForMove", SetObjectForMove121_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void GetObjectForMove(ref global::DordeNia.CSmartPtr_CBaseObject_IBaseObject spBaseObject, ref int iItemIdx)
+    {
+      object[] __Args = new object[] { spBaseObject, iItemIdx };
+      CallNative(Reference, "GetObjectForMove", GetObjectForMove122_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      spBaseObject = (global::DordeNia.CSmartPtr_CBaseObject_IBaseObject)__Args[0]; iItemIdx = (int)__Args[1];
+    }
+
+    public virtual unsafe bool MoveObject(global::DordeNia.OperationState eOperationState, string cObjectId, int iItemIdx, float fPosX, float fPosY)
+    {
+      object[] __Args = new object[] { eOperationState, cObjectId, iItemIdx, fPosX, fPosY };
+      object __RetVal = CallNative(Reference, "MoveObject", MoveObject123_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool SelectObject(string cObjectId, int iItemIdx, int iSelectState)
+    {
+      object[] __Args = new object[] { cObjectId, iItemIdx, iSelectState };
+      object __RetVal = CallNative(Reference, "SelectObject", SelectObject124_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool ZoomByRect(global::DordeNia.OperationState eOperationState, string cCoordSysId, float fPosX, float fPosY, global::DordeNia.ZoomDirection eZoomDirection)
+    {
+      object[] __Args = new object[] { eOperationState, cCoordSysId, fPosX, fPosY, eZoomDirection };
+      object __RetVal = CallNative(Reference, "ZoomByRect", ZoomByRect125_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool ScaleByPinchPan(global::DordeNia.OperationState eOperationState, string cCoordSysId, float fCenterX, float fCenterY, float fScaleFactor, global::DordeNia.ZoomDirection eZoomDirection, bool bPreferModifyScales)
+    {
+      object[] __Args = new object[] { eOperationState, cCoordSysId, fCenterX, fCenterY, fScaleFactor, eZoomDirection, bPreferModifyScales };
+      object __RetVal = CallNative(Reference, "ScaleByPinchPan", ScaleByPinchPan126_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool ScaleByDragging(global::DordeNia.OperationState eOperationState, string cCoordSysId, float fPosX, float fPosY, global::DordeNia.ZoomDirection eZoomDirection, global::DordeNia.ScalingRegion eScalingRegion, bool bPreferModifyScales)
+    {
+      object[] __Args = new object[] { eOperationState, cCoordSysId, fPosX, fPosY, eZoomDirection, eScalingRegion, bPreferModifyScales };
+      object __RetVal = CallNative(Reference, "ScaleByDragging", ScaleByDragging127_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool ModifyByIncrement(float fIncrementX, float fIncrementY)
+    {
+      object[] __Args = new object[] { fIncrementX, fIncrementY };
+      object __RetVal = CallNative(Reference, "ModifyByIncrement", ModifyByIncrement128_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
     }
   }
   #endregion

@@ -163,5 +163,42 @@ namespace DordeNia
         }
 
         #endregion
+
+        public virtual unsafe void DoDisplayUpdate()
+        {
+            object[] __Args = new object[] { };
+            CallNative(Reference, "DoDisplayUpdate", DoDisplayUpdate0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void DoDisplayObjectEditEnable(ref global::DordeNia.CSmartPtr_CDisplayObject_IDisplayObject spDO, bool bEnable)
+        {
+            object[] __Args = new object[] { spDO, bEnable };
+            CallNative(Reference, "DoDisplayObjectEditEnable", DoDisplayObjectEditEnable1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            spDO = (global::DordeNia.CSmartPtr_CDisplayObject_IDisplayObject)__Args[0];
+        }
+
+        public virtual unsafe bool GetScaleLimits(string cCoordSys, int iScaleIdx, ref global::System.Collections.Generic.List<double> dScaleLimits)
+        {
+            object[] __Args = new object[] { cCoordSys, iScaleIdx, dScaleLimits };
+            object __RetVal = CallNative(Reference, "GetScaleLimits", GetScaleLimits2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            dScaleLimits = (global::System.Collections.Generic.List<double>)__Args[2];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetDisplayObjectLimits(string cDisplayObjectId, int iDisplayObjectIdx, int iScaleIdx, ref double dMin, ref double dMax)
+        {
+            object[] __Args = new object[] { cDisplayObjectId, iDisplayObjectIdx, iScaleIdx, dMin, dMax };
+            object __RetVal = CallNative(Reference, "GetDisplayObjectLimits", GetDisplayObjectLimits3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            dMin = (double)__Args[3]; dMax = (double)__Args[4];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool DecideRefTraceAssignment(global::DordeNia.CSmartPtr_CMarkerExt_IMarkerExt spMarker, int iItemIndex, ref global::System.Collections.Generic.List<string> vCandidateList)
+        {
+            object[] __Args = new object[] { spMarker, iItemIndex, vCandidateList };
+            object __RetVal = CallNative(Reference, "DecideRefTraceAssignment", DecideRefTraceAssignment4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            vCandidateList = (global::System.Collections.Generic.List<string>)__Args[2];
+            return (bool)__RetVal;
+        }
     }
 }

@@ -148,5 +148,76 @@ namespace DordeNia
 
       return Arguments;
     }
+
+    public virtual unsafe global::DordeNia.IChartDisplaySurface CreateSurface(int iWidth, int iHeight, ref global::DordeNia.ILayerDescription pLayerDescription)
+    {
+      object[] __Args = new object[] { iWidth, iHeight, pLayerDescription };
+      object __RetVal = CallNative(Reference, "CreateSurface", CreateSurface0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIChartDisplaySurface), "CalteVik::IChartDisplaySurface*", __Args);
+      pLayerDescription = (global::DordeNia.ILayerDescription)__Args[2];
+      return (global::DordeNia.IChartDisplaySurface)__RetVal;
+    }
+
+    public virtual unsafe void DestroySurface(ref global::DordeNia.IChartDisplaySurface pIChartDisplaySurface)
+    {
+      object[] __Args = new object[] { pIChartDisplaySurface };
+      CallNative(Reference, "DestroySurface", DestroySurface1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      pIChartDisplaySurface = (global::DordeNia.IChartDisplaySurface)__Args[0];
+    }
+
+    public virtual unsafe int GetResolution(global::DordeNia.SurfaceType eSurfaceType)
+    {
+      object[] __Args = new object[] { eSurfaceType };
+      object __RetVal = CallNative(Reference, "GetResolution", GetResolution2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+      return (int)__RetVal;
+    }
+
+    public virtual unsafe global::DordeNia.CRenderFont GetPooledRenderFont(ref global::DordeNia.IFontResource pIFontResource)
+    {
+      object[] __Args = new object[] { pIFontResource };
+      object __RetVal = CallNative(Reference, "GetPooledRenderFont", GetPooledRenderFont3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.CRenderFont), "CalteVik::CRenderFont", __Args);
+      pIFontResource = (global::DordeNia.IFontResource)__Args[0];
+      return (global::DordeNia.CRenderFont)__RetVal;
+    }
+
+    public virtual unsafe global::DordeNia.CRenderFont GetPooledRenderFontMetricsOnly(ref global::DordeNia.IFontResource pIFontResource)
+    {
+      object[] __Args = new object[] { pIFontResource };
+      object __RetVal = CallNative(Reference, "GetPooledRenderFontMetricsOnly", GetPooledRenderFontMetricsOnly4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.CRenderFont), "CalteVik::CRenderFont", __Args);
+      pIFontResource = (global::DordeNia.IFontResource)__Args[0];
+      return (global::DordeNia.CRenderFont)__RetVal;
+    }
+
+    public virtual unsafe void GetMaxSize(global::DordeNia.SurfaceType eSurfaceType, ref int iMaxWidth, ref int iMaxHeight)
+    {
+      object[] __Args = new object[] { eSurfaceType, iMaxWidth, iMaxHeight };
+      CallNative(Reference, "GetMaxSize", GetMaxSize5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      iMaxWidth = (int)__Args[1]; iMaxHeight = (int)__Args[2];
+    }
+
+    public virtual unsafe bool GetHasAlpha(global::DordeNia.SurfaceType eSurfaceType)
+    {
+      object[] __Args = new object[] { eSurfaceType };
+      object __RetVal = CallNative(Reference, "GetHasAlpha", GetHasAlpha6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void ClearResourcePool()
+    {
+      object[] __Args = new object[] { };
+      CallNative(Reference, "ClearResourcePool", ClearResourcePool7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void RemoveResourceFromPool(string pResourceId)
+    {
+      object[] __Args = new object[] { pResourceId };
+      CallNative(Reference, "RemoveResourceFromPool", RemoveResourceFromPool8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void GetWindowName(ref string windowName, ref global::DordeNia.CRect_int windowRect)
+    {
+      object[] __Args = new object[] { windowName, windowRect };
+      CallNative(Reference, "GetWindowName", GetWindowName9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      windowName = (string)__Args[0]; windowRect = (global::DordeNia.CRect_int)__Args[1];
+    }
   }
 }

@@ -191,5 +191,153 @@ private List<String> GetPerformanceOptimization21_Signature()
     List<string> functionparams = new List<string>();
     return functionparams;
 }
+
+public virtual unsafe global::DordeNia.CSmartPtr_CBaseObject_IBaseObject BaseObject()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+   return (global::DordeNia.CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+}
+
+public virtual unsafe global::DordeNia.CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+   return (global::DordeNia.CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+}
+
+public virtual unsafe global::DordeNia.CSmartPtr_CDisplayObject_IDisplayObject DisplayObject()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "DisplayObject", DisplayObject2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.CSmartPtr_CDisplayObject_IDisplayObject), "CalteVik::CSmartPtr<CalteVik::CDisplayObject,CalteVik::IDisplayObject>", __Args);
+   return (global::DordeNia.CSmartPtr_CDisplayObject_IDisplayObject)__RetVal;
+}
+
+public virtual unsafe global::DordeNia.CSmartPtr_CBufferDisplayObject_IBufferDisplayObject BufferDisplayObject()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "BufferDisplayObject", BufferDisplayObject3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.CSmartPtr_CBufferDisplayObject_IBufferDisplayObject), "CalteVik::CSmartPtr<CalteVik::CBufferDisplayObject,CalteVik::IBufferDisplayObject>", __Args);
+   return (global::DordeNia.CSmartPtr_CBufferDisplayObject_IBufferDisplayObject)__RetVal;
+}
+
+public virtual unsafe void SetColorPalette(string pId)
+{
+   object[] __Args = new object[] { pId };
+   CallNative(Reference, "SetColorPalette", SetColorPalette4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe string GetColorPalette()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetColorPalette", GetColorPalette5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+   return (string)__RetVal;
+}
+
+public virtual unsafe void SetDataReductionMode(global::DordeNia.DataReductionMode eDataReductionMode)
+{
+   object[] __Args = new object[] { eDataReductionMode };
+   CallNative(Reference, "SetDataReductionMode", SetDataReductionMode6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe global::DordeNia.DataReductionMode GetDataReductionMode()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetDataReductionMode", GetDataReductionMode7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.DataReductionMode), "CalteVik::IColorMap::DataReductionMode", __Args);
+   return (global::DordeNia.DataReductionMode)__RetVal;
+}
+
+public virtual unsafe void SetDataInterpolationMode(global::DordeNia.DataInterpolationMode eDataInterpolationMode)
+{
+   object[] __Args = new object[] { eDataInterpolationMode };
+   CallNative(Reference, "SetDataInterpolationMode", SetDataInterpolationMode8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe global::DordeNia.DataInterpolationMode GetDataInterpolationMode()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetDataInterpolationMode", GetDataInterpolationMode9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.DataInterpolationMode), "CalteVik::IColorMap::DataInterpolationMode", __Args);
+   return (global::DordeNia.DataInterpolationMode)__RetVal;
+}
+
+public virtual unsafe void SetDataInterpolationDotSize(int iDotSize)
+{
+   object[] __Args = new object[] { iDotSize };
+   CallNative(Reference, "SetDataInterpolationDotSize", SetDataInterpolationDotSize10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe int GetDataInterpolationDotSize()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetDataInterpolationDotSize", GetDataInterpolationDotSize11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+   return (int)__RetVal;
+}
+
+public virtual unsafe void SetExtendAtEdges(bool bExtendAtEdges)
+{
+   object[] __Args = new object[] { bExtendAtEdges };
+   CallNative(Reference, "SetExtendAtEdges", SetExtendAtEdges12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe bool GetExtendAtEdges()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetExtendAtEdges", GetExtendAtEdges13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+   return (bool)__RetVal;
+}
+
+public virtual unsafe bool SetXData(string pMeasDataId)
+{
+   object[] __Args = new object[] { pMeasDataId };
+   object __RetVal = CallNative(Reference, "SetXData", SetXData14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+   return (bool)__RetVal;
+}
+
+public virtual unsafe string GetXData()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetXData", GetXData15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+   return (string)__RetVal;
+}
+
+public virtual unsafe bool SetYData(string pMeasDataId)
+{
+   object[] __Args = new object[] { pMeasDataId };
+   object __RetVal = CallNative(Reference, "SetYData", SetYData16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+   return (bool)__RetVal;
+}
+
+public virtual unsafe string GetYData()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetYData", GetYData17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+   return (string)__RetVal;
+}
+
+public virtual unsafe bool SetColorData(string pMeasDataId)
+{
+   object[] __Args = new object[] { pMeasDataId };
+   object __RetVal = CallNative(Reference, "SetColorData", SetColorData18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+   return (bool)__RetVal;
+}
+
+public virtual unsafe string GetColorData()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetColorData", GetColorData19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+   return (string)__RetVal;
+}
+
+public virtual unsafe void SetPerformanceOptimization(global::DordeNia.PerformanceOptimization ePerformanceOptimization)
+{
+   object[] __Args = new object[] { ePerformanceOptimization };
+   CallNative(Reference, "SetPerformanceOptimization", SetPerformanceOptimization20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe global::DordeNia.PerformanceOptimization GetPerformanceOptimization()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetPerformanceOptimization", GetPerformanceOptimization21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.PerformanceOptimization), "CalteVik::IColorMap::PerformanceOptimization", __Args);
+   return (global::DordeNia.PerformanceOptimization)__RetVal;
+}
     }
 }

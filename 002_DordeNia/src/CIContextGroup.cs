@@ -203,6 +203,115 @@ namespace DordeNia
             lSignature.Add("char*");
             return lSignature;
         }
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe void SetVisible(bool bVisible)
+        {
+            object[] __Args = new object[] { bVisible };
+            CallNative(Reference, "SetVisible", SetVisible1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetVisible()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetVisible", GetVisible2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool IsVisible()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "IsVisible", IsVisible3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetVisibleInOverview(bool bVisibleInOverview)
+        {
+            object[] __Args = new object[] { bVisibleInOverview };
+            CallNative(Reference, "SetVisibleInOverview", SetVisibleInOverview4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetVisibleInOverview()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetVisibleInOverview", GetVisibleInOverview5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool Add(string pId, string pRefId, ZPosition eZPosition)
+        {
+            object[] __Args = new object[] { pId, pRefId, eZPosition };
+            object __RetVal = CallNative(Reference, "Add", Add6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool ToFront(string pId)
+        {
+            object[] __Args = new object[] { pId };
+            object __RetVal = CallNative(Reference, "ToFront", ToFront7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool ToBack(string pId)
+        {
+            object[] __Args = new object[] { pId };
+            object __RetVal = CallNative(Reference, "ToBack", ToBack8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool MoveTo(string pId, string pRefId, ZPosition eZPosition)
+        {
+            object[] __Args = new object[] { pId, pRefId, eZPosition };
+            object __RetVal = CallNative(Reference, "MoveTo", MoveTo9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool Remove(string pId)
+        {
+            object[] __Args = new object[] { pId };
+            object __RetVal = CallNative(Reference, "Remove", Remove10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetParentCombination(ParentCombination eParentCombination)
+        {
+            object[] __Args = new object[] { eParentCombination };
+            CallNative(Reference, "SetParentCombination", SetParentCombination11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe ParentCombination GetParentCombination()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetParentCombination", GetParentCombination12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(ParentCombination), "CalteVik::IContextGroup::ParentCombination", __Args);
+            return (ParentCombination)__RetVal;
+        }
+
+        public virtual unsafe void GetAllChildObjectIds(ref List<string> childIdVector)
+        {
+            object[] __Args = new object[] { childIdVector };
+            CallNative(Reference, "GetAllChildObjectIds", GetAllChildObjectIds13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            childIdVector = (List<string>)__Args[0];
+        }
+
+        public virtual unsafe bool GetAllParentObjectIds(ref List<string> parentIdVector)
+        {
+            object[] __Args = new object[] { parentIdVector };
+            object __RetVal = CallNative(Reference, "GetAllParentObjectIds", GetAllParentObjectIds14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            parentIdVector = (List<string>)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void Sort(string pId)
+        {
+            object[] __Args = new object[] { pId };
+            CallNative(Reference, "Sort", Sort15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
     }
 }
 #pragma warning restore 1692, 1591

@@ -443,5 +443,256 @@ namespace DordeNia
 			return S;
 		}
 
+		public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+			return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+		}
+
+		public virtual unsafe bool SetDiagramArea(string pId)
+		{
+			object[] __Args = new object[] { pId };
+			object __RetVal = CallNative(Reference, "SetDiagramArea", SetDiagramArea1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe string GetDiagramArea()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetDiagramArea", GetDiagramArea2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+			return (string)__RetVal;
+		}
+
+		public virtual unsafe void GetDiagramAreaGeometry(ref int iLeft, ref int iTop, ref int iWidth, ref int iHeight)
+		{
+			object[] __Args = new object[] { iLeft, iTop, iWidth, iHeight };
+			CallNative(Reference, "GetDiagramAreaGeometry", GetDiagramAreaGeometry3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			iLeft = (int)__Args[0]; iTop = (int)__Args[1]; iWidth = (int)__Args[2]; iHeight = (int)__Args[3];
+		}
+
+		public virtual unsafe bool SetScale(int iIndex, string pID)
+		{
+			object[] __Args = new object[] { iIndex, pID };
+			object __RetVal = CallNative(Reference, "SetScale", SetScale4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe string GetScale(int iIndex)
+		{
+			object[] __Args = new object[] { iIndex };
+			object __RetVal = CallNative(Reference, "GetScale", GetScale5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+			return (string)__RetVal;
+		}
+
+		public virtual unsafe ScaleType GetScaleType(int iIndex)
+		{
+			object[] __Args = new object[] { iIndex };
+			object __RetVal = CallNative(Reference, "GetScaleType", GetScaleType6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(ScaleType), "CalteVik::ICoreTypes::ScaleType", __Args);
+			return (ScaleType)__RetVal;
+		}
+
+		public virtual unsafe bool GetPosition(int iIndex, double dValue, ref float fPos)
+		{
+			object[] __Args = new object[] { iIndex, dValue, fPos };
+			object __RetVal = CallNative(Reference, "GetPosition", GetPosition10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			fPos = (float)__Args[2];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool GetPosition(int iIndex, double dValue, ScaleType eDataScaleType, ref float fPos)
+		{
+			object[] __Args = new object[] { iIndex, dValue, eDataScaleType, fPos };
+			object __RetVal = CallNative(Reference, "GetPosition", GetPosition9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			fPos = (float)__Args[3];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool GetPosition(double iIndex, double dValue, ref CPoint_float fPos)
+		{
+			object[] __Args = new object[] { iIndex, dValue, fPos };
+			object __RetVal = CallNative(Reference, "GetPosition", GetPosition8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			fPos = (CPoint_float)__Args[2];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool GetPosition(double dValueOfScale0, double dValueOfScale1, ScaleType eDataScaleType0, ScaleType eDataScaleType1, ref CPoint_float pos)
+		{
+			object[] __Args = new object[] { dValueOfScale0, dValueOfScale1, eDataScaleType0, eDataScaleType1, pos };
+			object __RetVal = CallNative(Reference, "GetPosition", GetPosition7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			pos = (CPoint_float)__Args[4];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool GetValueAt(int iIndex, float fPos, ref double dValue)
+		{
+			object[] __Args = new object[] { iIndex, fPos, dValue };
+			object __RetVal = CallNative(Reference, "GetValueAt", GetValueAt12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			dValue = (double)__Args[2];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool GetValueAt(int iIndex, float fPos, ScaleType eScaleType, ref double dValue)
+		{
+			object[] __Args = new object[] { iIndex, fPos, eScaleType, dValue };
+			object __RetVal = CallNative(Reference, "GetValueAt", GetValueAt11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			dValue = (double)__Args[3];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool GetValuesAt(ref CPoint_float pos, ref double dVal0, ref double dVal1)
+		{
+			object[] __Args = new object[] { pos, dVal0, dVal1 };
+			object __RetVal = CallNative(Reference, "GetValuesAt", GetValuesAt13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			pos = (CPoint_float)__Args[0]; dVal0 = (double)__Args[1]; dVal1 = (double)__Args[2];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool GetValuesAtScaled(ref CPoint_float pos, ScaleType eScaleType0, ScaleType eScaleType1, AxisType eAxisType0, AxisType eAxisType1, ref double dVal0, ref double dVal1)
+		{
+			object[] __Args = new object[] { pos, eScaleType0, eScaleType1, eAxisType0, eAxisType1, dVal0, dVal1 };
+			object __RetVal = CallNative(Reference, "GetValuesAtScaled", GetValuesAtScaled14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			pos = (CPoint_float)__Args[0]; dVal0 = (double)__Args[5]; dVal1 = (double)__Args[6];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe int GetNrOfScales()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetNrOfScales", GetNrOfScales15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+			return (int)__RetVal;
+		}
+
+		public virtual unsafe bool IsZoomed()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "IsZoomed", IsZoomed16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool SetViewportScaled(CPoint_double ViewMin, CPoint_double ViewMax, AxisType eAxisType0, AxisType eAxisType1)
+		{
+			object[] __Args = new object[] { ViewMin, ViewMax, eAxisType0, eAxisType1 };
+			object __RetVal = CallNative(Reference, "SetViewportScaled", SetViewportScaled17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool GetViewportScaled(ref CPoint_double ViewMin, ref CPoint_double ViewMax, AxisType eAxisType0, AxisType eAxisType1)
+		{
+			object[] __Args = new object[] { ViewMin, ViewMax, eAxisType0, eAxisType1 };
+			object __RetVal = CallNative(Reference, "GetViewportScaled", GetViewportScaled18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			ViewMin = (CPoint_double)__Args[0]; ViewMax = (CPoint_double)__Args[1];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool SetViewportPercent(CPoint_double ViewMin, CPoint_double ViewMax)
+		{
+			object[] __Args = new object[] { ViewMin, ViewMax };
+			object __RetVal = CallNative(Reference, "SetViewportPercent", SetViewportPercent19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool GetViewportPercent(ref CPoint_double ViewMin, ref CPoint_double ViewMax)
+		{
+			object[] __Args = new object[] { ViewMin, ViewMax };
+			object __RetVal = CallNative(Reference, "GetViewportPercent", GetViewportPercent20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			ViewMin = (CPoint_double)__Args[0]; ViewMax = (CPoint_double)__Args[1];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool SetViewportPixel(CPoint_float ViewMinPix, CPoint_float ViewMaxPix)
+		{
+			object[] __Args = new object[] { ViewMinPix, ViewMaxPix };
+			object __RetVal = CallNative(Reference, "SetViewportPixel", SetViewportPixel21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void ResetViewport()
+		{
+			object[] __Args = new object[] { };
+			CallNative(Reference, "ResetViewport", ResetViewport22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe bool SetViewport3D(C3DPoint_double ViewMin, C3DPoint_double ViewMax)
+		{
+			object[] __Args = new object[] { ViewMin, ViewMax };
+			object __RetVal = CallNative(Reference, "SetViewport3D", SetViewport3D23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool GetViewport3D(ref C3DPoint_double ViewMin, ref C3DPoint_double ViewMax)
+		{
+			object[] __Args = new object[] { ViewMin, ViewMax };
+			object __RetVal = CallNative(Reference, "GetViewport3D", GetViewport3D24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			ViewMin = (C3DPoint_double)__Args[0]; ViewMax = (C3DPoint_double)__Args[1];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void SetViewConstraint(ViewConstraint eViewConstraint)
+		{
+			object[] __Args = new object[] { eViewConstraint };
+			CallNative(Reference, "SetViewConstraint", SetViewConstraint25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe ViewConstraint GetViewConstraint()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetViewConstraint", GetViewConstraint26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(ViewConstraint), "CalteVik::ICoordinateSystem::ViewConstraint", __Args);
+			return (ViewConstraint)__RetVal;
+		}
+
+		public virtual unsafe void SetZoomUsePercent(bool bUsePercent)
+		{
+			object[] __Args = new object[] { bUsePercent };
+			CallNative(Reference, "SetZoomUsePercent", SetZoomUsePercent27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe bool GetZoomUsePercent()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetZoomUsePercent", GetZoomUsePercent28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void SetZoomGroups(int iZoomGroupX, int iZoomGroupY)
+		{
+			object[] __Args = new object[] { iZoomGroupX, iZoomGroupY };
+			CallNative(Reference, "SetZoomGroups", SetZoomGroups29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void SetZoomGroup(int iZoomGroup)
+		{
+			object[] __Args = new object[] { iZoomGroup };
+			CallNative(Reference, "SetZoomGroup", SetZoomGroup30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void GetZoomGroups(ref int iZoomGroupX, ref int iZoomGroupY)
+		{
+			object[] __Args = new object[] { iZoomGroupX, iZoomGroupY };
+			CallNative(Reference, "GetZoomGroups", GetZoomGroups31_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			iZoomGroupX = (int)__Args[0]; iZoomGroupY = (int)__Args[1];
+		}
+
+		public virtual unsafe bool GetPositionScaled(double dVal0, double dVal1, ScaleType eScaleType0, ScaleType eScaleType1, AxisType eAxisType0, AxisType eAxisType1, ref CPoint_float pos)
+		{
+			object[] __Args = new object[] { dVal0, dVal1, eScaleType0, eScaleType1, eAxisType0, eAxisType1, pos };
+			object __RetVal = CallNative(Reference, "GetPositionScaled", GetPositionScaled32_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			pos = (CPoint_float)__Args[6];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe ScaleOrientation GetScaleOrientation(int iIndex)
+		{
+			object[] __Args = new object[] { iIndex };
+			object __RetVal = CallNative(Reference, "GetScaleOrientation", GetScaleOrientation33_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(ScaleOrientation), "CalteVik::ScaleOrientation", __Args);
+			return (ScaleOrientation)__RetVal;
+		}
+
+		public virtual unsafe CoordinateType GetCoordinateType()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetCoordinateType", GetCoordinateType34_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CoordinateType), "CalteVik::ICoreTypes::CoordinateType", __Args);
+			return (CoordinateType)__RetVal;
+		}
 	}
 }

@@ -95,5 +95,32 @@ namespace DordeNia
 			return S;
 		}
 
+		public virtual unsafe CSmartPtr_CCoordinateSystem_ICoordinateSystem CoordinateSystem()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "CoordinateSystem", CoordinateSystem0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CCoordinateSystem_ICoordinateSystem), "CalteVik::CSmartPtr<CalteVik::CCoordinateSystem,CalteVik::ICoordinateSystem>", __Args);
+			return (CSmartPtr_CCoordinateSystem_ICoordinateSystem)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "BaseObject", BaseObject1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+			return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+		}
+
+		public virtual unsafe void SetGapSize(ref CQuantity qGapSize)
+		{
+			object[] __Args = new object[] { qGapSize };
+			CallNative(Reference, "SetGapSize", SetGapSize2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			qGapSize = (CQuantity)__Args[0];
+		}
+
+		public virtual unsafe CQuantity GetGapSize()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetGapSize", GetGapSize3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+			return (CQuantity)__RetVal;
+		}
 	}
 }

@@ -98,5 +98,58 @@ namespace DordeNia
         return Signature;
     }
     
+
+    public virtual unsafe CSmartPtr_CCoordinateSystem_ICoordinateSystem CoordinateSystem()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "CoordinateSystem", CoordinateSystem0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CCoordinateSystem_ICoordinateSystem), "CalteVik::CSmartPtr<CalteVik::CCoordinateSystem,CalteVik::ICoordinateSystem>", __Args);
+       return (CSmartPtr_CCoordinateSystem_ICoordinateSystem)__RetVal;
+    }
+
+    public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "BaseObject", BaseObject1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+       return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+    }
+
+    public virtual unsafe void SetRadiusAtCenter(double dRadiusAtCenter)
+    {
+       object[] __Args = new object[] { dRadiusAtCenter };
+       CallNative(Reference, "SetRadiusAtCenter", SetRadiusAtCenter2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe double GetRadiusAtCenter()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "GetRadiusAtCenter", GetRadiusAtCenter3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+       return (double)__RetVal;
+    }
+
+    public virtual unsafe void SetStartAngle(double dStartAngle)
+    {
+       object[] __Args = new object[] { dStartAngle };
+       CallNative(Reference, "SetStartAngle", SetStartAngle4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe double GetStartAngle()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "GetStartAngle", GetStartAngle5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+       return (double)__RetVal;
+    }
+
+    public virtual unsafe void SetAnglesClockwise(bool bAnglesClockwise)
+    {
+       object[] __Args = new object[] { bAnglesClockwise };
+       CallNative(Reference, "SetAnglesClockwise", SetAnglesClockwise6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetAnglesClockwise()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "GetAnglesClockwise", GetAnglesClockwise7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       return (bool)__RetVal;
+    }
     }
 }

@@ -64,5 +64,39 @@ namespace DordeNia
 	private System.Collections.Generic.List<string>GetSmithInverted4_Signature() {
 	 var Signature = new System.Collections.Generic.List<string>();
 	 return Signature; }
+
+	public virtual unsafe CSmartPtr_CCoordinateSystem_ICoordinateSystem CoordinateSystem()
+	{
+		object[] __Args = new object[] { };
+		object __RetVal = CallNative(Reference, "CoordinateSystem", CoordinateSystem0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CCoordinateSystem_ICoordinateSystem), "CalteVik::CSmartPtr<CalteVik::CCoordinateSystem,CalteVik::ICoordinateSystem>", __Args);
+		return (CSmartPtr_CCoordinateSystem_ICoordinateSystem)__RetVal;
+	}
+
+	public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+	{
+		object[] __Args = new object[] { };
+		object __RetVal = CallNative(Reference, "BaseObject", BaseObject1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+		return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+	}
+
+	public virtual unsafe CSmartPtr_CCoordinateSystemPolar_ICoordinateSystemPolar CoordinateSystemPolar()
+	{
+		object[] __Args = new object[] { };
+		object __RetVal = CallNative(Reference, "CoordinateSystemPolar", CoordinateSystemPolar2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CCoordinateSystemPolar_ICoordinateSystemPolar), "CalteVik::CSmartPtr<CalteVik::CCoordinateSystemPolar,CalteVik::ICoordinateSystemPolar>", __Args);
+		return (CSmartPtr_CCoordinateSystemPolar_ICoordinateSystemPolar)__RetVal;
+	}
+
+	public virtual unsafe void SetSmithInverted(bool bInverted)
+	{
+		object[] __Args = new object[] { bInverted };
+		CallNative(Reference, "SetSmithInverted", SetSmithInverted3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+	}
+
+	public virtual unsafe bool GetSmithInverted()
+	{
+		object[] __Args = new object[] { };
+		object __RetVal = CallNative(Reference, "GetSmithInverted", GetSmithInverted4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		return (bool)__RetVal;
+	}
 }
 }

@@ -227,5 +227,368 @@ namespace DordeNia
   List<String> functionArgs = new List<String>();
   return functionArgs;
  }
+
+ private System.Collections.Generic.List<string> Set2DimValues17_Signature()
+ {
+    System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+    Signature.Add("float*");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    return Signature;
+ }
+
+ public virtual unsafe bool Set2DimValues(ref float[] Values, uint uXOffset, uint uXCount, uint uYOffset, uint uYCount, uint uPadByteCount)
+ {
+    object[] __Args = new object[] { Values, uXOffset, uXCount, uYOffset, uYCount, uPadByteCount };
+    object __RetVal = CallNative(Reference, "Set2DimValues", Set2DimValues17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    Values = (float[])__Args[0];
+    return (bool)__RetVal;
+ }
+
+ private System.Collections.Generic.List<string> Set2DimValues18_Signature()
+ {
+    System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+    Signature.Add("std::vector<float,std::allocator<float> >");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    return Signature;
+ }
+
+ public virtual unsafe bool Set2DimValues(ref List<float> Values, uint uXOffset, uint uXCount, uint uYOffset, uint uYCount, uint uPadByteCount)
+ {
+    object[] __Args = new object[] { Values, uXOffset, uXCount, uYOffset, uYCount, uPadByteCount };
+    object __RetVal = CallNative(Reference, "Set2DimValues", Set2DimValues18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    Values = (List<float>)__Args[0];
+    return (bool)__RetVal;
+ }
+
+ private System.Collections.Generic.List<string> Set2DimValuesAndAdjustCount19_Signature()
+ {
+    System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+    Signature.Add("float*");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    return Signature;
+ }
+
+ public virtual unsafe bool Set2DimValuesAndAdjustCount(ref float[] Values, uint uXOffset, uint uXCount, uint uYOffset, uint uYCount, uint uPadByteCount)
+ {
+    object[] __Args = new object[] { Values, uXOffset, uXCount, uYOffset, uYCount, uPadByteCount };
+    object __RetVal = CallNative(Reference, "Set2DimValuesAndAdjustCount", Set2DimValuesAndAdjustCount19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    Values = (float[])__Args[0];
+    return (bool)__RetVal;
+ }
+
+ private System.Collections.Generic.List<string> Set2DimValuesAndAdjustCount20_Signature()
+ {
+    System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+    Signature.Add("std::vector<float,std::allocator<float> >");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    return Signature;
+ }
+
+ public virtual unsafe bool Set2DimValuesAndAdjustCount(ref List<float> Values, uint uXOffset, uint uXCount, uint uYOffset, uint uYCount, uint uPadByteCount)
+ {
+    object[] __Args = new object[] { Values, uXOffset, uXCount, uYOffset, uYCount, uPadByteCount };
+    object __RetVal = CallNative(Reference, "Set2DimValuesAndAdjustCount", Set2DimValuesAndAdjustCount20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    Values = (List<float>)__Args[0];
+    return (bool)__RetVal;
+ }
+
+ private System.Collections.Generic.List<string> Overwrite2DimValues21_Signature()
+ {
+    System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+    Signature.Add("float*");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("float");
+    return Signature;
+ }
+
+ public virtual unsafe bool Overwrite2DimValues(ref float[] Values, uint uSrcCountX, uint uSrcOffsetX, uint uSrcOffsetY, uint uDestOffsetX, uint uDestOffsetY, uint uCountToCopyX, uint uCountToCopyY, float fillValue)
+ {
+    object[] __Args = new object[] { Values, uSrcCountX, uSrcOffsetX, uSrcOffsetY, uDestOffsetX, uDestOffsetY, uCountToCopyX, uCountToCopyY, fillValue };
+    object __RetVal = CallNative(Reference, "Overwrite2DimValues", Overwrite2DimValues21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    Values = (float[])__Args[0];
+    return (bool)__RetVal;
+ }
+
+ private System.Collections.Generic.List<string> Overwrite2DimValues22_Signature()
+ {
+    System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+    Signature.Add("std::vector<float,std::allocator<float> >");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    Signature.Add("float");
+    return Signature;
+ }
+
+ public virtual unsafe bool Overwrite2DimValues(ref List<float> Values, uint uSrcCountX, uint uSrcOffsetX, uint uSrcOffsetY, uint uDestOffsetX, uint uDestOffsetY, uint uCountToCopyX, uint uCountToCopyY, float fillValue)
+ {
+    object[] __Args = new object[] { Values, uSrcCountX, uSrcOffsetX, uSrcOffsetY, uDestOffsetX, uDestOffsetY, uCountToCopyX, uCountToCopyY, fillValue };
+    object __RetVal = CallNative(Reference, "Overwrite2DimValues", Overwrite2DimValues22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    Values = (List<float>)__Args[0];
+    return (bool)__RetVal;
+ }
+
+ private System.Collections.Generic.List<string> SetRowValues23_Signature()
+ {
+    System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+    Signature.Add("float*");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    return Signature;
+ }
+
+ public virtual unsafe bool SetRowValues(ref float[] Values, uint uXOffset, uint uYOffset)
+ {
+    object[] __Args = new object[] { Values, uXOffset, uYOffset };
+    object __RetVal = CallNative(Reference, "SetRowValues", SetRowValues23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    Values = (float[])__Args[0];
+    return (bool)__RetVal;
+ }
+
+ private System.Collections.Generic.List<string> SetRowValues24_Signature()
+ {
+    System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+    Signature.Add("std::vector<float,std::allocator<float> >");
+    Signature.Add("unsigned int");
+    Signature.Add("unsigned int");
+    return Signature;
+ }
+
+ public virtual unsafe bool SetRowValues(ref List<float> Values, uint uXOffset, uint uYOffset)
+ {
+    object[] __Args = new object[] { Values, uXOffset, uYOffset };
+    object __RetVal = CallNative(Reference, "SetRowValues", SetRowValues24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    Values = (List<float>)__Args[0];
+    return (bool)__RetVal;
+ }
+
+ private System.Collections.Generic.List<string> AppendRowValues25_Signature()
+ {
+    System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+    Signature.Add("float*");
+    Signature.Add("unsigned int");
+    return Signature;
+ }
+
+ public virtual unsafe bool AppendRowValues(ref float[] Values, uint uRowCount)
+ {
+    object[] __Args = new object[] { Values, uRowCount };
+    object __RetVal = CallNative(Reference, "AppendRowValues", AppendRowValues25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    Values = (float[])__Args[0];
+    return (bool)__RetVal;
+ }
+
+ private System.Collections.Generic.List<string> AppendRowValues26_Signature()
+ {
+    System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+    Signature.Add("std::vector<float,std::allocator<float> >");
+    Signature.Add("unsigned int");
+    return Signature;
+ }
+
+ public virtual unsafe bool AppendRowValues(ref List<float> Values, uint uRowCount)
+ {
+    object[] __Args = new object[] { Values, uRowCount };
+    object __RetVal = CallNative(Reference, "AppendRowValues", AppendRowValues26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    Values = (List<float>)__Args[0];
+    return (bool)__RetVal;
+ }
+
+ private System.Collections.Generic.List<string> PrependRowValues27_Signature()
+ {
+    System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+    Signature.Add("float*");
+    Signature.Add("unsigned int");
+    return Signature;
+ }
+
+ public virtual unsafe bool PrependRowValues(ref float[] Values, uint uRowCount)
+ {
+    object[] __Args = new object[] { Values, uRowCount };
+    object __RetVal = CallNative(Reference, "PrependRowValues", PrependRowValues27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    Values = (float[])__Args[0];
+    return (bool)__RetVal;
+ }
+
+ private System.Collections.Generic.List<string> PrependRowValues28_Signature()
+ {
+    System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+    Signature.Add("std::vector<float,std::allocator<float> >");
+    Signature.Add("unsigned int");
+    return Signature;
+ }
+
+ public virtual unsafe bool PrependRowValues(ref List<float> Values, uint uRowCount)
+ {
+    object[] __Args = new object[] { Values, uRowCount };
+    object __RetVal = CallNative(Reference, "PrependRowValues", PrependRowValues28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    Values = (List<float>)__Args[0];
+    return (bool)__RetVal;
+ }
+
+ private System.Collections.Generic.List<string> SetDataStartYIndex29_Signature()
+ {
+    System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+    Signature.Add("unsigned int");
+    return Signature;
+ }
+
+ public virtual unsafe void SetDataStartYIndex(uint uStartYIndex)
+ {
+    object[] __Args = new object[] { uStartYIndex };
+    CallNative(Reference, "SetDataStartYIndex", SetDataStartYIndex29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+ }
+
+ private System.Collections.Generic.List<string> GetDataStartYIndex30_Signature()
+ {
+    System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+    return Signature;
+ }
+
+ public virtual unsafe uint GetDataStartYIndex()
+ {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetDataStartYIndex", GetDataStartYIndex30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+    return (uint)__RetVal;
+ }
+
+ public virtual unsafe void SetEvaluationType(ParameterEvaluation Arg1)
+ {
+    object[] __Args = new object[] { Arg1 };
+    CallNative(Reference, "SetEvaluationType", SetEvaluationType0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+ }
+
+ public virtual unsafe bool SetIndexCount(uint Arg1, uint Arg2, uint Arg3, bool Arg4, bool Arg5)
+ {
+    object[] __Args = new object[] { Arg1, Arg2, Arg3, Arg4, Arg5 };
+    object __RetVal = CallNative(Reference, "SetIndexCount", SetIndexCount1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    return (bool)__RetVal;
+ }
+
+ public virtual unsafe void GetIndexCount(ref uint Arg1, ref uint Arg2, ref uint Arg3)
+ {
+    object[] __Args = new object[] { Arg1, Arg2, Arg3 };
+    CallNative(Reference, "GetIndexCount", GetIndexCount2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    Arg1 = (uint)__Args[0]; Arg2 = (uint)__Args[1]; Arg3 = (uint)__Args[2];
+ }
+
+ public virtual unsafe bool SetReservedDataCount(uint Arg1, bool Arg2, bool Arg3)
+ {
+    object[] __Args = new object[] { Arg1, Arg2, Arg3 };
+    object __RetVal = CallNative(Reference, "SetReservedDataCount", SetReservedDataCount3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    return (bool)__RetVal;
+ }
+
+ public virtual unsafe uint GetReservedDataCount()
+ {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetReservedDataCount", GetReservedDataCount4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+    return (uint)__RetVal;
+ }
+
+ public virtual unsafe void SetRingbufferMode(Boolean Arg1)
+ {
+    object[] __Args = new object[] { Arg1 };
+    CallNative(Reference, "SetRingbufferMode", SetRingbufferMode5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+ }
+
+ public virtual unsafe bool GetRingbufferMode()
+ {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetRingbufferMode", GetRingbufferMode6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    return (bool)__RetVal;
+ }
+
+ public virtual unsafe void SetRingbufferCapacity(uint Arg1, bool Arg2)
+ {
+    object[] __Args = new object[] { Arg1, Arg2 };
+    CallNative(Reference, "SetRingbufferCapacity", SetRingbufferCapacity7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+ }
+
+ public virtual unsafe uint GetRingbufferCapacity()
+ {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetRingbufferCapacity", GetRingbufferCapacity8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+    return (uint)__RetVal;
+ }
+
+ public virtual unsafe bool AppendNewRows(float Arg1, uint Arg2)
+ {
+    object[] __Args = new object[] { Arg1, Arg2 };
+    object __RetVal = CallNative(Reference, "AppendNewRows", AppendNewRows9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    return (bool)__RetVal;
+ }
+
+ public virtual unsafe bool SetValue(uint Arg1, uint Arg2, float Arg3)
+ {
+    object[] __Args = new object[] { Arg1, Arg2, Arg3 };
+    object __RetVal = CallNative(Reference, "SetValue", SetValue10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    return (bool)__RetVal;
+ }
+
+ public virtual unsafe void SetAxisType(AxisType Arg1)
+ {
+    object[] __Args = new object[] { Arg1 };
+    CallNative(Reference, "SetAxisType", SetAxisType11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+ }
+
+ public virtual unsafe AxisType GetAxisType()
+ {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetAxisType", GetAxisType12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(AxisType), "CalteVik::ICoreTypes::AxisType", __Args);
+    return (AxisType)__RetVal;
+ }
+
+ public virtual unsafe void SetScaleType(ScaleType Arg1)
+ {
+    object[] __Args = new object[] { Arg1 };
+    CallNative(Reference, "SetScaleType", SetScaleType13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+ }
+
+ public virtual unsafe ScaleType GetScaleType()
+ {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetScaleType", GetScaleType14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(ScaleType), "CalteVik::ICoreTypes::ScaleType", __Args);
+    return (ScaleType)__RetVal;
+ }
+
+ public virtual unsafe void SetNotANumberValue(float Arg1)
+ {
+    object[] __Args = new object[] { Arg1 };
+    CallNative(Reference, "SetNotANumberValue", SetNotANumberValue15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+ }
+
+ public virtual unsafe float GetNotANumberValue()
+ {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetNotANumberValue", GetNotANumberValue16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+    return (float)__RetVal;
+ }
   }
 }

@@ -184,6 +184,196 @@ namespace DordeNia
             return Ret;
         }
 
+        private System.Collections.Generic.List<string> SetValues16_Signature()
+        {
+            System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+            Signature.Add("double*");
+            Signature.Add("unsigned int");
+            return Signature;
+        }
+
+        public virtual unsafe void SetValues(ref double[] Values, uint uOffset)
+        {
+            object[] __Args = new object[] { Values, uOffset };
+            CallNative(Reference, "SetValues", SetValues16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            Values = (double[])__Args[0];
+        }
+
+        private System.Collections.Generic.List<string> SetValues17_Signature()
+        {
+            System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+            Signature.Add("std::vector<double,std::allocator<double> >");
+            Signature.Add("unsigned int");
+            return Signature;
+        }
+
+        public virtual unsafe void SetValues(ref List<double> Values, uint uOffset)
+        {
+            object[] __Args = new object[] { Values, uOffset };
+            CallNative(Reference, "SetValues", SetValues17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            Values = (List<double>)__Args[0];
+        }
+
+        private System.Collections.Generic.List<string> SetValuesAndAdjustCount18_Signature()
+        {
+            System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+            Signature.Add("double*");
+            Signature.Add("unsigned int");
+            return Signature;
+        }
+
+        public virtual unsafe void SetValuesAndAdjustCount(ref double[] Values, uint uOffset)
+        {
+            object[] __Args = new object[] { Values, uOffset };
+            CallNative(Reference, "SetValuesAndAdjustCount", SetValuesAndAdjustCount18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            Values = (double[])__Args[0];
+        }
+
+        private System.Collections.Generic.List<string> SetValuesAndAdjustCount19_Signature()
+        {
+            System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+            Signature.Add("std::vector<double,std::allocator<double> >");
+            Signature.Add("unsigned int");
+            return Signature;
+        }
+
+        public virtual unsafe void SetValuesAndAdjustCount(ref List<double> Values, uint uOffset)
+        {
+            object[] __Args = new object[] { Values, uOffset };
+            CallNative(Reference, "SetValuesAndAdjustCount", SetValuesAndAdjustCount19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            Values = (List<double>)__Args[0];
+        }
+
+        private System.Collections.Generic.List<string> AppendValues20_Signature()
+        {
+            System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+            Signature.Add("double*");
+            return Signature;
+        }
+
+        public virtual unsafe void AppendValues(ref double[] Values)
+        {
+            object[] __Args = new object[] { Values };
+            CallNative(Reference, "AppendValues", AppendValues20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            Values = (double[])__Args[0];
+        }
+
+        private System.Collections.Generic.List<string> AppendValues21_Signature()
+        {
+            System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+            Signature.Add("std::vector<double,std::allocator<double> >");
+            return Signature;
+        }
+
+        public virtual unsafe void AppendValues(ref List<double> Values)
+        {
+            object[] __Args = new object[] { Values };
+            CallNative(Reference, "AppendValues", AppendValues21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            Values = (List<double>)__Args[0];
+        }
+
+        public virtual unsafe void SetEvaluationType(ParameterEvaluation Arg1)
+        {
+            object[] __Args = new object[] { Arg1 };
+            CallNative(Reference, "SetEvaluationType", SetEvaluationType0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void SetCount(uint Arg1, bool Arg2)
+        {
+            object[] __Args = new object[] { Arg1, Arg2 };
+            CallNative(Reference, "SetCount", SetCount1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe UInt32 GetCount()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetCount", GetCount2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(UInt32), "unsigned int", __Args);
+            return (UInt32)__RetVal;
+        }
+
+        public virtual unsafe void SetRingbufferMode(bool Arg1)
+        {
+            object[] __Args = new object[] { Arg1 };
+            CallNative(Reference, "SetRingbufferMode", SetRingbufferMode3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetRingbufferMode()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetRingbufferMode", GetRingbufferMode4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetRingbufferCapacity(UInt32 Arg1)
+        {
+            object[] __Args = new object[] { Arg1 };
+            CallNative(Reference, "SetRingbufferCapacity", SetRingbufferCapacity5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe UInt32 GetRingbufferCapacity()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetRingbufferCapacity", GetRingbufferCapacity6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(UInt32), "unsigned int", __Args);
+            return (UInt32)__RetVal;
+        }
+
+        public virtual unsafe void SetValue(UInt32 Arg1, double Arg2)
+        {
+            object[] __Args = new object[] { Arg1, Arg2 };
+            CallNative(Reference, "SetValue", SetValue7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void SetAxisType(AxisType Arg1)
+        {
+            object[] __Args = new object[] { Arg1 };
+            CallNative(Reference, "SetAxisType", SetAxisType8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe AxisType GetAxisType()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetAxisType", GetAxisType9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(AxisType), "CalteVik::ICoreTypes::AxisType", __Args);
+            return (AxisType)__RetVal;
+        }
+
+        public virtual unsafe void SetScaleType(ScaleType Arg1)
+        {
+            object[] __Args = new object[] { Arg1 };
+            CallNative(Reference, "SetScaleType", SetScaleType10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe ScaleType GetScaleType()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetScaleType", GetScaleType11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(ScaleType), "CalteVik::ICoreTypes::ScaleType", __Args);
+            return (ScaleType)__RetVal;
+        }
+
+        public virtual unsafe void SetNotANumberValue(double Arg1)
+        {
+            object[] __Args = new object[] { Arg1 };
+            CallNative(Reference, "SetNotANumberValue", SetNotANumberValue12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe double GetNotANumberValue()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetNotANumberValue", GetNotANumberValue13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+            return (double)__RetVal;
+        }
+
+        public virtual unsafe void SetDataStartIndex(UInt32 Arg1)
+        {
+            object[] __Args = new object[] { Arg1 };
+            CallNative(Reference, "SetDataStartIndex", SetDataStartIndex14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe UInt32 GetDataStartIndex()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetDataStartIndex", GetDataStartIndex15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(UInt32), "unsigned int", __Args);
+            return (UInt32)__RetVal;
+        }
     } // end of class CIDataArray_double
 
 } // end of namespace DordeNia

@@ -194,6 +194,197 @@ namespace DordeNia
 			System.Collections.Generic.List<string> uext_paramlist = new System.Collections.Generic.List<string>();
 			return uext_paramlist;
 		}
+
+		private System.Collections.Generic.List<string> SetValues16_Signature()
+		{
+			System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+			Signature.Add("unsigned char*");
+			Signature.Add("unsigned int");
+			return Signature;
+		}
+
+		public virtual unsafe void SetValues(ref byte[] Values, uint uOffset)
+		{
+			object[] __Args = new object[] { Values, uOffset };
+			CallNative(Reference, "SetValues", SetValues16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			Values = (byte[])__Args[0];
+		}
+
+		private System.Collections.Generic.List<string> SetValues17_Signature()
+		{
+			System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+			Signature.Add("CalteVik::List");
+			Signature.Add("unsigned int");
+			return Signature;
+		}
+
+		public virtual unsafe void SetValues(ref System.Collections.Generic.List<byte> Values, uint uOffset)
+		{
+			object[] __Args = new object[] { Values, uOffset };
+			CallNative(Reference, "SetValues", SetValues17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			Values = (System.Collections.Generic.List<byte>)__Args[0];
+		}
+
+		private System.Collections.Generic.List<string> SetValuesAndAdjustCount18_Signature()
+		{
+			System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+			Signature.Add("unsigned char*");
+			Signature.Add("unsigned int");
+			return Signature;
+		}
+
+		public virtual unsafe void SetValuesAndAdjustCount(ref byte[] Values, uint uOffset)
+		{
+			object[] __Args = new object[] { Values, uOffset };
+			CallNative(Reference, "SetValuesAndAdjustCount", SetValuesAndAdjustCount18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			Values = (byte[])__Args[0];
+		}
+
+		private System.Collections.Generic.List<string> SetValuesAndAdjustCount19_Signature()
+		{
+			System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+			Signature.Add("CalteVik::List");
+			Signature.Add("unsigned int");
+			return Signature;
+		}
+
+		public virtual unsafe void SetValuesAndAdjustCount(ref System.Collections.Generic.List<byte> Values, uint uOffset)
+		{
+			object[] __Args = new object[] { Values, uOffset };
+			CallNative(Reference, "SetValuesAndAdjustCount", SetValuesAndAdjustCount19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			Values = (System.Collections.Generic.List<byte>)__Args[0];
+		}
+
+		private System.Collections.Generic.List<string> AppendValues20_Signature()
+		{
+			System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+			Signature.Add("unsigned char*");
+			return Signature;
+		}
+
+		public virtual unsafe void AppendValues(ref byte[] Values)
+		{
+			object[] __Args = new object[] { Values };
+			CallNative(Reference, "AppendValues", AppendValues20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			Values = (byte[])__Args[0];
+		}
+
+		private System.Collections.Generic.List<string> AppendValues21_Signature()
+		{
+			System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+			Signature.Add("CalteVik::List");
+			return Signature;
+		}
+
+		public virtual unsafe void AppendValues(ref System.Collections.Generic.List<byte> Values)
+		{
+			object[] __Args = new object[] { Values };
+			CallNative(Reference, "AppendValues", AppendValues21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			Values = (System.Collections.Generic.List<byte>)__Args[0];
+		}
+
+		public virtual unsafe void SetEvaluationType(ParameterEvaluation Arg1)
+		{
+			object[] __Args = new object[] { Arg1 };
+			CallNative(Reference, "SetEvaluationType", SetEvaluationType0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void SetCount(uint Arg1, bool Arg2)
+		{
+			object[] __Args = new object[] { Arg1, Arg2 };
+			CallNative(Reference, "SetCount", SetCount1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe uint GetCount()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetCount", GetCount2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+			return (uint)__RetVal;
+		}
+
+		public virtual unsafe void SetRingbufferMode(bool Arg1)
+		{
+			object[] __Args = new object[] { Arg1 };
+			CallNative(Reference, "SetRingbufferMode", SetRingbufferMode3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe bool GetRingbufferMode()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetRingbufferMode", GetRingbufferMode4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void SetRingbufferCapacity(uint Arg1)
+		{
+			object[] __Args = new object[] { Arg1 };
+			CallNative(Reference, "SetRingbufferCapacity", SetRingbufferCapacity5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe uint GetRingbufferCapacity()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetRingbufferCapacity", GetRingbufferCapacity6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+			return (uint)__RetVal;
+		}
+
+		public virtual unsafe void SetValue(uint Arg1, byte Arg2)
+		{
+			object[] __Args = new object[] { Arg1, Arg2 };
+			CallNative(Reference, "SetValue", SetValue7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void SetAxisType(AxisType Arg1)
+		{
+			object[] __Args = new object[] { Arg1 };
+			CallNative(Reference, "SetAxisType", SetAxisType8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe AxisType GetAxisType()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetAxisType", GetAxisType9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(AxisType), "CalteVik::ICoreTypes::AxisType", __Args);
+			return (AxisType)__RetVal;
+		}
+
+		public virtual unsafe void SetScaleType(ScaleType Arg1)
+		{
+			object[] __Args = new object[] { Arg1 };
+			CallNative(Reference, "SetScaleType", SetScaleType10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe ScaleType GetScaleType()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetScaleType", GetScaleType11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(ScaleType), "CalteVik::ICoreTypes::ScaleType", __Args);
+			return (ScaleType)__RetVal;
+		}
+
+		public virtual unsafe void SetNotANumberValue(byte Arg1)
+		{
+			object[] __Args = new object[] { Arg1 };
+			CallNative(Reference, "SetNotANumberValue", SetNotANumberValue12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe byte GetNotANumberValue()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetNotANumberValue", GetNotANumberValue13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(byte), "unsigned char", __Args);
+			return (byte)__RetVal;
+		}
+
+		public virtual unsafe void SetDataStartIndex(uint Arg1)
+		{
+			object[] __Args = new object[] { Arg1 };
+			CallNative(Reference, "SetDataStartIndex", SetDataStartIndex14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe uint GetDataStartIndex()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetDataStartIndex", GetDataStartIndex15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+			return (uint)__RetVal;
+		}
 	}
 
 	/// <summary>
@@ -384,6 +575,197 @@ namespace DordeNia
 		{
 			System.Collections.Generic.List<string> uext_paramlist = new System.Collections.Generic.List<string>();
 			return uext_paramlist;
+		}
+
+		private System.Collections.Generic.List<string> SetValues16_Signature()
+		{
+			System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+			Signature.Add("float*");
+			Signature.Add("unsigned int");
+			return Signature;
+		}
+
+		public virtual unsafe void SetValues(ref float[] Values, uint uOffset)
+		{
+			object[] __Args = new object[] { Values, uOffset };
+			CallNative(Reference, "SetValues", SetValues16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			Values = (float[])__Args[0];
+		}
+
+		private System.Collections.Generic.List<string> SetValues17_Signature()
+		{
+			System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+			Signature.Add("std::vector<float,std::allocator<float> >");
+			Signature.Add("unsigned int");
+			return Signature;
+		}
+
+		public virtual unsafe void SetValues(ref System.Collections.Generic.List<float> Values, uint uOffset)
+		{
+			object[] __Args = new object[] { Values, uOffset };
+			CallNative(Reference, "SetValues", SetValues17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			Values = (System.Collections.Generic.List<float>)__Args[0];
+		}
+
+		private System.Collections.Generic.List<string> SetValuesAndAdjustCount18_Signature()
+		{
+			System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+			Signature.Add("float*");
+			Signature.Add("unsigned int");
+			return Signature;
+		}
+
+		public virtual unsafe void SetValuesAndAdjustCount(ref float[] Values, uint uOffset)
+		{
+			object[] __Args = new object[] { Values, uOffset };
+			CallNative(Reference, "SetValuesAndAdjustCount", SetValuesAndAdjustCount18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			Values = (float[])__Args[0];
+		}
+
+		private System.Collections.Generic.List<string> SetValuesAndAdjustCount19_Signature()
+		{
+			System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+			Signature.Add("std::vector<float,std::allocator<float> >");
+			Signature.Add("unsigned int");
+			return Signature;
+		}
+
+		public virtual unsafe void SetValuesAndAdjustCount(ref System.Collections.Generic.List<float> Values, uint uOffset)
+		{
+			object[] __Args = new object[] { Values, uOffset };
+			CallNative(Reference, "SetValuesAndAdjustCount", SetValuesAndAdjustCount19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			Values = (System.Collections.Generic.List<float>)__Args[0];
+		}
+
+		private System.Collections.Generic.List<string> AppendValues20_Signature()
+		{
+			System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+			Signature.Add("float*");
+			return Signature;
+		}
+
+		public virtual unsafe void AppendValues(ref float[] Values)
+		{
+			object[] __Args = new object[] { Values };
+			CallNative(Reference, "AppendValues", AppendValues20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			Values = (float[])__Args[0];
+		}
+
+		private System.Collections.Generic.List<string> AppendValues21_Signature()
+		{
+			System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+			Signature.Add("std::vector<float,std::allocator<float> >");
+			return Signature;
+		}
+
+		public virtual unsafe void AppendValues(ref System.Collections.Generic.List<float> Values)
+		{
+			object[] __Args = new object[] { Values };
+			CallNative(Reference, "AppendValues", AppendValues21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			Values = (System.Collections.Generic.List<float>)__Args[0];
+		}
+
+		public virtual unsafe void SetEvaluationType(ParameterEvaluation Arg1)
+		{
+			object[] __Args = new object[] { Arg1 };
+			CallNative(Reference, "SetEvaluationType", SetEvaluationType0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void SetCount(uint Arg1, bool Arg2)
+		{
+			object[] __Args = new object[] { Arg1, Arg2 };
+			CallNative(Reference, "SetCount", SetCount1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe uint GetCount()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetCount", GetCount2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+			return (uint)__RetVal;
+		}
+
+		public virtual unsafe void SetRingbufferMode(bool Arg1)
+		{
+			object[] __Args = new object[] { Arg1 };
+			CallNative(Reference, "SetRingbufferMode", SetRingbufferMode3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe bool GetRingbufferMode()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetRingbufferMode", GetRingbufferMode4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void SetRingbufferCapacity(uint Arg1)
+		{
+			object[] __Args = new object[] { Arg1 };
+			CallNative(Reference, "SetRingbufferCapacity", SetRingbufferCapacity5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe uint GetRingbufferCapacity()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetRingbufferCapacity", GetRingbufferCapacity6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+			return (uint)__RetVal;
+		}
+
+		public virtual unsafe void SetTuple(uint Arg1, float Arg2, float Arg3)
+		{
+			object[] __Args = new object[] { Arg1, Arg2, Arg3 };
+			CallNative(Reference, "SetTuple", SetTuple7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void SetAxisType(int Arg1, AxisType Arg2)
+		{
+			object[] __Args = new object[] { Arg1, Arg2 };
+			CallNative(Reference, "SetAxisType", SetAxisType8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe AxisType GetAxisType(int Arg1)
+		{
+			object[] __Args = new object[] { Arg1 };
+			object __RetVal = CallNative(Reference, "GetAxisType", GetAxisType9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(AxisType), "CalteVik::ICoreTypes::AxisType", __Args);
+			return (AxisType)__RetVal;
+		}
+
+		public virtual unsafe void SetScaleType(int Arg1, ScaleType Arg2)
+		{
+			object[] __Args = new object[] { Arg1, Arg2 };
+			CallNative(Reference, "SetScaleType", SetScaleType10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe ScaleType GetScaleType(int Arg1)
+		{
+			object[] __Args = new object[] { Arg1 };
+			object __RetVal = CallNative(Reference, "GetScaleType", GetScaleType11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(ScaleType), "CalteVik::ICoreTypes::ScaleType", __Args);
+			return (ScaleType)__RetVal;
+		}
+
+		public virtual unsafe void SetNotANumberValue(float Arg1)
+		{
+			object[] __Args = new object[] { Arg1 };
+			CallNative(Reference, "SetNotANumberValue", SetNotANumberValue12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe float GetNotANumberValue()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetNotANumberValue", GetNotANumberValue13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+			return (float)__RetVal;
+		}
+
+		public virtual unsafe void SetDataStartIndex(uint Arg1)
+		{
+			object[] __Args = new object[] { Arg1 };
+			CallNative(Reference, "SetDataStartIndex", SetDataStartIndex14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe uint GetDataStartIndex()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetDataStartIndex", GetDataStartIndex15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+			return (uint)__RetVal;
 		}
 	}
 
@@ -601,6 +983,127 @@ namespace DordeNia
 			System.Collections.Generic.List<string> uext_paramlist = new System.Collections.Generic.List<string>();
 			return uext_paramlist;
 		}
+
+		public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+			return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+			return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+		}
+
+		public virtual unsafe bool SetFillStyle(string pStyleId)
+		{
+			object[] __Args = new object[] { pStyleId };
+			object __RetVal = CallNative(Reference, "SetFillStyle", SetFillStyle2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe string GetFillStyle()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetFillStyle", GetFillStyle3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+			return (string)__RetVal;
+		}
+
+		public virtual unsafe bool SetLineStyle(string pStyleId)
+		{
+			object[] __Args = new object[] { pStyleId };
+			object __RetVal = CallNative(Reference, "SetLineStyle", SetLineStyle4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe string GetLineStyle()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetLineStyle", GetLineStyle5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+			return (string)__RetVal;
+		}
+
+		public virtual unsafe void SetBorderFactor(double dFactor)
+		{
+			object[] __Args = new object[] { dFactor };
+			CallNative(Reference, "SetBorderFactor", SetBorderFactor6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe double GetBorderFactor()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetBorderFactor", GetBorderFactor7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+			return (double)__RetVal;
+		}
+
+		public virtual unsafe void SetDrawCross(bool bDrawCross)
+		{
+			object[] __Args = new object[] { bDrawCross };
+			CallNative(Reference, "SetDrawCross", SetDrawCross8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe bool GetDrawCross()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetDrawCross", GetDrawCross9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void SetCrossNotchFactor(double dFactor)
+		{
+			object[] __Args = new object[] { dFactor };
+			CallNative(Reference, "SetCrossNotchFactor", SetCrossNotchFactor10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe double GetCrossNotchFactor()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetCrossNotchFactor", GetCrossNotchFactor11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+			return (double)__RetVal;
+		}
+
+		public virtual unsafe void SetIndents(ref CQuantity left, ref CQuantity top, ref CQuantity right, ref CQuantity bottom)
+		{
+			object[] __Args = new object[] { left, top, right, bottom };
+			CallNative(Reference, "SetIndents", SetIndents12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			left = (CQuantity)__Args[0]; top = (CQuantity)__Args[1]; right = (CQuantity)__Args[2]; bottom = (CQuantity)__Args[3];
+		}
+
+		public virtual unsafe void GetIndents(ref CQuantity left, ref CQuantity top, ref CQuantity right, ref CQuantity bottom)
+		{
+			object[] __Args = new object[] { left, top, right, bottom };
+			CallNative(Reference, "GetIndents", GetIndents13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			left = (CQuantity)__Args[0]; top = (CQuantity)__Args[1]; right = (CQuantity)__Args[2]; bottom = (CQuantity)__Args[3];
+		}
+
+		public virtual unsafe void SetOutsideBehaviour(MoveDirection eDirection, HotSpotOutsideBehaviour eOutsideBehaviour)
+		{
+			object[] __Args = new object[] { eDirection, eOutsideBehaviour };
+			CallNative(Reference, "SetOutsideBehaviour", SetOutsideBehaviour14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe HotSpotOutsideBehaviour GetOutsideBehaviour(MoveDirection eDirection)
+		{
+			object[] __Args = new object[] { eDirection };
+			object __RetVal = CallNative(Reference, "GetOutsideBehaviour", GetOutsideBehaviour15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(HotSpotOutsideBehaviour), "CalteVik::IHotSpotObject::HotSpotOutsideBehaviour", __Args);
+			return (HotSpotOutsideBehaviour)__RetVal;
+		}
+
+		public virtual unsafe void SetHitId(int iHitId)
+		{
+			object[] __Args = new object[] { iHitId };
+			CallNative(Reference, "SetHitId", SetHitId16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe int GetHitId()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetHitId", GetHitId17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+			return (int)__RetVal;
+		}
 	}
 
 	/// <summary>
@@ -751,6 +1254,88 @@ namespace DordeNia
 		{
 			System.Collections.Generic.List<string> uext_paramlist = new System.Collections.Generic.List<string>();
 			return uext_paramlist;
+		}
+
+		public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+			return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+			return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+		}
+
+		public virtual unsafe bool SetLineStyle(string pStyleId)
+		{
+			object[] __Args = new object[] { pStyleId };
+			object __RetVal = CallNative(Reference, "SetLineStyle", SetLineStyle2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe string GetLineStyle()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetLineStyle", GetLineStyle3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+			return (string)__RetVal;
+		}
+
+		public virtual unsafe void SetBackgroundExtent(ref CQuantity Extent)
+		{
+			object[] __Args = new object[] { Extent };
+			CallNative(Reference, "SetBackgroundExtent", SetBackgroundExtent4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			Extent = (CQuantity)__Args[0];
+		}
+
+		public virtual unsafe CQuantity GetBackgroundExtent()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetBackgroundExtent", GetBackgroundExtent5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+			return (CQuantity)__RetVal;
+		}
+
+		public virtual unsafe bool SetBackgroundStyle(string pStyleResourceId)
+		{
+			object[] __Args = new object[] { pStyleResourceId };
+			object __RetVal = CallNative(Reference, "SetBackgroundStyle", SetBackgroundStyle6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe string GetBackgroundStyle()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetBackgroundStyle", GetBackgroundStyle7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+			return (string)__RetVal;
+		}
+
+		public virtual unsafe void SetLineAlignment(HotSpotLineAlignment eAlignment)
+		{
+			object[] __Args = new object[] { eAlignment };
+			CallNative(Reference, "SetLineAlignment", SetLineAlignment8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe HotSpotLineAlignment GetLineAlignment()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetLineAlignment", GetLineAlignment9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(HotSpotLineAlignment), "CalteVik::IHotSpotLine::HotSpotLineAlignment", __Args);
+			return (HotSpotLineAlignment)__RetVal;
+		}
+
+		public virtual unsafe void SetHitId(int iHitId)
+		{
+			object[] __Args = new object[] { iHitId };
+			CallNative(Reference, "SetHitId", SetHitId10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe int GetHitId()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetHitId", GetHitId11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+			return (int)__RetVal;
 		}
 	}
 

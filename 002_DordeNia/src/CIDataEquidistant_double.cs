@@ -88,5 +88,57 @@ namespace DordeNia
 			return Signature;
 		}
 		#endregion
+
+		public virtual unsafe void SetStart(double Arg1)
+		{
+			object[] __Args = new object[] { Arg1 };
+			CallNative(Reference, "SetStart", SetStart0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void SetDelta(double Arg1)
+		{
+			object[] __Args = new object[] { Arg1 };
+			CallNative(Reference, "SetDelta", SetDelta1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe double GetStart()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetStart", GetStart2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+			return (double)__RetVal;
+		}
+
+		public virtual unsafe double GetDelta()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetDelta", GetDelta3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+			return (double)__RetVal;
+		}
+
+		public virtual unsafe void SetAxisType(AxisType Arg1)
+		{
+			object[] __Args = new object[] { Arg1 };
+			CallNative(Reference, "SetAxisType", SetAxisType4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe AxisType GetAxisType()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetAxisType", GetAxisType5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(AxisType), "CalteVik::ICoreTypes::AxisType", __Args);
+			return (AxisType)__RetVal;
+		}
+
+		public virtual unsafe void SetScaleType(ScaleType Arg1)
+		{
+			object[] __Args = new object[] { Arg1 };
+			CallNative(Reference, "SetScaleType", SetScaleType6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe ScaleType GetScaleType()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetScaleType", GetScaleType7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(ScaleType), "CalteVik::ICoreTypes::ScaleType", __Args);
+			return (ScaleType)__RetVal;
+		}
 	}
 }

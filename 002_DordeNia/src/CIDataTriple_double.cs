@@ -148,5 +148,68 @@ namespace DordeNia
     {
       return new List<string>();
     }
+
+    public virtual unsafe void SetTriple(double Arg1, double Arg2, double Arg3)
+    {
+      object[] __Args = new object[] { Arg1, Arg2, Arg3 };
+      CallNative(Reference, "SetTriple", SetTriple0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void SetX(double Arg1)
+    {
+      object[] __Args = new object[] { Arg1 };
+      CallNative(Reference, "SetX", SetX1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void SetY(double Arg1)
+    {
+      object[] __Args = new object[] { Arg1 };
+      CallNative(Reference, "SetY", SetY2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void SetZ(double Arg1)
+    {
+      object[] __Args = new object[] { Arg1 };
+      CallNative(Reference, "SetZ", SetZ3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void SetAxisType(int Arg1, AxisType Arg2)
+    {
+      object[] __Args = new object[] { Arg1, Arg2 };
+      CallNative(Reference, "SetAxisType", SetAxisType4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe AxisType GetAxisType(int Arg1)
+    {
+      object[] __Args = new object[] { Arg1 };
+      object __RetVal = CallNative(Reference, "GetAxisType", GetAxisType5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(AxisType), "CalteVik::ICoreTypes::AxisType", __Args);
+      return (AxisType)__RetVal;
+    }
+
+    public virtual unsafe void SetScaleType(int Arg1, ScaleType Arg2)
+    {
+      object[] __Args = new object[] { Arg1, Arg2 };
+      CallNative(Reference, "SetScaleType", SetScaleType6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe ScaleType GetScaleType(int Arg1)
+    {
+      object[] __Args = new object[] { Arg1 };
+      object __RetVal = CallNative(Reference, "GetScaleType", GetScaleType7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(ScaleType), "CalteVik::ICoreTypes::ScaleType", __Args);
+      return (ScaleType)__RetVal;
+    }
+
+    public virtual unsafe void SetNotANumberValue(double Arg1)
+    {
+      object[] __Args = new object[] { Arg1 };
+      CallNative(Reference, "SetNotANumberValue", SetNotANumberValue8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe double GetNotANumberValue()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetNotANumberValue", GetNotANumberValue9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+      return (double)__RetVal;
+    }
   }
 }

@@ -624,6 +624,346 @@ namespace DordeNia
             return types;
         }
         #endregion
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+            return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+        }
+
+        public virtual unsafe void SetLayerDescription(string pId)
+        {
+            object[] __Args = new object[] { pId };
+            CallNative(Reference, "SetLayerDescription", SetLayerDescription2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe string GetLayerDescription()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetLayerDescription", GetLayerDescription3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe bool SetCoordinateSystem(string pId)
+        {
+            object[] __Args = new object[] { pId };
+            object __RetVal = CallNative(Reference, "SetCoordinateSystem", SetCoordinateSystem4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe string GetCoordinateSystem()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetCoordinateSystem", GetCoordinateSystem5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe void GetPeriodLimits(int iScaleIndex, double dPeriodNr, ref double dMinValue, ref double dMaxValue)
+        {
+            object[] __Args = new object[] { iScaleIndex, dPeriodNr, dMinValue, dMaxValue };
+            CallNative(Reference, "GetPeriodLimits", GetPeriodLimits6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            dMinValue = (double)__Args[2]; dMaxValue = (double)__Args[3];
+        }
+
+        public virtual unsafe void MapValueToPeriodNr(int iScaleIndex, double dPeriodNr, double dValue, ref double dMappedValue)
+        {
+            object[] __Args = new object[] { iScaleIndex, dPeriodNr, dValue, dMappedValue };
+            CallNative(Reference, "MapValueToPeriodNr", MapValueToPeriodNr7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            dMappedValue = (double)__Args[3];
+        }
+
+        public virtual unsafe void SetEnableHitTest(bool bSet)
+        {
+            object[] __Args = new object[] { bSet };
+            CallNative(Reference, "SetEnableHitTest", SetEnableHitTest8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetEnableHitTest()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetEnableHitTest", GetEnableHitTest9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetDragAction(DragAction eDragAction)
+        {
+            object[] __Args = new object[] { eDragAction };
+            CallNative(Reference, "SetDragAction", SetDragAction10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe DragAction GetDragAction()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetDragAction", GetDragAction11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(DragAction), "CalteVik::IDisplayObject::DragAction", __Args);
+            return (DragAction)__RetVal;
+        }
+
+        public virtual unsafe void SetDragLeaveAction(DragLeaveAction eDragLeaveAction)
+        {
+            object[] __Args = new object[] { eDragLeaveAction };
+            CallNative(Reference, "SetDragLeaveAction", SetDragLeaveAction12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe DragLeaveAction GetDragLeaveAction()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetDragLeaveAction", GetDragLeaveAction13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(DragLeaveAction), "CalteVik::IDisplayObject::DragLeaveAction", __Args);
+            return (DragLeaveAction)__RetVal;
+        }
+
+        public virtual unsafe void SetDropAction(DropAction eDropAction)
+        {
+            object[] __Args = new object[] { eDropAction };
+            CallNative(Reference, "SetDropAction", SetDropAction14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe DropAction GetDropAction()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetDropAction", GetDropAction15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(DropAction), "CalteVik::IDisplayObject::DropAction", __Args);
+            return (DropAction)__RetVal;
+        }
+
+        public virtual unsafe void SetLegendTitle(ref string title)
+        {
+            object[] __Args = new object[] { title };
+            CallNative(Reference, "SetLegendTitle", SetLegendTitle16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            title = (string)__Args[0];
+        }
+
+        public virtual unsafe string GetLegendTitle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetLegendTitle", GetLegendTitle17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe string GetFormattedLegendTitle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetFormattedLegendTitle", GetFormattedLegendTitle18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe void SetLegendGroup(int iLegendGroup)
+        {
+            object[] __Args = new object[] { iLegendGroup };
+            CallNative(Reference, "SetLegendGroup", SetLegendGroup19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe int GetLegendGroup()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetLegendGroup", GetLegendGroup20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+            return (int)__RetVal;
+        }
+
+        public virtual unsafe void SetLegendOrderValue(int iLegendOrderValue)
+        {
+            object[] __Args = new object[] { iLegendOrderValue };
+            CallNative(Reference, "SetLegendOrderValue", SetLegendOrderValue21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe int GetLegendOrderValue()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetLegendOrderValue", GetLegendOrderValue22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+            return (int)__RetVal;
+        }
+
+        public virtual unsafe void SetExcludeFromAutoscale(bool bSet)
+        {
+            object[] __Args = new object[] { bSet };
+            CallNative(Reference, "SetExcludeFromAutoscale", SetExcludeFromAutoscale23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetExcludeFromAutoscale()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetExcludeFromAutoscale", GetExcludeFromAutoscale24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetAutoscaleDirection(AutoscaleDirection eAutoscaleDirection)
+        {
+            object[] __Args = new object[] { eAutoscaleDirection };
+            CallNative(Reference, "SetAutoscaleDirection", SetAutoscaleDirection25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe AutoscaleDirection GetAutoscaleDirection()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetAutoscaleDirection", GetAutoscaleDirection26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(AutoscaleDirection), "CalteVik::IDisplayObject::AutoscaleDirection", __Args);
+            return (AutoscaleDirection)__RetVal;
+        }
+
+        public virtual unsafe void SetAutoscaleXRangeConstraint(AutoscaleXRangeConstraint eAutoscaleXRangeConstraint)
+        {
+            object[] __Args = new object[] { eAutoscaleXRangeConstraint };
+            CallNative(Reference, "SetAutoscaleXRangeConstraint", SetAutoscaleXRangeConstraint27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe AutoscaleXRangeConstraint GetAutoscaleXRangeConstraint()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetAutoscaleXRangeConstraint", GetAutoscaleXRangeConstraint28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(AutoscaleXRangeConstraint), "CalteVik::IDisplayObject::AutoscaleXRangeConstraint", __Args);
+            return (AutoscaleXRangeConstraint)__RetVal;
+        }
+
+        public virtual unsafe void SetAutoscaleIgnoreHiddenPoints(bool bAutoscaleIgnoreHiddenPoints)
+        {
+            object[] __Args = new object[] { bAutoscaleIgnoreHiddenPoints };
+            CallNative(Reference, "SetAutoscaleIgnoreHiddenPoints", SetAutoscaleIgnoreHiddenPoints29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetAutoscaleIgnoreHiddenPoints()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetAutoscaleIgnoreHiddenPoints", GetAutoscaleIgnoreHiddenPoints30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetSelectStyleIndex(uint uStyleIndex, int nItemIndex)
+        {
+            object[] __Args = new object[] { uStyleIndex, nItemIndex };
+            CallNative(Reference, "SetSelectStyleIndex", SetSelectStyleIndex31_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe uint GetSelectStyleIndex(int nItemIndex)
+        {
+            object[] __Args = new object[] { nItemIndex };
+            object __RetVal = CallNative(Reference, "GetSelectStyleIndex", GetSelectStyleIndex32_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+            return (uint)__RetVal;
+        }
+
+        public virtual unsafe int GetCurrentSelectedIndex()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetCurrentSelectedIndex", GetCurrentSelectedIndex33_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+            return (int)__RetVal;
+        }
+
+        public virtual unsafe void SetOverridePosition(double dX, double dY, int nItemIndex)
+        {
+            object[] __Args = new object[] { dX, dY, nItemIndex };
+            CallNative(Reference, "SetOverridePosition", SetOverridePosition34_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void SetOverridePosition3D(double dX, double dY, double dZ, int nItemIndex)
+        {
+            object[] __Args = new object[] { dX, dY, dZ, nItemIndex };
+            CallNative(Reference, "SetOverridePosition3D", SetOverridePosition3D35_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void SetNormalPosition(int nItemIndex, bool bKeepPeriod)
+        {
+            object[] __Args = new object[] { nItemIndex, bKeepPeriod };
+            CallNative(Reference, "SetNormalPosition", SetNormalPosition36_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe CPoint_float GetHotSpotPosition(int iItemIndex)
+        {
+            object[] __Args = new object[] { iItemIndex };
+            object __RetVal = CallNative(Reference, "GetHotSpotPosition", GetHotSpotPosition37_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CPoint_float), "CalteVik::CPoint<float>", __Args);
+            return (CPoint_float)__RetVal;
+        }
+
+        public virtual unsafe void GetPhysicalHotSpotPosition(int iItemIndex, ref double dX, ref double dY, ref double dCurrentXPeriod, ref double dCurrentYPeriod)
+        {
+            object[] __Args = new object[] { iItemIndex, dX, dY, dCurrentXPeriod, dCurrentYPeriod };
+            CallNative(Reference, "GetPhysicalHotSpotPosition", GetPhysicalHotSpotPosition38_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            dX = (double)__Args[1]; dY = (double)__Args[2]; dCurrentXPeriod = (double)__Args[3]; dCurrentYPeriod = (double)__Args[4];
+        }
+
+        public virtual unsafe void GetPhysicalHotSpotPosition3D(int iItemIndex, ref double dX, ref double dY, ref double dZ)
+        {
+            object[] __Args = new object[] { iItemIndex, dX, dY, dZ };
+            CallNative(Reference, "GetPhysicalHotSpotPosition3D", GetPhysicalHotSpotPosition3D39_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            dX = (double)__Args[1]; dY = (double)__Args[2]; dZ = (double)__Args[3];
+        }
+
+        public virtual unsafe CoordinateType GetHotSpotCoordinateType()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetHotSpotCoordinateType", GetHotSpotCoordinateType40_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CoordinateType), "CalteVik::ICoreTypes::CoordinateType", __Args);
+            return (CoordinateType)__RetVal;
+        }
+
+        public virtual unsafe bool CanMovePixelHotSpot()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "CanMovePixelHotSpot", CanMovePixelHotSpot41_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetHotSpotPosition(int iItemIndex, ref CPoint_float fPos)
+        {
+            object[] __Args = new object[] { iItemIndex, fPos };
+            object __RetVal = CallNative(Reference, "SetHotSpotPosition", SetHotSpotPosition42_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            fPos = (CPoint_float)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetNearestValues(double dXInput, ref double dYInterpolated, ref double dXNearest, ref double dYForNearestX, GetNearestYYMode eGetNearestYYMode, double dXLimitMin, double dXLimitMax, double dYInput, GetNearestMouseMode eGetNearestMouseMode)
+        {
+            object[] __Args = new object[] { dXInput, dYInterpolated, dXNearest, dYForNearestX, eGetNearestYYMode, dXLimitMin, dXLimitMax, dYInput, eGetNearestMouseMode };
+            object __RetVal = CallNative(Reference, "GetNearestValues", GetNearestValues43_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            dYInterpolated = (double)__Args[1]; dXNearest = (double)__Args[2]; dYForNearestX = (double)__Args[3];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetNextValue(ref int iMeasDataIndex, int iIncr, ref double dX, ref double dY, GetNearestYYMode eGetNearestYYMode, double dXLimitMin, double dXLimitMax, GetNearestMouseMode eGetNearestMouseMode)
+        {
+            object[] __Args = new object[] { iMeasDataIndex, iIncr, dX, dY, eGetNearestYYMode, dXLimitMin, dXLimitMax, eGetNearestMouseMode };
+            object __RetVal = CallNative(Reference, "GetNextValue", GetNextValue44_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            iMeasDataIndex = (int)__Args[0]; dX = (double)__Args[2]; dY = (double)__Args[3];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe int GetValueIndexCount()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetValueIndexCount", GetValueIndexCount45_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+            return (int)__RetVal;
+        }
+
+        public virtual unsafe bool GetNearestValues3D(ref double dX, ref double dY, ref double dZ, bool bFollowXPoints, bool bFollowYPoints, bool bFollowZValues, double dXLimitMin, double dXLimitMax, double dYLimitMin, double dYLimitMax, GetNearestYYMode eGetNearestZZMode)
+        {
+            object[] __Args = new object[] { dX, dY, dZ, bFollowXPoints, bFollowYPoints, bFollowZValues, dXLimitMin, dXLimitMax, dYLimitMin, dYLimitMax, eGetNearestZZMode };
+            object __RetVal = CallNative(Reference, "GetNearestValues3D", GetNearestValues3D46_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            dX = (double)__Args[0]; dY = (double)__Args[1]; dZ = (double)__Args[2];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetNearestValues3DByPixel(ref CPoint_float pos, ref double dX, ref double dY, ref double dZ, bool bFollowXPoints, bool bFollowYPoints)
+        {
+            object[] __Args = new object[] { pos, dX, dY, dZ, bFollowXPoints, bFollowYPoints };
+            object __RetVal = CallNative(Reference, "GetNearestValues3DByPixel", GetNearestValues3DByPixel47_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            pos = (CPoint_float)__Args[0]; dX = (double)__Args[1]; dY = (double)__Args[2]; dZ = (double)__Args[3];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe double GetInterpolatedValue(double dX, GetNearestYYMode eGetNearestYYMode)
+        {
+            object[] __Args = new object[] { dX, eGetNearestYYMode };
+            object __RetVal = CallNative(Reference, "GetInterpolatedValue", GetInterpolatedValue48_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+            return (double)__RetVal;
+        }
+
+        public virtual unsafe double GetXFromYValue(double dY, double dXMin, double dXMax, GetNearestYYMode eGetNearestYYMode)
+        {
+            object[] __Args = new object[] { dY, dXMin, dXMax, eGetNearestYYMode };
+            object __RetVal = CallNative(Reference, "GetXFromYValue", GetXFromYValue49_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+            return (double)__RetVal;
+        }
     }	//end of CIDisplayObject class
     #region EndOfFileMarker
     // CIDisplayObject

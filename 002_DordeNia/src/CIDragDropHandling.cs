@@ -1,6 +1,5 @@
 using System;
 using CalteVik;
-using CalteVikWfc;
 namespace DordeNia
 {
 using System.Collections.Generic;
@@ -170,5 +169,61 @@ public class CIDragDropHandling : CWrapperHelper, IDragDropHandling
         return returnList;
     }
 
+    public virtual unsafe bool aboutToBeDragged(ref CPoint_float fPosition, ref List<String> DragData, ref CPoint_float fHotSpotPosition, ref uint uImageWidth, ref uint uImageHeight, ref List<sbyte> DragImage)
+    {
+        object[] __Args = new object[] { fPosition, DragData, fHotSpotPosition, uImageWidth, uImageHeight, DragImage };
+        object __RetVal = CallNative(Reference, "aboutToBeDragged", aboutToBeDragged0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        fPosition = (CPoint_float)__Args[0]; DragData = (List<String>)__Args[1]; fHotSpotPosition = (CPoint_float)__Args[2]; uImageWidth = (uint)__Args[3]; uImageHeight = (uint)__Args[4]; DragImage = (List<sbyte>)__Args[5];
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe void dragStarted(ref CPoint_float fPosition)
+    {
+        object[] __Args = new object[] { fPosition };
+        CallNative(Reference, "dragStarted", dragStarted1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        fPosition = (CPoint_float)__Args[0];
+    }
+
+    public virtual unsafe bool dragEnter(ref CPoint_float fPosition, ref List<String> DragData, ref ModifierKey eModifierKey, ref bool bSuppressPixmap)
+    {
+        object[] __Args = new object[] { fPosition, DragData, eModifierKey, bSuppressPixmap };
+        object __RetVal = CallNative(Reference, "dragEnter", dragEnter2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        fPosition = (CPoint_float)__Args[0]; DragData = (List<String>)__Args[1]; eModifierKey = (ModifierKey)__Args[2]; bSuppressPixmap = (bool)__Args[3];
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool dragMove(ref CPoint_float fPosition, ref ModifierKey eModifierKey, ref bool bSuppressPixmap)
+    {
+        object[] __Args = new object[] { fPosition, eModifierKey, bSuppressPixmap };
+        object __RetVal = CallNative(Reference, "dragMove", dragMove3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        fPosition = (CPoint_float)__Args[0]; eModifierKey = (ModifierKey)__Args[1]; bSuppressPixmap = (bool)__Args[2];
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe void dragLeave()
+    {
+        object[] __Args = new object[] { };
+        CallNative(Reference, "dragLeave", dragLeave4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void dragFinished()
+    {
+        object[] __Args = new object[] { };
+        CallNative(Reference, "dragFinished", dragFinished5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void dragCancelled()
+    {
+        object[] __Args = new object[] { };
+        CallNative(Reference, "dragCancelled", dragCancelled6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool dropEvent(ref CPoint_float fPosition, ref CPoint_float fMousePos, ref List<String> DragData, ref ModifierKey eModifierKey)
+    {
+        object[] __Args = new object[] { fPosition, fMousePos, DragData, eModifierKey };
+        object __RetVal = CallNative(Reference, "dropEvent", dropEvent7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        fPosition = (CPoint_float)__Args[0]; fMousePos = (CPoint_float)__Args[1]; DragData = (List<String>)__Args[2]; eModifierKey = (ModifierKey)__Args[3];
+        return (bool)__RetVal;
+    }
 } // class CIDragDropHandling
 } // namespace DordeNia

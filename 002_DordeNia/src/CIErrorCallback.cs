@@ -98,5 +98,16 @@ namespace DordeNia
 
 #endregion
 
+        public virtual unsafe void ThrowError(String pCondition, String pFile, String pTimestamp, int iLine, String pInfo)
+        {
+            object[] __Args = new object[] { pCondition, pFile, pTimestamp, iLine, pInfo };
+            CallNative(Reference, "ThrowError", ThrowError0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void RepairError(String pCondition, String pFile, String pTimestamp, int iLine, String pInfo)
+        {
+            object[] __Args = new object[] { pCondition, pFile, pTimestamp, iLine, pInfo };
+            CallNative(Reference, "RepairError", RepairError1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
     }
 }

@@ -436,5 +436,295 @@ namespace DordeNia {
         private List<string> GetSPTitleRectangle40_Signature() {
             return new List<string> {};
         }
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe bool SetCellPos(uint uCellRowPos, uint uCellColPos)
+        {
+            object[] __Args = new object[] { uCellRowPos, uCellColPos };
+            object __RetVal = CallNative(Reference, "SetCellPos", SetCellPos1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void GetCellPos(ref uint uCellRowPos, ref uint uCellColPos)
+        {
+            object[] __Args = new object[] { uCellRowPos, uCellColPos };
+            CallNative(Reference, "GetCellPos", GetCellPos2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            uCellRowPos = (uint)__Args[0]; uCellColPos = (uint)__Args[1];
+        }
+
+        public virtual unsafe void SetVisible(bool bVisible)
+        {
+            object[] __Args = new object[] { bVisible };
+            CallNative(Reference, "SetVisible", SetVisible3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetVisible()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetVisible", GetVisible4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetIndents(ref CQuantity left, ref CQuantity top, ref CQuantity right, ref CQuantity bottom)
+        {
+            object[] __Args = new object[] { left, top, right, bottom };
+            object __RetVal = CallNative(Reference, "SetIndents", SetIndents5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            left = (CQuantity)__Args[0]; top = (CQuantity)__Args[1]; right = (CQuantity)__Args[2]; bottom = (CQuantity)__Args[3];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void GetIndents(ref CQuantity left, ref CQuantity top, ref CQuantity right, ref CQuantity bottom)
+        {
+            object[] __Args = new object[] { left, top, right, bottom };
+            CallNative(Reference, "GetIndents", GetIndents6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            left = (CQuantity)__Args[0]; top = (CQuantity)__Args[1]; right = (CQuantity)__Args[2]; bottom = (CQuantity)__Args[3];
+        }
+
+        public virtual unsafe bool SetCameraDirection(double dPolarTheta, double dAzimuthPhi)
+        {
+            object[] __Args = new object[] { dPolarTheta, dAzimuthPhi };
+            object __RetVal = CallNative(Reference, "SetCameraDirection", SetCameraDirection7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetCameraDirection(ref double dPolarTheta, ref double dAzimuthPhi)
+        {
+            object[] __Args = new object[] { dPolarTheta, dAzimuthPhi };
+            object __RetVal = CallNative(Reference, "GetCameraDirection", GetCameraDirection8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            dPolarTheta = (double)__Args[0]; dAzimuthPhi = (double)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetScaleRangeManually(FacScaleOrientation3D eScaleOrientation3D, double dScaleMin, double dScaleMax)
+        {
+            object[] __Args = new object[] { eScaleOrientation3D, dScaleMin, dScaleMax };
+            object __RetVal = CallNative(Reference, "SetScaleRangeManually", SetScaleRangeManually10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetScaleRangeManually(FacScaleOrientation3D eScaleOrientation3D, double dScaleMin, double dScaleMax, FacScaleType eFacScaleType)
+        {
+            object[] __Args = new object[] { eScaleOrientation3D, dScaleMin, dScaleMax, eFacScaleType };
+            object __RetVal = CallNative(Reference, "SetScaleRangeManually", SetScaleRangeManually9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetScaleRangeAutomatically(FacScaleOrientation3D eScaleOrientation3D)
+        {
+            object[] __Args = new object[] { eScaleOrientation3D };
+            object __RetVal = CallNative(Reference, "SetScaleRangeAutomatically", SetScaleRangeAutomatically12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetScaleRangeAutomatically(FacScaleOrientation3D eScaleOrientation3D, FacScaleType eFacScaleType)
+        {
+            object[] __Args = new object[] { eScaleOrientation3D, eFacScaleType };
+            object __RetVal = CallNative(Reference, "SetScaleRangeAutomatically", SetScaleRangeAutomatically11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool IsScaleRangeSetAutomatically(FacScaleOrientation3D eScaleOrientation3D)
+        {
+            object[] __Args = new object[] { eScaleOrientation3D };
+            object __RetVal = CallNative(Reference, "IsScaleRangeSetAutomatically", IsScaleRangeSetAutomatically13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void GetScaleRange(FacScaleOrientation3D eScaleOrientation3D, ref double dScaleMin, ref double dScaleMax, ref FacScaleType eFacScaleType, ref bool bIsSetAutomatically)
+        {
+            object[] __Args = new object[] { eScaleOrientation3D, dScaleMin, dScaleMax, eFacScaleType, bIsSetAutomatically };
+            CallNative(Reference, "GetScaleRange", GetScaleRange14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            dScaleMin = (double)__Args[1]; dScaleMax = (double)__Args[2]; eFacScaleType = (FacScaleType)__Args[3]; bIsSetAutomatically = (bool)__Args[4];
+        }
+
+        public virtual unsafe bool SetAutoscaleRegion(double dRMaxShare, double dRMaxShareMin, double dRMaxShareMax, double dTimeoutMS)
+        {
+            object[] __Args = new object[] { dRMaxShare, dRMaxShareMin, dRMaxShareMax, dTimeoutMS };
+            object __RetVal = CallNative(Reference, "SetAutoscaleRegion", SetAutoscaleRegion15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetAutoscaleRegion(ref double dRMaxShare, ref double dRMaxShareMin, ref double dRMaxShareMax, ref double dTimeoutMS)
+        {
+            object[] __Args = new object[] { dRMaxShare, dRMaxShareMin, dRMaxShareMax, dTimeoutMS };
+            object __RetVal = CallNative(Reference, "GetAutoscaleRegion", GetAutoscaleRegion16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            dRMaxShare = (double)__Args[0]; dRMaxShareMin = (double)__Args[1]; dRMaxShareMax = (double)__Args[2]; dTimeoutMS = (double)__Args[3];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetAutoscaleRegionRMin(double dRMinShare, double dRMinShareMin, double dRMinShareMax, double dTimeoutMS)
+        {
+            object[] __Args = new object[] { dRMinShare, dRMinShareMin, dRMinShareMax, dTimeoutMS };
+            object __RetVal = CallNative(Reference, "SetAutoscaleRegionRMin", SetAutoscaleRegionRMin17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetAutoscaleRegionRMin(ref double dRMinShare, ref double dRMinShareMin, ref double dRMinShareMax, ref double dTimeoutMS)
+        {
+            object[] __Args = new object[] { dRMinShare, dRMinShareMin, dRMinShareMax, dTimeoutMS };
+            object __RetVal = CallNative(Reference, "GetAutoscaleRegionRMin", GetAutoscaleRegionRMin18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            dRMinShare = (double)__Args[0]; dRMinShareMin = (double)__Args[1]; dRMinShareMax = (double)__Args[2]; dTimeoutMS = (double)__Args[3];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetAutoscaleMinRange(double dScaleMin, double dScaleMax)
+        {
+            object[] __Args = new object[] { dScaleMin, dScaleMax };
+            object __RetVal = CallNative(Reference, "SetAutoscaleMinRange", SetAutoscaleMinRange19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetAutoscaleMinRange(ref double dScaleMin, ref double dScaleMax)
+        {
+            object[] __Args = new object[] { dScaleMin, dScaleMax };
+            object __RetVal = CallNative(Reference, "GetAutoscaleMinRange", GetAutoscaleMinRange20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            dScaleMin = (double)__Args[0]; dScaleMax = (double)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void TriggerAutoscale()
+        {
+            object[] __Args = new object[] { };
+            CallNative(Reference, "TriggerAutoscale", TriggerAutoscale21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void SetGridDivisionMode(FacGridDivisionMode eGridDivisionMode)
+        {
+            object[] __Args = new object[] { eGridDivisionMode };
+            CallNative(Reference, "SetGridDivisionMode", SetGridDivisionMode22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void GetGridDivisionMode(ref FacGridDivisionMode eGridDivisionMode)
+        {
+            object[] __Args = new object[] { eGridDivisionMode };
+            CallNative(Reference, "GetGridDivisionMode", GetGridDivisionMode23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            eGridDivisionMode = (FacGridDivisionMode)__Args[0];
+        }
+
+        public virtual unsafe void SetChartTitle(ref string wsChartTitle)
+        {
+            object[] __Args = new object[] { wsChartTitle };
+            CallNative(Reference, "SetChartTitle", SetChartTitle24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            wsChartTitle = (string)__Args[0];
+        }
+
+        public virtual unsafe String GetChartTitle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetChartTitle", GetChartTitle25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(String), "char*", __Args);
+            return (String)__RetVal;
+        }
+
+        public virtual unsafe bool SetAxisTitle(ref String wsXAxisTitle, ref String wsYAxisTitle, ref String wsZAxisTitle)
+        {
+            object[] __Args = new object[] { wsXAxisTitle, wsYAxisTitle, wsZAxisTitle };
+            object __RetVal = CallNative(Reference, "SetAxisTitle", SetAxisTitle26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            wsXAxisTitle = (String)__Args[0]; wsYAxisTitle = (String)__Args[1]; wsZAxisTitle = (String)__Args[2];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void GetAxisTitle(ref String wsXAxisTitle, ref String wsYAxisTitle, ref String wsZAxisTitle)
+        {
+            object[] __Args = new object[] { wsXAxisTitle, wsYAxisTitle, wsZAxisTitle };
+            CallNative(Reference, "GetAxisTitle", GetAxisTitle27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            wsXAxisTitle = (String)__Args[0]; wsYAxisTitle = (String)__Args[1]; wsZAxisTitle = (String)__Args[2];
+        }
+
+        public virtual unsafe bool SetLabelUnitString(ref String wsUnitString)
+        {
+            object[] __Args = new object[] { wsUnitString };
+            object __RetVal = CallNative(Reference, "SetLabelUnitString", SetLabelUnitString28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            wsUnitString = (String)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void GetLabelUnitString(ref String wsUnitString)
+        {
+            object[] __Args = new object[] { wsUnitString };
+            CallNative(Reference, "GetLabelUnitString", GetLabelUnitString29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            wsUnitString = (String)__Args[0];
+        }
+
+        public virtual unsafe void SetLabelPrefixNotation(FacPrefixNotation ePrefixNotation)
+        {
+            object[] __Args = new object[] { ePrefixNotation };
+            CallNative(Reference, "SetLabelPrefixNotation", SetLabelPrefixNotation30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void GetLabelPrefixNotation(ref FacPrefixNotation ePrefixNotation)
+        {
+            object[] __Args = new object[] { ePrefixNotation };
+            CallNative(Reference, "GetLabelPrefixNotation", GetLabelPrefixNotation31_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            ePrefixNotation = (FacPrefixNotation)__Args[0];
+        }
+
+        public virtual unsafe CSmartPtr_CLayoutCell_ILayoutCell GetSPDiagramLayoutCell()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSPDiagramLayoutCell", GetSPDiagramLayoutCell32_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLayoutCell_ILayoutCell), "CalteVik::CSmartPtr<CalteVik::CLayoutCell,CalteVik::ILayoutCell>", __Args);
+            return (CSmartPtr_CLayoutCell_ILayoutCell)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CRectangle_IRectangle GetSPDiagramBackground()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSPDiagramBackground", GetSPDiagramBackground33_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CRectangle_IRectangle), "CalteVik::CSmartPtr<CalteVik::CRectangle,CalteVik::IRectangle>", __Args);
+            return (CSmartPtr_CRectangle_IRectangle)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_C3DDiagramArea_I3DDiagramArea GetSP3DDiagramArea()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSP3DDiagramArea", GetSP3DDiagramArea34_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_C3DDiagramArea_I3DDiagramArea), "CalteVik::CSmartPtr<CalteVik::C3DDiagramArea,CalteVik::I3DDiagramArea>", __Args);
+            return (CSmartPtr_C3DDiagramArea_I3DDiagramArea)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_C3DCoordinateSystemSpherical_I3DCoordinateSystemSpherical GetSP3DCoordinateSystem()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSP3DCoordinateSystem", GetSP3DCoordinateSystem35_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_C3DCoordinateSystemSpherical_I3DCoordinateSystemSpherical), "CalteVik::CSmartPtr<CalteVik::C3DCoordinateSystemSpherical,CalteVik::I3DCoordinateSystemSpherical>", __Args);
+            return (CSmartPtr_C3DCoordinateSystemSpherical_I3DCoordinateSystemSpherical)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CScale_IScale GetSPScale(FacScaleOrientation3D eScaleOrientation3D)
+        {
+            object[] __Args = new object[] { eScaleOrientation3D };
+            object __RetVal = CallNative(Reference, "GetSPScale", GetSPScale36_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CScale_IScale), "CalteVik::CSmartPtr<CalteVik::CScale,CalteVik::IScale>", __Args);
+            return (CSmartPtr_CScale_IScale)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_C3DGridCartesian_I3DGridCartesian GetSP3DGrid(FacScaleOrientation3D eScaleOrientation3D)
+        {
+            object[] __Args = new object[] { eScaleOrientation3D };
+            object __RetVal = CallNative(Reference, "GetSP3DGrid", GetSP3DGrid37_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_C3DGridCartesian_I3DGridCartesian), "CalteVik::CSmartPtr<CalteVik::C3DGridCartesian,CalteVik::I3DGridCartesian>", __Args);
+            return (CSmartPtr_C3DGridCartesian_I3DGridCartesian)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CAxisLabel_IAxisLabel GetSPAxisLabel(FacScaleOrientation3D eScaleOrientation3D)
+        {
+            object[] __Args = new object[] { eScaleOrientation3D };
+            object __RetVal = CallNative(Reference, "GetSPAxisLabel", GetSPAxisLabel38_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CAxisLabel_IAxisLabel), "CalteVik::CSmartPtr<CalteVik::CAxisLabel,CalteVik::IAxisLabel>", __Args);
+            return (CSmartPtr_CAxisLabel_IAxisLabel)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CLabelFormatter_ILabelFormatter GetSPLabelFormatter(FacScaleOrientation3D eScaleOrientation3D)
+        {
+            object[] __Args = new object[] { eScaleOrientation3D };
+            object __RetVal = CallNative(Reference, "GetSPLabelFormatter", GetSPLabelFormatter39_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLabelFormatter_ILabelFormatter), "CalteVik::CSmartPtr<CalteVik::CLabelFormatter,CalteVik::ILabelFormatter>", __Args);
+            return (CSmartPtr_CLabelFormatter_ILabelFormatter)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CTextRectangle_ITextRectangle GetSPTitleRectangle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSPTitleRectangle", GetSPTitleRectangle40_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CTextRectangle_ITextRectangle), "CalteVik::CSmartPtr<CalteVik::CTextRectangle,CalteVik::ITextRectangle>", __Args);
+            return (CSmartPtr_CTextRectangle_ITextRectangle)__RetVal;
+        }
     }
 }

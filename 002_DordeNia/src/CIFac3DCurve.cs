@@ -423,5 +423,272 @@ namespace DordeNia {
         private List<string> GetSPSymbolFillStyleResource38_Signature() {
             return new List<string> {};
         }
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe IFacData Data()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "Data", Data1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIFacData), "CalteVik::IFacData*", __Args);
+            return (IFacData)__RetVal;
+        }
+
+        public virtual unsafe IFacTripleData TripleData()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "TripleData", TripleData2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIFacTripleData), "CalteVik::IFacTripleData*", __Args);
+            return (IFacTripleData)__RetVal;
+        }
+
+        public virtual unsafe bool SetChartId(string pId)
+        {
+            object[] __Args = new object[] { pId };
+            object __RetVal = CallNative(Reference, "SetChartId", SetChartId3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe string GetChartId()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetChartId", GetChartId4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe void SetVisible(bool bVisible)
+        {
+            object[] __Args = new object[] { bVisible };
+            CallNative(Reference, "SetVisible", SetVisible5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetVisible()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetVisible", GetVisible6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool IsVisible()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "IsVisible", IsVisible7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetLegendTitle(ref string wsLegendTitle)
+        {
+            object[] __Args = new object[] { wsLegendTitle };
+            CallNative(Reference, "SetLegendTitle", SetLegendTitle8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            wsLegendTitle = (string)__Args[0];
+        }
+
+        public virtual unsafe string GetLegendTitle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetLegendTitle", GetLegendTitle9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe bool SetStyleIndex(int iStyleIndex)
+        {
+            object[] __Args = new object[] { iStyleIndex };
+            object __RetVal = CallNative(Reference, "SetStyleIndex", SetStyleIndex10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe int GetStyleIndex()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetStyleIndex", GetStyleIndex11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+            return (int)__RetVal;
+        }
+
+        public virtual unsafe bool SetPhysicalValueRange(double dMin, double dMax)
+        {
+            object[] __Args = new object[] { dMin, dMax };
+            object __RetVal = CallNative(Reference, "SetPhysicalValueRange", SetPhysicalValueRange12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetPhysicalValueRange(ref double dMin, ref double dMax)
+        {
+            object[] __Args = new object[] { dMin, dMax };
+            object __RetVal = CallNative(Reference, "GetPhysicalValueRange", GetPhysicalValueRange13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            dMin = (double)__Args[0]; dMax = (double)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetCoordinateType(FacCoordinateType eCoordinateType)
+        {
+            object[] __Args = new object[] { eCoordinateType };
+            object __RetVal = CallNative(Reference, "SetCoordinateType", SetCoordinateType14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe FacCoordinateType GetCoordinateType()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetCoordinateType", GetCoordinateType15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FacCoordinateType), "CalteVik::IFacadeTypes::FacCoordinateType", __Args);
+            return (FacCoordinateType)__RetVal;
+        }
+
+        public virtual unsafe bool SetScaleTypes(FacScaleType eFacScaleType0, FacScaleType eFacScaleType1, FacScaleType eFacScaleType2)
+        {
+            object[] __Args = new object[] { eFacScaleType0, eFacScaleType1, eFacScaleType2 };
+            object __RetVal = CallNative(Reference, "SetScaleTypes", SetScaleTypes16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void GetScaleTypes(ref FacScaleType eFacScaleType0, ref FacScaleType eFacScaleType1, ref FacScaleType eFacScaleType2)
+        {
+            object[] __Args = new object[] { eFacScaleType0, eFacScaleType1, eFacScaleType2 };
+            CallNative(Reference, "GetScaleTypes", GetScaleTypes17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            eFacScaleType0 = (FacScaleType)__Args[0]; eFacScaleType1 = (FacScaleType)__Args[1]; eFacScaleType2 = (FacScaleType)__Args[2];
+        }
+
+        public virtual unsafe void SetLineColorMode(Fac3DCurveColorMode eFacLineColorMode)
+        {
+            object[] __Args = new object[] { eFacLineColorMode };
+            CallNative(Reference, "SetLineColorMode", SetLineColorMode18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe Fac3DCurveColorMode GetLineColorMode()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetLineColorMode", GetLineColorMode19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(Fac3DCurveColorMode), "CalteVik::IFacadeTypes::Fac3DCurveColorMode", __Args);
+            return (Fac3DCurveColorMode)__RetVal;
+        }
+
+        public virtual unsafe void SetSymbolColorMode(Fac3DCurveColorMode eFacBorderColorMode, Fac3DCurveColorMode eFacFillColorMode)
+        {
+            object[] __Args = new object[] { eFacBorderColorMode, eFacFillColorMode };
+            CallNative(Reference, "SetSymbolColorMode", SetSymbolColorMode20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void GetSymbolColorMode(ref Fac3DCurveColorMode eFacBorderColorMode, ref Fac3DCurveColorMode eFacFillColorMode)
+        {
+            object[] __Args = new object[] { eFacBorderColorMode, eFacFillColorMode };
+            CallNative(Reference, "GetSymbolColorMode", GetSymbolColorMode21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            eFacBorderColorMode = (Fac3DCurveColorMode)__Args[0]; eFacFillColorMode = (Fac3DCurveColorMode)__Args[1];
+        }
+
+        public virtual unsafe void SetCurveColorSource(Fac3DCurveColorSource eFacCurveColorSource)
+        {
+            object[] __Args = new object[] { eFacCurveColorSource };
+            CallNative(Reference, "SetCurveColorSource", SetCurveColorSource22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe Fac3DCurveColorSource GetCurveColorSource()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetCurveColorSource", GetCurveColorSource23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(Fac3DCurveColorSource), "CalteVik::IFacadeTypes::Fac3DCurveColorSource", __Args);
+            return (Fac3DCurveColorSource)__RetVal;
+        }
+
+        public virtual unsafe void SetSymbolColorAlpha(float fBorderAlpha, float fFillAlpha)
+        {
+            object[] __Args = new object[] { fBorderAlpha, fFillAlpha };
+            CallNative(Reference, "SetSymbolColorAlpha", SetSymbolColorAlpha24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void GetSymbolColorAlpha(ref float fBorderAlpha, ref float fFillAlpha)
+        {
+            object[] __Args = new object[] { fBorderAlpha, fFillAlpha };
+            CallNative(Reference, "GetSymbolColorAlpha", GetSymbolColorAlpha25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            fBorderAlpha = (float)__Args[0]; fFillAlpha = (float)__Args[1];
+        }
+
+        public virtual unsafe bool SetSymbolType(FacSymbolType eSymbolType)
+        {
+            object[] __Args = new object[] { eSymbolType };
+            object __RetVal = CallNative(Reference, "SetSymbolType", SetSymbolType26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe FacSymbolType GetSymbolType()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSymbolType", GetSymbolType27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FacSymbolType), "CalteVik::IFacadeTypes::FacSymbolType", __Args);
+            return (FacSymbolType)__RetVal;
+        }
+
+        public virtual unsafe void SetSymbolSize(ref CQuantity SymbolSize)
+        {
+            object[] __Args = new object[] { SymbolSize };
+            CallNative(Reference, "SetSymbolSize", SetSymbolSize28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            SymbolSize = (CQuantity)__Args[0];
+        }
+
+        public virtual unsafe CQuantity GetSymbolSize()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSymbolSize", GetSymbolSize29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+            return (CQuantity)__RetVal;
+        }
+
+        public virtual unsafe void SetUseColorAutoScale(bool bUseColorAutoScale)
+        {
+            object[] __Args = new object[] { bUseColorAutoScale };
+            CallNative(Reference, "SetUseColorAutoScale", SetUseColorAutoScale30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetUseColorAutoScale()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetUseColorAutoScale", GetUseColorAutoScale31_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void TriggerColorAutoScale()
+        {
+            object[] __Args = new object[] { };
+            CallNative(Reference, "TriggerColorAutoScale", TriggerColorAutoScale32_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe CSmartPtr_C3DCurve_I3DCurve GetSP3DCurve()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSP3DCurve", GetSP3DCurve33_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_C3DCurve_I3DCurve), "CalteVik::CSmartPtr<CalteVik::C3DCurve,CalteVik::I3DCurve>", __Args);
+            return (CSmartPtr_C3DCurve_I3DCurve)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CColorPalette_IColorPalette GetSPColorPalette()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSPColorPalette", GetSPColorPalette34_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CColorPalette_IColorPalette), "CalteVik::CSmartPtr<CalteVik::CColorPalette,CalteVik::IColorPalette>", __Args);
+            return (CSmartPtr_CColorPalette_IColorPalette)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CSymbolResource_ISymbolResource GetSPSymbolResource()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSPSymbolResource", GetSPSymbolResource35_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CSymbolResource_ISymbolResource), "CalteVik::CSmartPtr<CalteVik::CSymbolResource,CalteVik::ISymbolResource>", __Args);
+            return (CSmartPtr_CSymbolResource_ISymbolResource)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CStyleResource_IStyleResource GetSPLineStyleResource()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSPLineStyleResource", GetSPLineStyleResource36_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CStyleResource_IStyleResource), "CalteVik::CSmartPtr<CalteVik::CStyleResource,CalteVik::IStyleResource>", __Args);
+            return (CSmartPtr_CStyleResource_IStyleResource)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CStyleResource_IStyleResource GetSPSymbolBorderStyleResource()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSPSymbolBorderStyleResource", GetSPSymbolBorderStyleResource37_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CStyleResource_IStyleResource), "CalteVik::CSmartPtr<CalteVik::CStyleResource,CalteVik::IStyleResource>", __Args);
+            return (CSmartPtr_CStyleResource_IStyleResource)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CStyleResource_IStyleResource GetSPSymbolFillStyleResource()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSPSymbolFillStyleResource", GetSPSymbolFillStyleResource38_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CStyleResource_IStyleResource), "CalteVik::CSmartPtr<CalteVik::CStyleResource,CalteVik::IStyleResource>", __Args);
+            return (CSmartPtr_CStyleResource_IStyleResource)__RetVal;
+        }
     }
 }

@@ -301,6 +301,207 @@ return Result;
 		return Result;
 	}
 
+	public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+	{
+		object[] __Args = new object[] { };
+		object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+		return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+	}
+
+	public virtual unsafe IFacData Data()
+	{
+		object[] __Args = new object[] { };
+		object __RetVal = CallNative(Reference, "Data", Data1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIFacData), "CalteVik::IFacData*", __Args);
+		return (IFacData)__RetVal;
+	}
+
+	public virtual unsafe IFacData2Dim Data2Dim()
+	{
+		object[] __Args = new object[] { };
+		object __RetVal = CallNative(Reference, "Data2Dim", Data2Dim2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIFacData2Dim), "CalteVik::IFacData2Dim*", __Args);
+		return (IFacData2Dim)__RetVal;
+	}
+
+	public virtual unsafe IFacTripleData TripleData()
+	{
+		object[] __Args = new object[] { };
+		object __RetVal = CallNative(Reference, "TripleData", TripleData3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIFacTripleData), "CalteVik::IFacTripleData*", __Args);
+		return (IFacTripleData)__RetVal;
+	}
+
+	public virtual unsafe bool SetChartId(string pId)
+	{
+		object[] __Args = new object[] { pId };
+		object __RetVal = CallNative(Reference, "SetChartId", SetChartId4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		return (bool)__RetVal;
+	}
+
+	public virtual unsafe string GetChartId()
+	{
+		object[] __Args = new object[] { };
+		object __RetVal = CallNative(Reference, "GetChartId", GetChartId5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+		return (string)__RetVal;
+	}
+
+	public virtual unsafe void SetVisible(bool bVisible)
+	{
+		object[] __Args = new object[] { bVisible };
+		CallNative(Reference, "SetVisible", SetVisible6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+	}
+
+	public virtual unsafe bool GetVisible()
+	{
+		object[] __Args = new object[] { };
+		object __RetVal = CallNative(Reference, "GetVisible", GetVisible7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		return (bool)__RetVal;
+	}
+
+	public virtual unsafe bool IsVisible()
+	{
+		object[] __Args = new object[] { };
+		object __RetVal = CallNative(Reference, "IsVisible", IsVisible8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		return (bool)__RetVal;
+	}
+
+	public virtual unsafe void SetLegendTitle(ref string wsLegendTitle)
+	{
+		object[] __Args = new object[] { wsLegendTitle };
+		CallNative(Reference, "SetLegendTitle", SetLegendTitle9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		wsLegendTitle = (string)__Args[0];
+	}
+
+	public virtual unsafe string GetLegendTitle()
+	{
+		object[] __Args = new object[] { };
+		object __RetVal = CallNative(Reference, "GetLegendTitle", GetLegendTitle10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+		return (string)__RetVal;
+	}
+
+	public virtual unsafe bool SetStyleIndex(int iStyleIndex)
+	{
+		object[] __Args = new object[] { iStyleIndex };
+		object __RetVal = CallNative(Reference, "SetStyleIndex", SetStyleIndex11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		return (bool)__RetVal;
+	}
+
+	public virtual unsafe int GetStyleIndex()
+	{
+		object[] __Args = new object[] { };
+		object __RetVal = CallNative(Reference, "GetStyleIndex", GetStyleIndex12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+		return (int)__RetVal;
+	}
+
+	public virtual unsafe bool SetPhysicalValueRange(double dMin, double dMax)
+	{
+		object[] __Args = new object[] { dMin, dMax };
+		object __RetVal = CallNative(Reference, "SetPhysicalValueRange", SetPhysicalValueRange13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		return (bool)__RetVal;
+	}
+
+	public virtual unsafe bool GetPhysicalValueRange(ref double dMin, ref double dMax)
+	{
+		object[] __Args = new object[] { dMin, dMax };
+		object __RetVal = CallNative(Reference, "GetPhysicalValueRange", GetPhysicalValueRange14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		dMin = (double)__Args[0]; dMax = (double)__Args[1];
+		return (bool)__RetVal;
+	}
+
+	public virtual unsafe bool Set3DSurfaceDrawMode(Fac3DSurfaceDrawMode e3DSurfaceDrawMode)
+	{
+		object[] __Args = new object[] { e3DSurfaceDrawMode };
+		object __RetVal = CallNative(Reference, "Set3DSurfaceDrawMode", Set3DSurfaceDrawMode15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		return (bool)__RetVal;
+	}
+
+	public virtual unsafe Fac3DSurfaceDrawMode Get3DSurfaceDrawMode()
+	{
+		object[] __Args = new object[] { };
+		object __RetVal = CallNative(Reference, "Get3DSurfaceDrawMode", Get3DSurfaceDrawMode16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(Fac3DSurfaceDrawMode), "CalteVik::IFacadeTypes::Fac3DSurfaceDrawMode", __Args);
+		return (Fac3DSurfaceDrawMode)__RetVal;
+	}
+
+	public virtual unsafe bool Set3DSurfaceShowMode(Fac3DSurfaceShowMode e3DSurfaceShowMode)
+	{
+		object[] __Args = new object[] { e3DSurfaceShowMode };
+		object __RetVal = CallNative(Reference, "Set3DSurfaceShowMode", Set3DSurfaceShowMode17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		return (bool)__RetVal;
+	}
+
+	public virtual unsafe Fac3DSurfaceShowMode Get3DSurfaceShowMode()
+	{
+		object[] __Args = new object[] { };
+		object __RetVal = CallNative(Reference, "Get3DSurfaceShowMode", Get3DSurfaceShowMode18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(Fac3DSurfaceShowMode), "CalteVik::IFacadeTypes::Fac3DSurfaceShowMode", __Args);
+		return (Fac3DSurfaceShowMode)__RetVal;
+	}
+
+	public virtual unsafe void SetSymbolSize(ref CQuantity SymbolSize)
+	{
+		object[] __Args = new object[] { SymbolSize };
+		CallNative(Reference, "SetSymbolSize", SetSymbolSize19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		SymbolSize = (CQuantity)__Args[0];
+	}
+
+	public virtual unsafe CQuantity GetSymbolSize()
+	{
+		object[] __Args = new object[] { };
+		object __RetVal = CallNative(Reference, "GetSymbolSize", GetSymbolSize20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+		return (CQuantity)__RetVal;
+	}
+
+	public virtual unsafe bool SetAxisTypes(FacCoordinateType eCoordinateType)
+	{
+		object[] __Args = new object[] { eCoordinateType };
+		object __RetVal = CallNative(Reference, "SetAxisTypes", SetAxisTypes21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		return (bool)__RetVal;
+	}
+
+	public virtual unsafe FacCoordinateType GetAxisTypes()
+	{
+		object[] __Args = new object[] { };
+		object __RetVal = CallNative(Reference, "GetAxisTypes", GetAxisTypes22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FacCoordinateType), "CalteVik::IFacadeTypes::FacCoordinateType", __Args);
+		return (FacCoordinateType)__RetVal;
+	}
+
+	public virtual unsafe bool SetScaleTypes(FacScaleType eFacScaleType0, FacScaleType eFacScaleType1, FacScaleType eFacScaleType2)
+	{
+		object[] __Args = new object[] { eFacScaleType0, eFacScaleType1, eFacScaleType2 };
+		object __RetVal = CallNative(Reference, "SetScaleTypes", SetScaleTypes23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		return (bool)__RetVal;
+	}
+
+	public virtual unsafe void GetScaleTypes(ref FacScaleType eFacScaleType0, ref FacScaleType eFacScaleType1, ref FacScaleType eFacScaleType2)
+	{
+		object[] __Args = new object[] { eFacScaleType0, eFacScaleType1, eFacScaleType2 };
+		CallNative(Reference, "GetScaleTypes", GetScaleTypes24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		eFacScaleType0 = (FacScaleType)__Args[0]; eFacScaleType1 = (FacScaleType)__Args[1]; eFacScaleType2 = (FacScaleType)__Args[2];
+	}
+
+	public virtual unsafe void SetMeshMode(Fac3DSurfaceMeshMode e3DMeshMode0, Fac3DSurfaceMeshMode e3DMeshMode1)
+	{
+		object[] __Args = new object[] { e3DMeshMode0, e3DMeshMode1 };
+		CallNative(Reference, "SetMeshMode", SetMeshMode25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+	}
+
+	public virtual unsafe void GetMeshMode(ref Fac3DSurfaceMeshMode e3DMeshMode0, ref Fac3DSurfaceMeshMode e3DMeshMode1)
+	{
+		object[] __Args = new object[] { e3DMeshMode0, e3DMeshMode1 };
+		CallNative(Reference, "GetMeshMode", GetMeshMode26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		e3DMeshMode0 = (Fac3DSurfaceMeshMode)__Args[0]; e3DMeshMode1 = (Fac3DSurfaceMeshMode)__Args[1];
+	}
+
+	public virtual unsafe CSmartPtr_C3DSurface_I3DSurface GetSP3DSurface()
+	{
+		object[] __Args = new object[] { };
+		object __RetVal = CallNative(Reference, "GetSP3DSurface", GetSP3DSurface27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_C3DSurface_I3DSurface), "CalteVik::CSmartPtr<CalteVik::C3DSurface,CalteVik::I3DSurface>", __Args);
+		return (CSmartPtr_C3DSurface_I3DSurface)__RetVal;
+	}
+
+	public virtual unsafe CSmartPtr_CColorPalette_IColorPalette GetSPColorPalette()
+	{
+		object[] __Args = new object[] { };
+		object __RetVal = CallNative(Reference, "GetSPColorPalette", GetSPColorPalette28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CColorPalette_IColorPalette), "CalteVik::CSmartPtr<CalteVik::CColorPalette,CalteVik::IColorPalette>", __Args);
+		return (CSmartPtr_CColorPalette_IColorPalette)__RetVal;
+	}
 }
 }
 

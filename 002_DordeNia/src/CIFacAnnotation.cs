@@ -320,5 +320,245 @@ public class CIFacAnnotation : CWrapperHelper, IFacAnnotation{
 ;
 
          }
+
+		 public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+		 {
+		 	object[] __Args = new object[] { };
+		 	object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+		 	return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+		 }
+
+		 public virtual unsafe IFacData Data()
+		 {
+		 	object[] __Args = new object[] { };
+		 	object __RetVal = CallNative(Reference, "Data", Data1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIFacData), "CalteVik::IFacData*", __Args);
+		 	return (IFacData)__RetVal;
+		 }
+
+		 public virtual unsafe void SetAnnotationType(FacAnnotationType eFacAnnotationType)
+		 {
+		 	object[] __Args = new object[] { eFacAnnotationType };
+		 	CallNative(Reference, "SetAnnotationType", SetAnnotationType2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		 }
+
+		 public virtual unsafe FacAnnotationType GetAnnotationType()
+		 {
+		 	object[] __Args = new object[] { };
+		 	object __RetVal = CallNative(Reference, "GetAnnotationType", GetAnnotationType3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FacAnnotationType), "CalteVik::IFacadeTypes::FacAnnotationType", __Args);
+		 	return (FacAnnotationType)__RetVal;
+		 }
+
+		 public virtual unsafe bool SetChartId(string pId)
+		 {
+		 	object[] __Args = new object[] { pId };
+		 	object __RetVal = CallNative(Reference, "SetChartId", SetChartId4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		 	return (bool)__RetVal;
+		 }
+
+		 public virtual unsafe string GetChartId()
+		 {
+		 	object[] __Args = new object[] { };
+		 	object __RetVal = CallNative(Reference, "GetChartId", GetChartId5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+		 	return (string)__RetVal;
+		 }
+
+		 public virtual unsafe void SetVisible(bool bVisible)
+		 {
+		 	object[] __Args = new object[] { bVisible };
+		 	CallNative(Reference, "SetVisible", SetVisible6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		 }
+
+		 public virtual unsafe bool GetVisible()
+		 {
+		 	object[] __Args = new object[] { };
+		 	object __RetVal = CallNative(Reference, "GetVisible", GetVisible7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		 	return (bool)__RetVal;
+		 }
+
+		 public virtual unsafe bool IsVisible()
+		 {
+		 	object[] __Args = new object[] { };
+		 	object __RetVal = CallNative(Reference, "IsVisible", IsVisible8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		 	return (bool)__RetVal;
+		 }
+
+		 public virtual unsafe void SetAnnotationDragMode(FacDragMode eFacDragMode)
+		 {
+		 	object[] __Args = new object[] { eFacDragMode };
+		 	CallNative(Reference, "SetAnnotationDragMode", SetAnnotationDragMode9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		 }
+
+		 public virtual unsafe FacDragMode GetAnnotationDragMode()
+		 {
+		 	object[] __Args = new object[] { };
+		 	object __RetVal = CallNative(Reference, "GetAnnotationDragMode", GetAnnotationDragMode10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FacDragMode), "CalteVik::IFacadeTypes::FacDragMode", __Args);
+		 	return (FacDragMode)__RetVal;
+		 }
+
+		 public virtual unsafe bool SetReferencedObjectId(uint uObjectIndex, string pId)
+		 {
+		 	object[] __Args = new object[] { uObjectIndex, pId };
+		 	object __RetVal = CallNative(Reference, "SetReferencedObjectId", SetReferencedObjectId11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		 	return (bool)__RetVal;
+		 }
+
+		 public virtual unsafe string GetReferencedObjectId(uint uObjectIndex)
+		 {
+		 	object[] __Args = new object[] { uObjectIndex };
+		 	object __RetVal = CallNative(Reference, "GetReferencedObjectId", GetReferencedObjectId12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+		 	return (string)__RetVal;
+		 }
+
+		 public virtual unsafe bool SetReferencedObjectIndex(uint uObjectIndex, int iIndex)
+		 {
+		 	object[] __Args = new object[] { uObjectIndex, iIndex };
+		 	object __RetVal = CallNative(Reference, "SetReferencedObjectIndex", SetReferencedObjectIndex13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		 	return (bool)__RetVal;
+		 }
+
+		 public virtual unsafe int GetReferencedObjectIndex(uint uObjectIndex)
+		 {
+		 	object[] __Args = new object[] { uObjectIndex };
+		 	object __RetVal = CallNative(Reference, "GetReferencedObjectIndex", GetReferencedObjectIndex14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+		 	return (int)__RetVal;
+		 }
+
+		 public virtual unsafe bool SetAxisTypes(FacCoordinateType eCoordinateType)
+		 {
+		 	object[] __Args = new object[] { eCoordinateType };
+		 	object __RetVal = CallNative(Reference, "SetAxisTypes", SetAxisTypes15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		 	return (bool)__RetVal;
+		 }
+
+		 public virtual unsafe FacCoordinateType GetAxisTypes()
+		 {
+		 	object[] __Args = new object[] { };
+		 	object __RetVal = CallNative(Reference, "GetAxisTypes", GetAxisTypes16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FacCoordinateType), "CalteVik::IFacadeTypes::FacCoordinateType", __Args);
+		 	return (FacCoordinateType)__RetVal;
+		 }
+
+		 public virtual unsafe bool SetScaleTypes(FacScaleType eFacScaleType0, FacScaleType eFacScaleType1)
+		 {
+		 	object[] __Args = new object[] { eFacScaleType0, eFacScaleType1 };
+		 	object __RetVal = CallNative(Reference, "SetScaleTypes", SetScaleTypes17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		 	return (bool)__RetVal;
+		 }
+
+		 public virtual unsafe void GetScaleTypes(ref FacScaleType eFacScaleType0, ref FacScaleType eFacScaleType1)
+		 {
+		 	object[] __Args = new object[] { eFacScaleType0, eFacScaleType1 };
+		 	CallNative(Reference, "GetScaleTypes", GetScaleTypes18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		 	eFacScaleType0 = (FacScaleType)__Args[0]; eFacScaleType1 = (FacScaleType)__Args[1];
+		 }
+
+		 public virtual unsafe CSmartPtr_CAnnotation_IAnnotation GetSPAnnotation()
+		 {
+		 	object[] __Args = new object[] { };
+		 	object __RetVal = CallNative(Reference, "GetSPAnnotation", GetSPAnnotation19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CAnnotation_IAnnotation), "CalteVik::CSmartPtr<CalteVik::CAnnotation,CalteVik::IAnnotation>", __Args);
+		 	return (CSmartPtr_CAnnotation_IAnnotation)__RetVal;
+		 }
+
+		 public virtual unsafe CSmartPtr_CHotSpotAnnotation_IHotSpotAnnotation GetSPHotSpotAnnotation()
+		 {
+		 	object[] __Args = new object[] { };
+		 	object __RetVal = CallNative(Reference, "GetSPHotSpotAnnotation", GetSPHotSpotAnnotation20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CHotSpotAnnotation_IHotSpotAnnotation), "CalteVik::CSmartPtr<CalteVik::CHotSpotAnnotation,CalteVik::IHotSpotAnnotation>", __Args);
+		 	return (CSmartPtr_CHotSpotAnnotation_IHotSpotAnnotation)__RetVal;
+		 }
+
+		 public virtual unsafe void SetText(ref string wsText)
+		 {
+		 	object[] __Args = new object[] { wsText };
+		 	CallNative(Reference, "SetText", SetText21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		 	wsText = (string)__Args[0];
+		 }
+
+		 public virtual unsafe bool GetText(ref string wsText)
+		 {
+		 	object[] __Args = new object[] { wsText };
+		 	object __RetVal = CallNative(Reference, "GetText", GetText22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		 	wsText = (string)__Args[0];
+		 	return (bool)__RetVal;
+		 }
+
+		 public virtual unsafe void SetTextAlignmentPosition(FacTextHorizontalAlignment eTextHorizontalAlignment, FacTextVerticalAlignment eTextVerticalAlignment)
+		 {
+		 	object[] __Args = new object[] { eTextHorizontalAlignment, eTextVerticalAlignment };
+		 	CallNative(Reference, "SetTextAlignmentPosition", SetTextAlignmentPosition23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		 }
+
+		 public virtual unsafe bool GetTextAlignmentPosition(ref FacTextHorizontalAlignment eTextHorizontalAlignment, ref FacTextVerticalAlignment eTextVerticalAlignment)
+		 {
+		 	object[] __Args = new object[] { eTextHorizontalAlignment, eTextVerticalAlignment };
+		 	object __RetVal = CallNative(Reference, "GetTextAlignmentPosition", GetTextAlignmentPosition24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		 	eTextHorizontalAlignment = (FacTextHorizontalAlignment)__Args[0]; eTextVerticalAlignment = (FacTextVerticalAlignment)__Args[1];
+		 	return (bool)__RetVal;
+		 }
+
+		 public virtual unsafe void SetTextAlignment(FacTextAlignment eTextAlignment)
+		 {
+		 	object[] __Args = new object[] { eTextAlignment };
+		 	CallNative(Reference, "SetTextAlignment", SetTextAlignment25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		 }
+
+		 public virtual unsafe FacTextAlignment GetTextAlignment()
+		 {
+		 	object[] __Args = new object[] { };
+		 	object __RetVal = CallNative(Reference, "GetTextAlignment", GetTextAlignment26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FacTextAlignment), "CalteVik::IFacadeTypes::FacTextAlignment", __Args);
+		 	return (FacTextAlignment)__RetVal;
+		 }
+
+		 public virtual unsafe void SetTextOrientation(FacBarTextOrientation eTextOrientation)
+		 {
+		 	object[] __Args = new object[] { eTextOrientation };
+		 	CallNative(Reference, "SetTextOrientation", SetTextOrientation27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		 }
+
+		 public virtual unsafe FacBarTextOrientation GetTextOrientation()
+		 {
+		 	object[] __Args = new object[] { };
+		 	object __RetVal = CallNative(Reference, "GetTextOrientation", GetTextOrientation28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FacBarTextOrientation), "CalteVik::IFacadeTypes::FacBarTextOrientation", __Args);
+		 	return (FacBarTextOrientation)__RetVal;
+		 }
+
+		 public virtual unsafe void SetOffset(int iIndex, ref CQuantity Offset)
+		 {
+		 	object[] __Args = new object[] { iIndex, Offset };
+		 	CallNative(Reference, "SetOffset", SetOffset29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		 	Offset = (CQuantity)__Args[1];
+		 }
+
+		 public virtual unsafe CQuantity GetOffset(int iIndex)
+		 {
+		 	object[] __Args = new object[] { iIndex };
+		 	object __RetVal = CallNative(Reference, "GetOffset", GetOffset30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+		 	return (CQuantity)__RetVal;
+		 }
+
+		 public virtual unsafe void SetOutsideBehaviour(FacOutsideBehaviour eOutsideBehaviourLeft, FacOutsideBehaviour eOutsideBehaviourRight, FacOutsideBehaviour eOutsideBehaviourTop, FacOutsideBehaviour eOutsideBehaviourBottom)
+		 {
+		 	object[] __Args = new object[] { eOutsideBehaviourLeft, eOutsideBehaviourRight, eOutsideBehaviourTop, eOutsideBehaviourBottom };
+		 	CallNative(Reference, "SetOutsideBehaviour", SetOutsideBehaviour31_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		 }
+
+		 public virtual unsafe bool GetOutsideBehaviour(ref FacOutsideBehaviour eOutsideBehaviourLeft, ref FacOutsideBehaviour eOutsideBehaviourRight, ref FacOutsideBehaviour eOutsideBehaviourTop, ref FacOutsideBehaviour eOutsideBehaviourBottom)
+		 {
+		 	object[] __Args = new object[] { eOutsideBehaviourLeft, eOutsideBehaviourRight, eOutsideBehaviourTop, eOutsideBehaviourBottom };
+		 	object __RetVal = CallNative(Reference, "GetOutsideBehaviour", GetOutsideBehaviour32_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		 	eOutsideBehaviourLeft = (FacOutsideBehaviour)__Args[0]; eOutsideBehaviourRight = (FacOutsideBehaviour)__Args[1]; eOutsideBehaviourTop = (FacOutsideBehaviour)__Args[2]; eOutsideBehaviourBottom = (FacOutsideBehaviour)__Args[3];
+		 	return (bool)__RetVal;
+		 }
+
+		 public virtual unsafe void SetAdditionalLinesVisible(bool bAdditionalLinesVisible)
+		 {
+		 	object[] __Args = new object[] { bAdditionalLinesVisible };
+		 	CallNative(Reference, "SetAdditionalLinesVisible", SetAdditionalLinesVisible33_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		 }
+
+		 public virtual unsafe bool GetAdditionalLinesVisible()
+		 {
+		 	object[] __Args = new object[] { };
+		 	object __RetVal = CallNative(Reference, "GetAdditionalLinesVisible", GetAdditionalLinesVisible34_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+		 	return (bool)__RetVal;
+		 }
 	}
 }

@@ -714,6 +714,384 @@ namespace DordeNia {
 		}
 		#endregion
 		#endregion
+
+		public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+			return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+		}
+
+		public virtual unsafe bool SetCellPos(uint uCellRowPos, uint uCellColPos)
+		{
+			object[] __Args = new object[] { uCellRowPos, uCellColPos };
+			object __RetVal = CallNative(Reference, "SetCellPos", SetCellPos1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void GetCellPos(ref uint uCellRowPos, ref uint uCellColPos)
+		{
+			object[] __Args = new object[] { uCellRowPos, uCellColPos };
+			CallNative(Reference, "GetCellPos", GetCellPos2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			uCellRowPos = (uint)__Args[0]; uCellColPos = (uint)__Args[1];
+		}
+
+		public virtual unsafe bool SetCellAdjustmentGroup(uint uRowAdjustGroup, uint uColAdjustGroup)
+		{
+			object[] __Args = new object[] { uRowAdjustGroup, uColAdjustGroup };
+			object __RetVal = CallNative(Reference, "SetCellAdjustmentGroup", SetCellAdjustmentGroup3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void GetCellAdjustmentGroup(ref uint uRowAdjustGroup, ref uint uColAdjustGroup)
+		{
+			object[] __Args = new object[] { uRowAdjustGroup, uColAdjustGroup };
+			CallNative(Reference, "GetCellAdjustmentGroup", GetCellAdjustmentGroup4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			uRowAdjustGroup = (uint)__Args[0]; uColAdjustGroup = (uint)__Args[1];
+		}
+
+		public virtual unsafe void SetVisible(bool bVisible)
+		{
+			object[] __Args = new object[] { bVisible };
+			CallNative(Reference, "SetVisible", SetVisible5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe bool GetVisible()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetVisible", GetVisible6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool SetIndents(ref CQuantity left, ref CQuantity top, ref CQuantity right, ref CQuantity bottom)
+		{
+			object[] __Args = new object[] { left, top, right, bottom };
+			object __RetVal = CallNative(Reference, "SetIndents", SetIndents7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			left = (CQuantity)__Args[0]; top = (CQuantity)__Args[1]; right = (CQuantity)__Args[2]; bottom = (CQuantity)__Args[3];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void GetIndents(ref CQuantity left, ref CQuantity top, ref CQuantity right, ref CQuantity bottom)
+		{
+			object[] __Args = new object[] { left, top, right, bottom };
+			CallNative(Reference, "GetIndents", GetIndents8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			left = (CQuantity)__Args[0]; top = (CQuantity)__Args[1]; right = (CQuantity)__Args[2]; bottom = (CQuantity)__Args[3];
+		}
+
+		public virtual unsafe void SetAxisLabelPosition(FacAxisLabelPosition eXAxisLabelPosition, FacAxisLabelPosition eYAxisLabelPosition)
+		{
+			object[] __Args = new object[] { eXAxisLabelPosition, eYAxisLabelPosition };
+			CallNative(Reference, "SetAxisLabelPosition", SetAxisLabelPosition9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void GetAxisLabelPosition(ref FacAxisLabelPosition eXAxisLabelPosition, ref FacAxisLabelPosition eYAxisLabelPosition)
+		{
+			object[] __Args = new object[] { eXAxisLabelPosition, eYAxisLabelPosition };
+			CallNative(Reference, "GetAxisLabelPosition", GetAxisLabelPosition10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			eXAxisLabelPosition = (FacAxisLabelPosition)__Args[0]; eYAxisLabelPosition = (FacAxisLabelPosition)__Args[1];
+		}
+
+		public virtual unsafe bool SetScaleRangeManually(FacScaleOrientation eScaleOrientation, double dScaleMin, double dScaleMax)
+		{
+			object[] __Args = new object[] { eScaleOrientation, dScaleMin, dScaleMax };
+			object __RetVal = CallNative(Reference, "SetScaleRangeManually", SetScaleRangeManually12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool SetScaleRangeManually(FacScaleOrientation eScaleOrientation, double dScaleMin, double dScaleMax, FacScaleType eFacScaleType)
+		{
+			object[] __Args = new object[] { eScaleOrientation, dScaleMin, dScaleMax, eFacScaleType };
+			object __RetVal = CallNative(Reference, "SetScaleRangeManually", SetScaleRangeManually11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool SetScaleRangeAutomatically(FacScaleOrientation eScaleOrientation)
+		{
+			object[] __Args = new object[] { eScaleOrientation };
+			object __RetVal = CallNative(Reference, "SetScaleRangeAutomatically", SetScaleRangeAutomatically14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool SetScaleRangeAutomatically(FacScaleOrientation eScaleOrientation, FacScaleType eFacScaleType)
+		{
+			object[] __Args = new object[] { eScaleOrientation, eFacScaleType };
+			object __RetVal = CallNative(Reference, "SetScaleRangeAutomatically", SetScaleRangeAutomatically13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool IsScaleRangeSetAutomatically(FacScaleOrientation eScaleOrientation)
+		{
+			object[] __Args = new object[] { eScaleOrientation };
+			object __RetVal = CallNative(Reference, "IsScaleRangeSetAutomatically", IsScaleRangeSetAutomatically15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void GetScaleRange(FacScaleOrientation eScaleOrientation, ref double dScaleMin, ref double dScaleMax, ref FacScaleType eFacScaleType, ref bool bIsSetAutomatically)
+		{
+			object[] __Args = new object[] { eScaleOrientation, dScaleMin, dScaleMax, eFacScaleType, bIsSetAutomatically };
+			CallNative(Reference, "GetScaleRange", GetScaleRange16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			dScaleMin = (double)__Args[1]; dScaleMax = (double)__Args[2]; eFacScaleType = (FacScaleType)__Args[3]; bIsSetAutomatically = (bool)__Args[4];
+		}
+
+		public virtual unsafe bool SetAutoscaleRegion(FacScaleOrientation eScaleOrientation, double dViewMinShare, double dViewMinShareMin, double dViewMinShareMax, double dViewMaxShare, double dViewMaxShareMin, double dViewMaxShareMax, double dTimeoutMS)
+		{
+			object[] __Args = new object[] { eScaleOrientation, dViewMinShare, dViewMinShareMin, dViewMinShareMax, dViewMaxShare, dViewMaxShareMin, dViewMaxShareMax, dTimeoutMS };
+			object __RetVal = CallNative(Reference, "SetAutoscaleRegion", SetAutoscaleRegion17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool GetAutoscaleRegion(FacScaleOrientation eScaleOrientation, ref double dViewMinShare, ref double dViewMinShareMin, ref double dViewMinShareMax, ref double dViewMaxShare, ref double dViewMaxShareMin, ref double dViewMaxShareMax, ref double dTimeoutMS)
+		{
+			object[] __Args = new object[] { eScaleOrientation, dViewMinShare, dViewMinShareMin, dViewMinShareMax, dViewMaxShare, dViewMaxShareMin, dViewMaxShareMax, dTimeoutMS };
+			object __RetVal = CallNative(Reference, "GetAutoscaleRegion", GetAutoscaleRegion18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			dViewMinShare = (double)__Args[1]; dViewMinShareMin = (double)__Args[2]; dViewMinShareMax = (double)__Args[3]; dViewMaxShare = (double)__Args[4]; dViewMaxShareMin = (double)__Args[5]; dViewMaxShareMax = (double)__Args[6]; dTimeoutMS = (double)__Args[7];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool SetAutoscaleMinRange(FacScaleOrientation eScaleOrientation, double dScaleMin, double dScaleMax)
+		{
+			object[] __Args = new object[] { eScaleOrientation, dScaleMin, dScaleMax };
+			object __RetVal = CallNative(Reference, "SetAutoscaleMinRange", SetAutoscaleMinRange19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool GetAutoscaleMinRange(FacScaleOrientation eScaleOrientation, ref double dScaleMin, ref double dScaleMax)
+		{
+			object[] __Args = new object[] { eScaleOrientation, dScaleMin, dScaleMax };
+			object __RetVal = CallNative(Reference, "GetAutoscaleMinRange", GetAutoscaleMinRange20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			dScaleMin = (double)__Args[1]; dScaleMax = (double)__Args[2];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void SetAutoscaleXRangeConstraint(FacAutoscaleXRangeConstraint eAutoscaleXRangeConstraint)
+		{
+			object[] __Args = new object[] { eAutoscaleXRangeConstraint };
+			CallNative(Reference, "SetAutoscaleXRangeConstraint", SetAutoscaleXRangeConstraint21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe FacAutoscaleXRangeConstraint GetAutoscaleXRangeConstraint()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetAutoscaleXRangeConstraint", GetAutoscaleXRangeConstraint22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FacAutoscaleXRangeConstraint), "CalteVik::IFacadeTypes::FacAutoscaleXRangeConstraint", __Args);
+			return (FacAutoscaleXRangeConstraint)__RetVal;
+		}
+
+		public virtual unsafe void TriggerAutoscale()
+		{
+			object[] __Args = new object[] { };
+			CallNative(Reference, "TriggerAutoscale", TriggerAutoscale23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe bool SetScaleGaps(FacScaleOrientation eScaleOrientation, ref List<double> vScaleGaps)
+		{
+			object[] __Args = new object[] { eScaleOrientation, vScaleGaps };
+			object __RetVal = CallNative(Reference, "SetScaleGaps", SetScaleGaps24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			vScaleGaps = (List<double>)__Args[1];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool GetScaleGaps(FacScaleOrientation eScaleOrientation, ref List<double> vScaleGaps)
+		{
+			object[] __Args = new object[] { eScaleOrientation, vScaleGaps };
+			object __RetVal = CallNative(Reference, "GetScaleGaps", GetScaleGaps25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			vScaleGaps = (List<double>)__Args[1];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool AddScaleGap(FacScaleOrientation eScaleOrientation, double dGapMin, double dGapMax)
+		{
+			object[] __Args = new object[] { eScaleOrientation, dGapMin, dGapMax };
+			object __RetVal = CallNative(Reference, "AddScaleGap", AddScaleGap26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool SetScaleSegments(FacScaleOrientation eScaleOrientation, ref List<double> vScaleSegments)
+		{
+			object[] __Args = new object[] { eScaleOrientation, vScaleSegments };
+			object __RetVal = CallNative(Reference, "SetScaleSegments", SetScaleSegments27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			vScaleSegments = (List<double>)__Args[1];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool GetScaleSegments(FacScaleOrientation eScaleOrientation, ref List<double> vScaleSegments)
+		{
+			object[] __Args = new object[] { eScaleOrientation, vScaleSegments };
+			object __RetVal = CallNative(Reference, "GetScaleSegments", GetScaleSegments28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			vScaleSegments = (List<double>)__Args[1];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void SetGridDivisionMode(FacGridDivisionMode eXGridDivisionMode, FacGridDivisionMode eYGridDivisionMode)
+		{
+			object[] __Args = new object[] { eXGridDivisionMode, eYGridDivisionMode };
+			CallNative(Reference, "SetGridDivisionMode", SetGridDivisionMode29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void GetGridDivisionMode(ref FacGridDivisionMode eXGridDivisionMode, ref FacGridDivisionMode eYGridDivisionMode)
+		{
+			object[] __Args = new object[] { eXGridDivisionMode, eYGridDivisionMode };
+			CallNative(Reference, "GetGridDivisionMode", GetGridDivisionMode30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			eXGridDivisionMode = (FacGridDivisionMode)__Args[0]; eYGridDivisionMode = (FacGridDivisionMode)__Args[1];
+		}
+
+		public virtual unsafe void SetChartTitle(ref string wsChartTitle)
+		{
+			object[] __Args = new object[] { wsChartTitle };
+			CallNative(Reference, "SetChartTitle", SetChartTitle31_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			wsChartTitle = (string)__Args[0];
+		}
+
+		public virtual unsafe string GetChartTitle()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetChartTitle", GetChartTitle32_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+			return (string)__RetVal;
+		}
+
+		public virtual unsafe bool SetAxisTitle(ref string wsXAxisTitle, ref string wsYAxisTitle)
+		{
+			object[] __Args = new object[] { wsXAxisTitle, wsYAxisTitle };
+			object __RetVal = CallNative(Reference, "SetAxisTitle", SetAxisTitle33_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			wsXAxisTitle = (string)__Args[0]; wsYAxisTitle = (string)__Args[1];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void GetAxisTitle(ref string wsXAxisTitle, ref string wsYAxisTitle)
+		{
+			object[] __Args = new object[] { wsXAxisTitle, wsYAxisTitle };
+			CallNative(Reference, "GetAxisTitle", GetAxisTitle34_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			wsXAxisTitle = (string)__Args[0]; wsYAxisTitle = (string)__Args[1];
+		}
+
+		public virtual unsafe bool SetLabelUnitString(ref string wsXUnitString, ref string wsYUnitString)
+		{
+			object[] __Args = new object[] { wsXUnitString, wsYUnitString };
+			object __RetVal = CallNative(Reference, "SetLabelUnitString", SetLabelUnitString35_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			wsXUnitString = (string)__Args[0]; wsYUnitString = (string)__Args[1];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void GetLabelUnitString(ref string wsXUnitString, ref string wsYUnitString)
+		{
+			object[] __Args = new object[] { wsXUnitString, wsYUnitString };
+			CallNative(Reference, "GetLabelUnitString", GetLabelUnitString36_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			wsXUnitString = (string)__Args[0]; wsYUnitString = (string)__Args[1];
+		}
+
+		public virtual unsafe void SetLabelPrefixNotation(FacPrefixNotation eXPrefixNotation, FacPrefixNotation eYPrefixNotation)
+		{
+			object[] __Args = new object[] { eXPrefixNotation, eYPrefixNotation };
+			CallNative(Reference, "SetLabelPrefixNotation", SetLabelPrefixNotation37_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void GetLabelPrefixNotation(ref FacPrefixNotation eXPrefixNotation, ref FacPrefixNotation eYPrefixNotation)
+		{
+			object[] __Args = new object[] { eXPrefixNotation, eYPrefixNotation };
+			CallNative(Reference, "GetLabelPrefixNotation", GetLabelPrefixNotation38_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			eXPrefixNotation = (FacPrefixNotation)__Args[0]; eYPrefixNotation = (FacPrefixNotation)__Args[1];
+		}
+
+		public virtual unsafe void SetMultiAxisOrder(int iXAxisOrder, int iYAxisOrder)
+		{
+			object[] __Args = new object[] { iXAxisOrder, iYAxisOrder };
+			CallNative(Reference, "SetMultiAxisOrder", SetMultiAxisOrder39_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void GetMultiAxisOrder(ref int iXAxisOrder, ref int iYAxisOrder)
+		{
+			object[] __Args = new object[] { iXAxisOrder, iYAxisOrder };
+			CallNative(Reference, "GetMultiAxisOrder", GetMultiAxisOrder40_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			iXAxisOrder = (int)__Args[0]; iYAxisOrder = (int)__Args[1];
+		}
+
+		public virtual unsafe void SetZoomGroups(int iZoomGroupX, int iZoomGroupY)
+		{
+			object[] __Args = new object[] { iZoomGroupX, iZoomGroupY };
+			CallNative(Reference, "SetZoomGroups", SetZoomGroups41_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void SetZoomGroup(int iZoomGroup)
+		{
+			object[] __Args = new object[] { iZoomGroup };
+			CallNative(Reference, "SetZoomGroup", SetZoomGroup42_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void GetZoomGroups(ref int iZoomGroupX, ref int iZoomGroupY)
+		{
+			object[] __Args = new object[] { iZoomGroupX, iZoomGroupY };
+			CallNative(Reference, "GetZoomGroups", GetZoomGroups43_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			iZoomGroupX = (int)__Args[0]; iZoomGroupY = (int)__Args[1];
+		}
+
+		public virtual unsafe CSmartPtr_CLayoutCell_ILayoutCell GetSPDiagramLayoutCell()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetSPDiagramLayoutCell", GetSPDiagramLayoutCell44_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLayoutCell_ILayoutCell), "CalteVik::CSmartPtr<CalteVik::CLayoutCell,CalteVik::ILayoutCell>", __Args);
+			return (CSmartPtr_CLayoutCell_ILayoutCell)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CLayoutCell_ILayoutCell GetSPAxisLabelLayoutCell(FacScaleOrientation eScaleOrientation)
+		{
+			object[] __Args = new object[] { eScaleOrientation };
+			object __RetVal = CallNative(Reference, "GetSPAxisLabelLayoutCell", GetSPAxisLabelLayoutCell45_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLayoutCell_ILayoutCell), "CalteVik::CSmartPtr<CalteVik::CLayoutCell,CalteVik::ILayoutCell>", __Args);
+			return (CSmartPtr_CLayoutCell_ILayoutCell)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CRectangle_IRectangle GetSPDiagramBackground()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetSPDiagramBackground", GetSPDiagramBackground46_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CRectangle_IRectangle), "CalteVik::CSmartPtr<CalteVik::CRectangle,CalteVik::IRectangle>", __Args);
+			return (CSmartPtr_CRectangle_IRectangle)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CDiagramArea_IDiagramArea GetSPDiagramArea()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetSPDiagramArea", GetSPDiagramArea47_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CDiagramArea_IDiagramArea), "CalteVik::CSmartPtr<CalteVik::CDiagramArea,CalteVik::IDiagramArea>", __Args);
+			return (CSmartPtr_CDiagramArea_IDiagramArea)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CCoordinateSystemCartesian_ICoordinateSystemCartesian GetSPCoordinateSystem()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetSPCoordinateSystem", GetSPCoordinateSystem48_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CCoordinateSystemCartesian_ICoordinateSystemCartesian), "CalteVik::CSmartPtr<CalteVik::CCoordinateSystemCartesian,CalteVik::ICoordinateSystemCartesian>", __Args);
+			return (CSmartPtr_CCoordinateSystemCartesian_ICoordinateSystemCartesian)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CScale_IScale GetSPScale(FacScaleOrientation eScaleOrientation)
+		{
+			object[] __Args = new object[] { eScaleOrientation };
+			object __RetVal = CallNative(Reference, "GetSPScale", GetSPScale49_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CScale_IScale), "CalteVik::CSmartPtr<CalteVik::CScale,CalteVik::IScale>", __Args);
+			return (CSmartPtr_CScale_IScale)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CGridCartesian_IGridCartesian GetSPGrid(FacScaleOrientation eScaleOrientation)
+		{
+			object[] __Args = new object[] { eScaleOrientation };
+			object __RetVal = CallNative(Reference, "GetSPGrid", GetSPGrid50_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CGridCartesian_IGridCartesian), "CalteVik::CSmartPtr<CalteVik::CGridCartesian,CalteVik::IGridCartesian>", __Args);
+			return (CSmartPtr_CGridCartesian_IGridCartesian)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CAxisLabel_IAxisLabel GetSPAxisLabel(FacScaleOrientation eScaleOrientation)
+		{
+			object[] __Args = new object[] { eScaleOrientation };
+			object __RetVal = CallNative(Reference, "GetSPAxisLabel", GetSPAxisLabel51_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CAxisLabel_IAxisLabel), "CalteVik::CSmartPtr<CalteVik::CAxisLabel,CalteVik::IAxisLabel>", __Args);
+			return (CSmartPtr_CAxisLabel_IAxisLabel)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CLabelFormatter_ILabelFormatter GetSPLabelFormatter(FacScaleOrientation eScaleOrientation)
+		{
+			object[] __Args = new object[] { eScaleOrientation };
+			object __RetVal = CallNative(Reference, "GetSPLabelFormatter", GetSPLabelFormatter52_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLabelFormatter_ILabelFormatter), "CalteVik::CSmartPtr<CalteVik::CLabelFormatter,CalteVik::ILabelFormatter>", __Args);
+			return (CSmartPtr_CLabelFormatter_ILabelFormatter)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CTextRectangle_ITextRectangle GetSPTitleRectangle()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetSPTitleRectangle", GetSPTitleRectangle53_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CTextRectangle_ITextRectangle), "CalteVik::CSmartPtr<CalteVik::CTextRectangle,CalteVik::ITextRectangle>", __Args);
+			return (CSmartPtr_CTextRectangle_ITextRectangle)__RetVal;
+		}
 	}
 	#endregion
 }

@@ -1,6 +1,5 @@
 using System;
 using CalteVik;
-using CalteVikWfc;
 namespace DordeNia
 {
 using System.Collections.Generic;
@@ -575,5 +574,332 @@ public class CIFacChartPolar : CWrapperHelper, IFacChartPolar
         return returnList;
     }
 
+    public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+    {
+        object[] __Args = new object[] { };
+        object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+        return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+    }
+
+    public virtual unsafe bool SetCellPos(uint uCellRowPos, uint uCellColPos)
+    {
+        object[] __Args = new object[] { uCellRowPos, uCellColPos };
+        object __RetVal = CallNative(Reference, "SetCellPos", SetCellPos1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe void GetCellPos(ref uint uCellRowPos, ref uint uCellColPos)
+    {
+        object[] __Args = new object[] { uCellRowPos, uCellColPos };
+        CallNative(Reference, "GetCellPos", GetCellPos2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        uCellRowPos = (uint)__Args[0]; uCellColPos = (uint)__Args[1];
+    }
+
+    public virtual unsafe bool SetCellAdjustmentGroup(uint uRowAdjustGroup, uint uColAdjustGroup)
+    {
+        object[] __Args = new object[] { uRowAdjustGroup, uColAdjustGroup };
+        object __RetVal = CallNative(Reference, "SetCellAdjustmentGroup", SetCellAdjustmentGroup3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe void GetCellAdjustmentGroup(ref uint uRowAdjustGroup, ref uint uColAdjustGroup)
+    {
+        object[] __Args = new object[] { uRowAdjustGroup, uColAdjustGroup };
+        CallNative(Reference, "GetCellAdjustmentGroup", GetCellAdjustmentGroup4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        uRowAdjustGroup = (uint)__Args[0]; uColAdjustGroup = (uint)__Args[1];
+    }
+
+    public virtual unsafe void SetVisible(bool bVisible)
+    {
+        object[] __Args = new object[] { bVisible };
+        CallNative(Reference, "SetVisible", SetVisible5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetVisible()
+    {
+        object[] __Args = new object[] { };
+        object __RetVal = CallNative(Reference, "GetVisible", GetVisible6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool SetIndents(ref CQuantity left, ref CQuantity top, ref CQuantity right, ref CQuantity bottom)
+    {
+        object[] __Args = new object[] { left, top, right, bottom };
+        object __RetVal = CallNative(Reference, "SetIndents", SetIndents7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        left = (CQuantity)__Args[0]; top = (CQuantity)__Args[1]; right = (CQuantity)__Args[2]; bottom = (CQuantity)__Args[3];
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe void GetIndents(ref CQuantity left, ref CQuantity top, ref CQuantity right, ref CQuantity bottom)
+    {
+        object[] __Args = new object[] { left, top, right, bottom };
+        CallNative(Reference, "GetIndents", GetIndents8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        left = (CQuantity)__Args[0]; top = (CQuantity)__Args[1]; right = (CQuantity)__Args[2]; bottom = (CQuantity)__Args[3];
+    }
+
+    public virtual unsafe void SetAngularAxisLabels(bool bAngularAxisLabels)
+    {
+        object[] __Args = new object[] { bAngularAxisLabels };
+        CallNative(Reference, "SetAngularAxisLabels", SetAngularAxisLabels9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetAngularAxisLabels()
+    {
+        object[] __Args = new object[] { };
+        object __RetVal = CallNative(Reference, "GetAngularAxisLabels", GetAngularAxisLabels10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetRadialAxisLabels(bool bRadialAxisLabels)
+    {
+        object[] __Args = new object[] { bRadialAxisLabels };
+        CallNative(Reference, "SetRadialAxisLabels", SetRadialAxisLabels11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetRadialAxisLabels()
+    {
+        object[] __Args = new object[] { };
+        object __RetVal = CallNative(Reference, "GetRadialAxisLabels", GetRadialAxisLabels12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool SetScaleRangeManually(FacScaleOrientation eScaleOrientation, double dScaleMin, double dScaleMax)
+    {
+        object[] __Args = new object[] { eScaleOrientation, dScaleMin, dScaleMax };
+        object __RetVal = CallNative(Reference, "SetScaleRangeManually", SetScaleRangeManually14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool SetScaleRangeManually(FacScaleOrientation eScaleOrientation, double dScaleMin, double dScaleMax, FacScaleType eFacScaleType)
+    {
+        object[] __Args = new object[] { eScaleOrientation, dScaleMin, dScaleMax, eFacScaleType };
+        object __RetVal = CallNative(Reference, "SetScaleRangeManually", SetScaleRangeManually13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool SetScaleRangeAutomatically(FacScaleOrientation eScaleOrientation)
+    {
+        object[] __Args = new object[] { eScaleOrientation };
+        object __RetVal = CallNative(Reference, "SetScaleRangeAutomatically", SetScaleRangeAutomatically16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool SetScaleRangeAutomatically(FacScaleOrientation eScaleOrientation, FacScaleType eFacScaleType)
+    {
+        object[] __Args = new object[] { eScaleOrientation, eFacScaleType };
+        object __RetVal = CallNative(Reference, "SetScaleRangeAutomatically", SetScaleRangeAutomatically15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool IsScaleRangeSetAutomatically(FacScaleOrientation eScaleOrientation)
+    {
+        object[] __Args = new object[] { eScaleOrientation };
+        object __RetVal = CallNative(Reference, "IsScaleRangeSetAutomatically", IsScaleRangeSetAutomatically17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe void GetScaleRange(FacScaleOrientation eScaleOrientation, ref double dScaleMin, ref double dScaleMax, ref FacScaleType eFacScaleType, ref bool bIsSetAutomatically)
+    {
+        object[] __Args = new object[] { eScaleOrientation, dScaleMin, dScaleMax, eFacScaleType, bIsSetAutomatically };
+        CallNative(Reference, "GetScaleRange", GetScaleRange18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        dScaleMin = (double)__Args[1]; dScaleMax = (double)__Args[2]; eFacScaleType = (FacScaleType)__Args[3]; bIsSetAutomatically = (bool)__Args[4];
+    }
+
+    public virtual unsafe bool SetAutoscaleRegion(double dRMaxShare, double dRMaxShareMin, double dRMaxShareMax, double dTimeoutMS)
+    {
+        object[] __Args = new object[] { dRMaxShare, dRMaxShareMin, dRMaxShareMax, dTimeoutMS };
+        object __RetVal = CallNative(Reference, "SetAutoscaleRegion", SetAutoscaleRegion19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool GetAutoscaleRegion(ref double dRMaxShare, ref double dRMaxShareMin, ref double dRMaxShareMax, ref double dTimeoutMS)
+    {
+        object[] __Args = new object[] { dRMaxShare, dRMaxShareMin, dRMaxShareMax, dTimeoutMS };
+        object __RetVal = CallNative(Reference, "GetAutoscaleRegion", GetAutoscaleRegion20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        dRMaxShare = (double)__Args[0]; dRMaxShareMin = (double)__Args[1]; dRMaxShareMax = (double)__Args[2]; dTimeoutMS = (double)__Args[3];
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool SetAutoscaleRegionRMin(double dRMinShare, double dRMinShareMin, double dRMinShareMax, double dTimeoutMS)
+    {
+        object[] __Args = new object[] { dRMinShare, dRMinShareMin, dRMinShareMax, dTimeoutMS };
+        object __RetVal = CallNative(Reference, "SetAutoscaleRegionRMin", SetAutoscaleRegionRMin21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool GetAutoscaleRegionRMin(ref double dRMinShare, ref double dRMinShareMin, ref double dRMinShareMax, ref double dTimeoutMS)
+    {
+        object[] __Args = new object[] { dRMinShare, dRMinShareMin, dRMinShareMax, dTimeoutMS };
+        object __RetVal = CallNative(Reference, "GetAutoscaleRegionRMin", GetAutoscaleRegionRMin22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        dRMinShare = (double)__Args[0]; dRMinShareMin = (double)__Args[1]; dRMinShareMax = (double)__Args[2]; dTimeoutMS = (double)__Args[3];
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool SetAutoscaleMinRange(double dScaleMin, double dScaleMax)
+    {
+        object[] __Args = new object[] { dScaleMin, dScaleMax };
+        object __RetVal = CallNative(Reference, "SetAutoscaleMinRange", SetAutoscaleMinRange23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool GetAutoscaleMinRange(ref double dScaleMin, ref double dScaleMax)
+    {
+        object[] __Args = new object[] { dScaleMin, dScaleMax };
+        object __RetVal = CallNative(Reference, "GetAutoscaleMinRange", GetAutoscaleMinRange24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        dScaleMin = (double)__Args[0]; dScaleMax = (double)__Args[1];
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe void TriggerAutoscale()
+    {
+        object[] __Args = new object[] { };
+        CallNative(Reference, "TriggerAutoscale", TriggerAutoscale25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void SetGridDivisionMode(FacGridDivisionMode eAngularGridDivisionMode, FacGridDivisionMode eRadialGridDivisionMode)
+    {
+        object[] __Args = new object[] { eAngularGridDivisionMode, eRadialGridDivisionMode };
+        CallNative(Reference, "SetGridDivisionMode", SetGridDivisionMode26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void GetGridDivisionMode(ref FacGridDivisionMode eAngularGridDivisionMode, ref FacGridDivisionMode eRadialGridDivisionMode)
+    {
+        object[] __Args = new object[] { eAngularGridDivisionMode, eRadialGridDivisionMode };
+        CallNative(Reference, "GetGridDivisionMode", GetGridDivisionMode27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        eAngularGridDivisionMode = (FacGridDivisionMode)__Args[0]; eRadialGridDivisionMode = (FacGridDivisionMode)__Args[1];
+    }
+
+    public virtual unsafe void SetChartTitle(ref string wsChartTitle)
+    {
+        object[] __Args = new object[] { wsChartTitle };
+        CallNative(Reference, "SetChartTitle", SetChartTitle28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        wsChartTitle = (string)__Args[0];
+    }
+
+    public virtual unsafe string GetChartTitle()
+    {
+        object[] __Args = new object[] { };
+        object __RetVal = CallNative(Reference, "GetChartTitle", GetChartTitle29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+        return (string)__RetVal;
+    }
+
+    public virtual unsafe bool SetRadialAxisTitle(ref string wsRadialAxisTitle)
+    {
+        object[] __Args = new object[] { wsRadialAxisTitle };
+        object __RetVal = CallNative(Reference, "SetRadialAxisTitle", SetRadialAxisTitle30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        wsRadialAxisTitle = (string)__Args[0];
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe string GetRadialAxisTitle()
+    {
+        object[] __Args = new object[] { };
+        object __RetVal = CallNative(Reference, "GetRadialAxisTitle", GetRadialAxisTitle31_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+        return (string)__RetVal;
+    }
+
+    public virtual unsafe bool SetLabelUnitString(ref string wsAngularUnitString, ref string wsRadialUnitString)
+    {
+        object[] __Args = new object[] { wsAngularUnitString, wsRadialUnitString };
+        object __RetVal = CallNative(Reference, "SetLabelUnitString", SetLabelUnitString32_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+        wsAngularUnitString = (string)__Args[0]; wsRadialUnitString = (string)__Args[1];
+        return (bool)__RetVal;
+    }
+
+    public virtual unsafe void GetLabelUnitString(ref string wsAngularUnitString, ref string wsRadialUnitString)
+    {
+        object[] __Args = new object[] { wsAngularUnitString, wsRadialUnitString };
+        CallNative(Reference, "GetLabelUnitString", GetLabelUnitString33_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        wsAngularUnitString = (string)__Args[0]; wsRadialUnitString = (string)__Args[1];
+    }
+
+    public virtual unsafe void SetLabelPrefixNotation(FacPrefixNotation eRadialPrefixNotation)
+    {
+        object[] __Args = new object[] { eRadialPrefixNotation };
+        CallNative(Reference, "SetLabelPrefixNotation", SetLabelPrefixNotation34_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void GetLabelPrefixNotation(ref FacPrefixNotation eRadialPrefixNotation)
+    {
+        object[] __Args = new object[] { eRadialPrefixNotation };
+        CallNative(Reference, "GetLabelPrefixNotation", GetLabelPrefixNotation35_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        eRadialPrefixNotation = (FacPrefixNotation)__Args[0];
+    }
+
+    public virtual unsafe void SetZoomGroup(int iZoomGroup)
+    {
+        object[] __Args = new object[] { iZoomGroup };
+        CallNative(Reference, "SetZoomGroup", SetZoomGroup36_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe int GetZoomGroup()
+    {
+        object[] __Args = new object[] { };
+        object __RetVal = CallNative(Reference, "GetZoomGroup", GetZoomGroup37_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+        return (int)__RetVal;
+    }
+
+    public virtual unsafe CSmartPtr_CLayoutCell_ILayoutCell GetSPDiagramLayoutCell()
+    {
+        object[] __Args = new object[] { };
+        object __RetVal = CallNative(Reference, "GetSPDiagramLayoutCell", GetSPDiagramLayoutCell38_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLayoutCell_ILayoutCell), "CalteVik::CSmartPtr<CalteVik::CLayoutCell,CalteVik::ILayoutCell>", __Args);
+        return (CSmartPtr_CLayoutCell_ILayoutCell)__RetVal;
+    }
+
+    public virtual unsafe CSmartPtr_CRectangle_IRectangle GetSPDiagramBackground()
+    {
+        object[] __Args = new object[] { };
+        object __RetVal = CallNative(Reference, "GetSPDiagramBackground", GetSPDiagramBackground39_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CRectangle_IRectangle), "CalteVik::CSmartPtr<CalteVik::CRectangle,CalteVik::IRectangle>", __Args);
+        return (CSmartPtr_CRectangle_IRectangle)__RetVal;
+    }
+
+    public virtual unsafe CSmartPtr_CDiagramArea_IDiagramArea GetSPDiagramArea()
+    {
+        object[] __Args = new object[] { };
+        object __RetVal = CallNative(Reference, "GetSPDiagramArea", GetSPDiagramArea40_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CDiagramArea_IDiagramArea), "CalteVik::CSmartPtr<CalteVik::CDiagramArea,CalteVik::IDiagramArea>", __Args);
+        return (CSmartPtr_CDiagramArea_IDiagramArea)__RetVal;
+    }
+
+    public virtual unsafe CSmartPtr_CCoordinateSystemPolar_ICoordinateSystemPolar GetSPCoordinateSystem()
+    {
+        object[] __Args = new object[] { };
+        object __RetVal = CallNative(Reference, "GetSPCoordinateSystem", GetSPCoordinateSystem41_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CCoordinateSystemPolar_ICoordinateSystemPolar), "CalteVik::CSmartPtr<CalteVik::CCoordinateSystemPolar,CalteVik::ICoordinateSystemPolar>", __Args);
+        return (CSmartPtr_CCoordinateSystemPolar_ICoordinateSystemPolar)__RetVal;
+    }
+
+    public virtual unsafe CSmartPtr_CScale_IScale GetSPScale(FacScaleOrientation eScaleOrientation)
+    {
+        object[] __Args = new object[] { eScaleOrientation };
+        object __RetVal = CallNative(Reference, "GetSPScale", GetSPScale42_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CScale_IScale), "CalteVik::CSmartPtr<CalteVik::CScale,CalteVik::IScale>", __Args);
+        return (CSmartPtr_CScale_IScale)__RetVal;
+    }
+
+    public virtual unsafe CSmartPtr_CGridPolar_IGridPolar GetSPGrid(FacScaleOrientation eScaleOrientation)
+    {
+        object[] __Args = new object[] { eScaleOrientation };
+        object __RetVal = CallNative(Reference, "GetSPGrid", GetSPGrid43_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CGridPolar_IGridPolar), "CalteVik::CSmartPtr<CalteVik::CGridPolar,CalteVik::IGridPolar>", __Args);
+        return (CSmartPtr_CGridPolar_IGridPolar)__RetVal;
+    }
+
+    public virtual unsafe CSmartPtr_CAxisLabel_IAxisLabel GetSPAxisLabel(FacScaleOrientation eScaleOrientation)
+    {
+        object[] __Args = new object[] { eScaleOrientation };
+        object __RetVal = CallNative(Reference, "GetSPAxisLabel", GetSPAxisLabel44_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CAxisLabel_IAxisLabel), "CalteVik::CSmartPtr<CalteVik::CAxisLabel,CalteVik::IAxisLabel>", __Args);
+        return (CSmartPtr_CAxisLabel_IAxisLabel)__RetVal;
+    }
+
+    public virtual unsafe CSmartPtr_CLabelFormatter_ILabelFormatter GetSPLabelFormatter(FacScaleOrientation eScaleOrientation)
+    {
+        object[] __Args = new object[] { eScaleOrientation };
+        object __RetVal = CallNative(Reference, "GetSPLabelFormatter", GetSPLabelFormatter45_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLabelFormatter_ILabelFormatter), "CalteVik::CSmartPtr<CalteVik::CLabelFormatter,CalteVik::ILabelFormatter>", __Args);
+        return (CSmartPtr_CLabelFormatter_ILabelFormatter)__RetVal;
+    }
+
+    public virtual unsafe CSmartPtr_CTextRectangle_ITextRectangle GetSPTitleRectangle()
+    {
+        object[] __Args = new object[] { };
+        object __RetVal = CallNative(Reference, "GetSPTitleRectangle", GetSPTitleRectangle46_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CTextRectangle_ITextRectangle), "CalteVik::CSmartPtr<CalteVik::CTextRectangle,CalteVik::ITextRectangle>", __Args);
+        return (CSmartPtr_CTextRectangle_ITextRectangle)__RetVal;
+    }
 } // class CIFacChartPolar
 } // namespace DordeNia

@@ -414,5 +414,270 @@ namespace DordeNia
         {
             return new List<String>();
         }
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe bool SetCellPos(uint uCellRowPos, uint uCellColPos)
+        {
+            object[] __Args = new object[] { uCellRowPos, uCellColPos };
+            object __RetVal = CallNative(Reference, "SetCellPos", SetCellPos1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void GetCellPos(ref uint uCellRowPos, ref uint uCellColPos)
+        {
+            object[] __Args = new object[] { uCellRowPos, uCellColPos };
+            CallNative(Reference, "GetCellPos", GetCellPos2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            uCellRowPos = (uint)__Args[0]; uCellColPos = (uint)__Args[1];
+        }
+
+        public virtual unsafe bool SetCellAdjustmentGroup(uint uRowAdjustGroup, uint uColAdjustGroup)
+        {
+            object[] __Args = new object[] { uRowAdjustGroup, uColAdjustGroup };
+            object __RetVal = CallNative(Reference, "SetCellAdjustmentGroup", SetCellAdjustmentGroup3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void GetCellAdjustmentGroup(ref uint uRowAdjustGroup, ref uint uColAdjustGroup)
+        {
+            object[] __Args = new object[] { uRowAdjustGroup, uColAdjustGroup };
+            CallNative(Reference, "GetCellAdjustmentGroup", GetCellAdjustmentGroup4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            uRowAdjustGroup = (uint)__Args[0]; uColAdjustGroup = (uint)__Args[1];
+        }
+
+        public virtual unsafe void SetVisible(bool bVisible)
+        {
+            object[] __Args = new object[] { bVisible };
+            CallNative(Reference, "SetVisible", SetVisible5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetVisible()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetVisible", GetVisible6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetIndents(ref CQuantity left, ref CQuantity top, ref CQuantity right, ref CQuantity bottom)
+        {
+            object[] __Args = new object[] { left, top, right, bottom };
+            object __RetVal = CallNative(Reference, "SetIndents", SetIndents7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            left = (CQuantity)__Args[0]; top = (CQuantity)__Args[1]; right = (CQuantity)__Args[2]; bottom = (CQuantity)__Args[3];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void GetIndents(ref CQuantity left, ref CQuantity top, ref CQuantity right, ref CQuantity bottom)
+        {
+            object[] __Args = new object[] { left, top, right, bottom };
+            CallNative(Reference, "GetIndents", GetIndents8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            left = (CQuantity)__Args[0]; top = (CQuantity)__Args[1]; right = (CQuantity)__Args[2]; bottom = (CQuantity)__Args[3];
+        }
+
+        public virtual unsafe void SetRealAxisLabels(bool bRealAxisLabels)
+        {
+            object[] __Args = new object[] { bRealAxisLabels };
+            CallNative(Reference, "SetRealAxisLabels", SetRealAxisLabels9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetRealAxisLabels()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetRealAxisLabels", GetRealAxisLabels10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetImaginaryAxisLabels(bool bImaginaryAxisLabels)
+        {
+            object[] __Args = new object[] { bImaginaryAxisLabels };
+            CallNative(Reference, "SetImaginaryAxisLabels", SetImaginaryAxisLabels11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetImaginaryAxisLabels()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetImaginaryAxisLabels", GetImaginaryAxisLabels12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetScaleRangeManually(FacScaleOrientation eScaleOrientation, double dScaleMin, double dScaleMax)
+        {
+            object[] __Args = new object[] { eScaleOrientation, dScaleMin, dScaleMax };
+            object __RetVal = CallNative(Reference, "SetScaleRangeManually", SetScaleRangeManually14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetScaleRangeManually(FacScaleOrientation eScaleOrientation, double dScaleMin, double dScaleMax, FacScaleType eFacScaleType)
+        {
+            object[] __Args = new object[] { eScaleOrientation, dScaleMin, dScaleMax, eFacScaleType };
+            object __RetVal = CallNative(Reference, "SetScaleRangeManually", SetScaleRangeManually13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetScaleRangeAutomatically(FacScaleOrientation eScaleOrientation)
+        {
+            object[] __Args = new object[] { eScaleOrientation };
+            object __RetVal = CallNative(Reference, "SetScaleRangeAutomatically", SetScaleRangeAutomatically16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetScaleRangeAutomatically(FacScaleOrientation eScaleOrientation, FacScaleType eFacScaleType)
+        {
+            object[] __Args = new object[] { eScaleOrientation, eFacScaleType };
+            object __RetVal = CallNative(Reference, "SetScaleRangeAutomatically", SetScaleRangeAutomatically15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool IsScaleRangeSetAutomatically(FacScaleOrientation eScaleOrientation)
+        {
+            object[] __Args = new object[] { eScaleOrientation };
+            object __RetVal = CallNative(Reference, "IsScaleRangeSetAutomatically", IsScaleRangeSetAutomatically17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void GetScaleRange(FacScaleOrientation eScaleOrientation, ref double dScaleMin, ref double dScaleMax, ref FacScaleType eFacScaleType, ref bool bIsSetAutomatically)
+        {
+            object[] __Args = new object[] { eScaleOrientation, dScaleMin, dScaleMax, eFacScaleType, bIsSetAutomatically };
+            CallNative(Reference, "GetScaleRange", GetScaleRange18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            dScaleMin = (double)__Args[1]; dScaleMax = (double)__Args[2]; eFacScaleType = (FacScaleType)__Args[3]; bIsSetAutomatically = (bool)__Args[4];
+        }
+
+        public virtual unsafe bool SetAutoscaleRegion(double dRMaxShare, double dRMaxShareMin, double dRMaxShareMax, double dTimeoutMS)
+        {
+            object[] __Args = new object[] { dRMaxShare, dRMaxShareMin, dRMaxShareMax, dTimeoutMS };
+            object __RetVal = CallNative(Reference, "SetAutoscaleRegion", SetAutoscaleRegion19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetAutoscaleRegion(ref double dRMaxShare, ref double dRMaxShareMin, ref double dRMaxShareMax, ref double dTimeoutMS)
+        {
+            object[] __Args = new object[] { dRMaxShare, dRMaxShareMin, dRMaxShareMax, dTimeoutMS };
+            object __RetVal = CallNative(Reference, "GetAutoscaleRegion", GetAutoscaleRegion20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            dRMaxShare = (double)__Args[0]; dRMaxShareMin = (double)__Args[1]; dRMaxShareMax = (double)__Args[2]; dTimeoutMS = (double)__Args[3];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetAutoscaleMinRange(double dScaleMin, double dScaleMax)
+        {
+            object[] __Args = new object[] { dScaleMin, dScaleMax };
+            object __RetVal = CallNative(Reference, "SetAutoscaleMinRange", SetAutoscaleMinRange21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetAutoscaleMinRange(ref double dScaleMin, ref double dScaleMax)
+        {
+            object[] __Args = new object[] { dScaleMin, dScaleMax };
+            object __RetVal = CallNative(Reference, "GetAutoscaleMinRange", GetAutoscaleMinRange22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            dScaleMin = (double)__Args[0]; dScaleMax = (double)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void TriggerAutoscale()
+        {
+            object[] __Args = new object[] { };
+            CallNative(Reference, "TriggerAutoscale", TriggerAutoscale23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void SetChartTitle(ref string wsChartTitle)
+        {
+            object[] __Args = new object[] { wsChartTitle };
+            CallNative(Reference, "SetChartTitle", SetChartTitle24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            wsChartTitle = (string)__Args[0];
+        }
+
+        public virtual unsafe string GetChartTitle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetChartTitle", GetChartTitle25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe bool SetRealAxisTitle(ref string wsRealAxisTitle)
+        {
+            object[] __Args = new object[] { wsRealAxisTitle };
+            object __RetVal = CallNative(Reference, "SetRealAxisTitle", SetRealAxisTitle26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            wsRealAxisTitle = (string)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe string GetRealAxisTitle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetRealAxisTitle", GetRealAxisTitle27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe void SetZoomGroup(int iZoomGroup)
+        {
+            object[] __Args = new object[] { iZoomGroup };
+            CallNative(Reference, "SetZoomGroup", SetZoomGroup28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe int GetZoomGroup()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetZoomGroup", GetZoomGroup29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+            return (int)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CLayoutCell_ILayoutCell GetSPDiagramLayoutCell()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSPDiagramLayoutCell", GetSPDiagramLayoutCell30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLayoutCell_ILayoutCell), "CalteVik::CSmartPtr<CalteVik::CLayoutCell,CalteVik::ILayoutCell>", __Args);
+            return (CSmartPtr_CLayoutCell_ILayoutCell)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CRectangle_IRectangle GetSPDiagramBackground()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSPDiagramBackground", GetSPDiagramBackground31_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CRectangle_IRectangle), "CalteVik::CSmartPtr<CalteVik::CRectangle,CalteVik::IRectangle>", __Args);
+            return (CSmartPtr_CRectangle_IRectangle)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CDiagramArea_IDiagramArea GetSPDiagramArea()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSPDiagramArea", GetSPDiagramArea32_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CDiagramArea_IDiagramArea), "CalteVik::CSmartPtr<CalteVik::CDiagramArea,CalteVik::IDiagramArea>", __Args);
+            return (CSmartPtr_CDiagramArea_IDiagramArea)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CCoordinateSystemSmith_ICoordinateSystemSmith GetSPCoordinateSystem()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSPCoordinateSystem", GetSPCoordinateSystem33_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CCoordinateSystemSmith_ICoordinateSystemSmith), "CalteVik::CSmartPtr<CalteVik::CCoordinateSystemSmith,CalteVik::ICoordinateSystemSmith>", __Args);
+            return (CSmartPtr_CCoordinateSystemSmith_ICoordinateSystemSmith)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CScale_IScale GetSPScale(FacScaleOrientation eScaleOrientation)
+        {
+            object[] __Args = new object[] { eScaleOrientation };
+            object __RetVal = CallNative(Reference, "GetSPScale", GetSPScale34_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CScale_IScale), "CalteVik::CSmartPtr<CalteVik::CScale,CalteVik::IScale>", __Args);
+            return (CSmartPtr_CScale_IScale)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CGridSmith_IGridSmith GetSPGrid(FacScaleOrientation eScaleOrientation)
+        {
+            object[] __Args = new object[] { eScaleOrientation };
+            object __RetVal = CallNative(Reference, "GetSPGrid", GetSPGrid35_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CGridSmith_IGridSmith), "CalteVik::CSmartPtr<CalteVik::CGridSmith,CalteVik::IGridSmith>", __Args);
+            return (CSmartPtr_CGridSmith_IGridSmith)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CAxisLabel_IAxisLabel GetSPAxisLabel(FacScaleOrientation eScaleOrientation)
+        {
+            object[] __Args = new object[] { eScaleOrientation };
+            object __RetVal = CallNative(Reference, "GetSPAxisLabel", GetSPAxisLabel36_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CAxisLabel_IAxisLabel), "CalteVik::CSmartPtr<CalteVik::CAxisLabel,CalteVik::IAxisLabel>", __Args);
+            return (CSmartPtr_CAxisLabel_IAxisLabel)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CTextRectangle_ITextRectangle GetSPTitleRectangle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSPTitleRectangle", GetSPTitleRectangle37_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CTextRectangle_ITextRectangle), "CalteVik::CSmartPtr<CalteVik::CTextRectangle,CalteVik::ITextRectangle>", __Args);
+            return (CSmartPtr_CTextRectangle_ITextRectangle)__RetVal;
+        }
     }
 }

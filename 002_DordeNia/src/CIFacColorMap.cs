@@ -188,5 +188,103 @@ namespace DordeNia
         {
             return new List<String>();
         }
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe IFacData Data()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "Data", Data1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIFacData), "CalteVik::IFacData*", __Args);
+            return (IFacData)__RetVal;
+        }
+
+        public virtual unsafe IFacData2Dim Data2Dim()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "Data2Dim", Data2Dim2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIFacData2Dim), "CalteVik::IFacData2Dim*", __Args);
+            return (IFacData2Dim)__RetVal;
+        }
+
+        public virtual unsafe bool SetChartId(string pId)
+        {
+            object[] __Args = new object[] { pId };
+            object __RetVal = CallNative(Reference, "SetChartId", SetChartId3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe string GetChartId()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetChartId", GetChartId4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe void SetVisible(bool bVisible)
+        {
+            object[] __Args = new object[] { bVisible };
+            CallNative(Reference, "SetVisible", SetVisible5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetVisible()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetVisible", GetVisible6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool IsVisible()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "IsVisible", IsVisible7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetLegendTitle(ref string wsLegendTitle)
+        {
+            object[] __Args = new object[] { wsLegendTitle };
+            CallNative(Reference, "SetLegendTitle", SetLegendTitle8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            wsLegendTitle = (string)__Args[0];
+        }
+
+        public virtual unsafe string GetLegendTitle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetLegendTitle", GetLegendTitle9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe bool SetPhysicalValueRange(double dMin, double dMax)
+        {
+            object[] __Args = new object[] { dMin, dMax };
+            object __RetVal = CallNative(Reference, "SetPhysicalValueRange", SetPhysicalValueRange10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetPhysicalValueRange(ref double dMin, ref double dMax)
+        {
+            object[] __Args = new object[] { dMin, dMax };
+            object __RetVal = CallNative(Reference, "GetPhysicalValueRange", GetPhysicalValueRange11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            dMin = (double)__Args[0]; dMax = (double)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CColorMap_IColorMap GetSPColorMap()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSPColorMap", GetSPColorMap12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CColorMap_IColorMap), "CalteVik::CSmartPtr<CalteVik::CColorMap,CalteVik::IColorMap>", __Args);
+            return (CSmartPtr_CColorMap_IColorMap)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CColorPalette_IColorPalette GetSPColorPalette()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSPColorPalette", GetSPColorPalette13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CColorPalette_IColorPalette), "CalteVik::CSmartPtr<CalteVik::CColorPalette,CalteVik::IColorPalette>", __Args);
+            return (CSmartPtr_CColorPalette_IColorPalette)__RetVal;
+        }
     }
 }

@@ -271,5 +271,212 @@ namespace DordeNia{
     			System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
     			return Signature;
     		}
+
+    		public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+    			return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+    		}
+
+    		public virtual unsafe IFacData Data()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "Data", Data1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIFacData), "CalteVik::IFacData*", __Args);
+    			return (IFacData)__RetVal;
+    		}
+
+    		public virtual unsafe bool SetChartId(string pId)
+    		{
+    			object[] __Args = new object[] { pId };
+    			object __RetVal = CallNative(Reference, "SetChartId", SetChartId2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe string GetChartId()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetChartId", GetChartId3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+    			return (string)__RetVal;
+    		}
+
+    		public virtual unsafe void SetVisible(bool bVisible)
+    		{
+    			object[] __Args = new object[] { bVisible };
+    			CallNative(Reference, "SetVisible", SetVisible4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    		}
+
+    		public virtual unsafe bool GetVisible()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetVisible", GetVisible5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe bool IsVisible()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "IsVisible", IsVisible6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe void SetLegendTitle(ref string wsLegendTitle)
+    		{
+    			object[] __Args = new object[] { wsLegendTitle };
+    			CallNative(Reference, "SetLegendTitle", SetLegendTitle7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    			wsLegendTitle = (string)__Args[0];
+    		}
+
+    		public virtual unsafe string GetLegendTitle()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetLegendTitle", GetLegendTitle8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+    			return (string)__RetVal;
+    		}
+
+    		public virtual unsafe void SetCurveDragMode(FacDragMode eFacDragMode)
+    		{
+    			object[] __Args = new object[] { eFacDragMode };
+    			CallNative(Reference, "SetCurveDragMode", SetCurveDragMode9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    		}
+
+    		public virtual unsafe FacDragMode GetCurveDragMode()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetCurveDragMode", GetCurveDragMode10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FacDragMode), "CalteVik::IFacadeTypes::FacDragMode", __Args);
+    			return (FacDragMode)__RetVal;
+    		}
+
+    		public virtual unsafe bool SetStyleIndex(int iStyleIndex)
+    		{
+    			object[] __Args = new object[] { iStyleIndex };
+    			object __RetVal = CallNative(Reference, "SetStyleIndex", SetStyleIndex11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe int GetStyleIndex()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetStyleIndex", GetStyleIndex12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+    			return (int)__RetVal;
+    		}
+
+    		public virtual unsafe bool SetCurveDrawMode(FacCurveDrawMode eCurveDrawMode)
+    		{
+    			object[] __Args = new object[] { eCurveDrawMode };
+    			object __RetVal = CallNative(Reference, "SetCurveDrawMode", SetCurveDrawMode13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe FacCurveDrawMode GetCurveDrawMode()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetCurveDrawMode", GetCurveDrawMode14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FacCurveDrawMode), "CalteVik::IFacadeTypes::FacCurveDrawMode", __Args);
+    			return (FacCurveDrawMode)__RetVal;
+    		}
+
+    		public virtual unsafe bool SetAxisTypes(FacCoordinateType eCoordinateType)
+    		{
+    			object[] __Args = new object[] { eCoordinateType };
+    			object __RetVal = CallNative(Reference, "SetAxisTypes", SetAxisTypes15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe FacCoordinateType GetAxisTypes()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetAxisTypes", GetAxisTypes16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FacCoordinateType), "CalteVik::IFacadeTypes::FacCoordinateType", __Args);
+    			return (FacCoordinateType)__RetVal;
+    		}
+
+    		public virtual unsafe bool SetScaleTypes(FacScaleType eFacScaleType0, FacScaleType eFacScaleType1, FacScaleType eFacScaleType2)
+    		{
+    			object[] __Args = new object[] { eFacScaleType0, eFacScaleType1, eFacScaleType2 };
+    			object __RetVal = CallNative(Reference, "SetScaleTypes", SetScaleTypes17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe void GetScaleTypes(ref FacScaleType eFacScaleType0, ref FacScaleType eFacScaleType1)
+    		{
+    			object[] __Args = new object[] { eFacScaleType0, eFacScaleType1 };
+    			CallNative(Reference, "GetScaleTypes", GetScaleTypes19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    			eFacScaleType0 = (FacScaleType)__Args[0]; eFacScaleType1 = (FacScaleType)__Args[1];
+    		}
+
+    		public virtual unsafe void GetScaleTypes(ref FacScaleType eXFacScaleType, ref FacScaleType eYFacScaleType, ref FacScaleType eY2FacScaleType)
+    		{
+    			object[] __Args = new object[] { eXFacScaleType, eYFacScaleType, eY2FacScaleType };
+    			CallNative(Reference, "GetScaleTypes", GetScaleTypes18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    			eXFacScaleType = (FacScaleType)__Args[0]; eYFacScaleType = (FacScaleType)__Args[1]; eY2FacScaleType = (FacScaleType)__Args[2];
+    		}
+
+    		public virtual unsafe bool SetIllustration(FacIllustration eIllustration)
+    		{
+    			object[] __Args = new object[] { eIllustration };
+    			object __RetVal = CallNative(Reference, "SetIllustration", SetIllustration20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe FacIllustration GetIllustration()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetIllustration", GetIllustration21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FacIllustration), "CalteVik::IFacadeTypes::FacIllustration", __Args);
+    			return (FacIllustration)__RetVal;
+    		}
+
+    		public virtual unsafe void SetBufferMode(FacBufferMode eBufferMode)
+    		{
+    			object[] __Args = new object[] { eBufferMode };
+    			CallNative(Reference, "SetBufferMode", SetBufferMode22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    		}
+
+    		public virtual unsafe FacBufferMode GetBufferMode()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetBufferMode", GetBufferMode23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FacBufferMode), "CalteVik::IFacadeTypes::FacBufferMode", __Args);
+    			return (FacBufferMode)__RetVal;
+    		}
+
+    		public virtual unsafe CSmartPtr_CCurveCartesian_ICurveCartesian GetSPCurveCartesian()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetSPCurveCartesian", GetSPCurveCartesian24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CCurveCartesian_ICurveCartesian), "CalteVik::CSmartPtr<CalteVik::CCurveCartesian,CalteVik::ICurveCartesian>", __Args);
+    			return (CSmartPtr_CCurveCartesian_ICurveCartesian)__RetVal;
+    		}
+
+    		public virtual unsafe CSmartPtr_CBufferDisplayObject_IBufferDisplayObject GetSPBufferDisplayObject()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetSPBufferDisplayObject", GetSPBufferDisplayObject25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBufferDisplayObject_IBufferDisplayObject), "CalteVik::CSmartPtr<CalteVik::CBufferDisplayObject,CalteVik::IBufferDisplayObject>", __Args);
+    			return (CSmartPtr_CBufferDisplayObject_IBufferDisplayObject)__RetVal;
+    		}
+
+    		public virtual unsafe CSmartPtr_CColorPalette_IColorPalette GetSPColorPalette()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetSPColorPalette", GetSPColorPalette26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CColorPalette_IColorPalette), "CalteVik::CSmartPtr<CalteVik::CColorPalette,CalteVik::IColorPalette>", __Args);
+    			return (CSmartPtr_CColorPalette_IColorPalette)__RetVal;
+    		}
+
+    		public virtual unsafe CSmartPtr_CStyleResourceTable_IStyleResourceTable GetSPLineStyleTable()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetSPLineStyleTable", GetSPLineStyleTable27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CStyleResourceTable_IStyleResourceTable), "CalteVik::CSmartPtr<CalteVik::CStyleResourceTable,CalteVik::IStyleResourceTable>", __Args);
+    			return (CSmartPtr_CStyleResourceTable_IStyleResourceTable)__RetVal;
+    		}
+
+    		public virtual unsafe CSmartPtr_CStyleResourceTable_IStyleResourceTable GetSPSymbolLineStyleTable()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetSPSymbolLineStyleTable", GetSPSymbolLineStyleTable28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CStyleResourceTable_IStyleResourceTable), "CalteVik::CSmartPtr<CalteVik::CStyleResourceTable,CalteVik::IStyleResourceTable>", __Args);
+    			return (CSmartPtr_CStyleResourceTable_IStyleResourceTable)__RetVal;
+    		}
+
+    		public virtual unsafe CSmartPtr_CStyleResourceTable_IStyleResourceTable GetSPSymbolFillStyleTable()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetSPSymbolFillStyleTable", GetSPSymbolFillStyleTable29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CStyleResourceTable_IStyleResourceTable), "CalteVik::CSmartPtr<CalteVik::CStyleResourceTable,CalteVik::IStyleResourceTable>", __Args);
+    			return (CSmartPtr_CStyleResourceTable_IStyleResourceTable)__RetVal;
+    		}
 	}
 }

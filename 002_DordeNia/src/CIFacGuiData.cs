@@ -356,6 +356,205 @@ namespace DordeNia
         }
         
 
+        public virtual unsafe bool SetData(int iSubItemIdx, bool bValue, uint uDataIndex)
+        {
+            object[] __Args = new object[] { iSubItemIdx, bValue, uDataIndex };
+            object __RetVal = CallNative(Reference, "SetData", SetData3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetData(int iSubItemIdx, int bValue, uint uDataIndex)
+        {
+            object[] __Args = new object[] { iSubItemIdx, bValue, uDataIndex };
+            object __RetVal = CallNative(Reference, "SetData", SetData2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetData(int iSubItemIdx, double bValue, uint uDataIndex)
+        {
+            object[] __Args = new object[] { iSubItemIdx, bValue, uDataIndex };
+            object __RetVal = CallNative(Reference, "SetData", SetData1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetData(int iSubItemIdx, ref string bValue, uint uDataIndex)
+        {
+            object[] __Args = new object[] { iSubItemIdx, bValue, uDataIndex };
+            object __RetVal = CallNative(Reference, "SetData", SetData0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            bValue = (string)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetDataArray(int iSubItemIdx, ref System.Collections.Generic.List<bool> vbValues)
+        {
+            object[] __Args = new object[] { iSubItemIdx, vbValues };
+            object __RetVal = CallNative(Reference, "SetDataArray", SetDataArray7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            vbValues = (System.Collections.Generic.List<bool>)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetDataArray(int iSubItemIdx, ref System.Collections.Generic.List<int> vbValues)
+        {
+            object[] __Args = new object[] { iSubItemIdx, vbValues };
+            object __RetVal = CallNative(Reference, "SetDataArray", SetDataArray6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            vbValues = (System.Collections.Generic.List<int>)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetDataArray(int iSubItemIdx, ref System.Collections.Generic.List<double> vbValues)
+        {
+            object[] __Args = new object[] { iSubItemIdx, vbValues };
+            object __RetVal = CallNative(Reference, "SetDataArray", SetDataArray5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            vbValues = (System.Collections.Generic.List<double>)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetDataArray(int iSubItemIdx, ref System.Collections.Generic.List<string> vbValues)
+        {
+            object[] __Args = new object[] { iSubItemIdx, vbValues };
+            object __RetVal = CallNative(Reference, "SetDataArray", SetDataArray4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            vbValues = (System.Collections.Generic.List<string>)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetDataLimits(int iSubItemIdx, int iValueMin, int iValueMax, bool bLimitsChangeable)
+        {
+            object[] __Args = new object[] { iSubItemIdx, iValueMin, iValueMax, bLimitsChangeable };
+            object __RetVal = CallNative(Reference, "SetDataLimits", SetDataLimits9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetDataLimits(int iSubItemIdx, double dValueMin, double dValueMax, double dResolution, bool bLimitsChangeable)
+        {
+            object[] __Args = new object[] { iSubItemIdx, dValueMin, dValueMax, dResolution, bLimitsChangeable };
+            object __RetVal = CallNative(Reference, "SetDataLimits", SetDataLimits8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetDataLimits(int iSubItemIdx, ref int iValueMin, ref int iValueMax, ref bool bLimitsChangeable)
+        {
+            object[] __Args = new object[] { iSubItemIdx, iValueMin, iValueMax, bLimitsChangeable };
+            object __RetVal = CallNative(Reference, "GetDataLimits", GetDataLimits11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            iValueMin = (int)__Args[1]; iValueMax = (int)__Args[2]; bLimitsChangeable = (bool)__Args[3];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetDataLimits(int iSubItemIdx, ref double dValueMin, ref double dValueMax, ref double dResolution, ref bool bLimitsChangeable)
+        {
+            object[] __Args = new object[] { iSubItemIdx, dValueMin, dValueMax, dResolution, bLimitsChangeable };
+            object __RetVal = CallNative(Reference, "GetDataLimits", GetDataLimits10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            dValueMin = (double)__Args[1]; dValueMax = (double)__Args[2]; dResolution = (double)__Args[3]; bLimitsChangeable = (bool)__Args[4];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetData(int iSubItemIdx, ref bool bValue, uint uDataIndex)
+        {
+            object[] __Args = new object[] { iSubItemIdx, bValue, uDataIndex };
+            object __RetVal = CallNative(Reference, "GetData", GetData15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            bValue = (bool)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetData(int iSubItemIdx, ref int bValue, uint uDataIndex)
+        {
+            object[] __Args = new object[] { iSubItemIdx, bValue, uDataIndex };
+            object __RetVal = CallNative(Reference, "GetData", GetData14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            bValue = (int)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetData(int iSubItemIdx, ref double bValue, uint uDataIndex)
+        {
+            object[] __Args = new object[] { iSubItemIdx, bValue, uDataIndex };
+            object __RetVal = CallNative(Reference, "GetData", GetData13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            bValue = (double)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetData(int iSubItemIdx, ref string bValue, uint uDataIndex)
+        {
+            object[] __Args = new object[] { iSubItemIdx, bValue, uDataIndex };
+            object __RetVal = CallNative(Reference, "GetData", GetData12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            bValue = (string)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetBoolValue(int iSubItemIdx, uint uDataIndex)
+        {
+            object[] __Args = new object[] { iSubItemIdx, uDataIndex };
+            object __RetVal = CallNative(Reference, "GetBoolValue", GetBoolValue16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe int GetIntValue(int iSubItemIdx, uint uDataIndex)
+        {
+            object[] __Args = new object[] { iSubItemIdx, uDataIndex };
+            object __RetVal = CallNative(Reference, "GetIntValue", GetIntValue17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+            return (int)__RetVal;
+        }
+
+        public virtual unsafe double GetDoubleValue(int iSubItemIdx, uint uDataIndex)
+        {
+            object[] __Args = new object[] { iSubItemIdx, uDataIndex };
+            object __RetVal = CallNative(Reference, "GetDoubleValue", GetDoubleValue18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+            return (double)__RetVal;
+        }
+
+        public virtual unsafe bool GetDataArray(int iSubItemIdx, ref System.Collections.Generic.List<bool> vbValues)
+        {
+            object[] __Args = new object[] { iSubItemIdx, vbValues };
+            object __RetVal = CallNative(Reference, "GetDataArray", GetDataArray22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            vbValues = (System.Collections.Generic.List<bool>)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetDataArray(int iSubItemIdx, ref System.Collections.Generic.List<int> vbValues)
+        {
+            object[] __Args = new object[] { iSubItemIdx, vbValues };
+            object __RetVal = CallNative(Reference, "GetDataArray", GetDataArray21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            vbValues = (System.Collections.Generic.List<int>)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetDataArray(int iSubItemIdx, ref System.Collections.Generic.List<double> vbValues)
+        {
+            object[] __Args = new object[] { iSubItemIdx, vbValues };
+            object __RetVal = CallNative(Reference, "GetDataArray", GetDataArray20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            vbValues = (System.Collections.Generic.List<double>)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetDataArray(int iSubItemIdx, ref System.Collections.Generic.List<string> vbValues)
+        {
+            object[] __Args = new object[] { iSubItemIdx, vbValues };
+            object __RetVal = CallNative(Reference, "GetDataArray", GetDataArray19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            vbValues = (System.Collections.Generic.List<string>)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool Connect(ref IFacGuiDataCallback pICallback, int iCallerCookie)
+        {
+            object[] __Args = new object[] { pICallback, iCallerCookie };
+            object __RetVal = CallNative(Reference, "Connect", Connect23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            pICallback = (IFacGuiDataCallback)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool Disconnect(ref IFacGuiDataCallback pICallback, int iCallerCookie)
+        {
+            object[] __Args = new object[] { pICallback, iCallerCookie };
+            object __RetVal = CallNative(Reference, "Disconnect", Disconnect24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            pICallback = (IFacGuiDataCallback)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetObjectId(ref string sId)
+        {
+            object[] __Args = new object[] { sId };
+            object __RetVal = CallNative(Reference, "GetObjectId", GetObjectId25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            sId = (string)__Args[0];
+            return (bool)__RetVal;
+        }
     }
         #endregion
 

@@ -127,6 +127,36 @@ namespace DordeNia {
 		}
 		#endregion
 		#endregion
+
+		public virtual unsafe void GuiDataChanged(ref IFacGuiData pIGuiData, int iSubItemIdx, int iCallerCookie)
+		{
+			object[] __Args = new object[] { pIGuiData, iSubItemIdx, iCallerCookie };
+			CallNative(Reference, "GuiDataChanged", GuiDataChanged0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			pIGuiData = (IFacGuiData)__Args[0];
+		}
+
+		public virtual unsafe void GuiDataTerminated(ref IFacGuiData pIGuiData, int iCallerCookie)
+		{
+			object[] __Args = new object[] { pIGuiData, iCallerCookie };
+			CallNative(Reference, "GuiDataTerminated", GuiDataTerminated1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			pIGuiData = (IFacGuiData)__Args[0];
+		}
+
+		public virtual unsafe bool GetMinMax_Int(ref IFacGuiData pIGuiData, int iSubItemIdx, int iCallerCookie, ref int iMinimum, ref int iMaximum)
+		{
+			object[] __Args = new object[] { pIGuiData, iSubItemIdx, iCallerCookie, iMinimum, iMaximum };
+			object __RetVal = CallNative(Reference, "GetMinMax_Int", GetMinMax_Int2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			pIGuiData = (IFacGuiData)__Args[0]; iMinimum = (int)__Args[3]; iMaximum = (int)__Args[4];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool GetMinMaxRes_Double(ref IFacGuiData pIGuiData, int iSubItemIdx, int iCallerCookie, ref double dMinimum, ref double dMaximum, ref double dResolution)
+		{
+			object[] __Args = new object[] { pIGuiData, iSubItemIdx, iCallerCookie, dMinimum, dMaximum, dResolution };
+			object __RetVal = CallNative(Reference, "GetMinMaxRes_Double", GetMinMaxRes_Double3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			pIGuiData = (IFacGuiData)__Args[0]; dMinimum = (double)__Args[3]; dMaximum = (double)__Args[4]; dResolution = (double)__Args[5];
+			return (bool)__RetVal;
+		}
 	}
 	#endregion
 }

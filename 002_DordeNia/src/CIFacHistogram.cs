@@ -263,5 +263,204 @@ namespace DordeNia{
     			System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
     			return Signature;
     		}
+
+    		public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+    			return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+    		}
+
+    		public virtual unsafe IFacData Data()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "Data", Data1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIFacData), "CalteVik::IFacData*", __Args);
+    			return (IFacData)__RetVal;
+    		}
+
+    		public virtual unsafe bool SetChartId(string pId)
+    		{
+    			object[] __Args = new object[] { pId };
+    			object __RetVal = CallNative(Reference, "SetChartId", SetChartId2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe string GetChartId()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetChartId", GetChartId3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+    			return (string)__RetVal;
+    		}
+
+    		public virtual unsafe void SetVisible(bool bVisible)
+    		{
+    			object[] __Args = new object[] { bVisible };
+    			CallNative(Reference, "SetVisible", SetVisible4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    		}
+
+    		public virtual unsafe bool GetVisible()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetVisible", GetVisible5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe bool IsVisible()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "IsVisible", IsVisible6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe void SetLegendTitle(ref string wsLegendTitle)
+    		{
+    			object[] __Args = new object[] { wsLegendTitle };
+    			CallNative(Reference, "SetLegendTitle", SetLegendTitle7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    			wsLegendTitle = (string)__Args[0];
+    		}
+
+    		public virtual unsafe string GetLegendTitle()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetLegendTitle", GetLegendTitle8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+    			return (string)__RetVal;
+    		}
+
+    		public virtual unsafe void SetHistogramDragMode(FacDragMode eFacDragMode)
+    		{
+    			object[] __Args = new object[] { eFacDragMode };
+    			CallNative(Reference, "SetHistogramDragMode", SetHistogramDragMode9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    		}
+
+    		public virtual unsafe FacDragMode GetHistogramDragMode()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetHistogramDragMode", GetHistogramDragMode10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FacDragMode), "CalteVik::IFacadeTypes::FacDragMode", __Args);
+    			return (FacDragMode)__RetVal;
+    		}
+
+    		public virtual unsafe bool SetStyleIndex(int iStyleIndex)
+    		{
+    			object[] __Args = new object[] { iStyleIndex };
+    			object __RetVal = CallNative(Reference, "SetStyleIndex", SetStyleIndex11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe int GetStyleIndex()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetStyleIndex", GetStyleIndex12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+    			return (int)__RetVal;
+    		}
+
+    		public virtual unsafe bool SetBarOrientation(FacBarOrientation eBarOrientation)
+    		{
+    			object[] __Args = new object[] { eBarOrientation };
+    			object __RetVal = CallNative(Reference, "SetBarOrientation", SetBarOrientation13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe FacBarOrientation GetBarOrientation()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetBarOrientation", GetBarOrientation14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FacBarOrientation), "CalteVik::IFacadeTypes::FacBarOrientation", __Args);
+    			return (FacBarOrientation)__RetVal;
+    		}
+
+    		public virtual unsafe bool SetRepresentationMode(FacRepresentationMode eRepresentationMode)
+    		{
+    			object[] __Args = new object[] { eRepresentationMode };
+    			object __RetVal = CallNative(Reference, "SetRepresentationMode", SetRepresentationMode15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe FacRepresentationMode GetRepresentationMode()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetRepresentationMode", GetRepresentationMode16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FacRepresentationMode), "CalteVik::IFacadeTypes::FacRepresentationMode", __Args);
+    			return (FacRepresentationMode)__RetVal;
+    		}
+
+    		public virtual unsafe bool SetBarTextGroupsCount(uint uBarTextGroupsCount)
+    		{
+    			object[] __Args = new object[] { uBarTextGroupsCount };
+    			object __RetVal = CallNative(Reference, "SetBarTextGroupsCount", SetBarTextGroupsCount17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe uint GetBarTextGroupsCount()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetBarTextGroupsCount", GetBarTextGroupsCount18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+    			return (uint)__RetVal;
+    		}
+
+    		public virtual unsafe bool SetBarTexts(uint uIndex, ref System.Collections.Generic.List<string> vect)
+    		{
+    			object[] __Args = new object[] { uIndex, vect };
+    			object __RetVal = CallNative(Reference, "SetBarTexts", SetBarTexts19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			vect = (System.Collections.Generic.List<string>)__Args[1];
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe bool GetBarTexts(uint uIndex, ref System.Collections.Generic.List<string> vect)
+    		{
+    			object[] __Args = new object[] { uIndex, vect };
+    			object __RetVal = CallNative(Reference, "GetBarTexts", GetBarTexts20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			vect = (System.Collections.Generic.List<string>)__Args[1];
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe bool SetBarTextPositions(uint uIndex, ref System.Collections.Generic.List<int> vect)
+    		{
+    			object[] __Args = new object[] { uIndex, vect };
+    			object __RetVal = CallNative(Reference, "SetBarTextPositions", SetBarTextPositions21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			vect = (System.Collections.Generic.List<int>)__Args[1];
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe bool GetBarTextPositions(uint uIndex, ref System.Collections.Generic.List<int> vect)
+    		{
+    			object[] __Args = new object[] { uIndex, vect };
+    			object __RetVal = CallNative(Reference, "GetBarTextPositions", GetBarTextPositions22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			vect = (System.Collections.Generic.List<int>)__Args[1];
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe bool SetBarTextOrientation(uint uIndex, FacBarTextOrientation eBarTextOrientation)
+    		{
+    			object[] __Args = new object[] { uIndex, eBarTextOrientation };
+    			object __RetVal = CallNative(Reference, "SetBarTextOrientation", SetBarTextOrientation23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe bool GetBarTextOrientation(uint uIndex, ref FacBarTextOrientation eBarTextOrientation)
+    		{
+    			object[] __Args = new object[] { uIndex, eBarTextOrientation };
+    			object __RetVal = CallNative(Reference, "GetBarTextOrientation", GetBarTextOrientation24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    			eBarTextOrientation = (FacBarTextOrientation)__Args[1];
+    			return (bool)__RetVal;
+    		}
+
+    		public virtual unsafe CSmartPtr_CHistogram_IHistogram GetSPHistogram()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetSPHistogram", GetSPHistogram25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CHistogram_IHistogram), "CalteVik::CSmartPtr<CalteVik::CHistogram,CalteVik::IHistogram>", __Args);
+    			return (CSmartPtr_CHistogram_IHistogram)__RetVal;
+    		}
+
+    		public virtual unsafe CSmartPtr_CStyleResourceTable_IStyleResourceTable GetSPLineStyleTable()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetSPLineStyleTable", GetSPLineStyleTable26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CStyleResourceTable_IStyleResourceTable), "CalteVik::CSmartPtr<CalteVik::CStyleResourceTable,CalteVik::IStyleResourceTable>", __Args);
+    			return (CSmartPtr_CStyleResourceTable_IStyleResourceTable)__RetVal;
+    		}
+
+    		public virtual unsafe CSmartPtr_CStyleResourceTable_IStyleResourceTable GetSPFillStyleTable()
+    		{
+    			object[] __Args = new object[] { };
+    			object __RetVal = CallNative(Reference, "GetSPFillStyleTable", GetSPFillStyleTable27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CStyleResourceTable_IStyleResourceTable), "CalteVik::CSmartPtr<CalteVik::CStyleResourceTable,CalteVik::IStyleResourceTable>", __Args);
+    			return (CSmartPtr_CStyleResourceTable_IStyleResourceTable)__RetVal;
+    		}
 	}
 }

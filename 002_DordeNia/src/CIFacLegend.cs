@@ -233,5 +233,238 @@ public class CIFacLegend : CWrapperHelper, IFacLegend
 		System.Collections.Generic.List<string> ListStr = new System.Collections.Generic.List<string>();
 		return ListStr;
 	}
+
+	 public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+	 {
+	 	object[] __Args = new object[] { };
+	 	object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+	 	return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+	 }
+
+	 public virtual unsafe bool SetChartId(string pId)
+	 {
+	 	object[] __Args = new object[] { pId };
+	 	object __RetVal = CallNative(Reference, "SetChartId", SetChartId1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+	 	return (bool)__RetVal;
+	 }
+
+	 public virtual unsafe string GetChartId()
+	 {
+	 	object[] __Args = new object[] { };
+	 	object __RetVal = CallNative(Reference, "GetChartId", GetChartId2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+	 	return (string)__RetVal;
+	 }
+
+	 public virtual unsafe void SetHorizontalPosition(FacLegendHorizontalPosition eFacLegendHorizontalPosition)
+	 {
+	 	object[] __Args = new object[] { eFacLegendHorizontalPosition };
+	 	CallNative(Reference, "SetHorizontalPosition", SetHorizontalPosition3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+	 }
+
+	 public virtual unsafe FacLegendHorizontalPosition GetHorizontalPosition()
+	 {
+	 	object[] __Args = new object[] { };
+	 	object __RetVal = CallNative(Reference, "GetHorizontalPosition", GetHorizontalPosition4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FacLegendHorizontalPosition), "CalteVik::IFacadeTypes::FacLegendHorizontalPosition", __Args);
+	 	return (FacLegendHorizontalPosition)__RetVal;
+	 }
+
+	 public virtual unsafe void SetVerticalPosition(FacLegendVerticalPosition eFacLegendVerticalPosition)
+	 {
+	 	object[] __Args = new object[] { eFacLegendVerticalPosition };
+	 	CallNative(Reference, "SetVerticalPosition", SetVerticalPosition5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+	 }
+
+	 public virtual unsafe FacLegendVerticalPosition GetVerticalPosition()
+	 {
+	 	object[] __Args = new object[] { };
+	 	object __RetVal = CallNative(Reference, "GetVerticalPosition", GetVerticalPosition6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FacLegendVerticalPosition), "CalteVik::IFacadeTypes::FacLegendVerticalPosition", __Args);
+	 	return (FacLegendVerticalPosition)__RetVal;
+	 }
+
+	 public virtual unsafe void SetVisible(bool bVisible)
+	 {
+	 	object[] __Args = new object[] { bVisible };
+	 	CallNative(Reference, "SetVisible", SetVisible7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+	 }
+
+	 public virtual unsafe bool GetVisible()
+	 {
+	 	object[] __Args = new object[] { };
+	 	object __RetVal = CallNative(Reference, "GetVisible", GetVisible8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+	 	return (bool)__RetVal;
+	 }
+
+	 public virtual unsafe bool IsVisible()
+	 {
+	 	object[] __Args = new object[] { };
+	 	object __RetVal = CallNative(Reference, "IsVisible", IsVisible9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+	 	return (bool)__RetVal;
+	 }
+
+	 public virtual unsafe void SetLegendTitle(ref string wsLegendTitle)
+	 {
+	 	object[] __Args = new object[] { wsLegendTitle };
+	 	CallNative(Reference, "SetLegendTitle", SetLegendTitle10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+	 	wsLegendTitle = (string)__Args[0];
+	 }
+
+	 public virtual unsafe string GetLegendTitle()
+	 {
+	 	object[] __Args = new object[] { };
+	 	object __RetVal = CallNative(Reference, "GetLegendTitle", GetLegendTitle11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+	 	return (string)__RetVal;
+	 }
+
+	 public virtual unsafe bool SetLegendChartIds(ref System.Collections.Generic.List<string> ChartIds)
+	 {
+	 	object[] __Args = new object[] { ChartIds };
+	 	object __RetVal = CallNative(Reference, "SetLegendChartIds", SetLegendChartIds12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+	 	ChartIds = (System.Collections.Generic.List<string>)__Args[0];
+	 	return (bool)__RetVal;
+	 }
+
+	 public virtual unsafe void GetLegendChartIds(ref System.Collections.Generic.List<string> ChartIds)
+	 {
+	 	object[] __Args = new object[] { ChartIds };
+	 	CallNative(Reference, "GetLegendChartIds", GetLegendChartIds13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+	 	ChartIds = (System.Collections.Generic.List<string>)__Args[0];
+	 }
+
+	 public virtual unsafe bool SetLegendObjectTypes(ref System.Collections.Generic.List<int> ObjectTypes)
+	 {
+	 	object[] __Args = new object[] { ObjectTypes };
+	 	object __RetVal = CallNative(Reference, "SetLegendObjectTypes", SetLegendObjectTypes14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+	 	ObjectTypes = (System.Collections.Generic.List<int>)__Args[0];
+	 	return (bool)__RetVal;
+	 }
+
+	 public virtual unsafe void GetLegendObjectTypes(ref System.Collections.Generic.List<int> ObjectTypes)
+	 {
+	 	object[] __Args = new object[] { ObjectTypes };
+	 	CallNative(Reference, "GetLegendObjectTypes", GetLegendObjectTypes15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+	 	ObjectTypes = (System.Collections.Generic.List<int>)__Args[0];
+	 }
+
+	 public virtual unsafe void SetLegendObjectOrderRule(FacLegendObjectOrderRule eFacLegendObjectOrderRule)
+	 {
+	 	object[] __Args = new object[] { eFacLegendObjectOrderRule };
+	 	CallNative(Reference, "SetLegendObjectOrderRule", SetLegendObjectOrderRule16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+	 }
+
+	 public virtual unsafe FacLegendObjectOrderRule GetLegendObjectOrderRule()
+	 {
+	 	object[] __Args = new object[] { };
+	 	object __RetVal = CallNative(Reference, "GetLegendObjectOrderRule", GetLegendObjectOrderRule17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FacLegendObjectOrderRule), "CalteVik::IFacadeTypes::FacLegendObjectOrderRule", __Args);
+	 	return (FacLegendObjectOrderRule)__RetVal;
+	 }
+
+	 public virtual unsafe void SetHistogramFillStyleTexts(ref System.Collections.Generic.List<string> HistFillStyleTexts)
+	 {
+	 	object[] __Args = new object[] { HistFillStyleTexts };
+	 	CallNative(Reference, "SetHistogramFillStyleTexts", SetHistogramFillStyleTexts18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+	 	HistFillStyleTexts = (System.Collections.Generic.List<string>)__Args[0];
+	 }
+
+	 public virtual unsafe void GetHistogramFillStyleTexts(ref System.Collections.Generic.List<string> HistFillStyleTexts)
+	 {
+	 	object[] __Args = new object[] { HistFillStyleTexts };
+	 	CallNative(Reference, "GetHistogramFillStyleTexts", GetHistogramFillStyleTexts19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+	 	HistFillStyleTexts = (System.Collections.Generic.List<string>)__Args[0];
+	 }
+
+	 public virtual unsafe void SetHistogramEdgeStyleTexts(ref System.Collections.Generic.List<string> HistEdgeStyleTexts)
+	 {
+	 	object[] __Args = new object[] { HistEdgeStyleTexts };
+	 	CallNative(Reference, "SetHistogramEdgeStyleTexts", SetHistogramEdgeStyleTexts20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+	 	HistEdgeStyleTexts = (System.Collections.Generic.List<string>)__Args[0];
+	 }
+
+	 public virtual unsafe void GetHistogramEdgeStyleTexts(ref System.Collections.Generic.List<string> HistEdgeStyleTexts)
+	 {
+	 	object[] __Args = new object[] { HistEdgeStyleTexts };
+	 	CallNative(Reference, "GetHistogramEdgeStyleTexts", GetHistogramEdgeStyleTexts21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+	 	HistEdgeStyleTexts = (System.Collections.Generic.List<string>)__Args[0];
+	 }
+
+	 public virtual unsafe void SetColumnCount(uint uColCount)
+	 {
+	 	object[] __Args = new object[] { uColCount };
+	 	CallNative(Reference, "SetColumnCount", SetColumnCount22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+	 }
+
+	 public virtual unsafe uint GetColumnCount()
+	 {
+	 	object[] __Args = new object[] { };
+	 	object __RetVal = CallNative(Reference, "GetColumnCount", GetColumnCount23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+	 	return (uint)__RetVal;
+	 }
+
+	 public virtual unsafe void SetMaxWidthShare(double dMaxWidthShare)
+	 {
+	 	object[] __Args = new object[] { dMaxWidthShare };
+	 	CallNative(Reference, "SetMaxWidthShare", SetMaxWidthShare24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+	 }
+
+	 public virtual unsafe double GetMaxWidthShare()
+	 {
+	 	object[] __Args = new object[] { };
+	 	object __RetVal = CallNative(Reference, "GetMaxWidthShare", GetMaxWidthShare25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+	 	return (double)__RetVal;
+	 }
+
+	 public virtual unsafe void SetMaxHeightShare(double dMaxHeightShare)
+	 {
+	 	object[] __Args = new object[] { dMaxHeightShare };
+	 	CallNative(Reference, "SetMaxHeightShare", SetMaxHeightShare26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+	 }
+
+	 public virtual unsafe double GetMaxHeightShare()
+	 {
+	 	object[] __Args = new object[] { };
+	 	object __RetVal = CallNative(Reference, "GetMaxHeightShare", GetMaxHeightShare27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+	 	return (double)__RetVal;
+	 }
+
+	 public virtual unsafe void SetEntryMinTextWidth(ref CQuantity minWidth)
+	 {
+	 	object[] __Args = new object[] { minWidth };
+	 	CallNative(Reference, "SetEntryMinTextWidth", SetEntryMinTextWidth28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+	 	minWidth = (CQuantity)__Args[0];
+	 }
+
+	 public virtual unsafe CQuantity GetEntryMinTextWidth()
+	 {
+	 	object[] __Args = new object[] { };
+	 	object __RetVal = CallNative(Reference, "GetEntryMinTextWidth", GetEntryMinTextWidth29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+	 	return (CQuantity)__RetVal;
+	 }
+
+	 public virtual unsafe void SetMinIconSize(ref CQuantity MinIconSize)
+	 {
+	 	object[] __Args = new object[] { MinIconSize };
+	 	CallNative(Reference, "SetMinIconSize", SetMinIconSize30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+	 	MinIconSize = (CQuantity)__Args[0];
+	 }
+
+	 public virtual unsafe CQuantity GetMinIconSize()
+	 {
+	 	object[] __Args = new object[] { };
+	 	object __RetVal = CallNative(Reference, "GetMinIconSize", GetMinIconSize31_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+	 	return (CQuantity)__RetVal;
+	 }
+
+	 public virtual unsafe CSmartPtr_CLegend_ILegend GetSPLegend()
+	 {
+	 	object[] __Args = new object[] { };
+	 	object __RetVal = CallNative(Reference, "GetSPLegend", GetSPLegend32_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLegend_ILegend), "CalteVik::CSmartPtr<CalteVik::CLegend,CalteVik::ILegend>", __Args);
+	 	return (CSmartPtr_CLegend_ILegend)__RetVal;
+	 }
+
+	 public virtual unsafe CSmartPtr_CLayoutCell_ILayoutCell GetSPLegendLayoutCell()
+	 {
+	 	object[] __Args = new object[] { };
+	 	object __RetVal = CallNative(Reference, "GetSPLegendLayoutCell", GetSPLegendLayoutCell33_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLayoutCell_ILayoutCell), "CalteVik::CSmartPtr<CalteVik::CLayoutCell,CalteVik::ILayoutCell>", __Args);
+	 	return (CSmartPtr_CLayoutCell_ILayoutCell)__RetVal;
+	 }
 };
 }

@@ -124,5 +124,52 @@ namespace DordeNia
 			return S;
 		}
 
+		public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+			return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CLayoutableObject_ILayoutableObject LayoutableObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "LayoutableObject", LayoutableObject1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLayoutableObject_ILayoutableObject), "CalteVik::CSmartPtr<CalteVik::CLayoutableObject,CalteVik::ILayoutableObject>", __Args);
+			return (CSmartPtr_CLayoutableObject_ILayoutableObject)__RetVal;
+		}
+
+		public virtual unsafe bool SetLayerDescription(string pId)
+		{
+			object[] __Args = new object[] { pId };
+			object __RetVal = CallNative(Reference, "SetLayerDescription", SetLayerDescription2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe string GetLayerDescription()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetLayerDescription", GetLayerDescription3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+			return (string)__RetVal;
+		}
+
+		public virtual unsafe bool SetFocus(string pId)
+		{
+			object[] __Args = new object[] { pId };
+			object __RetVal = CallNative(Reference, "SetFocus", SetFocus4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe string GetFocus()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetFocus", GetFocus5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+			return (string)__RetVal;
+		}
+
+		public virtual unsafe void ClearFocus()
+		{
+			object[] __Args = new object[] { };
+			CallNative(Reference, "ClearFocus", ClearFocus6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
 	}
 }

@@ -215,5 +215,140 @@ namespace DordeNia
 
       return Arguments;
     }
+
+    public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+      return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+    }
+
+    public virtual unsafe string GetFamily()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetFamily", GetFamily1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
+
+    public virtual unsafe void SetFamily(ref string fontFamily)
+    {
+      object[] __Args = new object[] { fontFamily };
+      CallNative(Reference, "SetFamily", SetFamily2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      fontFamily = (string)__Args[0];
+    }
+
+    public virtual unsafe bool GetBold()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetBold", GetBold3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetBold(bool bSet)
+    {
+      object[] __Args = new object[] { bSet };
+      CallNative(Reference, "SetBold", SetBold4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetItalic()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetItalic", GetItalic5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetItalic(bool bSet)
+    {
+      object[] __Args = new object[] { bSet };
+      CallNative(Reference, "SetItalic", SetItalic6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetUnderline()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetUnderline", GetUnderline7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetUnderline(bool bSet)
+    {
+      object[] __Args = new object[] { bSet };
+      CallNative(Reference, "SetUnderline", SetUnderline8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe CQuantity GetSize()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetSize", GetSize9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+      return (CQuantity)__RetVal;
+    }
+
+    public virtual unsafe void SetSize(ref CQuantity size)
+    {
+      object[] __Args = new object[] { size };
+      CallNative(Reference, "SetSize", SetSize10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      size = (CQuantity)__Args[0];
+    }
+
+    public virtual unsafe void SetMinSize(ref CQuantity MinSize)
+    {
+      object[] __Args = new object[] { MinSize };
+      CallNative(Reference, "SetMinSize", SetMinSize11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      MinSize = (CQuantity)__Args[0];
+    }
+
+    public virtual unsafe CQuantity GetMinSize()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetMinSize", GetMinSize12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+      return (CQuantity)__RetVal;
+    }
+
+    public virtual unsafe void SetBlurRadius(int iBlurRadius)
+    {
+      object[] __Args = new object[] { iBlurRadius };
+      CallNative(Reference, "SetBlurRadius", SetBlurRadius13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe int GetBlurRadius()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetBlurRadius", GetBlurRadius14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+      return (int)__RetVal;
+    }
+
+    public virtual unsafe string GetFallbackFamily()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetFallbackFamily", GetFallbackFamily15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
+
+    public virtual unsafe void SetFallbackFamily(ref string fontFamily)
+    {
+      object[] __Args = new object[] { fontFamily };
+      CallNative(Reference, "SetFallbackFamily", SetFallbackFamily16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      fontFamily = (string)__Args[0];
+    }
+
+    public virtual unsafe int GetCurrentPixelSize()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetCurrentPixelSize", GetCurrentPixelSize17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+      return (int)__RetVal;
+    }
+
+    public virtual unsafe void SetSizeScaleFactor(double dSizeScaleFactor)
+    {
+      object[] __Args = new object[] { dSizeScaleFactor };
+      CallNative(Reference, "SetSizeScaleFactor", SetSizeScaleFactor18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe double GetSizeScaleFactor()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetSizeScaleFactor", GetSizeScaleFactor19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+      return (double)__RetVal;
+    }
   }
 }

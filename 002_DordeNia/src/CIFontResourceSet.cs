@@ -151,5 +151,65 @@ namespace DordeNia
             return Params;
         }
     
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CFontResource_IFontResource FontResource()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "FontResource", FontResource1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CFontResource_IFontResource), "CalteVik::CSmartPtr<CalteVik::CFontResource,CalteVik::IFontResource>", __Args);
+            return (CSmartPtr_CFontResource_IFontResource)__RetVal;
+        }
+
+        public virtual unsafe bool SetTableSize(uint uI0Count, uint uI1Count)
+        {
+            object[] __Args = new object[] { uI0Count, uI1Count };
+            object __RetVal = CallNative(Reference, "SetTableSize", SetTableSize2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetTableSize(ref uint uI0Count, ref uint uI1Count)
+        {
+            object[] __Args = new object[] { uI0Count, uI1Count };
+            object __RetVal = CallNative(Reference, "GetTableSize", GetTableSize3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            uI0Count = (uint)__Args[0]; uI1Count = (uint)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetFontDefinition(ref WFontDefinition fontDefinition, uint uI0, uint uI1)
+        {
+            object[] __Args = new object[] { fontDefinition, uI0, uI1 };
+            object __RetVal = CallNative(Reference, "SetFontDefinition", SetFontDefinition4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            fontDefinition = (WFontDefinition)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetFontDefinition(ref WFontDefinition fontDefinition, uint uI0, uint uI1)
+        {
+            object[] __Args = new object[] { fontDefinition, uI0, uI1 };
+            object __RetVal = CallNative(Reference, "GetFontDefinition", GetFontDefinition5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            fontDefinition = (WFontDefinition)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetCurrentIndex(uint uI0, uint uI1)
+        {
+            object[] __Args = new object[] { uI0, uI1 };
+            object __RetVal = CallNative(Reference, "SetCurrentIndex", SetCurrentIndex6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetCurrentIndex(ref uint uI0, ref uint uI1)
+        {
+            object[] __Args = new object[] { uI0, uI1 };
+            object __RetVal = CallNative(Reference, "GetCurrentIndex", GetCurrentIndex7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            uI0 = (uint)__Args[0]; uI1 = (uint)__Args[1];
+            return (bool)__RetVal;
+        }
     }
 }

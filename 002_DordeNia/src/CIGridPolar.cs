@@ -546,5 +546,415 @@ namespace DordeNia
         return Signature;
     }
     
+
+    public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+       return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+    }
+
+    public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+       return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+    }
+
+    public virtual unsafe CSmartPtr_CDisplayObject_IDisplayObject DisplayObject()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "DisplayObject", DisplayObject2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CDisplayObject_IDisplayObject), "CalteVik::CSmartPtr<CalteVik::CDisplayObject,CalteVik::IDisplayObject>", __Args);
+       return (CSmartPtr_CDisplayObject_IDisplayObject)__RetVal;
+    }
+
+    public virtual unsafe bool SetLineStyle(GridType eType, string pStyleId)
+    {
+       object[] __Args = new object[] { eType, pStyleId };
+       object __RetVal = CallNative(Reference, "SetLineStyle", SetLineStyle3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe string GetLineStyle(GridType eType)
+    {
+       object[] __Args = new object[] { eType };
+       object __RetVal = CallNative(Reference, "GetLineStyle", GetLineStyle4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+       return (string)__RetVal;
+    }
+
+    public virtual unsafe void SetDivisionCount(int iDivisionCount)
+    {
+       object[] __Args = new object[] { iDivisionCount };
+       CallNative(Reference, "SetDivisionCount", SetDivisionCount5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe int GetDivisionCount()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "GetDivisionCount", GetDivisionCount6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+       return (int)__RetVal;
+    }
+
+    public virtual unsafe void SetPerDivisionSpan(double dPerDivisionSpan)
+    {
+       object[] __Args = new object[] { dPerDivisionSpan };
+       CallNative(Reference, "SetPerDivisionSpan", SetPerDivisionSpan7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe double GetPerDivisionSpan()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "GetPerDivisionSpan", GetPerDivisionSpan8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+       return (double)__RetVal;
+    }
+
+    public virtual unsafe bool SetGridScalingMode(string pMode)
+    {
+       object[] __Args = new object[] { pMode };
+       object __RetVal = CallNative(Reference, "SetGridScalingMode", SetGridScalingMode9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe string GetGridScalingMode()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "GetGridScalingMode", GetGridScalingMode10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+       return (string)__RetVal;
+    }
+
+    public virtual unsafe int GetGridScalingModes(ref List<string> modes)
+    {
+       object[] __Args = new object[] { modes };
+       object __RetVal = CallNative(Reference, "GetGridScalingModes", GetGridScalingModes11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+       modes = (List<string>)__Args[0];
+       return (int)__RetVal;
+    }
+
+    public virtual unsafe void SetGridDivisionMode(GridDivisionMode eGridDivisionMode)
+    {
+       object[] __Args = new object[] { eGridDivisionMode };
+       CallNative(Reference, "SetGridDivisionMode", SetGridDivisionMode12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe GridDivisionMode GetGridDivisionMode()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "GetGridDivisionMode", GetGridDivisionMode13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(GridDivisionMode), "CalteVik::IGridPolar::GridDivisionMode", __Args);
+       return (GridDivisionMode)__RetVal;
+    }
+
+    public virtual unsafe void SetReferenceValue(double dRefValue)
+    {
+       object[] __Args = new object[] { dRefValue };
+       CallNative(Reference, "SetReferenceValue", SetReferenceValue14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe double GetReferenceValue()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "GetReferenceValue", GetReferenceValue15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+       return (double)__RetVal;
+    }
+
+    public virtual unsafe void SetGridVisible(GridType eGridType, bool bVisible)
+    {
+       object[] __Args = new object[] { eGridType, bVisible };
+       CallNative(Reference, "SetGridVisible", SetGridVisible16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetGridVisible(GridType eGridType)
+    {
+       object[] __Args = new object[] { eGridType };
+       object __RetVal = CallNative(Reference, "GetGridVisible", GetGridVisible17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool SetCoordinateSystem(string pId, int iIndex)
+    {
+       object[] __Args = new object[] { pId, iIndex };
+       object __RetVal = CallNative(Reference, "SetCoordinateSystem", SetCoordinateSystem18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe string GetCoordinateSystem()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "GetCoordinateSystem", GetCoordinateSystem19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+       return (string)__RetVal;
+    }
+
+    public virtual unsafe int GetScaleIndex()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "GetScaleIndex", GetScaleIndex20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+       return (int)__RetVal;
+    }
+
+    public virtual unsafe void SetMinorDivisionCount(int iMinorDivisionCount)
+    {
+       object[] __Args = new object[] { iMinorDivisionCount };
+       CallNative(Reference, "SetMinorDivisionCount", SetMinorDivisionCount21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe int GetMinorDivisionCount()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "GetMinorDivisionCount", GetMinorDivisionCount22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+       return (int)__RetVal;
+    }
+
+    public virtual unsafe bool SetUserDefinedData(GridType eGridType, string pId)
+    {
+       object[] __Args = new object[] { eGridType, pId };
+       object __RetVal = CallNative(Reference, "SetUserDefinedData", SetUserDefinedData23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe string GetUserDefinedData(GridType eGridType)
+    {
+       object[] __Args = new object[] { eGridType };
+       object __RetVal = CallNative(Reference, "GetUserDefinedData", GetUserDefinedData24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+       return (string)__RetVal;
+    }
+
+    public virtual unsafe bool SetHideOverlappingElementsOfGrid(string pId)
+    {
+       object[] __Args = new object[] { pId };
+       object __RetVal = CallNative(Reference, "SetHideOverlappingElementsOfGrid", SetHideOverlappingElementsOfGrid25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe string GetHideOverlappingElementsOfGrid()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "GetHideOverlappingElementsOfGrid", GetHideOverlappingElementsOfGrid26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+       return (string)__RetVal;
+    }
+
+    public virtual unsafe bool SetAxisLabel(string pId)
+    {
+       object[] __Args = new object[] { pId };
+       object __RetVal = CallNative(Reference, "SetAxisLabel", SetAxisLabel27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe string GetAxisLabel()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "GetAxisLabel", GetAxisLabel28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+       return (string)__RetVal;
+    }
+
+    public virtual unsafe void SetAllowHideLabels(bool bAllowHideLabels)
+    {
+       object[] __Args = new object[] { bAllowHideLabels };
+       CallNative(Reference, "SetAllowHideLabels", SetAllowHideLabels29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetAllowHideLabels()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "GetAllowHideLabels", GetAllowHideLabels30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetCoCoordinateForLabels(double dCoCoordinate)
+    {
+       object[] __Args = new object[] { dCoCoordinate };
+       CallNative(Reference, "SetCoCoordinateForLabels", SetCoCoordinateForLabels31_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe double GetCoCoordinateForLabels()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "GetCoCoordinateForLabels", GetCoCoordinateForLabels32_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+       return (double)__RetVal;
+    }
+
+    public virtual unsafe bool SetMarkedLineCount(int iCount)
+    {
+       object[] __Args = new object[] { iCount };
+       object __RetVal = CallNative(Reference, "SetMarkedLineCount", SetMarkedLineCount33_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe int GetMarkedLineCount()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "GetMarkedLineCount", GetMarkedLineCount34_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+       return (int)__RetVal;
+    }
+
+    public virtual unsafe bool SetMarkedLineStyles(ref List<string> styles)
+    {
+       object[] __Args = new object[] { styles };
+       object __RetVal = CallNative(Reference, "SetMarkedLineStyles", SetMarkedLineStyles35_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       styles = (List<string>)__Args[0];
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool GetMarkedLineStyles(ref List<string> styles)
+    {
+       object[] __Args = new object[] { styles };
+       object __RetVal = CallNative(Reference, "GetMarkedLineStyles", GetMarkedLineStyles36_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       styles = (List<string>)__Args[0];
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool GetMarkedLineCurrentStyles(ref List<string> styles)
+    {
+       object[] __Args = new object[] { styles };
+       object __RetVal = CallNative(Reference, "GetMarkedLineCurrentStyles", GetMarkedLineCurrentStyles37_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       styles = (List<string>)__Args[0];
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool SetMarkedLineValues(ref List<double> positions)
+    {
+       object[] __Args = new object[] { positions };
+       object __RetVal = CallNative(Reference, "SetMarkedLineValues", SetMarkedLineValues38_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       positions = (List<double>)__Args[0];
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool GetMarkedLineValues(ref List<double> positions)
+    {
+       object[] __Args = new object[] { positions };
+       object __RetVal = CallNative(Reference, "GetMarkedLineValues", GetMarkedLineValues39_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       positions = (List<double>)__Args[0];
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool GetMarkedLineCurrentValues(ref List<double> positions)
+    {
+       object[] __Args = new object[] { positions };
+       object __RetVal = CallNative(Reference, "GetMarkedLineCurrentValues", GetMarkedLineCurrentValues40_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       positions = (List<double>)__Args[0];
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetMarkedLineVisible(int iIndex, bool bVisible)
+    {
+       object[] __Args = new object[] { iIndex, bVisible };
+       CallNative(Reference, "SetMarkedLineVisible", SetMarkedLineVisible41_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetMarkedLineVisible(int iIndex)
+    {
+       object[] __Args = new object[] { iIndex };
+       object __RetVal = CallNative(Reference, "GetMarkedLineVisible", GetMarkedLineVisible42_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetMarkedLineLabelVisible(int iIndex, bool bVisible)
+    {
+       object[] __Args = new object[] { iIndex, bVisible };
+       CallNative(Reference, "SetMarkedLineLabelVisible", SetMarkedLineLabelVisible43_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetMarkedLineLabelVisible(int iIndex)
+    {
+       object[] __Args = new object[] { iIndex };
+       object __RetVal = CallNative(Reference, "GetMarkedLineLabelVisible", GetMarkedLineLabelVisible44_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool SetMarkedLineLabelColorFromLine(bool bColorFromLine)
+    {
+       object[] __Args = new object[] { bColorFromLine };
+       object __RetVal = CallNative(Reference, "SetMarkedLineLabelColorFromLine", SetMarkedLineLabelColorFromLine45_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool GetMarkedLineLabelColorFromLine()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "GetMarkedLineLabelColorFromLine", GetMarkedLineLabelColorFromLine46_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool SetMarkedLineLabelStyles(ref List<string> styles)
+    {
+       object[] __Args = new object[] { styles };
+       object __RetVal = CallNative(Reference, "SetMarkedLineLabelStyles", SetMarkedLineLabelStyles47_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       styles = (List<string>)__Args[0];
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool GetMarkedLineLabelStyles(ref List<string> styles)
+    {
+       object[] __Args = new object[] { styles };
+       object __RetVal = CallNative(Reference, "GetMarkedLineLabelStyles", GetMarkedLineLabelStyles48_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       styles = (List<string>)__Args[0];
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool GetMarkedLineLabelCurrentStyles(ref List<string> styles)
+    {
+       object[] __Args = new object[] { styles };
+       object __RetVal = CallNative(Reference, "GetMarkedLineLabelCurrentStyles", GetMarkedLineLabelCurrentStyles49_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       styles = (List<string>)__Args[0];
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool SetMarkedLineLabelFonts(ref List<string> fonts)
+    {
+       object[] __Args = new object[] { fonts };
+       object __RetVal = CallNative(Reference, "SetMarkedLineLabelFonts", SetMarkedLineLabelFonts50_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       fonts = (List<string>)__Args[0];
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool GetMarkedLineLabelFonts(ref List<string> fonts)
+    {
+       object[] __Args = new object[] { fonts };
+       object __RetVal = CallNative(Reference, "GetMarkedLineLabelFonts", GetMarkedLineLabelFonts51_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       fonts = (List<string>)__Args[0];
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool SetMarkedLineLabelAddOffsets(ref List<CQuantity> offsets)
+    {
+       object[] __Args = new object[] { offsets };
+       object __RetVal = CallNative(Reference, "SetMarkedLineLabelAddOffsets", SetMarkedLineLabelAddOffsets52_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       offsets = (List<CQuantity>)__Args[0];
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool GetMarkedLineLabelAddOffsets(ref List<CQuantity> offsets)
+    {
+       object[] __Args = new object[] { offsets };
+       object __RetVal = CallNative(Reference, "GetMarkedLineLabelAddOffsets", GetMarkedLineLabelAddOffsets53_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+       offsets = (List<CQuantity>)__Args[0];
+       return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetLineDistanceMin(ref CQuantity quantity)
+    {
+       object[] __Args = new object[] { quantity };
+       CallNative(Reference, "SetLineDistanceMin", SetLineDistanceMin54_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+       quantity = (CQuantity)__Args[0];
+    }
+
+    public virtual unsafe CQuantity GetLineDistanceMin()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "GetLineDistanceMin", GetLineDistanceMin55_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+       return (CQuantity)__RetVal;
+    }
+
+    public virtual unsafe void SetPrefLineDistanceMajor(ref CQuantity quantity)
+    {
+       object[] __Args = new object[] { quantity };
+       CallNative(Reference, "SetPrefLineDistanceMajor", SetPrefLineDistanceMajor56_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+       quantity = (CQuantity)__Args[0];
+    }
+
+    public virtual unsafe CQuantity GetPrefLineDistanceMajor()
+    {
+       object[] __Args = new object[] { };
+       object __RetVal = CallNative(Reference, "GetPrefLineDistanceMajor", GetPrefLineDistanceMajor57_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+       return (CQuantity)__RetVal;
+    }
     }
 }

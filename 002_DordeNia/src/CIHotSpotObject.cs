@@ -122,5 +122,93 @@ namespace DordeNia {
             arguments.Add("std::vector<char const *,std::allocator<char const *> >");
             return arguments; 
         }
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+            return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CDisplayObject_IDisplayObject DisplayObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "DisplayObject", DisplayObject2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CDisplayObject_IDisplayObject), "CalteVik::CSmartPtr<CalteVik::CDisplayObject,CalteVik::IDisplayObject>", __Args);
+            return (CSmartPtr_CDisplayObject_IDisplayObject)__RetVal;
+        }
+
+        public virtual unsafe bool AddSubElement(string pSubElementId)
+        {
+            object[] __Args = new object[] { pSubElementId };
+            object __RetVal = CallNative(Reference, "AddSubElement", AddSubElement3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void RemoveSubElements()
+        {
+            object[] __Args = new object[] { };
+            CallNative(Reference, "RemoveSubElements", RemoveSubElements4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void GetSubElementList(ref System.Collections.Generic.List<string> subElementVector)
+        {
+            object[] __Args = new object[] { subElementVector };
+            CallNative(Reference, "GetSubElementList", GetSubElementList6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            subElementVector = (System.Collections.Generic.List<string>)__Args[0];
+        }
+
+        public virtual unsafe void GetSubElementList(ref System.Collections.Generic.List<string> subElementVector, int iHitId)
+        {
+            object[] __Args = new object[] { subElementVector, iHitId };
+            CallNative(Reference, "GetSubElementList", GetSubElementList5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            subElementVector = (System.Collections.Generic.List<string>)__Args[0];
+        }
+
+        public virtual unsafe bool SetMeasData(uint uIndex, string pMeasDataId)
+        {
+            object[] __Args = new object[] { uIndex, pMeasDataId };
+            object __RetVal = CallNative(Reference, "SetMeasData", SetMeasData7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void RemoveMeasData()
+        {
+            object[] __Args = new object[] { };
+            CallNative(Reference, "RemoveMeasData", RemoveMeasData8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void GetMeasDataList(ref System.Collections.Generic.List<string> measDataVector)
+        {
+            object[] __Args = new object[] { measDataVector };
+            CallNative(Reference, "GetMeasDataList", GetMeasDataList9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            measDataVector = (System.Collections.Generic.List<string>)__Args[0];
+        }
+
+        public virtual unsafe bool SetRangeData(uint uIndex, string pMeasDataId)
+        {
+            object[] __Args = new object[] { uIndex, pMeasDataId };
+            object __RetVal = CallNative(Reference, "SetRangeData", SetRangeData10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void RemoveRangeData()
+        {
+            object[] __Args = new object[] { };
+            CallNative(Reference, "RemoveRangeData", RemoveRangeData11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void GetRangeDataList(ref System.Collections.Generic.List<string> measDataVector)
+        {
+            object[] __Args = new object[] { measDataVector };
+            CallNative(Reference, "GetRangeDataList", GetRangeDataList12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            measDataVector = (System.Collections.Generic.List<string>)__Args[0];
+        }
     } // public class CIHotSpotObject
 } // namespace DordeNia

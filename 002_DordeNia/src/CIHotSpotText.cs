@@ -425,6 +425,294 @@ public class CIHotSpotText : CWrapperHelper, IHotSpotText
     return Args;
   }
 
+  public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+    return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+  }
+
+  public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+    return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+  }
+
+  public virtual unsafe void SetText(ref string hotSpotText)
+  {
+    object[] __Args = new object[] { hotSpotText };
+    CallNative(Reference, "SetText", SetText2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    hotSpotText = (string)__Args[0];
+  }
+
+  public virtual unsafe string GetText()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetText", GetText3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+    return (string)__RetVal;
+  }
+
+  public virtual unsafe bool SetFontResource(string pFontId)
+  {
+    object[] __Args = new object[] { pFontId };
+    object __RetVal = CallNative(Reference, "SetFontResource", SetFontResource4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    return (bool)__RetVal;
+  }
+
+  public virtual unsafe string GetFontResource()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetFontResource", GetFontResource5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+    return (string)__RetVal;
+  }
+
+  public virtual unsafe bool SetStyleResource(string pStyleId)
+  {
+    object[] __Args = new object[] { pStyleId };
+    object __RetVal = CallNative(Reference, "SetStyleResource", SetStyleResource6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    return (bool)__RetVal;
+  }
+
+  public virtual unsafe string GetStyleResource()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetStyleResource", GetStyleResource7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+    return (string)__RetVal;
+  }
+
+  public virtual unsafe bool SetAltStyleResource(string pAltStyleId)
+  {
+    object[] __Args = new object[] { pAltStyleId };
+    object __RetVal = CallNative(Reference, "SetAltStyleResource", SetAltStyleResource8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    return (bool)__RetVal;
+  }
+
+  public virtual unsafe string GetAltStyleResource()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetAltStyleResource", GetAltStyleResource9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+    return (string)__RetVal;
+  }
+
+  public virtual unsafe bool SetXValueFormatter(string pLabelFormatterId)
+  {
+    object[] __Args = new object[] { pLabelFormatterId };
+    object __RetVal = CallNative(Reference, "SetXValueFormatter", SetXValueFormatter10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    return (bool)__RetVal;
+  }
+
+  public virtual unsafe string GetXValueFormatter()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetXValueFormatter", GetXValueFormatter11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+    return (string)__RetVal;
+  }
+
+  public virtual unsafe bool SetYValueFormatter(string pLabelFormatterId)
+  {
+    object[] __Args = new object[] { pLabelFormatterId };
+    object __RetVal = CallNative(Reference, "SetYValueFormatter", SetYValueFormatter12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    return (bool)__RetVal;
+  }
+
+  public virtual unsafe string GetYValueFormatter()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetYValueFormatter", GetYValueFormatter13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+    return (string)__RetVal;
+  }
+
+  public virtual unsafe void SetTextAlignment(HotSpotTextAlignment eTextAlignment)
+  {
+    object[] __Args = new object[] { eTextAlignment };
+    CallNative(Reference, "SetTextAlignment", SetTextAlignment14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe HotSpotTextAlignment GetTextAlignment()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetTextAlignment", GetTextAlignment15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(HotSpotTextAlignment), "CalteVik::IHotSpotText::HotSpotTextAlignment", __Args);
+    return (HotSpotTextAlignment)__RetVal;
+  }
+
+  public virtual unsafe void SetTextOrientation(HotSpotTextOrientation eTextOrientation)
+  {
+    object[] __Args = new object[] { eTextOrientation };
+    CallNative(Reference, "SetTextOrientation", SetTextOrientation16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe HotSpotTextOrientation GetTextOrientation()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetTextOrientation", GetTextOrientation17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(HotSpotTextOrientation), "CalteVik::IHotSpotText::HotSpotTextOrientation", __Args);
+    return (HotSpotTextOrientation)__RetVal;
+  }
+
+  public virtual unsafe void SetClipText(bool bClipText)
+  {
+    object[] __Args = new object[] { bClipText };
+    CallNative(Reference, "SetClipText", SetClipText18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe bool GetClipText()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetClipText", GetClipText19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    return (bool)__RetVal;
+  }
+
+  public virtual unsafe void SetAlignmentCoordinateType(CoordinateType eCoordinateType)
+  {
+    object[] __Args = new object[] { eCoordinateType };
+    CallNative(Reference, "SetAlignmentCoordinateType", SetAlignmentCoordinateType20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe CoordinateType GetAlignmentCoordinateType()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetAlignmentCoordinateType", GetAlignmentCoordinateType21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CoordinateType), "CalteVik::ICoreTypes::CoordinateType", __Args);
+    return (CoordinateType)__RetVal;
+  }
+
+  public virtual unsafe void SetAlignmentMaster(int iIndex, HotSpotAlignmentMaster eMaster, string pSubElementId)
+  {
+    object[] __Args = new object[] { iIndex, eMaster, pSubElementId };
+    CallNative(Reference, "SetAlignmentMaster", SetAlignmentMaster22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe HotSpotAlignmentMaster GetAlignmentMaster(int iIndex)
+  {
+    object[] __Args = new object[] { iIndex };
+    object __RetVal = CallNative(Reference, "GetAlignmentMaster", GetAlignmentMaster23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(HotSpotAlignmentMaster), "CalteVik::IHotSpotObject::HotSpotAlignmentMaster", __Args);
+    return (HotSpotAlignmentMaster)__RetVal;
+  }
+
+  public virtual unsafe string GetAlignmentMasterId(int iIndex)
+  {
+    object[] __Args = new object[] { iIndex };
+    object __RetVal = CallNative(Reference, "GetAlignmentMasterId", GetAlignmentMasterId24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+    return (string)__RetVal;
+  }
+
+  public virtual unsafe void SetAlignmentRelativePosition(int iIndex, HotSpotRelativePosition eRelativePosition)
+  {
+    object[] __Args = new object[] { iIndex, eRelativePosition };
+    CallNative(Reference, "SetAlignmentRelativePosition", SetAlignmentRelativePosition25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe HotSpotRelativePosition GetAlignmentRelativePosition(int iIndex)
+  {
+    object[] __Args = new object[] { iIndex };
+    object __RetVal = CallNative(Reference, "GetAlignmentRelativePosition", GetAlignmentRelativePosition26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(HotSpotRelativePosition), "CalteVik::IHotSpotObject::HotSpotRelativePosition", __Args);
+    return (HotSpotRelativePosition)__RetVal;
+  }
+
+  public virtual unsafe void SetOffsetCoordinateType(CoordinateType eCoordinateType)
+  {
+    object[] __Args = new object[] { eCoordinateType };
+    CallNative(Reference, "SetOffsetCoordinateType", SetOffsetCoordinateType27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe CoordinateType GetOffsetCoordinateType()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetOffsetCoordinateType", GetOffsetCoordinateType28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CoordinateType), "CalteVik::ICoreTypes::CoordinateType", __Args);
+    return (CoordinateType)__RetVal;
+  }
+
+  public virtual unsafe void SetOffset(int iIndex, ref CQuantity Offset)
+  {
+    object[] __Args = new object[] { iIndex, Offset };
+    CallNative(Reference, "SetOffset", SetOffset29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    Offset = (CQuantity)__Args[1];
+  }
+
+  public virtual unsafe CQuantity GetOffset(int iIndex)
+  {
+    object[] __Args = new object[] { iIndex };
+    object __RetVal = CallNative(Reference, "GetOffset", GetOffset30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+    return (CQuantity)__RetVal;
+  }
+
+  public virtual unsafe void SetIndents(ref CQuantity left, ref CQuantity top, ref CQuantity right, ref CQuantity bottom)
+  {
+    object[] __Args = new object[] { left, top, right, bottom };
+    CallNative(Reference, "SetIndents", SetIndents31_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    left = (CQuantity)__Args[0]; top = (CQuantity)__Args[1]; right = (CQuantity)__Args[2]; bottom = (CQuantity)__Args[3];
+  }
+
+  public virtual unsafe void GetIndents(ref CQuantity left, ref CQuantity top, ref CQuantity right, ref CQuantity bottom)
+  {
+    object[] __Args = new object[] { left, top, right, bottom };
+    CallNative(Reference, "GetIndents", GetIndents32_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    left = (CQuantity)__Args[0]; top = (CQuantity)__Args[1]; right = (CQuantity)__Args[2]; bottom = (CQuantity)__Args[3];
+  }
+
+  public virtual unsafe void SetOutsideBehaviour(MoveDirection eDirection, HotSpotOutsideBehaviour eOutsideBehaviour)
+  {
+    object[] __Args = new object[] { eDirection, eOutsideBehaviour };
+    CallNative(Reference, "SetOutsideBehaviour", SetOutsideBehaviour33_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe HotSpotOutsideBehaviour GetOutsideBehaviour(MoveDirection eDirection)
+  {
+    object[] __Args = new object[] { eDirection };
+    object __RetVal = CallNative(Reference, "GetOutsideBehaviour", GetOutsideBehaviour34_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(HotSpotOutsideBehaviour), "CalteVik::IHotSpotObject::HotSpotOutsideBehaviour", __Args);
+    return (HotSpotOutsideBehaviour)__RetVal;
+  }
+
+  public virtual unsafe void SetFlipTextAtBorder(bool bFlipTextAtBorder)
+  {
+    object[] __Args = new object[] { bFlipTextAtBorder };
+    CallNative(Reference, "SetFlipTextAtBorder", SetFlipTextAtBorder35_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe bool GetFlipTextAtBorder()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetFlipTextAtBorder", GetFlipTextAtBorder36_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    return (bool)__RetVal;
+  }
+
+  public virtual unsafe void SetOnlyVisibleOutside(bool bOnlyVisibleOutside)
+  {
+    object[] __Args = new object[] { bOnlyVisibleOutside };
+    CallNative(Reference, "SetOnlyVisibleOutside", SetOnlyVisibleOutside37_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe bool GetOnlyVisibleOutside()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetOnlyVisibleOutside", GetOnlyVisibleOutside38_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    return (bool)__RetVal;
+  }
+
+  public virtual unsafe void SetHitId(int iHitId)
+  {
+    object[] __Args = new object[] { iHitId };
+    CallNative(Reference, "SetHitId", SetHitId39_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe int GetHitId()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetHitId", GetHitId40_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+    return (int)__RetVal;
+  }
+
+  public virtual unsafe void SetBoxArrangeGroup(int iBoxArrangeGroup)
+  {
+    object[] __Args = new object[] { iBoxArrangeGroup };
+    CallNative(Reference, "SetBoxArrangeGroup", SetBoxArrangeGroup41_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe int GetBoxArrangeGroup()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetBoxArrangeGroup", GetBoxArrangeGroup42_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+    return (int)__RetVal;
+  }
 } // CIHotSpotText
 
 } // DordeNia

@@ -181,5 +181,123 @@ namespace DordeNia
 			var Parameterlist = new  List<string>();
 			return Parameterlist;
 		}
+
+		public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+			return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+			return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CDisplayObject_IDisplayObject DisplayObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "DisplayObject", DisplayObject2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CDisplayObject_IDisplayObject), "CalteVik::CSmartPtr<CalteVik::CDisplayObject,CalteVik::IDisplayObject>", __Args);
+			return (CSmartPtr_CDisplayObject_IDisplayObject)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CLayoutableObject_ILayoutableObject LayoutableObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "LayoutableObject", LayoutableObject3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLayoutableObject_ILayoutableObject), "CalteVik::CSmartPtr<CalteVik::CLayoutableObject,CalteVik::ILayoutableObject>", __Args);
+			return (CSmartPtr_CLayoutableObject_ILayoutableObject)__RetVal;
+		}
+
+		public virtual unsafe void SetDestinationSizeMode(DestinationSizeMode eMode)
+		{
+			object[] __Args = new object[] { eMode };
+			CallNative(Reference, "SetDestinationSizeMode", SetDestinationSizeMode4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe DestinationSizeMode GetDestinationSizeMode()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetDestinationSizeMode", GetDestinationSizeMode5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(DestinationSizeMode), "CalteVik::ICoreTypes::DestinationSizeMode", __Args);
+			return (DestinationSizeMode)__RetVal;
+		}
+
+		public virtual unsafe void SetDestinationSize(int iWidth, int iHeight)
+		{
+			object[] __Args = new object[] { iWidth, iHeight };
+			CallNative(Reference, "SetDestinationSize", SetDestinationSize6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void GetDestinationSize(ref int iWidth, ref int iHeight)
+		{
+			object[] __Args = new object[] { iWidth, iHeight };
+			CallNative(Reference, "GetDestinationSize", GetDestinationSize7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			iWidth = (int)__Args[0]; iHeight = (int)__Args[1];
+		}
+
+		public virtual unsafe bool SetPhysicalDestinationRect(ref CPoint_double leftTop, ref CPoint_double rightBottom)
+		{
+			object[] __Args = new object[] { leftTop, rightBottom };
+			object __RetVal = CallNative(Reference, "SetPhysicalDestinationRect", SetPhysicalDestinationRect8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			leftTop = (CPoint_double)__Args[0]; rightBottom = (CPoint_double)__Args[1];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool GetPhysicalDestinationRect(ref CPoint_double leftTop, ref CPoint_double rightBottom)
+		{
+			object[] __Args = new object[] { leftTop, rightBottom };
+			object __RetVal = CallNative(Reference, "GetPhysicalDestinationRect", GetPhysicalDestinationRect9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			leftTop = (CPoint_double)__Args[0]; rightBottom = (CPoint_double)__Args[1];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void EnableSourceRect(CRect_int sourceRect)
+		{
+			object[] __Args = new object[] { sourceRect };
+			CallNative(Reference, "EnableSourceRect", EnableSourceRect10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void DisableSourceRect()
+		{
+			object[] __Args = new object[] { };
+			CallNative(Reference, "DisableSourceRect", DisableSourceRect11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe bool GetSourceRect(ref CRect_int sourceRect)
+		{
+			object[] __Args = new object[] { sourceRect };
+			object __RetVal = CallNative(Reference, "GetSourceRect", GetSourceRect12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			sourceRect = (CRect_int)__Args[0];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool SetData(string pMeasDataId)
+		{
+			object[] __Args = new object[] { pMeasDataId };
+			object __RetVal = CallNative(Reference, "SetData", SetData13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe string GetData()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetData", GetData14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+			return (string)__RetVal;
+		}
+
+		public virtual unsafe void SetDestinationSettings(ref CImageSettings imageSettings)
+		{
+			object[] __Args = new object[] { imageSettings };
+			CallNative(Reference, "SetDestinationSettings", SetDestinationSettings15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			imageSettings = (CImageSettings)__Args[0];
+		}
+
+		public virtual unsafe CImageSettings GetDestinationSettings()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetDestinationSettings", GetDestinationSettings16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CImageSettings), "CalteVik::CImageSettings", __Args);
+			return (CImageSettings)__RetVal;
+		}
 	}
 }

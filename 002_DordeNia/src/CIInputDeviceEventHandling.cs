@@ -142,5 +142,43 @@ namespace DordeNia
             List<String> parameters = new List<String>();
             return parameters;
         }
+
+        public virtual unsafe bool MouseEvent(MouseEventType eMouseEvent, ref CPoint_float Position, ModifierKey eModifierKey)
+        {
+            object[] __Args = new object[] { eMouseEvent, Position, eModifierKey };
+            object __RetVal = CallNative(Reference, "MouseEvent", MouseEvent0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            Position = (CPoint_float)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool WheelEvent(float fDelta, bool bHorizontal, ref CPoint_float Position, ModifierKey eModifierKey)
+        {
+            object[] __Args = new object[] { fDelta, bHorizontal, Position, eModifierKey };
+            object __RetVal = CallNative(Reference, "WheelEvent", WheelEvent1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            Position = (CPoint_float)__Args[2];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool KeyEvent(KeyboardEvent eKeyEvent, Key eKey, ModifierKey eModifierKey)
+        {
+            object[] __Args = new object[] { eKeyEvent, eKey, eModifierKey };
+            object __RetVal = CallNative(Reference, "KeyEvent", KeyEvent2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool PinchGestureEvent(GestureState eGestureState, ref CPoint_float centerPoint, float fScaleFactor, float fRotationAngle, ModifierKey eModifierKey)
+        {
+            object[] __Args = new object[] { eGestureState, centerPoint, fScaleFactor, fRotationAngle, eModifierKey };
+            object __RetVal = CallNative(Reference, "PinchGestureEvent", PinchGestureEvent3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            centerPoint = (CPoint_float)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool UpdatePainting()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "UpdatePainting", UpdatePainting4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
     }
 }

@@ -113,5 +113,34 @@ namespace DordeNia
     {
       return new List<string>();
     }
+
+    public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+      return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+    }
+
+    public virtual unsafe bool Connect(ref ILabelFormatterCallback pICallback, Int32 iCallerCookie, bool bGetDefaultFormatting)
+    {
+      object[] __Args = new object[] { pICallback, iCallerCookie, bGetDefaultFormatting };
+      object __RetVal = CallNative(Reference, "Connect", Connect1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      pICallback = (ILabelFormatterCallback)__Args[0];
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool Disconnect(ref ILabelFormatterCallback pICallback, Int32 iCallerCookie)
+    {
+      object[] __Args = new object[] { pICallback, iCallerCookie };
+      object __RetVal = CallNative(Reference, "Disconnect", Disconnect2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      pICallback = (ILabelFormatterCallback)__Args[0];
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetChanged()
+    {
+      object[] __Args = new object[] { };
+      CallNative(Reference, "SetChanged", SetChanged3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
   }
 }

@@ -115,5 +115,27 @@ namespace DordeNia
       parameters.Add("int");
       return parameters;
     }
+
+    public virtual unsafe bool FormatLabel(Int32 iCallerCookie, double dResolution, double dValue, bool bPerDivision, ref string sLabel)
+    {
+      object[] __Args = new object[] { iCallerCookie, dResolution, dValue, bPerDivision, sLabel };
+      object __RetVal = CallNative(Reference, "FormatLabel", FormatLabel0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      sLabel = (string)__Args[4];
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool FormatLabelList(Int32 iCallerCookie, ref List<double> vResolutions, ref List<double> vValues, bool bPerDivision, ref List<string> vLabels)
+    {
+      object[] __Args = new object[] { iCallerCookie, vResolutions, vValues, bPerDivision, vLabels };
+      object __RetVal = CallNative(Reference, "FormatLabelList", FormatLabelList1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      vResolutions = (List<double>)__Args[1]; vValues = (List<double>)__Args[2]; vLabels = (List<string>)__Args[4];
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void LabelFormatterTerminated(Int32 iCallerCookie)
+    {
+      object[] __Args = new object[] { iCallerCookie };
+      CallNative(Reference, "LabelFormatterTerminated", LabelFormatterTerminated2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
   }
 }

@@ -1,7 +1,5 @@
 using System;
 using CalteVik;
-using SELTERIX.Util;
-using SELTERIX.Util.BackupRestorePointer;
 using System.Collections.Generic;
 
 using System.Windows;
@@ -462,6 +460,243 @@ Reference = Arg;
 	return ____sig_32;
 }
 
+ public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+  return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+ }
+
+ public virtual unsafe CSmartPtr_CLabelFormatterBase_ILabelFormatterBase LabelFormatterBase()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "LabelFormatterBase", LabelFormatterBase1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLabelFormatterBase_ILabelFormatterBase), "CalteVik::CSmartPtr<CalteVik::CLabelFormatterBase,CalteVik::ILabelFormatterBase>", __Args);
+  return (CSmartPtr_CLabelFormatterBase_ILabelFormatterBase)__RetVal;
+ }
+
+ public virtual unsafe bool Format(double dValue, bool bPerDivision, ref string sLabel)
+ {
+  object[] __Args = new object[] { dValue, bPerDivision, sLabel };
+  object __RetVal = CallNative(Reference, "Format", Format2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+  sLabel = (string)__Args[2];
+  return (bool)__RetVal;
+ }
+
+ public virtual unsafe bool SetPrependString(ref string sPrependString)
+ {
+  object[] __Args = new object[] { sPrependString };
+  object __RetVal = CallNative(Reference, "SetPrependString", SetPrependString3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+  sPrependString = (string)__Args[0];
+  return (bool)__RetVal;
+ }
+
+ public virtual unsafe string GetPrependString()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "GetPrependString", GetPrependString4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+  return (string)__RetVal;
+ }
+
+ public virtual unsafe bool SetPerDivisionString(ref string sPerDivisionString)
+ {
+  object[] __Args = new object[] { sPerDivisionString };
+  object __RetVal = CallNative(Reference, "SetPerDivisionString", SetPerDivisionString5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+  sPerDivisionString = (string)__Args[0];
+  return (bool)__RetVal;
+ }
+
+ public virtual unsafe string GetPerDivisionString()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "GetPerDivisionString", GetPerDivisionString6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+  return (string)__RetVal;
+ }
+
+ public virtual unsafe bool SetInvalidString(ref string sInvalidString)
+ {
+  object[] __Args = new object[] { sInvalidString };
+  object __RetVal = CallNative(Reference, "SetInvalidString", SetInvalidString7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+  sInvalidString = (string)__Args[0];
+  return (bool)__RetVal;
+ }
+
+ public virtual unsafe string GetInvalidString()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "GetInvalidString", GetInvalidString8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+  return (string)__RetVal;
+ }
+
+ public virtual unsafe bool SetHourDigits(Int32 iHourDigits)
+ {
+  object[] __Args = new object[] { iHourDigits };
+  object __RetVal = CallNative(Reference, "SetHourDigits", SetHourDigits9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+  return (bool)__RetVal;
+ }
+
+ public virtual unsafe Int32 GetHourDigits()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "GetHourDigits", GetHourDigits10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(Int32), "int", __Args);
+  return (Int32)__RetVal;
+ }
+
+ public virtual unsafe bool SetHourSeparator(ref string sHourSeparator)
+ {
+  object[] __Args = new object[] { sHourSeparator };
+  object __RetVal = CallNative(Reference, "SetHourSeparator", SetHourSeparator11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+  sHourSeparator = (string)__Args[0];
+  return (bool)__RetVal;
+ }
+
+ public virtual unsafe string GetHourSeparator()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "GetHourSeparator", GetHourSeparator12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+  return (string)__RetVal;
+ }
+
+ public virtual unsafe bool SetMinuteDigits(Int32 iMinuteDigits)
+ {
+  object[] __Args = new object[] { iMinuteDigits };
+  object __RetVal = CallNative(Reference, "SetMinuteDigits", SetMinuteDigits13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+  return (bool)__RetVal;
+ }
+
+ public virtual unsafe Int32 GetMinuteDigits()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "GetMinuteDigits", GetMinuteDigits14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(Int32), "int", __Args);
+  return (Int32)__RetVal;
+ }
+
+ public virtual unsafe bool SetMinuteSeparator(ref string sMinuteSeparator)
+ {
+  object[] __Args = new object[] { sMinuteSeparator };
+  object __RetVal = CallNative(Reference, "SetMinuteSeparator", SetMinuteSeparator15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+  sMinuteSeparator = (string)__Args[0];
+  return (bool)__RetVal;
+ }
+
+ public virtual unsafe string GetMinuteSeparator()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "GetMinuteSeparator", GetMinuteSeparator16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+  return (string)__RetVal;
+ }
+
+ public virtual unsafe bool SetSecondDigits(Int32 iSecondDigits)
+ {
+  object[] __Args = new object[] { iSecondDigits };
+  object __RetVal = CallNative(Reference, "SetSecondDigits", SetSecondDigits17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+  return (bool)__RetVal;
+ }
+
+ public virtual unsafe Int32 GetSecondDigits()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "GetSecondDigits", GetSecondDigits18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(Int32), "int", __Args);
+  return (Int32)__RetVal;
+ }
+
+ public virtual unsafe bool SetSecondTrailingDigits(Int32 iSecondTrailingDigits)
+ {
+  object[] __Args = new object[] { iSecondTrailingDigits };
+  object __RetVal = CallNative(Reference, "SetSecondTrailingDigits", SetSecondTrailingDigits19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+  return (bool)__RetVal;
+ }
+
+ public virtual unsafe Int32 GetSecondTrailingDigits()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "GetSecondTrailingDigits", GetSecondTrailingDigits20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(Int32), "int", __Args);
+  return (Int32)__RetVal;
+ }
+
+ public virtual unsafe bool SetTrailingString(ref string sTrailingString)
+ {
+  object[] __Args = new object[] { sTrailingString };
+  object __RetVal = CallNative(Reference, "SetTrailingString", SetTrailingString21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+  sTrailingString = (string)__Args[0];
+  return (bool)__RetVal;
+ }
+
+ public virtual unsafe string GetTrailingString()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "GetTrailingString", GetTrailingString22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+  return (string)__RetVal;
+ }
+
+ public virtual unsafe bool SetHoursModulo(Int32 iHoursModulo)
+ {
+  object[] __Args = new object[] { iHoursModulo };
+  object __RetVal = CallNative(Reference, "SetHoursModulo", SetHoursModulo23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+  return (bool)__RetVal;
+ }
+
+ public virtual unsafe Int32 GetHoursModulo()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "GetHoursModulo", GetHoursModulo24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(Int32), "int", __Args);
+  return (Int32)__RetVal;
+ }
+
+ public virtual unsafe bool SetFormatString(ref string sFormatString)
+ {
+  object[] __Args = new object[] { sFormatString };
+  object __RetVal = CallNative(Reference, "SetFormatString", SetFormatString25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+  sFormatString = (string)__Args[0];
+  return (bool)__RetVal;
+ }
+
+ public virtual unsafe string GetFormatString()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "GetFormatString", GetFormatString26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+  return (string)__RetVal;
+ }
+
+ public virtual unsafe void SetTimeZone(double dTimeZone)
+ {
+  object[] __Args = new object[] { dTimeZone };
+  CallNative(Reference, "SetTimeZone", SetTimeZone27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+ }
+
+ public virtual unsafe double GetTimeZone()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "GetTimeZone", GetTimeZone28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+  return (double)__RetVal;
+ }
+
+ public virtual unsafe bool SetScaleFactorToMs(double dScaleFactorToMs)
+ {
+  object[] __Args = new object[] { dScaleFactorToMs };
+  object __RetVal = CallNative(Reference, "SetScaleFactorToMs", SetScaleFactorToMs29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+  return (bool)__RetVal;
+ }
+
+ public virtual unsafe double GetScaleFactorToMs()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "GetScaleFactorToMs", GetScaleFactorToMs30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+  return (double)__RetVal;
+ }
+
+ public virtual unsafe bool SetTimeOffsetMs(double dTimeOffsetMs)
+ {
+  object[] __Args = new object[] { dTimeOffsetMs };
+  object __RetVal = CallNative(Reference, "SetTimeOffsetMs", SetTimeOffsetMs31_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+  return (bool)__RetVal;
+ }
+
+ public virtual unsafe double GetTimeOffsetMs()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "GetTimeOffsetMs", GetTimeOffsetMs32_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+  return (double)__RetVal;
+ }
 };
 
 }//namespace

@@ -272,5 +272,189 @@ namespace DordeNia
 
       return Arguments;
     }
+
+    public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+      return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+    }
+
+    public virtual unsafe bool IsExclusive()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "IsExclusive", IsExclusive1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool SetExclusive(bool bExclusive)
+    {
+      object[] __Args = new object[] { bExclusive };
+      object __RetVal = CallNative(Reference, "SetExclusive", SetExclusive2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool GetExclusive()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetExclusive", GetExclusive3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe string GetRenderer()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetRenderer", GetRenderer4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
+
+    public virtual unsafe bool SetRenderer(string pId)
+    {
+      object[] __Args = new object[] { pId };
+      object __RetVal = CallNative(Reference, "SetRenderer", SetRenderer5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe LayerType GetLayerType()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetLayerType", GetLayerType6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(LayerType), "CalteVik::ILayerDescription::LayerType", __Args);
+      return (LayerType)__RetVal;
+    }
+
+    public virtual unsafe void SetLayerType(LayerType eLayerType)
+    {
+      object[] __Args = new object[] { eLayerType };
+      CallNative(Reference, "SetLayerType", SetLayerType7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe LayerOrientation GetLayerOrientation()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetLayerOrientation", GetLayerOrientation8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(LayerOrientation), "CalteVik::ILayerDescription::LayerOrientation", __Args);
+      return (LayerOrientation)__RetVal;
+    }
+
+    public virtual unsafe bool SetLayerOrientation(LayerOrientation eOrientation)
+    {
+      object[] __Args = new object[] { eOrientation };
+      object __RetVal = CallNative(Reference, "SetLayerOrientation", SetLayerOrientation9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool SetSurfaceType(SurfaceType eSurfaceType)
+    {
+      object[] __Args = new object[] { eSurfaceType };
+      object __RetVal = CallNative(Reference, "SetSurfaceType", SetSurfaceType10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe SurfaceType GetSurfaceType()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetSurfaceType", GetSurfaceType11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(SurfaceType), "CalteVik::ICoreTypes::SurfaceType", __Args);
+      return (SurfaceType)__RetVal;
+    }
+
+    public virtual unsafe void SetImageSettings(ref CImageSettings imageSettings)
+    {
+      object[] __Args = new object[] { imageSettings };
+      CallNative(Reference, "SetImageSettings", SetImageSettings12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      imageSettings = (CImageSettings)__Args[0];
+    }
+
+    public virtual unsafe CImageSettings GetImageSettings()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetImageSettings", GetImageSettings13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CImageSettings), "CalteVik::CImageSettings", __Args);
+      return (CImageSettings)__RetVal;
+    }
+
+    public virtual unsafe bool SetForceRaster(bool bForceRaster)
+    {
+      object[] __Args = new object[] { bForceRaster };
+      object __RetVal = CallNative(Reference, "SetForceRaster", SetForceRaster14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool GetForceRaster()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetForceRaster", GetForceRaster15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetLayerBufferMode(LayerBufferMode eLayerBufferMode)
+    {
+      object[] __Args = new object[] { eLayerBufferMode };
+      CallNative(Reference, "SetLayerBufferMode", SetLayerBufferMode16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe LayerBufferMode GetLayerBufferMode()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetLayerBufferMode", GetLayerBufferMode17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(LayerBufferMode), "CalteVik::ILayerDescription::LayerBufferMode", __Args);
+      return (LayerBufferMode)__RetVal;
+    }
+
+    public virtual unsafe void SetUseExplicitDraw(bool bUseExplicitDraw)
+    {
+      object[] __Args = new object[] { bUseExplicitDraw };
+      CallNative(Reference, "SetUseExplicitDraw", SetUseExplicitDraw18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetUseExplicitDraw()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetUseExplicitDraw", GetUseExplicitDraw19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetLayerDecayFunction(LayerDecayFunction eLayerDecayFunction)
+    {
+      object[] __Args = new object[] { eLayerDecayFunction };
+      CallNative(Reference, "SetLayerDecayFunction", SetLayerDecayFunction20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe LayerDecayFunction GetLayerDecayFunction()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetLayerDecayFunction", GetLayerDecayFunction21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(LayerDecayFunction), "CalteVik::ILayerDescription::LayerDecayFunction", __Args);
+      return (LayerDecayFunction)__RetVal;
+    }
+
+    public virtual unsafe void SetBufferDecayCoefficient(double dBufferDecayCoefficient)
+    {
+      object[] __Args = new object[] { dBufferDecayCoefficient };
+      CallNative(Reference, "SetBufferDecayCoefficient", SetBufferDecayCoefficient22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe double GetBufferDecayCoefficient()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetBufferDecayCoefficient", GetBufferDecayCoefficient23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+      return (double)__RetVal;
+    }
+
+    public virtual unsafe bool SetColorPalette(string pColorPaletteId)
+    {
+      object[] __Args = new object[] { pColorPaletteId };
+      object __RetVal = CallNative(Reference, "SetColorPalette", SetColorPalette24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe string GetColorPalette()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetColorPalette", GetColorPalette25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
+
+    public virtual unsafe IColorPalette GetIColorPalette()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetIColorPalette", GetIColorPalette26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIColorPalette), "CalteVik::IColorPalette*", __Args);
+      return (IColorPalette)__RetVal;
+    }
   }
 }

@@ -118,6 +118,39 @@ namespace DordeNia
             return Ret;
         }
 
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe void SetGeometry(int iLeft, int iTop, int iWidth, int iHeight)
+        {
+            object[] __Args = new object[] { iLeft, iTop, iWidth, iHeight };
+            CallNative(Reference, "SetGeometry", SetGeometry1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void GetGeometry(ref int iLeft, ref int iTop, ref int iWidth, ref int iHeight)
+        {
+            object[] __Args = new object[] { iLeft, iTop, iWidth, iHeight };
+            CallNative(Reference, "GetGeometry", GetGeometry2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            iLeft = (int)__Args[0]; iTop = (int)__Args[1]; iWidth = (int)__Args[2]; iHeight = (int)__Args[3];
+        }
+
+        public virtual unsafe void GetResultingGeometry(ref int iLeft, ref int iTop, ref int iWidth, ref int iHeight)
+        {
+            object[] __Args = new object[] { iLeft, iTop, iWidth, iHeight };
+            CallNative(Reference, "GetResultingGeometry", GetResultingGeometry3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            iLeft = (int)__Args[0]; iTop = (int)__Args[1]; iWidth = (int)__Args[2]; iHeight = (int)__Args[3];
+        }
+
+        public virtual unsafe void GetContentSize(ref int iWidth, ref int iHeight)
+        {
+            object[] __Args = new object[] { iWidth, iHeight };
+            CallNative(Reference, "GetContentSize", GetContentSize4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            iWidth = (int)__Args[0]; iHeight = (int)__Args[1];
+        }
     } // end of class CILayoutCell
 
 } // end of namespace DordeNia

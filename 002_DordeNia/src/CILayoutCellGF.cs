@@ -186,5 +186,64 @@ namespace DordeNia
         }
 
         #endregion
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CLayoutCell_ILayoutCell LayoutCell()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "LayoutCell", LayoutCell1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLayoutCell_ILayoutCell), "CalteVik::CSmartPtr<CalteVik::CLayoutCell,CalteVik::ILayoutCell>", __Args);
+            return (CSmartPtr_CLayoutCell_ILayoutCell)__RetVal;
+        }
+
+        public virtual unsafe void SetSGLPosition(LayoutOrientation eLayoutOrientation, int iPosition)
+        {
+            object[] __Args = new object[] { eLayoutOrientation, iPosition };
+            CallNative(Reference, "SetSGLPosition", SetSGLPosition2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe int GetSGLPosition(LayoutOrientation eLayoutOrientation)
+        {
+            object[] __Args = new object[] { eLayoutOrientation };
+            object __RetVal = CallNative(Reference, "GetSGLPosition", GetSGLPosition3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+            return (int)__RetVal;
+        }
+
+        public virtual unsafe void SetSGLSpan(LayoutOrientation eLayoutOrientation, int iSpan)
+        {
+            object[] __Args = new object[] { eLayoutOrientation, iSpan };
+            CallNative(Reference, "SetSGLSpan", SetSGLSpan4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe int GetSGLSpan(LayoutOrientation eLayoutOrientation)
+        {
+            object[] __Args = new object[] { eLayoutOrientation };
+            object __RetVal = CallNative(Reference, "GetSGLSpan", GetSGLSpan5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+            return (int)__RetVal;
+        }
+
+        public virtual unsafe void SetSGLPolicy(LayoutOrientation eLayoutOrientation, SizePolicyGF eSizePolicy)
+        {
+            object[] __Args = new object[] { eLayoutOrientation, eSizePolicy };
+            CallNative(Reference, "SetSGLPolicy", SetSGLPolicy6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe SizePolicyGF GetSGLPolicy(LayoutOrientation eLayoutOrientation)
+        {
+            object[] __Args = new object[] { eLayoutOrientation };
+            object __RetVal = CallNative(Reference, "GetSGLPolicy", GetSGLPolicy7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(SizePolicyGF), "CalteVik::ILayoutCellGF::SizePolicyGF", __Args);
+            return (SizePolicyGF)__RetVal;
+        }
+
+        public virtual unsafe void checkInvalidateSize()
+        {
+            object[] __Args = new object[] { };
+            CallNative(Reference, "checkInvalidateSize", checkInvalidateSize8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
     }
 }

@@ -80,5 +80,32 @@ public class CILayoutableItem : CWrapperHelper, ILayoutableItem
     Reference = Arg;
   }
 
+  public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+    return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+  }
+
+  public virtual unsafe CSmartPtr_CLayoutableObject_ILayoutableObject LayoutableObject()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "LayoutableObject", LayoutableObject1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLayoutableObject_ILayoutableObject), "CalteVik::CSmartPtr<CalteVik::CLayoutableObject,CalteVik::ILayoutableObject>", __Args);
+    return (CSmartPtr_CLayoutableObject_ILayoutableObject)__RetVal;
+  }
+
+  public virtual unsafe int GetWidth()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetWidth", GetWidth2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+    return (int)__RetVal;
+  }
+
+  public virtual unsafe int GetHeight()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetHeight", GetHeight3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+    return (int)__RetVal;
+  }
 }
 }

@@ -262,5 +262,178 @@ namespace DordeNia
       ParameterTypes.Add("int");
       return ParameterTypes;
     }
+
+    public virtual unsafe void SetLayoutCell(string pLayoutCellId)
+    {
+      object[] __Args = new object[] { pLayoutCellId };
+      CallNative(Reference, "SetLayoutCell", SetLayoutCell0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe string GetLayoutCell()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetLayoutCell", GetLayoutCell1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
+
+    public virtual unsafe void GetContentSize(ref int iWidth, ref int iHeight)
+    {
+      object[] __Args = new object[] { iWidth, iHeight };
+      CallNative(Reference, "GetContentSize", GetContentSize2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      iWidth = (int)__Args[0]; iHeight = (int)__Args[1];
+    }
+
+    public virtual unsafe void SetAlignment(HorizontalAlignment eHAlign, VerticalAlignment eVAlign)
+    {
+      object[] __Args = new object[] { eHAlign, eVAlign };
+      CallNative(Reference, "SetAlignment", SetAlignment3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe HorizontalAlignment GetHorizontalAlignment()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetHorizontalAlignment", GetHorizontalAlignment4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(HorizontalAlignment), "CalteVik::ILayoutableObject::HorizontalAlignment", __Args);
+      return (HorizontalAlignment)__RetVal;
+    }
+
+    public virtual unsafe VerticalAlignment GetVerticalAlignment()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetVerticalAlignment", GetVerticalAlignment5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(VerticalAlignment), "CalteVik::ILayoutableObject::VerticalAlignment", __Args);
+      return (VerticalAlignment)__RetVal;
+    }
+
+    public virtual unsafe void SetHorizontalSizePolicy(SizePolicy ePolicy)
+    {
+      object[] __Args = new object[] { ePolicy };
+      CallNative(Reference, "SetHorizontalSizePolicy", SetHorizontalSizePolicy6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void SetVerticalSizePolicy(SizePolicy ePolicy)
+    {
+      object[] __Args = new object[] { ePolicy };
+      CallNative(Reference, "SetVerticalSizePolicy", SetVerticalSizePolicy7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe SizePolicy GetHorizontalSizePolicy()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetHorizontalSizePolicy", GetHorizontalSizePolicy8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(SizePolicy), "CalteVik::ILayoutableObject::SizePolicy", __Args);
+      return (SizePolicy)__RetVal;
+    }
+
+    public virtual unsafe SizePolicy GetVerticalSizePolicy()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetVerticalSizePolicy", GetVerticalSizePolicy9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(SizePolicy), "CalteVik::ILayoutableObject::SizePolicy", __Args);
+      return (SizePolicy)__RetVal;
+    }
+
+    public virtual unsafe void SetIndents(ref CQuantity left, ref CQuantity top, ref CQuantity right, ref CQuantity bottom)
+    {
+      object[] __Args = new object[] { left, top, right, bottom };
+      CallNative(Reference, "SetIndents", SetIndents10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      left = (CQuantity)__Args[0]; top = (CQuantity)__Args[1]; right = (CQuantity)__Args[2]; bottom = (CQuantity)__Args[3];
+    }
+
+    public virtual unsafe void GetIndents(ref CQuantity left, ref CQuantity top, ref CQuantity right, ref CQuantity bottom)
+    {
+      object[] __Args = new object[] { left, top, right, bottom };
+      CallNative(Reference, "GetIndents", GetIndents11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      left = (CQuantity)__Args[0]; top = (CQuantity)__Args[1]; right = (CQuantity)__Args[2]; bottom = (CQuantity)__Args[3];
+    }
+
+    public virtual unsafe void SetLeftPosition(double dLeftPosition)
+    {
+      object[] __Args = new object[] { dLeftPosition };
+      CallNative(Reference, "SetLeftPosition", SetLeftPosition12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe double GetLeftPosition()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetLeftPosition", GetLeftPosition13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+      return (double)__RetVal;
+    }
+
+    public virtual unsafe void SetRightPosition(double dRightPosition)
+    {
+      object[] __Args = new object[] { dRightPosition };
+      CallNative(Reference, "SetRightPosition", SetRightPosition14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe double GetRightPosition()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetRightPosition", GetRightPosition15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+      return (double)__RetVal;
+    }
+
+    public virtual unsafe void SetTopPosition(double dTopPosition)
+    {
+      object[] __Args = new object[] { dTopPosition };
+      CallNative(Reference, "SetTopPosition", SetTopPosition16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe double GetTopPosition()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetTopPosition", GetTopPosition17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+      return (double)__RetVal;
+    }
+
+    public virtual unsafe void SetBottomPosition(double dBottomPosition)
+    {
+      object[] __Args = new object[] { dBottomPosition };
+      CallNative(Reference, "SetBottomPosition", SetBottomPosition18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe double GetBottomPosition()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetBottomPosition", GetBottomPosition19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+      return (double)__RetVal;
+    }
+
+    public virtual unsafe void SetPositions(double dLeftPosition, double dRightPosition, double dTopPosition, double dBottomPosition)
+    {
+      object[] __Args = new object[] { dLeftPosition, dRightPosition, dTopPosition, dBottomPosition };
+      CallNative(Reference, "SetPositions", SetPositions20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void GetPositions(ref double dLeftPosition, ref double dRightPosition, ref double dTopPosition, ref double dBottomPosition)
+    {
+      object[] __Args = new object[] { dLeftPosition, dRightPosition, dTopPosition, dBottomPosition };
+      CallNative(Reference, "GetPositions", GetPositions21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      dLeftPosition = (double)__Args[0]; dRightPosition = (double)__Args[1]; dTopPosition = (double)__Args[2]; dBottomPosition = (double)__Args[3];
+    }
+
+    public virtual unsafe bool SetCoordinateSystemPosRef(string pId)
+    {
+      object[] __Args = new object[] { pId };
+      object __RetVal = CallNative(Reference, "SetCoordinateSystemPosRef", SetCoordinateSystemPosRef22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe string GetCoordinateSystemPosRef()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetCoordinateSystemPosRef", GetCoordinateSystemPosRef23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
+
+    public virtual unsafe void GetGeometry(ref int iLeft, ref int iTop, ref int iWidth, ref int iHeight)
+    {
+      object[] __Args = new object[] { iLeft, iTop, iWidth, iHeight };
+      CallNative(Reference, "GetGeometry", GetGeometry24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      iLeft = (int)__Args[0]; iTop = (int)__Args[1]; iWidth = (int)__Args[2]; iHeight = (int)__Args[3];
+    }
+
+    public virtual unsafe void GetLogicalGeometry(ref int iLeft, ref int iTop, ref int iWidth, ref int iHeight)
+    {
+      object[] __Args = new object[] { iLeft, iTop, iWidth, iHeight };
+      CallNative(Reference, "GetLogicalGeometry", GetLogicalGeometry25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      iLeft = (int)__Args[0]; iTop = (int)__Args[1]; iWidth = (int)__Args[2]; iHeight = (int)__Args[3];
+    }
   } // End Public Class CILayoutableObject :  CWrapperHelper  ,ILayoutableObject 
 } // End of namespace DordeNia

@@ -160,5 +160,89 @@ namespace DordeNia
          method.Add("char*");
          return method;
       }
+
+      public virtual unsafe bool AddObject(string pId, string pRefId, ZPosition eZPosition)
+      {
+         object[] __Args = new object[] { pId, pRefId, eZPosition };
+         object __RetVal = CallNative(Reference, "AddObject", AddObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe bool ToFront(string pId)
+      {
+         object[] __Args = new object[] { pId };
+         object __RetVal = CallNative(Reference, "ToFront", ToFront1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe bool ToBack(string pId)
+      {
+         object[] __Args = new object[] { pId };
+         object __RetVal = CallNative(Reference, "ToBack", ToBack2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe bool MoveTo(string pId, string pRefId, ZPosition eZPosition)
+      {
+         object[] __Args = new object[] { pId, pRefId, eZPosition };
+         object __RetVal = CallNative(Reference, "MoveTo", MoveTo3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe bool Remove(string pId)
+      {
+         object[] __Args = new object[] { pId };
+         object __RetVal = CallNative(Reference, "Remove", Remove4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe void GetAllObjectIds(ref List<string> objectIdVector)
+      {
+         object[] __Args = new object[] { objectIdVector };
+         CallNative(Reference, "GetAllObjectIds", GetAllObjectIds5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+         objectIdVector = (List<string>)__Args[0];
+      }
+
+      public virtual unsafe void GetFilteredObjectIds(string pFilterString, FilterMethod eFilterMethod, ref List<string> objectIdVector)
+      {
+         object[] __Args = new object[] { pFilterString, eFilterMethod, objectIdVector };
+         CallNative(Reference, "GetFilteredObjectIds", GetFilteredObjectIds6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+         objectIdVector = (List<string>)__Args[2];
+      }
+
+      public virtual unsafe int GetObjectCount()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetObjectCount", GetObjectCount7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+         return (int)__RetVal;
+      }
+
+      public virtual unsafe void Sort(string pId)
+      {
+         object[] __Args = new object[] { pId };
+         CallNative(Reference, "Sort", Sort8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe bool SortByObjectManagement(string pId)
+      {
+         object[] __Args = new object[] { pId };
+         object __RetVal = CallNative(Reference, "SortByObjectManagement", SortByObjectManagement9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe int GetHitList(int x, int y, ref List<WHitInfo> hitInfo, HitSort eSort, int nCaptureDistance)
+      {
+         object[] __Args = new object[] { x, y, hitInfo, eSort, nCaptureDistance };
+         object __RetVal = CallNative(Reference, "GetHitList", GetHitList10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+         hitInfo = (List<WHitInfo>)__Args[2];
+         return (int)__RetVal;
+      }
+
+      public virtual unsafe ILayer GetLayer(string pLayerId)
+      {
+         object[] __Args = new object[] { pLayerId };
+         object __RetVal = CallNative(Reference, "GetLayer", GetLayer11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CILayer), "CalteVik::ILayer*", __Args);
+         return (ILayer)__RetVal;
+      }
    }
 }

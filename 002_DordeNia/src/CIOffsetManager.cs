@@ -1,7 +1,5 @@
 using System;
 using CalteVik;
-using SELTERIX.Util;
-using SELTERIX.Util.BackupRestorePointer;
 using System.Collections.Generic;
 
 using System.Windows;
@@ -240,6 +238,95 @@ Reference = Arg;
 	return ____sig_12;
 }
 
+ public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+  return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+ }
+
+ public virtual unsafe void SetDeltaOffsets(ref CQuantity qDeltaOffsetHorizontal, ref CQuantity qDeltaOffsetVertical)
+ {
+  object[] __Args = new object[] { qDeltaOffsetHorizontal, qDeltaOffsetVertical };
+  CallNative(Reference, "SetDeltaOffsets", SetDeltaOffsets1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  qDeltaOffsetHorizontal = (CQuantity)__Args[0]; qDeltaOffsetVertical = (CQuantity)__Args[1];
+ }
+
+ public virtual unsafe void GetDeltaOffsets(ref CQuantity qDeltaOffsetHorizontal, ref CQuantity qDeltaOffsetVertical)
+ {
+  object[] __Args = new object[] { qDeltaOffsetHorizontal, qDeltaOffsetVertical };
+  CallNative(Reference, "GetDeltaOffsets", GetDeltaOffsets2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  qDeltaOffsetHorizontal = (CQuantity)__Args[0]; qDeltaOffsetVertical = (CQuantity)__Args[1];
+ }
+
+ public virtual unsafe void SetBoxArrangeOrder(BoxArrangeOrder eBoxArrangeOrder)
+ {
+  object[] __Args = new object[] { eBoxArrangeOrder };
+  CallNative(Reference, "SetBoxArrangeOrder", SetBoxArrangeOrder3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+ }
+
+ public virtual unsafe BoxArrangeOrder GetBoxArrangeOrder()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "GetBoxArrangeOrder", GetBoxArrangeOrder4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(BoxArrangeOrder), "CalteVik::IOffsetManager::BoxArrangeOrder", __Args);
+  return (BoxArrangeOrder)__RetVal;
+ }
+
+ public virtual unsafe void SetBoxArrangeAddOffset(ref CQuantity Offset)
+ {
+  object[] __Args = new object[] { Offset };
+  CallNative(Reference, "SetBoxArrangeAddOffset", SetBoxArrangeAddOffset5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  Offset = (CQuantity)__Args[0];
+ }
+
+ public virtual unsafe CQuantity GetBoxArrangeAddOffset()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "GetBoxArrangeAddOffset", GetBoxArrangeAddOffset6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+  return (CQuantity)__RetVal;
+ }
+
+ public virtual unsafe void SetBoxArrangeWrapMode(BoxArrangeWrapMode eBoxArrangeWrapMode)
+ {
+  object[] __Args = new object[] { eBoxArrangeWrapMode };
+  CallNative(Reference, "SetBoxArrangeWrapMode", SetBoxArrangeWrapMode7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+ }
+
+ public virtual unsafe BoxArrangeWrapMode GetBoxArrangeWrapMode()
+ {
+  object[] __Args = new object[] { };
+  object __RetVal = CallNative(Reference, "GetBoxArrangeWrapMode", GetBoxArrangeWrapMode8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(BoxArrangeWrapMode), "CalteVik::IOffsetManager::BoxArrangeWrapMode", __Args);
+  return (BoxArrangeWrapMode)__RetVal;
+ }
+
+ public virtual unsafe void SetBoxArrangeProperties(int iBoxArrangeGroup, BoxArrangeOrder eBoxArrangeOrder, ref CQuantity Offset, BoxArrangeWrapMode eBoxArrangeWrapMode)
+ {
+  object[] __Args = new object[] { iBoxArrangeGroup, eBoxArrangeOrder, Offset, eBoxArrangeWrapMode };
+  CallNative(Reference, "SetBoxArrangeProperties", SetBoxArrangeProperties9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  Offset = (CQuantity)__Args[2];
+ }
+
+ public virtual unsafe bool GetBoxArrangeProperties(int iBoxArrangeGroup, ref BoxArrangeOrder eBoxArrangeOrder, ref CQuantity Offset, ref BoxArrangeWrapMode eBoxArrangeWrapMode)
+ {
+  object[] __Args = new object[] { iBoxArrangeGroup, eBoxArrangeOrder, Offset, eBoxArrangeWrapMode };
+  object __RetVal = CallNative(Reference, "GetBoxArrangeProperties", GetBoxArrangeProperties10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+  eBoxArrangeOrder = (BoxArrangeOrder)__Args[1]; Offset = (CQuantity)__Args[2]; eBoxArrangeWrapMode = (BoxArrangeWrapMode)__Args[3];
+  return (bool)__RetVal;
+ }
+
+ public virtual unsafe void GetBoxArrangeSpecialGroupIds(ref List<int> vGroupIds)
+ {
+  object[] __Args = new object[] { vGroupIds };
+  CallNative(Reference, "GetBoxArrangeSpecialGroupIds", GetBoxArrangeSpecialGroupIds11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  vGroupIds = (List<int>)__Args[0];
+ }
+
+ public virtual unsafe void RemoveBoxArrangeSpecialGroupIds(ref List<int> vGroupIds)
+ {
+  object[] __Args = new object[] { vGroupIds };
+  CallNative(Reference, "RemoveBoxArrangeSpecialGroupIds", RemoveBoxArrangeSpecialGroupIds12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  vGroupIds = (List<int>)__Args[0];
+ }
 };
 
 }//namespace

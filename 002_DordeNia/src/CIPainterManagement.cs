@@ -174,5 +174,108 @@ namespace DordeNia
 			return Typelist;
 		}
 
+		public virtual unsafe I2DPainter Get2DPainter()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "Get2DPainter", Get2DPainter0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CI2DPainter), "CalteVik::I2DPainter*", __Args);
+			return (I2DPainter)__RetVal;
+		}
+
+		public virtual unsafe I3DPainter Get3DPainter()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "Get3DPainter", Get3DPainter1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(I3DPainter), "CalteVik::I3DPainter", __Args);
+			return (I3DPainter)__RetVal;
+		}
+
+		public virtual unsafe IChartDisplaySurface GetSurface()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetSurface", GetSurface2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIChartDisplaySurface), "CalteVik::IChartDisplaySurface*", __Args);
+			return (IChartDisplaySurface)__RetVal;
+		}
+
+		public virtual unsafe void Begin(ref ILayerFrame pILayerFrame, bool bKeepBuffer)
+		{
+			object[] __Args = new object[] { pILayerFrame, bKeepBuffer };
+			CallNative(Reference, "Begin", Begin3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			pILayerFrame = (ILayerFrame)__Args[0];
+		}
+
+		public virtual unsafe void End()
+		{
+			object[] __Args = new object[] { };
+			CallNative(Reference, "End", End5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void End(uint uWidth, uint uHeight, ref List<SByte> ImageData)
+		{
+			object[] __Args = new object[] { uWidth, uHeight, ImageData };
+			CallNative(Reference, "End", End4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			ImageData = (List<SByte>)__Args[2];
+		}
+
+		public virtual unsafe bool Cancel()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "Cancel", Cancel6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void Clear()
+		{
+			object[] __Args = new object[] { };
+			CallNative(Reference, "Clear", Clear7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void InitSmartClear()
+		{
+			object[] __Args = new object[] { };
+			CallNative(Reference, "InitSmartClear", InitSmartClear8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void SmartClear(bool bClear)
+		{
+			object[] __Args = new object[] { bClear };
+			CallNative(Reference, "SmartClear", SmartClear9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void SetLayerIsOpaque(bool bLayerIsOpaque)
+		{
+			object[] __Args = new object[] { bLayerIsOpaque };
+			CallNative(Reference, "SetLayerIsOpaque", SetLayerIsOpaque10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe bool GetLayerIsOpaque()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetLayerIsOpaque", GetLayerIsOpaque11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void DecayBuffer()
+		{
+			object[] __Args = new object[] { };
+			CallNative(Reference, "DecayBuffer", DecayBuffer12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void SetDecayFreeze(bool bDecayFreeze)
+		{
+			object[] __Args = new object[] { bDecayFreeze };
+			CallNative(Reference, "SetDecayFreeze", SetDecayFreeze13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void IncrementUpdateCounter()
+		{
+			object[] __Args = new object[] { };
+			CallNative(Reference, "IncrementUpdateCounter", IncrementUpdateCounter14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe uint GetMaxCounterValue()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetMaxCounterValue", GetMaxCounterValue15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+			return (uint)__RetVal;
+		}
 	}
 }

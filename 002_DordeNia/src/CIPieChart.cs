@@ -396,6 +396,279 @@ public class CIPieChart : CWrapperHelper, IPieChart
     return Args;
   }
 
+  public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+    return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+  }
+
+  public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+    return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+  }
+
+  public virtual unsafe CSmartPtr_CDisplayObject_IDisplayObject DisplayObject()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "DisplayObject", DisplayObject2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CDisplayObject_IDisplayObject), "CalteVik::CSmartPtr<CalteVik::CDisplayObject,CalteVik::IDisplayObject>", __Args);
+    return (CSmartPtr_CDisplayObject_IDisplayObject)__RetVal;
+  }
+
+  public virtual unsafe CSmartPtr_CLayoutableObject_ILayoutableObject LayoutableObject()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "LayoutableObject", LayoutableObject3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLayoutableObject_ILayoutableObject), "CalteVik::CSmartPtr<CalteVik::CLayoutableObject,CalteVik::ILayoutableObject>", __Args);
+    return (CSmartPtr_CLayoutableObject_ILayoutableObject)__RetVal;
+  }
+
+  public virtual unsafe void SetDestinationSizeMode(DestinationSizeMode eMode)
+  {
+    object[] __Args = new object[] { eMode };
+    CallNative(Reference, "SetDestinationSizeMode", SetDestinationSizeMode4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe DestinationSizeMode GetDestinationSizeMode()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetDestinationSizeMode", GetDestinationSizeMode5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(DestinationSizeMode), "CalteVik::ICoreTypes::DestinationSizeMode", __Args);
+    return (DestinationSizeMode)__RetVal;
+  }
+
+  public virtual unsafe void SetChartSize(ref CQuantity qWidth, ref CQuantity qHeight)
+  {
+    object[] __Args = new object[] { qWidth, qHeight };
+    CallNative(Reference, "SetChartSize", SetChartSize6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    qWidth = (CQuantity)__Args[0]; qHeight = (CQuantity)__Args[1];
+  }
+
+  public virtual unsafe void GetChartSize(ref CQuantity qWidth, ref CQuantity qHeight)
+  {
+    object[] __Args = new object[] { qWidth, qHeight };
+    CallNative(Reference, "GetChartSize", GetChartSize7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    qWidth = (CQuantity)__Args[0]; qHeight = (CQuantity)__Args[1];
+  }
+
+  public virtual unsafe void SetCylinderHeight(ref CQuantity qHeight)
+  {
+    object[] __Args = new object[] { qHeight };
+    CallNative(Reference, "SetCylinderHeight", SetCylinderHeight8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    qHeight = (CQuantity)__Args[0];
+  }
+
+  public virtual unsafe CQuantity GetCylinderHeight()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetCylinderHeight", GetCylinderHeight9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+    return (CQuantity)__RetVal;
+  }
+
+  public virtual unsafe void SetRelativeSize(float fRelativeWidth, float fRelativeHeight)
+  {
+    object[] __Args = new object[] { fRelativeWidth, fRelativeHeight };
+    CallNative(Reference, "SetRelativeSize", SetRelativeSize10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe void GetRelativeSize(ref float fRelativeWidth, ref float fRelativeHeight)
+  {
+    object[] __Args = new object[] { fRelativeWidth, fRelativeHeight };
+    CallNative(Reference, "GetRelativeSize", GetRelativeSize11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    fRelativeWidth = (float)__Args[0]; fRelativeHeight = (float)__Args[1];
+  }
+
+  public virtual unsafe void SetCylinderGradient(float fMid, float fBorder)
+  {
+    object[] __Args = new object[] { fMid, fBorder };
+    CallNative(Reference, "SetCylinderGradient", SetCylinderGradient12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe void GetCylinderGradient(ref float fMid, ref float fBorder)
+  {
+    object[] __Args = new object[] { fMid, fBorder };
+    CallNative(Reference, "GetCylinderGradient", GetCylinderGradient13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    fMid = (float)__Args[0]; fBorder = (float)__Args[1];
+  }
+
+  public virtual unsafe void SetStartAngle(float fStart)
+  {
+    object[] __Args = new object[] { fStart };
+    CallNative(Reference, "SetStartAngle", SetStartAngle14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe float GetStartAngle()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetStartAngle", GetStartAngle15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+    return (float)__RetVal;
+  }
+
+  public virtual unsafe void SetBorderStyle(string pStyleId)
+  {
+    object[] __Args = new object[] { pStyleId };
+    CallNative(Reference, "SetBorderStyle", SetBorderStyle16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe string GetBorderStyle()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetBorderStyle", GetBorderStyle17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+    return (string)__RetVal;
+  }
+
+  public virtual unsafe void SetInnerLineStyle(string pStyleId)
+  {
+    object[] __Args = new object[] { pStyleId };
+    CallNative(Reference, "SetInnerLineStyle", SetInnerLineStyle18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe string GetInnerLineStyle()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetInnerLineStyle", GetInnerLineStyle19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+    return (string)__RetVal;
+  }
+
+  public virtual unsafe void SetFillStyleResourceTable(string pId)
+  {
+    object[] __Args = new object[] { pId };
+    CallNative(Reference, "SetFillStyleResourceTable", SetFillStyleResourceTable20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe string GetFillStyleResourceTable()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetFillStyleResourceTable", GetFillStyleResourceTable21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+    return (string)__RetVal;
+  }
+
+  public virtual unsafe void SetTexts(ref List<string> vect)
+  {
+    object[] __Args = new object[] { vect };
+    CallNative(Reference, "SetTexts", SetTexts22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    vect = (List<string>)__Args[0];
+  }
+
+  public virtual unsafe void GetTexts(ref List<string> vect)
+  {
+    object[] __Args = new object[] { vect };
+    CallNative(Reference, "GetTexts", GetTexts23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    vect = (List<string>)__Args[0];
+  }
+
+  public virtual unsafe void GetFormattedTexts(ref List<string> vect)
+  {
+    object[] __Args = new object[] { vect };
+    CallNative(Reference, "GetFormattedTexts", GetFormattedTexts24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    vect = (List<string>)__Args[0];
+  }
+
+  public virtual unsafe void SetLabelFormatter(int iIndex, string pId)
+  {
+    object[] __Args = new object[] { iIndex, pId };
+    CallNative(Reference, "SetLabelFormatter", SetLabelFormatter25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe string GetLabelFormatter(int iIndex)
+  {
+    object[] __Args = new object[] { iIndex };
+    object __RetVal = CallNative(Reference, "GetLabelFormatter", GetLabelFormatter26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+    return (string)__RetVal;
+  }
+
+  public virtual unsafe void SetTextFont(string pId)
+  {
+    object[] __Args = new object[] { pId };
+    CallNative(Reference, "SetTextFont", SetTextFont27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe string GetTextFont()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetTextFont", GetTextFont28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+    return (string)__RetVal;
+  }
+
+  public virtual unsafe void SetTextStyle(string pId)
+  {
+    object[] __Args = new object[] { pId };
+    CallNative(Reference, "SetTextStyle", SetTextStyle29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe string GetTextStyle()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetTextStyle", GetTextStyle30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+    return (string)__RetVal;
+  }
+
+  public virtual unsafe void SetConnectionLineStyle(string pId)
+  {
+    object[] __Args = new object[] { pId };
+    CallNative(Reference, "SetConnectionLineStyle", SetConnectionLineStyle31_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe string GetConnectionLineStyle()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetConnectionLineStyle", GetConnectionLineStyle32_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+    return (string)__RetVal;
+  }
+
+  public virtual unsafe void SetConnectionLineRelativeLength(float fRelativeLength)
+  {
+    object[] __Args = new object[] { fRelativeLength };
+    CallNative(Reference, "SetConnectionLineRelativeLength", SetConnectionLineRelativeLength33_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe float GetConnectionLineRelativeLength()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetConnectionLineRelativeLength", GetConnectionLineRelativeLength34_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+    return (float)__RetVal;
+  }
+
+  public virtual unsafe void SetConnectionLineToTextDistance(ref CQuantity qLineToTextDistance)
+  {
+    object[] __Args = new object[] { qLineToTextDistance };
+    CallNative(Reference, "SetConnectionLineToTextDistance", SetConnectionLineToTextDistance35_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    qLineToTextDistance = (CQuantity)__Args[0];
+  }
+
+  public virtual unsafe CQuantity GetConnectionLineToTextDistance()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetConnectionLineToTextDistance", GetConnectionLineToTextDistance36_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+    return (CQuantity)__RetVal;
+  }
+
+  public virtual unsafe void SetRelativeMinTextHeight(float fRelativeMinTextHeight)
+  {
+    object[] __Args = new object[] { fRelativeMinTextHeight };
+    CallNative(Reference, "SetRelativeMinTextHeight", SetRelativeMinTextHeight37_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe float GetRelativeMinTextHeight()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetRelativeMinTextHeight", GetRelativeMinTextHeight38_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+    return (float)__RetVal;
+  }
+
+  public virtual unsafe bool SetData(string pMeasDataId)
+  {
+    object[] __Args = new object[] { pMeasDataId };
+    object __RetVal = CallNative(Reference, "SetData", SetData39_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    return (bool)__RetVal;
+  }
+
+  public virtual unsafe string GetData()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetData", GetData40_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+    return (string)__RetVal;
+  }
 } // CIPieChart
 
 } // DordeNia

@@ -288,6 +288,195 @@ namespace DordeNia
             return Ret;
         }
 
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+            return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CDisplayObject_IDisplayObject DisplayObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "DisplayObject", DisplayObject2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CDisplayObject_IDisplayObject), "CalteVik::CSmartPtr<CalteVik::CDisplayObject,CalteVik::IDisplayObject>", __Args);
+            return (CSmartPtr_CDisplayObject_IDisplayObject)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CLayoutableObject_ILayoutableObject LayoutableObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "LayoutableObject", LayoutableObject3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLayoutableObject_ILayoutableObject), "CalteVik::CSmartPtr<CalteVik::CLayoutableObject,CalteVik::ILayoutableObject>", __Args);
+            return (CSmartPtr_CLayoutableObject_ILayoutableObject)__RetVal;
+        }
+
+        public virtual unsafe void SetRelativeSize(float fWidth, float fHeight)
+        {
+            object[] __Args = new object[] { fWidth, fHeight };
+            CallNative(Reference, "SetRelativeSize", SetRelativeSize4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void GetRelativeSize(ref float fWidth, ref float fHeight)
+        {
+            object[] __Args = new object[] { fWidth, fHeight };
+            CallNative(Reference, "GetRelativeSize", GetRelativeSize5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            fWidth = (float)__Args[0]; fHeight = (float)__Args[1];
+        }
+
+        public virtual unsafe void SetKeepAspectRatio(bool bKeepAspectRatio)
+        {
+            object[] __Args = new object[] { bKeepAspectRatio };
+            CallNative(Reference, "SetKeepAspectRatio", SetKeepAspectRatio6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetKeepAspectRatio()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetKeepAspectRatio", GetKeepAspectRatio7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetMinSize(ref CQuantity qMinWidth, ref CQuantity qMinHeight)
+        {
+            object[] __Args = new object[] { qMinWidth, qMinHeight };
+            CallNative(Reference, "SetMinSize", SetMinSize8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            qMinWidth = (CQuantity)__Args[0]; qMinHeight = (CQuantity)__Args[1];
+        }
+
+        public virtual unsafe void GetMinSize(ref CQuantity qMinWidth, ref CQuantity qMinHeight)
+        {
+            object[] __Args = new object[] { qMinWidth, qMinHeight };
+            CallNative(Reference, "GetMinSize", GetMinSize9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            qMinWidth = (CQuantity)__Args[0]; qMinHeight = (CQuantity)__Args[1];
+        }
+
+        public virtual unsafe void SetMaxSize(ref CQuantity qMaxWidth, ref CQuantity qMaxHeight)
+        {
+            object[] __Args = new object[] { qMaxWidth, qMaxHeight };
+            CallNative(Reference, "SetMaxSize", SetMaxSize10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            qMaxWidth = (CQuantity)__Args[0]; qMaxHeight = (CQuantity)__Args[1];
+        }
+
+        public virtual unsafe void GetMaxSize(ref CQuantity qMaxWidth, ref CQuantity qMaxHeight)
+        {
+            object[] __Args = new object[] { qMaxWidth, qMaxHeight };
+            CallNative(Reference, "GetMaxSize", GetMaxSize11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            qMaxWidth = (CQuantity)__Args[0]; qMaxHeight = (CQuantity)__Args[1];
+        }
+
+        public virtual unsafe ValueType AddElement(ElementType eType)
+        {
+            object[] __Args = new object[] { eType };
+            object __RetVal = CallNative(Reference, "AddElement", AddElement12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+            return (ValueType)__RetVal;
+        }
+
+        public virtual unsafe int GetElementCount()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetElementCount", GetElementCount13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+            return (int)__RetVal;
+        }
+
+        public virtual unsafe ValueType GetNthElementId(uint uIndex)
+        {
+            object[] __Args = new object[] { uIndex };
+            object __RetVal = CallNative(Reference, "GetNthElementId", GetNthElementId14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+            return (ValueType)__RetVal;
+        }
+
+        public virtual unsafe void RemoveElement(ref ValueType pElement)
+        {
+            object[] __Args = new object[] { pElement };
+            CallNative(Reference, "RemoveElement", RemoveElement15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            pElement = (ValueType)__Args[0];
+        }
+
+        public virtual unsafe void RemoveElements()
+        {
+            object[] __Args = new object[] { };
+            CallNative(Reference, "RemoveElements", RemoveElements16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void SetElementType(ref ValueType pElement, ElementType eType)
+        {
+            object[] __Args = new object[] { pElement, eType };
+            CallNative(Reference, "SetElementType", SetElementType17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            pElement = (ValueType)__Args[0];
+        }
+
+        public virtual unsafe ElementType GetElementType(ref ValueType pElement)
+        {
+            object[] __Args = new object[] { pElement };
+            object __RetVal = CallNative(Reference, "GetElementType", GetElementType18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(ElementType), "CalteVik::IPolygonList::ElementType", __Args);
+            pElement = (ValueType)__Args[0];
+            return (ElementType)__RetVal;
+        }
+
+        public virtual unsafe void SetData(ref ValueType pElement, ref List<float> vertices)
+        {
+            object[] __Args = new object[] { pElement, vertices };
+            CallNative(Reference, "SetData", SetData19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            pElement = (ValueType)__Args[0]; vertices = (List<float>)__Args[1];
+        }
+
+        public virtual unsafe void GetData(ref ValueType pElement, ref List<float> vertices)
+        {
+            object[] __Args = new object[] { pElement, vertices };
+            CallNative(Reference, "GetData", GetData20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            pElement = (ValueType)__Args[0]; vertices = (List<float>)__Args[1];
+        }
+
+        public virtual unsafe void SetFillStyle(ref ValueType pElement, string pStyleId)
+        {
+            object[] __Args = new object[] { pElement, pStyleId };
+            CallNative(Reference, "SetFillStyle", SetFillStyle21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            pElement = (ValueType)__Args[0];
+        }
+
+        public virtual unsafe string GetFillStyle(ref ValueType pElement)
+        {
+            object[] __Args = new object[] { pElement };
+            object __RetVal = CallNative(Reference, "GetFillStyle", GetFillStyle22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            pElement = (ValueType)__Args[0];
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe void SetBorderStyle(ref ValueType pElement, string pStyleId)
+        {
+            object[] __Args = new object[] { pElement, pStyleId };
+            CallNative(Reference, "SetBorderStyle", SetBorderStyle23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            pElement = (ValueType)__Args[0];
+        }
+
+        public virtual unsafe string GetBorderStyle(ref ValueType pElement)
+        {
+            object[] __Args = new object[] { pElement };
+            object __RetVal = CallNative(Reference, "GetBorderStyle", GetBorderStyle24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            pElement = (ValueType)__Args[0];
+            return (string)__RetVal;
+        }
+
+        public virtual unsafe void SetHitId(ref ValueType pElement, int iHitId)
+        {
+            object[] __Args = new object[] { pElement, iHitId };
+            CallNative(Reference, "SetHitId", SetHitId25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            pElement = (ValueType)__Args[0];
+        }
+
+        public virtual unsafe int GetHitId(ref ValueType pElement)
+        {
+            object[] __Args = new object[] { pElement };
+            object __RetVal = CallNative(Reference, "GetHitId", GetHitId26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+            pElement = (ValueType)__Args[0];
+            return (int)__RetVal;
+        }
     } // end of class CIPolygonList
 
 } // end of namespace DordeNia

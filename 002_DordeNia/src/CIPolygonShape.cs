@@ -271,5 +271,209 @@ namespace DordeNia
     {
       return new List<string>();
     }
+
+    public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+      return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+    }
+
+    public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+      return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+    }
+
+    public virtual unsafe CSmartPtr_CDisplayObject_IDisplayObject DisplayObject()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "DisplayObject", DisplayObject2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CDisplayObject_IDisplayObject), "CalteVik::CSmartPtr<CalteVik::CDisplayObject,CalteVik::IDisplayObject>", __Args);
+      return (CSmartPtr_CDisplayObject_IDisplayObject)__RetVal;
+    }
+
+    public virtual unsafe bool SetMeasData(uint uIndex, string pMeasDataId)
+    {
+      object[] __Args = new object[] { uIndex, pMeasDataId };
+      object __RetVal = CallNative(Reference, "SetMeasData", SetMeasData3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe string GetMeasData(uint uIndex)
+    {
+      object[] __Args = new object[] { uIndex };
+      object __RetVal = CallNative(Reference, "GetMeasData", GetMeasData4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
+
+    public virtual unsafe void RemoveMeasData()
+    {
+      object[] __Args = new object[] { };
+      CallNative(Reference, "RemoveMeasData", RemoveMeasData5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void GetMeasDataList(ref List<string> vect)
+    {
+      object[] __Args = new object[] { vect };
+      CallNative(Reference, "GetMeasDataList", GetMeasDataList6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      vect = (List<string>)__Args[0];
+    }
+
+    public virtual unsafe bool SetMeasDataList(ref List<string> vect)
+    {
+      object[] __Args = new object[] { vect };
+      object __RetVal = CallNative(Reference, "SetMeasDataList", SetMeasDataList7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      vect = (List<string>)__Args[0];
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetShapeType(PolygonShapeType eType)
+    {
+      object[] __Args = new object[] { eType };
+      CallNative(Reference, "SetShapeType", SetShapeType8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe PolygonShapeType GetShapeType()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetShapeType", GetShapeType9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(PolygonShapeType), "CalteVik::IPolygonShape::PolygonShapeType", __Args);
+      return (PolygonShapeType)__RetVal;
+    }
+
+    public virtual unsafe bool SetFillStyle(string pStyleId)
+    {
+      object[] __Args = new object[] { pStyleId };
+      object __RetVal = CallNative(Reference, "SetFillStyle", SetFillStyle10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe string GetFillStyle()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetFillStyle", GetFillStyle11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
+
+    public virtual unsafe bool SetLineStyle(string pStyleId)
+    {
+      object[] __Args = new object[] { pStyleId };
+      object __RetVal = CallNative(Reference, "SetLineStyle", SetLineStyle12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe string GetLineStyle()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetLineStyle", GetLineStyle13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
+
+    public virtual unsafe void SetTitle(ref string title)
+    {
+      object[] __Args = new object[] { title };
+      CallNative(Reference, "SetTitle", SetTitle14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      title = (string)__Args[0];
+    }
+
+    public virtual unsafe string GetTitle()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetTitle", GetTitle15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
+
+    public virtual unsafe void SetTitleVisible(bool bVisible)
+    {
+      object[] __Args = new object[] { bVisible };
+      CallNative(Reference, "SetTitleVisible", SetTitleVisible16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetTitleVisible()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetTitleVisible", GetTitleVisible17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetTitlePosition(double dX, double dY)
+    {
+      object[] __Args = new object[] { dX, dY };
+      CallNative(Reference, "SetTitlePosition", SetTitlePosition18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void GetTitlePosition(ref double dX, ref double dY)
+    {
+      object[] __Args = new object[] { dX, dY };
+      CallNative(Reference, "GetTitlePosition", GetTitlePosition19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      dX = (double)__Args[0]; dY = (double)__Args[1];
+    }
+
+    public virtual unsafe void SetTitleAlignment(TextAlignment eAlign)
+    {
+      object[] __Args = new object[] { eAlign };
+      CallNative(Reference, "SetTitleAlignment", SetTitleAlignment20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe TextAlignment GetTitleAlignment()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetTitleAlignment", GetTitleAlignment21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(TextAlignment), "CalteVik::ICoreTypes::TextAlignment", __Args);
+      return (TextAlignment)__RetVal;
+    }
+
+    public virtual unsafe void SetTitleAutoPosition(bool bSet)
+    {
+      object[] __Args = new object[] { bSet };
+      CallNative(Reference, "SetTitleAutoPosition", SetTitleAutoPosition22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetTitleAutoPosition()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetTitleAutoPosition", GetTitleAutoPosition23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetTitleAutoHide(bool bSet)
+    {
+      object[] __Args = new object[] { bSet };
+      CallNative(Reference, "SetTitleAutoHide", SetTitleAutoHide24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe bool GetTitleAutoHide()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetTitleAutoHide", GetTitleAutoHide25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe bool SetTitleFont(string pFontId)
+    {
+      object[] __Args = new object[] { pFontId };
+      object __RetVal = CallNative(Reference, "SetTitleFont", SetTitleFont26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe string GetTitleFont()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetTitleFont", GetTitleFont27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
+
+    public virtual unsafe bool SetTitleStyle(string pStyleId)
+    {
+      object[] __Args = new object[] { pStyleId };
+      object __RetVal = CallNative(Reference, "SetTitleStyle", SetTitleStyle28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe string GetTitleStyle()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetTitleStyle", GetTitleStyle29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
   }
 }

@@ -107,5 +107,25 @@ namespace DordeNia
             List<String> parameters = new List<String>();
             return parameters;
         }
+
+        public virtual unsafe void SetBitmapSize(int iWidth, int iHeight)
+        {
+            object[] __Args = new object[] { iWidth, iHeight };
+            CallNative(Reference, "SetBitmapSize", SetBitmapSize0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void GetBitmapSize(ref int iWidth, ref int iHeight)
+        {
+            object[] __Args = new object[] { iWidth, iHeight };
+            CallNative(Reference, "GetBitmapSize", GetBitmapSize1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            iWidth = (int)__Args[0]; iHeight = (int)__Args[1];
+        }
+
+        public virtual unsafe int GetBitmapBitDepth()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetBitmapBitDepth", GetBitmapBitDepth2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+            return (int)__RetVal;
+        }
     }
 }

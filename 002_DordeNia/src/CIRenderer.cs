@@ -136,5 +136,74 @@ namespace DordeNia
 			return Typelist;
 		}
 
+		public virtual unsafe bool SetChartDisplaySurfaceManagement(ref IChartDisplaySurfaceManagement pIChartDisplaySurfaceManagement)
+		{
+			object[] __Args = new object[] { pIChartDisplaySurfaceManagement };
+			object __RetVal = CallNative(Reference, "SetChartDisplaySurfaceManagement", SetChartDisplaySurfaceManagement0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			pIChartDisplaySurfaceManagement = (IChartDisplaySurfaceManagement)__Args[0];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe IChartDisplaySurfaceManagement GetChartDisplaySurfaceManagement()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetChartDisplaySurfaceManagement", GetChartDisplaySurfaceManagement1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIChartDisplaySurfaceManagement), "CalteVik::IChartDisplaySurfaceManagement*", __Args);
+			return (IChartDisplaySurfaceManagement)__RetVal;
+		}
+
+		public virtual unsafe IPainterManagement CreatePainterManagement()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "CreatePainterManagement", CreatePainterManagement3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIPainterManagement), "CalteVik::IPainterManagement*", __Args);
+			return (IPainterManagement)__RetVal;
+		}
+
+		public virtual unsafe IPainterManagement CreatePainterManagement(ref ILayerDescription pLayerDescription)
+		{
+			object[] __Args = new object[] { pLayerDescription };
+			object __RetVal = CallNative(Reference, "CreatePainterManagement", CreatePainterManagement2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIPainterManagement), "CalteVik::IPainterManagement*", __Args);
+			pLayerDescription = (ILayerDescription)__Args[0];
+			return (IPainterManagement)__RetVal;
+		}
+
+		public virtual unsafe void DestroyPainterManagement(ref IPainterManagement pIPainterManagement)
+		{
+			object[] __Args = new object[] { pIPainterManagement };
+			CallNative(Reference, "DestroyPainterManagement", DestroyPainterManagement4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			pIPainterManagement = (IPainterManagement)__Args[0];
+		}
+
+		public virtual unsafe IPainterManagement GetDummyPainterManagement(SurfaceType eDesiredSurfacetype)
+		{
+			object[] __Args = new object[] { eDesiredSurfacetype };
+			object __RetVal = CallNative(Reference, "GetDummyPainterManagement", GetDummyPainterManagement5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CIPainterManagement), "CalteVik::IPainterManagement*", __Args);
+			return (IPainterManagement)__RetVal;
+		}
+
+		public virtual unsafe void ClearResourcePool()
+		{
+			object[] __Args = new object[] { };
+			CallNative(Reference, "ClearResourcePool", ClearResourcePool6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void RemoveResourceFromPool(string pResourceId)
+		{
+			object[] __Args = new object[] { pResourceId };
+			CallNative(Reference, "RemoveResourceFromPool", RemoveResourceFromPool7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe int GetResolution()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetResolution", GetResolution8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+			return (int)__RetVal;
+		}
+
+		public virtual unsafe void GetWindowName(ref string windowName, ref CRect_int windowRect)
+		{
+			object[] __Args = new object[] { windowName, windowRect };
+			CallNative(Reference, "GetWindowName", GetWindowName9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			windowName = (string)__Args[0]; windowRect = (CRect_int)__Args[1];
+		}
 	}
 }

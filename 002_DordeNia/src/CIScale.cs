@@ -176,6 +176,101 @@ public class CIScale : CWrapperHelper, IScale
     return Args;
   }
 
+  public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+    return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+  }
+
+  public virtual unsafe bool SetScale(double dScaleMin, double dScaleMax, ScaleType eScaleType)
+  {
+    object[] __Args = new object[] { dScaleMin, dScaleMax, eScaleType };
+    object __RetVal = CallNative(Reference, "SetScale", SetScale1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    return (bool)__RetVal;
+  }
+
+  public virtual unsafe ScaleType GetScaleType()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetScaleType", GetScaleType2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(ScaleType), "CalteVik::ICoreTypes::ScaleType", __Args);
+    return (ScaleType)__RetVal;
+  }
+
+  public virtual unsafe ScaleType GetDisplayScaleType()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetDisplayScaleType", GetDisplayScaleType3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(ScaleType), "CalteVik::ICoreTypes::ScaleType", __Args);
+    return (ScaleType)__RetVal;
+  }
+
+  public virtual unsafe double GetScaleMin()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetScaleMin", GetScaleMin4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+    return (double)__RetVal;
+  }
+
+  public virtual unsafe double GetScaleMax()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetScaleMax", GetScaleMax5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+    return (double)__RetVal;
+  }
+
+  public virtual unsafe void SetPeriod(double dPeriod)
+  {
+    object[] __Args = new object[] { dPeriod };
+    CallNative(Reference, "SetPeriod", SetPeriod6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe double GetPeriod()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetPeriod", GetPeriod7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+    return (double)__RetVal;
+  }
+
+  public virtual unsafe void SetRefPoint(double dRefPoint)
+  {
+    object[] __Args = new object[] { dRefPoint };
+    CallNative(Reference, "SetRefPoint", SetRefPoint8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+  }
+
+  public virtual unsafe double GetRefPoint()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "GetRefPoint", GetRefPoint9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+    return (double)__RetVal;
+  }
+
+  public virtual unsafe void GetPeriodLimits(double dPeriodNr, ref double dMinValue, ref double dMaxValue)
+  {
+    object[] __Args = new object[] { dPeriodNr, dMinValue, dMaxValue };
+    CallNative(Reference, "GetPeriodLimits", GetPeriodLimits10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    dMinValue = (double)__Args[1]; dMaxValue = (double)__Args[2];
+  }
+
+  public virtual unsafe void MapValueToPeriodNr(double dPeriodNr, double dValue, ref double dMappedValue)
+  {
+    object[] __Args = new object[] { dPeriodNr, dValue, dMappedValue };
+    CallNative(Reference, "MapValueToPeriodNr", MapValueToPeriodNr11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    dMappedValue = (double)__Args[2];
+  }
+
+  public virtual unsafe bool IsDescending()
+  {
+    object[] __Args = new object[] { };
+    object __RetVal = CallNative(Reference, "IsDescending", IsDescending12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+    return (bool)__RetVal;
+  }
+
+  public virtual unsafe void GetLimitsOfScaleType(ref double dLimitMin, ref double dLimitMax)
+  {
+    object[] __Args = new object[] { dLimitMin, dLimitMax };
+    CallNative(Reference, "GetLimitsOfScaleType", GetLimitsOfScaleType13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    dLimitMin = (double)__Args[0]; dLimitMax = (double)__Args[1];
+  }
 } // CIScale
 
 } // DordeNia

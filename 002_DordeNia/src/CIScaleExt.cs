@@ -132,5 +132,109 @@ namespace DordeNia
 			return Signature;
 		}
 		#endregion
+
+		public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+			return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CScale_IScale Scale()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "Scale", Scale1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CScale_IScale), "CalteVik::CSmartPtr<CalteVik::CScale,CalteVik::IScale>", __Args);
+			return (CSmartPtr_CScale_IScale)__RetVal;
+		}
+
+		public virtual unsafe bool SetScale(double dScaleMin, double dScaleMax, ScaleType eScaleType)
+		{
+			object[] __Args = new object[] { dScaleMin, dScaleMax, eScaleType };
+			object __RetVal = CallNative(Reference, "SetScale", SetScale2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe ScaleType GetScaleType()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetScaleType", GetScaleType3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(ScaleType), "CalteVik::ICoreTypes::ScaleType", __Args);
+			return (ScaleType)__RetVal;
+		}
+
+		public virtual unsafe double GetScaleMin()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetScaleMin", GetScaleMin4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+			return (double)__RetVal;
+		}
+
+		public virtual unsafe double GetScaleMax()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetScaleMax", GetScaleMax5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+			return (double)__RetVal;
+		}
+
+		public virtual unsafe bool IsDescending()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "IsDescending", IsDescending6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool SetScaleGaps(ref List<double> vScaleGaps)
+		{
+			object[] __Args = new object[] { vScaleGaps };
+			object __RetVal = CallNative(Reference, "SetScaleGaps", SetScaleGaps7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			vScaleGaps = (List<double>)__Args[0];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool GetScaleGaps(ref List<double> vScaleGaps)
+		{
+			object[] __Args = new object[] { vScaleGaps };
+			object __RetVal = CallNative(Reference, "GetScaleGaps", GetScaleGaps8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			vScaleGaps = (List<double>)__Args[0];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool AddScaleGap(double dGapMin, double dGapMax)
+		{
+			object[] __Args = new object[] { dGapMin, dGapMax };
+			object __RetVal = CallNative(Reference, "AddScaleGap", AddScaleGap9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool SetScaleSegments(ref List<double> vScaleSegments)
+		{
+			object[] __Args = new object[] { vScaleSegments };
+			object __RetVal = CallNative(Reference, "SetScaleSegments", SetScaleSegments10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			vScaleSegments = (List<double>)__Args[0];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool GetScaleSegments(ref List<double> vScaleSegments)
+		{
+			object[] __Args = new object[] { vScaleSegments };
+			object __RetVal = CallNative(Reference, "GetScaleSegments", GetScaleSegments11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			vScaleSegments = (List<double>)__Args[0];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool SetScaleSegmentsWithSlopes(ref List<double> vScaleSegmentsWithSlopes)
+		{
+			object[] __Args = new object[] { vScaleSegmentsWithSlopes };
+			object __RetVal = CallNative(Reference, "SetScaleSegmentsWithSlopes", SetScaleSegmentsWithSlopes12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			vScaleSegmentsWithSlopes = (List<double>)__Args[0];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe bool GetScaleSegmentsWithSlopes(ref List<double> vScaleSegmentsWithSlopes)
+		{
+			object[] __Args = new object[] { vScaleSegmentsWithSlopes };
+			object __RetVal = CallNative(Reference, "GetScaleSegmentsWithSlopes", GetScaleSegmentsWithSlopes13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			vScaleSegmentsWithSlopes = (List<double>)__Args[0];
+			return (bool)__RetVal;
+		}
 	}
 }

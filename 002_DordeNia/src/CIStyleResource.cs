@@ -179,5 +179,107 @@ namespace DordeNia
 
       return Arguments;
     }
+
+    public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+      return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+    }
+
+    public virtual unsafe CColor GetForeground()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetForeground", GetForeground1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CColor), "CalteVik::CColor", __Args);
+      return (CColor)__RetVal;
+    }
+
+    public virtual unsafe CColor GetBackground()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetBackground", GetBackground2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CColor), "CalteVik::CColor", __Args);
+      return (CColor)__RetVal;
+    }
+
+    public virtual unsafe void SetForeground(ref CColor foregroundColor)
+    {
+      object[] __Args = new object[] { foregroundColor };
+      CallNative(Reference, "SetForeground", SetForeground3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      foregroundColor = (CColor)__Args[0];
+    }
+
+    public virtual unsafe void SetBackground(ref CColor backgroundColor)
+    {
+      object[] __Args = new object[] { backgroundColor };
+      CallNative(Reference, "SetBackground", SetBackground4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      backgroundColor = (CColor)__Args[0];
+    }
+
+    public virtual unsafe LineStyle GetLineStyle()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetLineStyle", GetLineStyle5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(LineStyle), "CalteVik::IStyleResource::LineStyle", __Args);
+      return (LineStyle)__RetVal;
+    }
+
+    public virtual unsafe FillStyle GetFillStyle()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetFillStyle", GetFillStyle6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(FillStyle), "CalteVik::IStyleResource::FillStyle", __Args);
+      return (FillStyle)__RetVal;
+    }
+
+    public virtual unsafe void SetLineStyle(LineStyle eLineStyle)
+    {
+      object[] __Args = new object[] { eLineStyle };
+      CallNative(Reference, "SetLineStyle", SetLineStyle7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void SetFillStyle(FillStyle eFillStyle)
+    {
+      object[] __Args = new object[] { eFillStyle };
+      CallNative(Reference, "SetFillStyle", SetFillStyle8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe CQuantity GetLineWidth()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetLineWidth", GetLineWidth9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+      return (CQuantity)__RetVal;
+    }
+
+    public virtual unsafe void SetLineWidth(ref CQuantity lineWidth)
+    {
+      object[] __Args = new object[] { lineWidth };
+      CallNative(Reference, "SetLineWidth", SetLineWidth10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      lineWidth = (CQuantity)__Args[0];
+    }
+
+    public virtual unsafe bool SetModifiedStyle(UInt32 uIndex, String pStyleId)
+    {
+      object[] __Args = new object[] { uIndex, pStyleId };
+      object __RetVal = CallNative(Reference, "SetModifiedStyle", SetModifiedStyle11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe String GetModifiedStyleId(UInt32 uIndex)
+    {
+      object[] __Args = new object[] { uIndex };
+      object __RetVal = CallNative(Reference, "GetModifiedStyleId", GetModifiedStyleId12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(String), "char*", __Args);
+      return (String)__RetVal;
+    }
+
+    public virtual unsafe void GetModifiedStylesList(ref List<string> styleIdVector)
+    {
+      object[] __Args = new object[] { styleIdVector };
+      CallNative(Reference, "GetModifiedStylesList", GetModifiedStylesList13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      styleIdVector = (List<string>)__Args[0];
+    }
+
+    public virtual unsafe void RemoveModifiedStyles()
+    {
+      object[] __Args = new object[] { };
+      CallNative(Reference, "RemoveModifiedStyles", RemoveModifiedStyles14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
   }
 }

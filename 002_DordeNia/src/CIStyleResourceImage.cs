@@ -182,5 +182,81 @@ namespace DordeNia
 			List<string> resultList = new List<string>();
 			return resultList;
 		}
+
+		public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+			return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CStyleResource_IStyleResource StyleResource()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "StyleResource", StyleResource1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CStyleResource_IStyleResource), "CalteVik::CSmartPtr<CalteVik::CStyleResource,CalteVik::IStyleResource>", __Args);
+			return (CSmartPtr_CStyleResource_IStyleResource)__RetVal;
+		}
+
+		public virtual unsafe void SetForeground(ref CColor foregroundColor)
+		{
+			object[] __Args = new object[] { foregroundColor };
+			CallNative(Reference, "SetForeground", SetForeground2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			foregroundColor = (CColor)__Args[0];
+		}
+
+		public virtual unsafe CColor GetForeground()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetForeground", GetForeground3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CColor), "CalteVik::CColor", __Args);
+			return (CColor)__RetVal;
+		}
+
+		public virtual unsafe void SetBackground(ref CColor backgroundColor)
+		{
+			object[] __Args = new object[] { backgroundColor };
+			CallNative(Reference, "SetBackground", SetBackground4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			backgroundColor = (CColor)__Args[0];
+		}
+
+		public virtual unsafe CColor GetBackground()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetBackground", GetBackground5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CColor), "CalteVik::CColor", __Args);
+			return (CColor)__RetVal;
+		}
+
+		public virtual unsafe void SetTextureFillMode(TextureFillMode eTextureFillMode)
+		{
+			object[] __Args = new object[] { eTextureFillMode };
+			CallNative(Reference, "SetTextureFillMode", SetTextureFillMode6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe TextureFillMode GetTextureFillMode()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetTextureFillMode", GetTextureFillMode7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(TextureFillMode), "CalteVik::IStyleResourceImage::TextureFillMode", __Args);
+			return (TextureFillMode)__RetVal;
+		}
+
+		public virtual unsafe bool SetImageData(String pImageDataId)
+		{
+			object[] __Args = new object[] { pImageDataId };
+			object __RetVal = CallNative(Reference, "SetImageData", SetImageData8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe String GetImageData()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetImageData", GetImageData9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(String), "char*", __Args);
+			return (String)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CImageData_IImageData GetSPImageData()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetSPImageData", GetSPImageData10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CImageData_IImageData), "CalteVik::CSmartPtr<CalteVik::CImageData,CalteVik::IImageData>", __Args);
+			return (CSmartPtr_CImageData_IImageData)__RetVal;
+		}
 	}
 }

@@ -187,5 +187,65 @@ namespace DordeNia
         }
 
         #endregion
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CStyleResource_IStyleResource StyleResource()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "StyleResource", StyleResource1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CStyleResource_IStyleResource), "CalteVik::CSmartPtr<CalteVik::CStyleResource,CalteVik::IStyleResource>", __Args);
+            return (CSmartPtr_CStyleResource_IStyleResource)__RetVal;
+        }
+
+        public virtual unsafe bool SetTableSize(UInt32 uI0Count, UInt32 uI1Count)
+        {
+            object[] __Args = new object[] { uI0Count, uI1Count };
+            object __RetVal = CallNative(Reference, "SetTableSize", SetTableSize2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetTableSize(ref UInt32 uI0Count, ref UInt32 uI1Count)
+        {
+            object[] __Args = new object[] { uI0Count, uI1Count };
+            object __RetVal = CallNative(Reference, "GetTableSize", GetTableSize3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            uI0Count = (UInt32)__Args[0]; uI1Count = (UInt32)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetColorDefinition(ref WColorDefinition colorDefinition, UInt32 uI0, UInt32 uI1)
+        {
+            object[] __Args = new object[] { colorDefinition, uI0, uI1 };
+            object __RetVal = CallNative(Reference, "SetColorDefinition", SetColorDefinition4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            colorDefinition = (WColorDefinition)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetColorDefinition(ref WColorDefinition colorDefinition, UInt32 uI0, UInt32 uI1)
+        {
+            object[] __Args = new object[] { colorDefinition, uI0, uI1 };
+            object __RetVal = CallNative(Reference, "GetColorDefinition", GetColorDefinition5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            colorDefinition = (WColorDefinition)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetCurrentIndex(UInt32 uI0, UInt32 uI1)
+        {
+            object[] __Args = new object[] { uI0, uI1 };
+            object __RetVal = CallNative(Reference, "SetCurrentIndex", SetCurrentIndex6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetCurrentIndex(ref UInt32 uI0, ref UInt32 uI1)
+        {
+            object[] __Args = new object[] { uI0, uI1 };
+            object __RetVal = CallNative(Reference, "GetCurrentIndex", GetCurrentIndex7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            uI0 = (UInt32)__Args[0]; uI1 = (UInt32)__Args[1];
+            return (bool)__RetVal;
+        }
     }
 }

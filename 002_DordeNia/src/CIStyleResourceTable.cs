@@ -7,7 +7,7 @@ namespace DordeNia
 	/// Wraps a native style resource table by raw pointer. Lifetime and release of the native
 	/// object stay outside this class.
 	/// </summary>
-	public unsafe class CIStyleResourceTable : DordeNia.CWrapperHelper, DordeNia.IStyleResourceTable
+	public unsafe class CIStyleResourceTable : CWrapperHelper, DordeNia.IStyleResourceTable
 	{
 		public CalteVik.IStyleResourceTable* Reference;
 
@@ -97,6 +97,55 @@ namespace DordeNia
 		{
 			System.Collections.Generic.List<String> retVal = new System.Collections.Generic.List<String>();
 			return retVal;
+		}
+
+		public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+			return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+		}
+
+		public virtual unsafe bool SetStyleResource(UInt32 uIndex, String pStyleId)
+		{
+			object[] __Args = new object[] { uIndex, pStyleId };
+			object __RetVal = CallNative(Reference, "SetStyleResource", SetStyleResource1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe String GetStyleResource(UInt32 uIndex)
+		{
+			object[] __Args = new object[] { uIndex };
+			object __RetVal = CallNative(Reference, "GetStyleResource", GetStyleResource2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(String), "char*", __Args);
+			return (String)__RetVal;
+		}
+
+		public virtual unsafe void GetStyleResources(ref System.Collections.Generic.List<string> vect)
+		{
+			object[] __Args = new object[] { vect };
+			CallNative(Reference, "GetStyleResources", GetStyleResources3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			vect = (System.Collections.Generic.List<string>)__Args[0];
+		}
+
+		public virtual unsafe bool SetStyleResources(ref System.Collections.Generic.List<string> vect)
+		{
+			object[] __Args = new object[] { vect };
+			object __RetVal = CallNative(Reference, "SetStyleResources", SetStyleResources4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			vect = (System.Collections.Generic.List<string>)__Args[0];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe UInt32 GetStyleResourceTableSize()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetStyleResourceTableSize", GetStyleResourceTableSize5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(UInt32), "unsigned int", __Args);
+			return (UInt32)__RetVal;
+		}
+
+		public virtual unsafe void Clear()
+		{
+			object[] __Args = new object[] { };
+			CallNative(Reference, "Clear", Clear6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
 		}
 	}
 }

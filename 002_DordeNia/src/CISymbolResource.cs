@@ -111,6 +111,73 @@ return new List<string>();
 
  #region METHODS
  #endregion
+
+public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+   return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+}
+
+public virtual unsafe SymbolType GetSymbolType()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetSymbolType", GetSymbolType1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(SymbolType), "CalteVik::ISymbolResource::SymbolType", __Args);
+   return (SymbolType)__RetVal;
+}
+
+public virtual unsafe void SetSymbolType(SymbolType eType)
+{
+   object[] __Args = new object[] { eType };
+   CallNative(Reference, "SetSymbolType", SetSymbolType2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe bool GetDrawSymbolCentered()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetDrawSymbolCentered", GetDrawSymbolCentered3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+   return (bool)__RetVal;
+}
+
+public virtual unsafe void SetDrawSymbolCentered(bool bDrawSymbolCentered)
+{
+   object[] __Args = new object[] { bDrawSymbolCentered };
+   CallNative(Reference, "SetDrawSymbolCentered", SetDrawSymbolCentered4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe CQuantity GetSize()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetSize", GetSize5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+   return (CQuantity)__RetVal;
+}
+
+public virtual unsafe void SetSize(ref CQuantity size)
+{
+   object[] __Args = new object[] { size };
+   CallNative(Reference, "SetSize", SetSize6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+   size = (CQuantity)__Args[0];
+}
+
+public virtual unsafe Int32 GetCurrentPixelSize()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetCurrentPixelSize", GetCurrentPixelSize7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(Int32), "int", __Args);
+   return (Int32)__RetVal;
+}
+
+public virtual unsafe void SetSizeScaleFactor(double dSizeScaleFactor)
+{
+   object[] __Args = new object[] { dSizeScaleFactor };
+   CallNative(Reference, "SetSizeScaleFactor", SetSizeScaleFactor8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe double GetSizeScaleFactor()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetSizeScaleFactor", GetSizeScaleFactor9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+   return (double)__RetVal;
+}
  }
 /** @}*/ // end of group 
 }// DordeNia

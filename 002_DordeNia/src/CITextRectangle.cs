@@ -303,5 +303,280 @@ namespace DordeNia {
             arguments.Add("std::vector<enum CalteVik::ITextRectangle::TextVisibilityInformation,std::allocator<enum CalteVik::ITextRectangle::TextVisibilityInformation> >");
             return arguments; 
         }
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+            return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CDisplayObject_IDisplayObject DisplayObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "DisplayObject", DisplayObject2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CDisplayObject_IDisplayObject), "CalteVik::CSmartPtr<CalteVik::CDisplayObject,CalteVik::IDisplayObject>", __Args);
+            return (CSmartPtr_CDisplayObject_IDisplayObject)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CLayoutableObject_ILayoutableObject LayoutableObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "LayoutableObject", LayoutableObject3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLayoutableObject_ILayoutableObject), "CalteVik::CSmartPtr<CalteVik::CLayoutableObject,CalteVik::ILayoutableObject>", __Args);
+            return (CSmartPtr_CLayoutableObject_ILayoutableObject)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CRectangle_IRectangle Rectangle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "Rectangle", Rectangle4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CRectangle_IRectangle), "CalteVik::CSmartPtr<CalteVik::CRectangle,CalteVik::IRectangle>", __Args);
+            return (CSmartPtr_CRectangle_IRectangle)__RetVal;
+        }
+
+        public virtual unsafe void SetTexts(ref List<String> vect)
+        {
+            object[] __Args = new object[] { vect };
+            CallNative(Reference, "SetTexts", SetTexts5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vect = (List<String>)__Args[0];
+        }
+
+        public virtual unsafe void GetTexts(ref List<String> vect)
+        {
+            object[] __Args = new object[] { vect };
+            CallNative(Reference, "GetTexts", GetTexts6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vect = (List<String>)__Args[0];
+        }
+
+        public virtual unsafe void SetTextAbbreviations(ref List<String> vect)
+        {
+            object[] __Args = new object[] { vect };
+            CallNative(Reference, "SetTextAbbreviations", SetTextAbbreviations7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vect = (List<String>)__Args[0];
+        }
+
+        public virtual unsafe void GetTextAbbreviations(ref List<String> vect)
+        {
+            object[] __Args = new object[] { vect };
+            CallNative(Reference, "GetTextAbbreviations", GetTextAbbreviations8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vect = (List<String>)__Args[0];
+        }
+
+        public virtual unsafe void SetTextFonts(ref List<String> vect)
+        {
+            object[] __Args = new object[] { vect };
+            CallNative(Reference, "SetTextFonts", SetTextFonts9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vect = (List<String>)__Args[0];
+        }
+
+        public virtual unsafe void GetTextFonts(ref List<String> vect)
+        {
+            object[] __Args = new object[] { vect };
+            CallNative(Reference, "GetTextFonts", GetTextFonts10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vect = (List<String>)__Args[0];
+        }
+
+        public virtual unsafe void SetTextFont(String pId)
+        {
+            object[] __Args = new object[] { pId };
+            CallNative(Reference, "SetTextFont", SetTextFont11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe String GetTextFont()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetTextFont", GetTextFont12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(String), "char*", __Args);
+            return (String)__RetVal;
+        }
+
+        public virtual unsafe void SetTextStyles(ref List<String> vect)
+        {
+            object[] __Args = new object[] { vect };
+            CallNative(Reference, "SetTextStyles", SetTextStyles13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vect = (List<String>)__Args[0];
+        }
+
+        public virtual unsafe void GetTextStyles(ref List<String> vect)
+        {
+            object[] __Args = new object[] { vect };
+            CallNative(Reference, "GetTextStyles", GetTextStyles14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vect = (List<String>)__Args[0];
+        }
+
+        public virtual unsafe void SetTextStyle(String pId)
+        {
+            object[] __Args = new object[] { pId };
+            CallNative(Reference, "SetTextStyle", SetTextStyle15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe String GetTextStyle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetTextStyle", GetTextStyle16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(String), "char*", __Args);
+            return (String)__RetVal;
+        }
+
+        public virtual unsafe void SetTextHorizontalAlignments(ref List<System.Int32> vect)
+        {
+            object[] __Args = new object[] { vect };
+            CallNative(Reference, "SetTextHorizontalAlignments", SetTextHorizontalAlignments17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vect = (List<System.Int32>)__Args[0];
+        }
+
+        public virtual unsafe void GetTextHorizontalAlignments(ref List<System.Int32> vect)
+        {
+            object[] __Args = new object[] { vect };
+            CallNative(Reference, "GetTextHorizontalAlignments", GetTextHorizontalAlignments18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vect = (List<System.Int32>)__Args[0];
+        }
+
+        public virtual unsafe void SetTextHorizontalAlignment(TextHorizontalAlignment eHAlignment)
+        {
+            object[] __Args = new object[] { eHAlignment };
+            CallNative(Reference, "SetTextHorizontalAlignment", SetTextHorizontalAlignment19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe TextHorizontalAlignment GetTextHorizontalAlignment()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetTextHorizontalAlignment", GetTextHorizontalAlignment20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(TextHorizontalAlignment), "CalteVik::ITextRectangle::TextHorizontalAlignment", __Args);
+            return (TextHorizontalAlignment)__RetVal;
+        }
+
+        public virtual unsafe void SetTextVerticalAlignments(ref List<System.Int32> vect)
+        {
+            object[] __Args = new object[] { vect };
+            CallNative(Reference, "SetTextVerticalAlignments", SetTextVerticalAlignments21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vect = (List<System.Int32>)__Args[0];
+        }
+
+        public virtual unsafe void GetTextVerticalAlignments(ref List<System.Int32> vect)
+        {
+            object[] __Args = new object[] { vect };
+            CallNative(Reference, "GetTextVerticalAlignments", GetTextVerticalAlignments22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vect = (List<System.Int32>)__Args[0];
+        }
+
+        public virtual unsafe void SetTextVerticalAlignment(TextVerticalAlignment eVAlignment)
+        {
+            object[] __Args = new object[] { eVAlignment };
+            CallNative(Reference, "SetTextVerticalAlignment", SetTextVerticalAlignment23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe TextVerticalAlignment GetTextVerticalAlignment()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetTextVerticalAlignment", GetTextVerticalAlignment24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(TextVerticalAlignment), "CalteVik::ITextRectangle::TextVerticalAlignment", __Args);
+            return (TextVerticalAlignment)__RetVal;
+        }
+
+        public virtual unsafe void SetTextOrientation(TextOrientation orientation)
+        {
+            object[] __Args = new object[] { orientation };
+            CallNative(Reference, "SetTextOrientation", SetTextOrientation25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe TextOrientation GetTextOrientation()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetTextOrientation", GetTextOrientation26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(TextOrientation), "CalteVik::ITextRectangle::TextOrientation", __Args);
+            return (TextOrientation)__RetVal;
+        }
+
+        public virtual unsafe void SetTextFrameStyles(ref List<String> vect)
+        {
+            object[] __Args = new object[] { vect };
+            CallNative(Reference, "SetTextFrameStyles", SetTextFrameStyles27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vect = (List<String>)__Args[0];
+        }
+
+        public virtual unsafe void GetTextFrameStyles(ref List<String> vect)
+        {
+            object[] __Args = new object[] { vect };
+            CallNative(Reference, "GetTextFrameStyles", GetTextFrameStyles28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vect = (List<String>)__Args[0];
+        }
+
+        public virtual unsafe void SetTextExtendedBackground(ref CQuantity left, ref CQuantity top, ref CQuantity right, ref CQuantity bottom)
+        {
+            object[] __Args = new object[] { left, top, right, bottom };
+            CallNative(Reference, "SetTextExtendedBackground", SetTextExtendedBackground29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            left = (CQuantity)__Args[0]; top = (CQuantity)__Args[1]; right = (CQuantity)__Args[2]; bottom = (CQuantity)__Args[3];
+        }
+
+        public virtual unsafe void GetTextExtendedBackground(ref CQuantity left, ref CQuantity top, ref CQuantity right, ref CQuantity bottom)
+        {
+            object[] __Args = new object[] { left, top, right, bottom };
+            CallNative(Reference, "GetTextExtendedBackground", GetTextExtendedBackground30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            left = (CQuantity)__Args[0]; top = (CQuantity)__Args[1]; right = (CQuantity)__Args[2]; bottom = (CQuantity)__Args[3];
+        }
+
+        public virtual unsafe void SetLineOffset(ref CQuantity qOffset)
+        {
+            object[] __Args = new object[] { qOffset };
+            CallNative(Reference, "SetLineOffset", SetLineOffset31_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            qOffset = (CQuantity)__Args[0];
+        }
+
+        public virtual unsafe CQuantity GetLineOffset()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetLineOffset", GetLineOffset32_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+            return (CQuantity)__RetVal;
+        }
+
+        public virtual unsafe void SetTextHorizontalOffsets(ref List<CQuantity> offsets)
+        {
+            object[] __Args = new object[] { offsets };
+            CallNative(Reference, "SetTextHorizontalOffsets", SetTextHorizontalOffsets33_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            offsets = (List<CQuantity>)__Args[0];
+        }
+
+        public virtual unsafe void GetTextHorizontalOffsets(ref List<CQuantity> offsets)
+        {
+            object[] __Args = new object[] { offsets };
+            CallNative(Reference, "GetTextHorizontalOffsets", GetTextHorizontalOffsets34_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            offsets = (List<CQuantity>)__Args[0];
+        }
+
+        public virtual unsafe void SetTextVerticalOffsets(ref List<CQuantity> offsets)
+        {
+            object[] __Args = new object[] { offsets };
+            CallNative(Reference, "SetTextVerticalOffsets", SetTextVerticalOffsets35_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            offsets = (List<CQuantity>)__Args[0];
+        }
+
+        public virtual unsafe void GetTextVerticalOffsets(ref List<CQuantity> offsets)
+        {
+            object[] __Args = new object[] { offsets };
+            CallNative(Reference, "GetTextVerticalOffsets", GetTextVerticalOffsets36_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            offsets = (List<CQuantity>)__Args[0];
+        }
+
+        public virtual unsafe void SetTextVisibles(ref List<bool> visibles)
+        {
+            object[] __Args = new object[] { visibles };
+            CallNative(Reference, "SetTextVisibles", SetTextVisibles37_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            visibles = (List<bool>)__Args[0];
+        }
+
+        public virtual unsafe void GetTextVisibles(ref List<bool> visibles)
+        {
+            object[] __Args = new object[] { visibles };
+            CallNative(Reference, "GetTextVisibles", GetTextVisibles38_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            visibles = (List<bool>)__Args[0];
+        }
+
+        public virtual unsafe void GetTextVisibilityInformation(ref List<Int32> visibles)
+        {
+            object[] __Args = new object[] { visibles };
+            CallNative(Reference, "GetTextVisibilityInformation", GetTextVisibilityInformation39_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            visibles = (List<Int32>)__Args[0];
+        }
     } // public class CITextRectangle
 } // namespace DordeNia

@@ -315,5 +315,325 @@ namespace DordeNia
             // Takes no arguments, so removing measurement data has nothing to select by.
             return new List<string>();
         }
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+            return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CDisplayObject_IDisplayObject DisplayObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "DisplayObject", DisplayObject2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CDisplayObject_IDisplayObject), "CalteVik::CSmartPtr<CalteVik::CDisplayObject,CalteVik::IDisplayObject>", __Args);
+            return (CSmartPtr_CDisplayObject_IDisplayObject)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CLayoutableObject_ILayoutableObject LayoutableObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "LayoutableObject", LayoutableObject3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLayoutableObject_ILayoutableObject), "CalteVik::CSmartPtr<CalteVik::CLayoutableObject,CalteVik::ILayoutableObject>", __Args);
+            return (CSmartPtr_CLayoutableObject_ILayoutableObject)__RetVal;
+        }
+
+        public virtual unsafe bool SetFillStyleResourceTable(String pId)
+        {
+            object[] __Args = new object[] { pId };
+            object __RetVal = CallNative(Reference, "SetFillStyleResourceTable", SetFillStyleResourceTable4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe String GetFillStyleResourceTable()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetFillStyleResourceTable", GetFillStyleResourceTable5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(String), "char*", __Args);
+            return (String)__RetVal;
+        }
+
+        public virtual unsafe bool SetBackgroundFillStyle(String pId)
+        {
+            object[] __Args = new object[] { pId };
+            object __RetVal = CallNative(Reference, "SetBackgroundFillStyle", SetBackgroundFillStyle6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe String GetBackgroundFillStyle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetBackgroundFillStyle", GetBackgroundFillStyle7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(String), "char*", __Args);
+            return (String)__RetVal;
+        }
+
+        public virtual unsafe bool SetBorderLineStyle(String pId)
+        {
+            object[] __Args = new object[] { pId };
+            object __RetVal = CallNative(Reference, "SetBorderLineStyle", SetBorderLineStyle8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe String GetBorderLineStyle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetBorderLineStyle", GetBorderLineStyle9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(String), "char*", __Args);
+            return (String)__RetVal;
+        }
+
+        public virtual unsafe bool SetSeparatorLineStyle(String pId)
+        {
+            object[] __Args = new object[] { pId };
+            object __RetVal = CallNative(Reference, "SetSeparatorLineStyle", SetSeparatorLineStyle10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe String GetSeparatorLineStyle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSeparatorLineStyle", GetSeparatorLineStyle11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(String), "char*", __Args);
+            return (String)__RetVal;
+        }
+
+        public virtual unsafe void SetSubBarCount(UInt32 uNewCount)
+        {
+            object[] __Args = new object[] { uNewCount };
+            CallNative(Reference, "SetSubBarCount", SetSubBarCount12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe UInt32 GetSubBarCount()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSubBarCount", GetSubBarCount13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(UInt32), "unsigned int", __Args);
+            return (UInt32)__RetVal;
+        }
+
+        public virtual unsafe void SetSubBarMinimumHeight(ref CQuantity minHeight)
+        {
+            object[] __Args = new object[] { minHeight };
+            CallNative(Reference, "SetSubBarMinimumHeight", SetSubBarMinimumHeight14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            minHeight = (CQuantity)__Args[0];
+        }
+
+        public virtual unsafe CQuantity GetSubBarMinimumHeight()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSubBarMinimumHeight", GetSubBarMinimumHeight15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+            return (CQuantity)__RetVal;
+        }
+
+        public virtual unsafe void SetSubBarDistance(ref CQuantity distance)
+        {
+            object[] __Args = new object[] { distance };
+            CallNative(Reference, "SetSubBarDistance", SetSubBarDistance16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            distance = (CQuantity)__Args[0];
+        }
+
+        public virtual unsafe CQuantity GetSubBarDistance()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSubBarDistance", GetSubBarDistance17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CQuantity), "CalteVik::CQuantity", __Args);
+            return (CQuantity)__RetVal;
+        }
+
+        public virtual unsafe void SetDataStartIndices(ref List<UInt32> vect)
+        {
+            object[] __Args = new object[] { vect };
+            CallNative(Reference, "SetDataStartIndices", SetDataStartIndices18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vect = (List<UInt32>)__Args[0];
+        }
+
+        public virtual unsafe void GetDataStartIndices(ref List<UInt32> vect)
+        {
+            object[] __Args = new object[] { vect };
+            CallNative(Reference, "GetDataStartIndices", GetDataStartIndices19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vect = (List<UInt32>)__Args[0];
+        }
+
+        public virtual unsafe void SetSubBarVisibilities(ref List<Int32> vect)
+        {
+            object[] __Args = new object[] { vect };
+            CallNative(Reference, "SetSubBarVisibilities", SetSubBarVisibilities20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vect = (List<Int32>)__Args[0];
+        }
+
+        public virtual unsafe void GetSubBarVisibilities(ref List<Int32> vect)
+        {
+            object[] __Args = new object[] { vect };
+            CallNative(Reference, "GetSubBarVisibilities", GetSubBarVisibilities21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            vect = (List<Int32>)__Args[0];
+        }
+
+        public virtual unsafe bool SetSubBarTexts(ref List<String> vect)
+        {
+            object[] __Args = new object[] { vect };
+            object __RetVal = CallNative(Reference, "SetSubBarTexts", SetSubBarTexts22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            vect = (List<String>)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetSubBarTexts(ref List<String> vect)
+        {
+            object[] __Args = new object[] { vect };
+            object __RetVal = CallNative(Reference, "GetSubBarTexts", GetSubBarTexts23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            vect = (List<String>)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetSubBarTextPositions(ref List<Int32> vect)
+        {
+            object[] __Args = new object[] { vect };
+            object __RetVal = CallNative(Reference, "SetSubBarTextPositions", SetSubBarTextPositions24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            vect = (List<Int32>)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetSubBarTextPositions(ref List<Int32> vect)
+        {
+            object[] __Args = new object[] { vect };
+            object __RetVal = CallNative(Reference, "GetSubBarTextPositions", GetSubBarTextPositions25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            vect = (List<Int32>)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetSubBarTextOutsideBehaviour(SubBarTextOutsideBehaviour eSubBarTextOutsideBehaviour)
+        {
+            object[] __Args = new object[] { eSubBarTextOutsideBehaviour };
+            CallNative(Reference, "SetSubBarTextOutsideBehaviour", SetSubBarTextOutsideBehaviour26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe SubBarTextOutsideBehaviour GetSubBarTextOutsideBehaviour()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSubBarTextOutsideBehaviour", GetSubBarTextOutsideBehaviour27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(SubBarTextOutsideBehaviour), "CalteVik::IToleranceBar::SubBarTextOutsideBehaviour", __Args);
+            return (SubBarTextOutsideBehaviour)__RetVal;
+        }
+
+        public virtual unsafe bool SetSubBarTextRefLayoutableItem(String pId)
+        {
+            object[] __Args = new object[] { pId };
+            object __RetVal = CallNative(Reference, "SetSubBarTextRefLayoutableItem", SetSubBarTextRefLayoutableItem28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe String GetSubBarTextRefLayoutableItem()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSubBarTextRefLayoutableItem", GetSubBarTextRefLayoutableItem29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(String), "char*", __Args);
+            return (String)__RetVal;
+        }
+
+        public virtual unsafe bool SetSubBarTextOffsets(ref List<CQuantity> vect)
+        {
+            object[] __Args = new object[] { vect };
+            object __RetVal = CallNative(Reference, "SetSubBarTextOffsets", SetSubBarTextOffsets30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            vect = (List<CQuantity>)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetSubBarTextOffsets(ref List<CQuantity> vect)
+        {
+            object[] __Args = new object[] { vect };
+            object __RetVal = CallNative(Reference, "GetSubBarTextOffsets", GetSubBarTextOffsets31_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            vect = (List<CQuantity>)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetSubBarTextFont(String pId)
+        {
+            object[] __Args = new object[] { pId };
+            object __RetVal = CallNative(Reference, "SetSubBarTextFont", SetSubBarTextFont32_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe String GetSubBarTextFont()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSubBarTextFont", GetSubBarTextFont33_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(String), "char*", __Args);
+            return (String)__RetVal;
+        }
+
+        public virtual unsafe bool SetSubBarTextStyles(ref List<Int32> vect)
+        {
+            object[] __Args = new object[] { vect };
+            object __RetVal = CallNative(Reference, "SetSubBarTextStyles", SetSubBarTextStyles34_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            vect = (List<Int32>)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetSubBarTextStyles(ref List<Int32> vect)
+        {
+            object[] __Args = new object[] { vect };
+            object __RetVal = CallNative(Reference, "GetSubBarTextStyles", GetSubBarTextStyles35_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            vect = (List<Int32>)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetSubBarTextStyleResourceTable(String pId)
+        {
+            object[] __Args = new object[] { pId };
+            object __RetVal = CallNative(Reference, "SetSubBarTextStyleResourceTable", SetSubBarTextStyleResourceTable36_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe String GetSubBarTextStyleResourceTable()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSubBarTextStyleResourceTable", GetSubBarTextStyleResourceTable37_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(String), "char*", __Args);
+            return (String)__RetVal;
+        }
+
+        public virtual unsafe bool SetSubBarTextStyleDefault(String pId)
+        {
+            object[] __Args = new object[] { pId };
+            object __RetVal = CallNative(Reference, "SetSubBarTextStyleDefault", SetSubBarTextStyleDefault38_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe String GetSubBarTextStyleDefault()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetSubBarTextStyleDefault", GetSubBarTextStyleDefault39_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(String), "char*", __Args);
+            return (String)__RetVal;
+        }
+
+        public virtual unsafe bool SetSeparatorData(UInt32 uIndex, String pMeasDataId)
+        {
+            object[] __Args = new object[] { uIndex, pMeasDataId };
+            object __RetVal = CallNative(Reference, "SetSeparatorData", SetSeparatorData40_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe String GetSeparatorData(UInt32 uIndex)
+        {
+            object[] __Args = new object[] { uIndex };
+            object __RetVal = CallNative(Reference, "GetSeparatorData", GetSeparatorData41_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(String), "char*", __Args);
+            return (String)__RetVal;
+        }
+
+        public virtual unsafe bool SetStateData(UInt32 uIndex, String pMeasDataId)
+        {
+            object[] __Args = new object[] { uIndex, pMeasDataId };
+            object __RetVal = CallNative(Reference, "SetStateData", SetStateData42_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe String GetStateData(UInt32 uIndex)
+        {
+            object[] __Args = new object[] { uIndex };
+            object __RetVal = CallNative(Reference, "GetStateData", GetStateData43_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(String), "char*", __Args);
+            return (String)__RetVal;
+        }
+
+        public virtual unsafe void RemoveMeasData()
+        {
+            object[] __Args = new object[] { };
+            CallNative(Reference, "RemoveMeasData", RemoveMeasData44_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
     }
 }

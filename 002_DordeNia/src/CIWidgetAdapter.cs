@@ -132,5 +132,52 @@ namespace DordeNia
             List<String> parameters = new List<String>();
             return parameters;
         }
+
+        public virtual unsafe void SetChartDisplay(ref CChartDisplay pCD)
+        {
+            object[] __Args = new object[] { pCD };
+            CallNative(Reference, "SetChartDisplay", SetChartDisplay0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            pCD = (CChartDisplay)__Args[0];
+        }
+
+        public virtual unsafe void SetPaintOnScreen(bool bPaintOnScreen)
+        {
+            object[] __Args = new object[] { bPaintOnScreen };
+            CallNative(Reference, "SetPaintOnScreen", SetPaintOnScreen1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe System.ValueType GetWidgetWinId()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetWidgetWinId", GetWidgetWinId2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+            return (System.ValueType)__RetVal;
+        }
+
+        public virtual unsafe System.ValueType GetWidgetX11Display()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetWidgetX11Display", GetWidgetX11Display3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+            return (System.ValueType)__RetVal;
+        }
+
+        public virtual unsafe Int32 GetWidgetWidth()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetWidgetWidth", GetWidgetWidth4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(Int32), "int", __Args);
+            return (Int32)__RetVal;
+        }
+
+        public virtual unsafe Int32 GetWidgetHeight()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetWidgetHeight", GetWidgetHeight5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(Int32), "int", __Args);
+            return (Int32)__RetVal;
+        }
+
+        public virtual unsafe void TriggerCDUpdate()
+        {
+            object[] __Args = new object[] { };
+            CallNative(Reference, "TriggerCDUpdate", TriggerCDUpdate6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
     }
 }

@@ -239,5 +239,122 @@ namespace DordeNia
          List<String> method=new List<String>();
          return method;
       }
+
+      public virtual unsafe void SetPixelFormat(PixelFormat Value)
+      {
+         object[] __Args = new object[] { Value };
+         CallNative(Reference, "SetPixelFormat", SetPixelFormat4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe PixelFormat GetPixelFormat()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetPixelFormat", GetPixelFormat5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(PixelFormat), "CalteVik::CImageSettings::PixelFormat", __Args);
+         return (PixelFormat)__RetVal;
+      }
+
+      public virtual unsafe void SetMagnificationMode(MagnificationMode Value)
+      {
+         object[] __Args = new object[] { Value };
+         CallNative(Reference, "SetMagnificationMode", SetMagnificationMode8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe MagnificationMode GetMagnificationMode()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetMagnificationMode", GetMagnificationMode9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(MagnificationMode), "CalteVik::CImageSettings::MagnificationMode", __Args);
+         return (MagnificationMode)__RetVal;
+      }
+
+      public virtual unsafe void SetMinificationMode(MinificationMode Value)
+      {
+         object[] __Args = new object[] { Value };
+         CallNative(Reference, "SetMinificationMode", SetMinificationMode10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe MinificationMode GetMinificationMode()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetMinificationMode", GetMinificationMode11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(MinificationMode), "CalteVik::CImageSettings::MinificationMode", __Args);
+         return (MinificationMode)__RetVal;
+      }
+
+      public virtual unsafe void SetColor(CColor Value)
+      {
+         object[] __Args = new object[] { Value };
+         CallNative(Reference, "SetColor", SetColor22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe CColor GetColor()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "GetColor", GetColor23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CColor), "CalteVik::CColor", __Args);
+         return (CColor)__RetVal;
+      }
+
+      public virtual unsafe void SetMirrorX(bool bValue)
+      {
+         object[] __Args = new object[] { bValue };
+         CallNative(Reference, "SetMirrorX", SetMirrorX12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe bool MirrorX()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "MirrorX", MirrorX13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe void SetMirrorY(bool bValue)
+      {
+         object[] __Args = new object[] { bValue };
+         CallNative(Reference, "SetMirrorY", SetMirrorY14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe bool MirrorY()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "MirrorY", MirrorY15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe void SetSwapXY(bool bValue)
+      {
+         object[] __Args = new object[] { bValue };
+         CallNative(Reference, "SetSwapXY", SetSwapXY16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe bool SwapXY()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "SwapXY", SwapXY17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe void SetOptimizeRepaint(bool bValue)
+      {
+         object[] __Args = new object[] { bValue };
+         CallNative(Reference, "SetOptimizeRepaint", SetOptimizeRepaint18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe bool OptimizeRepaint()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "OptimizeRepaint", OptimizeRepaint19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe void SetTriPolyline(bool bValue)
+      {
+         object[] __Args = new object[] { bValue };
+         CallNative(Reference, "SetTriPolyline", SetTriPolyline20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe bool TriPolyline()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "TriPolyline", TriPolyline21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
    }
 }

@@ -14,7 +14,7 @@ namespace DordeNia
   /// <summary>
   /// Wraps one native CalteVik.CLine_float, built from two float points, in memory this object owns.
   /// </summary>
-  public unsafe class CLine_float : global::DordeNia.CWrapperHelper
+  public unsafe class CLine_float : global::CWrapperHelper
   {
     public unsafe CalteVik.CLine_float* Reference;
 
@@ -191,5 +191,70 @@ namespace DordeNia
       return Result;
     }
     #endregion /* CheckDistance11_Wrapper */
+
+    /// <summary>
+    /// A zeroed native line.
+    /// </summary>
+    public unsafe CLine_float()
+    {
+      try
+      {
+        Reference = (CalteVik.CLine_float*)CopyObject(null, Marshal.SizeOf(typeof(CalteVik.CLine_float)));
+      }
+      catch
+      {
+        Dispose(true);
+        throw;
+      }
+    }
+
+    public unsafe CLine_float(float x1, float y1, float x2, float y2)
+    {
+      try
+      {
+        Reference = (CalteVik.CLine_float*)CopyObject(null, Marshal.SizeOf(typeof(CalteVik.CLine_float)));
+        object[] __Args = new object[] { x1, y1, x2, y2 };
+        CallNative(Reference, "CLine_float", CLine_float0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+      catch
+      {
+        Dispose(true);
+        throw;
+      }
+    }
+
+    public virtual unsafe float X1()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "X1", X15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+      return (float)__RetVal;
+    }
+
+    public virtual unsafe float Y1()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "Y1", Y16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+      return (float)__RetVal;
+    }
+
+    public virtual unsafe float X2()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "X2", X27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+      return (float)__RetVal;
+    }
+
+    public virtual unsafe float Y2()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "Y2", Y28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+      return (float)__RetVal;
+    }
+
+    public virtual unsafe void Set(float x1, float y1, float x2, float y2)
+    {
+      object[] __Args = new object[] { x1, y1, x2, y2 };
+      CallNative(Reference, "Set", Set9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
   }
 }

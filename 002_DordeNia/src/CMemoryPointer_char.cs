@@ -89,5 +89,80 @@ namespace DordeNia
 			requiredInterfaceList.Add("unsigned int");
 			return requiredInterfaceList;
 		}
+
+		/// <summary>
+		/// An empty memory pointer: no values, count 0.
+		/// </summary>
+		public unsafe CMemoryPointer_char()
+		{
+			try
+			{
+				Reference = (CalteVik.ba*)CopyObject(null, 16);
+			}
+			catch
+			{
+				Dispose(true);
+				throw;
+			}
+		}
+
+		/// <summary>
+		/// Holds a copy of the first Count values of Values.
+		/// </summary>
+		public unsafe CMemoryPointer_char(string Values, uint Count) : this()
+		{
+			Set(Values, Count);
+		}
+
+		/// <summary>
+		/// Number of values held. The native layout is the data pointer first, then the count.
+		/// </summary>
+		public virtual unsafe uint Count()
+		{
+			if (Reference == null)
+				return 0;
+			return (uint)*(long*)((byte*)Reference + 8);
+		}
+
+		/// <summary>
+		/// Replaces the held values by a copy of the first Count values of Values (fewer when Values is
+		/// shorter); the copy belongs to this wrapper and is released with it.
+		/// </summary>
+		public virtual unsafe void Set(string Values, uint Count)
+		{
+			ReleaseValues();
+			int Available = Values == null ? 0 : Values.Length;
+			int Used = (int)System.Math.Min((long)Count, (long)Available);
+			System.IntPtr Data = System.Runtime.InteropServices.Marshal.AllocHGlobal(System.Math.Max(1, Used * 1));
+			for (int i = 0; i < Used; i++)
+				System.Runtime.InteropServices.Marshal.WriteByte(Data, i, (byte)Values[i]);
+			*(long*)Reference = Data.ToInt64();
+			*(long*)((byte*)Reference + 8) = Used;
+			m_OwnedValues = Data;
+		}
+
+		/// <summary>
+		/// The value block that Set allocated, if this wrapper still holds it.
+		/// </summary>
+		private System.IntPtr m_OwnedValues = System.IntPtr.Zero;
+
+		private unsafe void ReleaseValues()
+		{
+			if (m_OwnedValues == System.IntPtr.Zero)
+				return;
+			if (Reference != null && *(long*)Reference == m_OwnedValues.ToInt64())
+			{
+				*(long*)Reference = 0;
+				*(long*)((byte*)Reference + 8) = 0;
+			}
+			System.Runtime.InteropServices.Marshal.FreeHGlobal(m_OwnedValues);
+			m_OwnedValues = System.IntPtr.Zero;
+		}
+
+		protected override unsafe void ReleaseUnmanaged()
+		{
+			ReleaseValues();
+			base.ReleaseUnmanaged();
+		}
 	}
 }

@@ -148,5 +148,67 @@ namespace DordeNia
 			return Signature;
 		}
 
+		/// <summary>
+		/// A zeroed native point.
+		/// </summary>
+		public unsafe CPoint_double()
+		{
+			try
+			{
+				Reference = (CalteVik.bc*)CopyObject(null, 0x10);
+			}
+			catch
+			{
+				Dispose(true);
+				throw;
+			}
+		}
+
+		public unsafe CPoint_double(double x, double y)
+		{
+			try
+			{
+				Reference = (CalteVik.bc*)CopyObject(null, 0x10);
+				object[] __Args = new object[] { x, y };
+				CallNative(Reference, "CPoint_double", CPoint_double0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			}
+			catch
+			{
+				Dispose(true);
+				throw;
+			}
+		}
+
+		public virtual unsafe double X()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "X", X2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+			return (double)__RetVal;
+		}
+
+		public virtual unsafe double Y()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "Y", Y3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+			return (double)__RetVal;
+		}
+
+		public virtual unsafe void Set(double x, double y)
+		{
+			object[] __Args = new object[] { x, y };
+			CallNative(Reference, "Set", Set4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void SetX(double x)
+		{
+			object[] __Args = new object[] { x };
+			CallNative(Reference, "SetX", SetX5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void SetY(double y)
+		{
+			object[] __Args = new object[] { y };
+			CallNative(Reference, "SetY", SetY6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
 	}
 }

@@ -15,7 +15,7 @@ namespace DordeNia
   /// Wraps one native CalteVik.CPoint_float held in memory this object owns, reached through
   /// Reference.
   /// </summary>
-  public unsafe class CPoint_float : global::DordeNia.CWrapperHelper
+  public unsafe class CPoint_float : global::CWrapperHelper
   {
     /// <summary>
     /// Points at this wrapper's own copy, so changes made through it never reach the object passed
@@ -238,5 +238,67 @@ namespace DordeNia
     }
     #endregion /* IsLeft15_Wrapper */
 
+    /// <summary>
+    /// A zeroed native point.
+    /// </summary>
+    public unsafe CPoint_float()
+    {
+      try
+      {
+        Reference = (CalteVik.CPoint_float*)CopyObject(null, Marshal.SizeOf(typeof(CalteVik.CPoint_float)));
+      }
+      catch
+      {
+        Dispose(true);
+        throw;
+      }
+    }
+
+    public unsafe CPoint_float(float x, float y)
+    {
+      try
+      {
+        Reference = (CalteVik.CPoint_float*)CopyObject(null, Marshal.SizeOf(typeof(CalteVik.CPoint_float)));
+        object[] __Args = new object[] { x, y };
+        CallNative(Reference, "CPoint_float", CPoint_float0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+      catch
+      {
+        Dispose(true);
+        throw;
+      }
+    }
+
+    public virtual unsafe float X()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "X", X2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+      return (float)__RetVal;
+    }
+
+    public virtual unsafe float Y()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "Y", Y3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+      return (float)__RetVal;
+    }
+
+    public virtual unsafe void Set(float x, float y)
+    {
+      object[] __Args = new object[] { x, y };
+      CallNative(Reference, "Set", Set4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void SetX(float x)
+    {
+      object[] __Args = new object[] { x };
+      CallNative(Reference, "SetX", SetX5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe void SetY(float y)
+    {
+      object[] __Args = new object[] { y };
+      CallNative(Reference, "SetY", SetY6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
   }
 }

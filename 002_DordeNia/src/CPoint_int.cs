@@ -178,5 +178,68 @@ namespace DordeNia
             return Params;
         }
     
+
+        /// <summary>
+        /// A zeroed native point.
+        /// </summary>
+        public unsafe CPoint_int()
+        {
+            try
+            {
+                Reference = (CalteVik.cu*)CopyObject(null, 8);
+            }
+            catch
+            {
+                Dispose(true);
+                throw;
+            }
+        }
+
+        public unsafe CPoint_int(int x, int y)
+        {
+            try
+            {
+                Reference = (CalteVik.cu*)CopyObject(null, 8);
+                object[] __Args = new object[] { x, y };
+                CallNative(Reference, "CPoint_int", CPoint_int0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            }
+            catch
+            {
+                Dispose(true);
+                throw;
+            }
+        }
+
+        public virtual unsafe int X()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "X", X2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+            return (int)__RetVal;
+        }
+
+        public virtual unsafe int Y()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "Y", Y3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+            return (int)__RetVal;
+        }
+
+        public virtual unsafe void Set(int x, int y)
+        {
+            object[] __Args = new object[] { x, y };
+            CallNative(Reference, "Set", Set4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void SetX(int x)
+        {
+            object[] __Args = new object[] { x };
+            CallNative(Reference, "SetX", SetX5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void SetY(int y)
+        {
+            object[] __Args = new object[] { y };
+            CallNative(Reference, "SetY", SetY6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
     }
 }

@@ -175,5 +175,83 @@ namespace DordeNia
 
       return Arguments;
     }
+
+    /// <summary>
+    /// A quantity without font resource (the font argument of the native constructor left empty).
+    /// </summary>
+    public unsafe CQuantity(double dValue, QuantityUnit eUnit) : this(dValue, eUnit, "")
+    {
+    }
+
+    /// <summary>
+    /// pFontResource names the font a QU_FONT quantity is measured in.
+    /// </summary>
+    public unsafe CQuantity(double dValue, QuantityUnit eUnit, string pFontResource)
+    {
+      try
+      {
+        Reference = (CalteVik.CQuantity*)CopyObject(null, 56);
+        object[] __Args = new object[] { dValue, eUnit, pFontResource };
+        CallNative(Reference, "CQuantity", CQuantity1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+      catch
+      {
+        Dispose(true);
+        throw;
+      }
+    }
+
+    public virtual unsafe void SetValue(double dValue)
+    {
+      object[] __Args = new object[] { dValue };
+      CallNative(Reference, "SetValue", SetValue3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe double GetValue()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetValue", GetValue4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+      return (double)__RetVal;
+    }
+
+    public virtual unsafe void SetUnit(QuantityUnit eUnit)
+    {
+      object[] __Args = new object[] { eUnit };
+      CallNative(Reference, "SetUnit", SetUnit5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe QuantityUnit GetUnit()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetUnit", GetUnit6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(QuantityUnit), "CalteVik::CQuantity::QuantityUnit", __Args);
+      return (QuantityUnit)__RetVal;
+    }
+
+    public virtual unsafe double GetPixel()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetPixel", GetPixel7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+      return (double)__RetVal;
+    }
+
+    public virtual unsafe bool GetPixelValid()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetPixelValid", GetPixelValid8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+      return (bool)__RetVal;
+    }
+
+    public virtual unsafe void SetFontResource(string pFontResource)
+    {
+      object[] __Args = new object[] { pFontResource };
+      CallNative(Reference, "SetFontResource", SetFontResource9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+    }
+
+    public virtual unsafe string GetFontResource()
+    {
+      object[] __Args = new object[] { };
+      object __RetVal = CallNative(Reference, "GetFontResource", GetFontResource10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+      return (string)__RetVal;
+    }
   }
 }

@@ -335,6 +335,105 @@ ReConvertArgs(arList1, arList2, System.Reflection.MethodBase.GetCurrentMethod(),
      }
 
  #endregion
+
+/// <summary>
+/// A zeroed native rectangle.
+/// </summary>
+public unsafe CRect_float()
+{
+   try
+   {
+      Reference = (CalteVik.CRectFloat*)CopyObject(null, 16);
+   }
+   catch
+   {
+      Dispose(true);
+      throw;
+   }
+}
+
+public unsafe CRect_float(float left, float top, float right, float bottom)
+{
+   try
+   {
+      Reference = (CalteVik.CRectFloat*)CopyObject(null, 16);
+      object[] __Args = new object[] { left, top, right, bottom };
+      CallNative(Reference, "CRect_float", CRect_float0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+   }
+   catch
+   {
+      Dispose(true);
+      throw;
+   }
+}
+
+public virtual unsafe float Left()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "Left", Left2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+   return (float)__RetVal;
+}
+
+public virtual unsafe float Top()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "Top", Top3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+   return (float)__RetVal;
+}
+
+public virtual unsafe float Right()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "Right", Right4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+   return (float)__RetVal;
+}
+
+public virtual unsafe float Bottom()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "Bottom", Bottom5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+   return (float)__RetVal;
+}
+
+public virtual unsafe float Width()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "Width", Width6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+   return (float)__RetVal;
+}
+
+public virtual unsafe float Height()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "Height", Height7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+   return (float)__RetVal;
+}
+
+public virtual unsafe void Set(float left, float top, float right, float bottom)
+{
+   object[] __Args = new object[] { left, top, right, bottom };
+   CallNative(Reference, "Set", Set8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe bool IsNull()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "IsNull", IsNull9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+   return (bool)__RetVal;
+}
+
+public virtual unsafe bool IsEmpty()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "IsEmpty", IsEmpty10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+   return (bool)__RetVal;
+}
+
+public virtual unsafe void Adjust(float dLeft, float dTop, float dRight, float dBottom)
+{
+   object[] __Args = new object[] { dLeft, dTop, dRight, dBottom };
+   CallNative(Reference, "Adjust", Adjust13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
  }
 /** @}*/ // end of group 
 }// DordeNia

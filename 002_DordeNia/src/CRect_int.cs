@@ -355,5 +355,104 @@ namespace DordeNia
          method.Add("int");
          return method;
       }
+
+      /// <summary>
+      /// A zeroed native rectangle.
+      /// </summary>
+      public unsafe CRect_int()
+      {
+         try
+         {
+            Reference = (CalteVik.av*)CopyObject(null, 16UL);
+         }
+         catch
+         {
+            Dispose(true);
+            throw;
+         }
+      }
+
+      public unsafe CRect_int(int left, int top, int right, int bottom)
+      {
+         try
+         {
+            Reference = (CalteVik.av*)CopyObject(null, 16UL);
+            object[] __Args = new object[] { left, top, right, bottom };
+            CallNative(Reference, "CRect_int", CRect_int0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+         }
+         catch
+         {
+            Dispose(true);
+            throw;
+         }
+      }
+
+      public virtual unsafe int Left()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "Left", Left2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+         return (int)__RetVal;
+      }
+
+      public virtual unsafe int Top()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "Top", Top3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+         return (int)__RetVal;
+      }
+
+      public virtual unsafe int Right()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "Right", Right4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+         return (int)__RetVal;
+      }
+
+      public virtual unsafe int Bottom()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "Bottom", Bottom5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+         return (int)__RetVal;
+      }
+
+      public virtual unsafe int Width()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "Width", Width6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+         return (int)__RetVal;
+      }
+
+      public virtual unsafe int Height()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "Height", Height7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+         return (int)__RetVal;
+      }
+
+      public virtual unsafe void Set(int left, int top, int right, int bottom)
+      {
+         object[] __Args = new object[] { left, top, right, bottom };
+         CallNative(Reference, "Set", Set8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
+
+      public virtual unsafe bool IsNull()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "IsNull", IsNull9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe bool IsEmpty()
+      {
+         object[] __Args = new object[] { };
+         object __RetVal = CallNative(Reference, "IsEmpty", IsEmpty10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+         return (bool)__RetVal;
+      }
+
+      public virtual unsafe void Adjust(int dLeft, int dTop, int dRight, int dBottom)
+      {
+         object[] __Args = new object[] { dLeft, dTop, dRight, dBottom };
+         CallNative(Reference, "Adjust", Adjust13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+      }
    }
 }

@@ -100,6 +100,76 @@ private List<string>  operator__equal__equal10_Signature()
 
  #region METHODS
  #endregion
+
+/// <summary>
+/// A zeroed native size.
+/// </summary>
+public unsafe CSize_float()
+{
+   try
+   {
+      Reference = (CalteVik.CSizeFloat*)CopyObject(null, 8);
+   }
+   catch
+   {
+      Dispose(true);
+      throw;
+   }
+}
+
+public unsafe CSize_float(float width, float height)
+{
+   try
+   {
+      Reference = (CalteVik.CSizeFloat*)CopyObject(null, 8);
+      object[] __Args = new object[] { width, height };
+      CallNative(Reference, "CSize_float", CSize_float1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+   }
+   catch
+   {
+      Dispose(true);
+      throw;
+   }
+}
+
+public virtual unsafe float Width()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "Width", Width3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+   return (float)__RetVal;
+}
+
+public virtual unsafe float Height()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "Height", Height4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(float), "float", __Args);
+   return (float)__RetVal;
+}
+
+public virtual unsafe void Set(float width, float height)
+{
+   object[] __Args = new object[] { width, height };
+   CallNative(Reference, "Set", Set5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe void SetWidth(float width)
+{
+   object[] __Args = new object[] { width };
+   CallNative(Reference, "SetWidth", SetWidth6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe void SetHeight(float height)
+{
+   object[] __Args = new object[] { height };
+   CallNative(Reference, "SetHeight", SetHeight7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe bool IsNull()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "IsNull", IsNull8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+   return (bool)__RetVal;
+}
  }
 /** @}*/ // end of group 
 }// DordeNia

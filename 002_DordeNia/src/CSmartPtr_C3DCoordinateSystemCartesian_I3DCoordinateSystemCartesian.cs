@@ -92,5 +92,120 @@ namespace DordeNia {
             // Records operator->. A C# name cannot contain "->", so it is spelled operator__ref.
             return new List<string> {};
         }
+
+        /// <summary>
+        /// An empty smart pointer: no object until one is attached.
+        /// </summary>
+        public unsafe CSmartPtr_C3DCoordinateSystemCartesian_I3DCoordinateSystemCartesian()
+        {
+            Reference = null;
+        }
+
+        /// <summary>
+        /// Arg is the address of a native smart pointer (object pointer first), as the native side
+        /// returns it; this wrapper keeps its own copy. IntPtr.Zero gives an empty smart pointer.
+        /// </summary>
+        public unsafe CSmartPtr_C3DCoordinateSystemCartesian_I3DCoordinateSystemCartesian(System.IntPtr Arg)
+        {
+            AttachSmartPtr(Arg);
+        }
+
+        public unsafe CSmartPtr_C3DCoordinateSystemCartesian_I3DCoordinateSystemCartesian(CSmartPtr_C3DCoordinateSystemCartesian_I3DCoordinateSystemCartesian Arg)
+        {
+            AttachSmartPtr(Arg == null ? System.IntPtr.Zero : new System.IntPtr(Arg.Reference));
+        }
+
+        /// <summary>
+        /// Finds the object with the id pId in the chart display; empty when there is none.
+        /// </summary>
+        public unsafe CSmartPtr_C3DCoordinateSystemCartesian_I3DCoordinateSystemCartesian(string pId, CChartDisplay pChartDisplay)
+        {
+            object[] __Args = new object[] { pId, pChartDisplay };
+            TakeSmartPtr((CSmartPtr_C3DCoordinateSystemCartesian_I3DCoordinateSystemCartesian)CallNative(null, "Find", CSmartPtr_C3DCoordinateSystemCartesian_I3DCoordinateSystemCartesian0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_C3DCoordinateSystemCartesian_I3DCoordinateSystemCartesian), "CalteVik::CSmartPtr<CalteVik::C3DCoordinateSystemCartesian,CalteVik::I3DCoordinateSystemCartesian>", __Args));
+        }
+
+        /// <summary>
+        /// Creates an object of the class pClassName with the id pId in the chart display, or takes
+        /// the one that already has that id.
+        /// </summary>
+        public unsafe CSmartPtr_C3DCoordinateSystemCartesian_I3DCoordinateSystemCartesian(string pClassName, string pId, CChartDisplay pChartDisplay)
+        {
+            object[] __Args = new object[] { pClassName, pId, pChartDisplay };
+            TakeSmartPtr((CSmartPtr_C3DCoordinateSystemCartesian_I3DCoordinateSystemCartesian)CallNative(null, "Create", CSmartPtr_C3DCoordinateSystemCartesian_I3DCoordinateSystemCartesian1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_C3DCoordinateSystemCartesian_I3DCoordinateSystemCartesian), "CalteVik::CSmartPtr<CalteVik::C3DCoordinateSystemCartesian,CalteVik::I3DCoordinateSystemCartesian>", __Args));
+        }
+
+        public static CSmartPtr_C3DCoordinateSystemCartesian_I3DCoordinateSystemCartesian Create(string pClassName, string pId, CChartDisplay pChartDisplay)
+        {
+            return new CSmartPtr_C3DCoordinateSystemCartesian_I3DCoordinateSystemCartesian(pClassName, pId, pChartDisplay);
+        }
+
+        public static CSmartPtr_C3DCoordinateSystemCartesian_I3DCoordinateSystemCartesian Find(string pId, CChartDisplay pChartDisplay)
+        {
+            return new CSmartPtr_C3DCoordinateSystemCartesian_I3DCoordinateSystemCartesian(pId, pChartDisplay);
+        }
+
+        /// <summary>
+        /// The operator-> of the native smart pointer: the wrapped object, as its interface. The
+        /// object pointer is the one the smart pointer held when it was attached.
+        /// </summary>
+        [global::System.Runtime.CompilerServices.SpecialName]
+        public virtual unsafe I3DCoordinateSystemCartesian op_MemberSelection()
+        {
+            return (CI3DCoordinateSystemCartesian)ConvertReturn(typeof(CI3DCoordinateSystemCartesian), "CalteVik::I3DCoordinateSystemCartesian*", new System.IntPtr(base.Reference));
+        }
+
+        /// <summary>
+        /// Copies the native smart pointer at Arg into a block owned by this wrapper, points the
+        /// interface wrapper at the object it holds and hands the copy to IsValid, ClassName and IsA.
+        /// </summary>
+        private unsafe void AttachSmartPtr(System.IntPtr Arg)
+        {
+            ReleaseSmartPtr();
+            if (Arg == System.IntPtr.Zero)
+            {
+                base.Reference = null;
+                return;
+            }
+            int Size = sizeof(global::CalteVik.CSmartPtrBase);
+            System.IntPtr Copy = System.Runtime.InteropServices.Marshal.AllocHGlobal(Size);
+            System.Buffer.MemoryCopy(Arg.ToPointer(), Copy.ToPointer(), Size, Size);
+            Reference = (CalteVik.CSmartPtr_C3DCoordinateSystemCartesian_I3DCoordinateSystemCartesian*)Copy.ToPointer();
+            base.Reference = (global::CalteVik.I3DCoordinateSystemCartesian*)((global::CalteVik.CSmartPtrBase*)Copy.ToPointer())->m_pObject.ToPointer();
+            SetSPBase(Reference);
+        }
+
+        /// <summary>
+        /// Moves the smart pointer block of a wrapper built by ConvertReturn into this one.
+        /// </summary>
+        private unsafe void TakeSmartPtr(CSmartPtr_C3DCoordinateSystemCartesian_I3DCoordinateSystemCartesian Other)
+        {
+            ReleaseSmartPtr();
+            if (Other == null)
+            {
+                base.Reference = null;
+                return;
+            }
+            Reference = Other.Reference;
+            base.Reference = ((CI3DCoordinateSystemCartesian)Other).Reference;
+            Other.Reference = null;
+            Other.SetSPBase(null);
+            SetSPBase(Reference);
+        }
+
+        private unsafe void ReleaseSmartPtr()
+        {
+            if (Reference != null)
+            {
+                SetSPBase(null);
+                System.Runtime.InteropServices.Marshal.FreeHGlobal(new System.IntPtr(Reference));
+                Reference = null;
+            }
+        }
+
+        protected override unsafe void ReleaseUnmanaged()
+        {
+            ReleaseSmartPtr();
+            base.ReleaseUnmanaged();
+        }
     }
 }

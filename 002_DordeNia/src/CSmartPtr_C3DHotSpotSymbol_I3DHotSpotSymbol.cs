@@ -80,5 +80,120 @@ namespace DordeNia
             // Dereferencing takes no arguments, so this list stays empty.
             return new List<string>();
         }
+
+        /// <summary>
+        /// An empty smart pointer: no object until one is attached.
+        /// </summary>
+        public unsafe CSmartPtr_C3DHotSpotSymbol_I3DHotSpotSymbol()
+        {
+            Reference = null;
+        }
+
+        /// <summary>
+        /// Arg is the address of a native smart pointer (object pointer first), as the native side
+        /// returns it; this wrapper keeps its own copy. IntPtr.Zero gives an empty smart pointer.
+        /// </summary>
+        public unsafe CSmartPtr_C3DHotSpotSymbol_I3DHotSpotSymbol(System.IntPtr Arg)
+        {
+            AttachSmartPtr(Arg);
+        }
+
+        public unsafe CSmartPtr_C3DHotSpotSymbol_I3DHotSpotSymbol(CSmartPtr_C3DHotSpotSymbol_I3DHotSpotSymbol Arg)
+        {
+            AttachSmartPtr(Arg == null ? System.IntPtr.Zero : new System.IntPtr(Arg.Reference));
+        }
+
+        /// <summary>
+        /// Finds the object with the id pId in the chart display; empty when there is none.
+        /// </summary>
+        public unsafe CSmartPtr_C3DHotSpotSymbol_I3DHotSpotSymbol(string pId, CChartDisplay pChartDisplay)
+        {
+            object[] __Args = new object[] { pId, pChartDisplay };
+            TakeSmartPtr((CSmartPtr_C3DHotSpotSymbol_I3DHotSpotSymbol)CallNative(null, "Find", CSmartPtr_C3DHotSpotSymbol_I3DHotSpotSymbol0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_C3DHotSpotSymbol_I3DHotSpotSymbol), "CalteVik::CSmartPtr<CalteVik::C3DHotSpotSymbol,CalteVik::I3DHotSpotSymbol>", __Args));
+        }
+
+        /// <summary>
+        /// Creates an object of the class pClassName with the id pId in the chart display, or takes
+        /// the one that already has that id.
+        /// </summary>
+        public unsafe CSmartPtr_C3DHotSpotSymbol_I3DHotSpotSymbol(string pClassName, string pId, CChartDisplay pChartDisplay)
+        {
+            object[] __Args = new object[] { pClassName, pId, pChartDisplay };
+            TakeSmartPtr((CSmartPtr_C3DHotSpotSymbol_I3DHotSpotSymbol)CallNative(null, "Create", CSmartPtr_C3DHotSpotSymbol_I3DHotSpotSymbol1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_C3DHotSpotSymbol_I3DHotSpotSymbol), "CalteVik::CSmartPtr<CalteVik::C3DHotSpotSymbol,CalteVik::I3DHotSpotSymbol>", __Args));
+        }
+
+        public static CSmartPtr_C3DHotSpotSymbol_I3DHotSpotSymbol Create(string pClassName, string pId, CChartDisplay pChartDisplay)
+        {
+            return new CSmartPtr_C3DHotSpotSymbol_I3DHotSpotSymbol(pClassName, pId, pChartDisplay);
+        }
+
+        public static CSmartPtr_C3DHotSpotSymbol_I3DHotSpotSymbol Find(string pId, CChartDisplay pChartDisplay)
+        {
+            return new CSmartPtr_C3DHotSpotSymbol_I3DHotSpotSymbol(pId, pChartDisplay);
+        }
+
+        /// <summary>
+        /// The operator-> of the native smart pointer: the wrapped object, as its interface. The
+        /// object pointer is the one the smart pointer held when it was attached.
+        /// </summary>
+        [global::System.Runtime.CompilerServices.SpecialName]
+        public virtual unsafe I3DHotSpotSymbol op_MemberSelection()
+        {
+            return (CI3DHotSpotSymbol)ConvertReturn(typeof(CI3DHotSpotSymbol), "CalteVik::I3DHotSpotSymbol*", new System.IntPtr(base.Reference));
+        }
+
+        /// <summary>
+        /// Copies the native smart pointer at Arg into a block owned by this wrapper, points the
+        /// interface wrapper at the object it holds and hands the copy to IsValid, ClassName and IsA.
+        /// </summary>
+        private unsafe void AttachSmartPtr(System.IntPtr Arg)
+        {
+            ReleaseSmartPtr();
+            if (Arg == System.IntPtr.Zero)
+            {
+                base.Reference = null;
+                return;
+            }
+            int Size = sizeof(global::CalteVik.CSmartPtrBase);
+            System.IntPtr Copy = System.Runtime.InteropServices.Marshal.AllocHGlobal(Size);
+            System.Buffer.MemoryCopy(Arg.ToPointer(), Copy.ToPointer(), Size, Size);
+            Reference = (CalteVik.dw*)Copy.ToPointer();
+            base.Reference = (global::CalteVik.I3DHotSpotSymbol*)((global::CalteVik.CSmartPtrBase*)Copy.ToPointer())->m_pObject.ToPointer();
+            SetSPBase(Reference);
+        }
+
+        /// <summary>
+        /// Moves the smart pointer block of a wrapper built by ConvertReturn into this one.
+        /// </summary>
+        private unsafe void TakeSmartPtr(CSmartPtr_C3DHotSpotSymbol_I3DHotSpotSymbol Other)
+        {
+            ReleaseSmartPtr();
+            if (Other == null)
+            {
+                base.Reference = null;
+                return;
+            }
+            Reference = Other.Reference;
+            base.Reference = ((CI3DHotSpotSymbol)Other).Reference;
+            Other.Reference = null;
+            Other.SetSPBase(null);
+            SetSPBase(Reference);
+        }
+
+        private unsafe void ReleaseSmartPtr()
+        {
+            if (Reference != null)
+            {
+                SetSPBase(null);
+                System.Runtime.InteropServices.Marshal.FreeHGlobal(new System.IntPtr(Reference));
+                Reference = null;
+            }
+        }
+
+        protected override unsafe void ReleaseUnmanaged()
+        {
+            ReleaseSmartPtr();
+            base.ReleaseUnmanaged();
+        }
     }
 }

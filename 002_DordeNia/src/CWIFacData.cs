@@ -16,7 +16,7 @@ namespace DordeNia
     public partial class CWIFacData : CWrapperHelper, WIFacData
     {
         /// <summary>Pointer to the referenced ChartDisplay object.</summary>
-        internal unsafe IFacData * Reference;
+        internal unsafe CalteVik.IFacData * Reference;
 
         /// <summary>
         /// Every public setter checks Reference first and returns false while it is null. This
@@ -29,7 +29,7 @@ namespace DordeNia
 
         /// <summary>Creates a new instance of an WIFacData object and attaches the object to the referenced C/C++ equivalent.</summary>
         /// <param name="pIFacData"><para>Pass a The reference to the IFacData Interface.</para></param>
-        public unsafe CWIFacData(IFacData * pIFacData)
+        public unsafe CWIFacData(CalteVik.IFacData * pIFacData)
         {
             // The pointer is stored as given. Passing null gives the same state as the default
             // constructor.
@@ -555,7 +555,7 @@ namespace DordeNia
 
         /// <summary>Set a new interface reference.</summary>
         /// <param name="pIFacData">Interface reference.</param>
-        internal unsafe void SetIFReference(IFacData * pIFacData)
+        internal unsafe void SetIFReference(CalteVik.IFacData * pIFacData)
         {
             // The previous pointer is replaced without any call on it.
             Reference = pIFacData;

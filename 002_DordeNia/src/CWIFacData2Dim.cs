@@ -11,7 +11,7 @@ namespace DordeNia
 		/// Native interface the data calls go to; null means the wrapper is detached, and every
 		/// data call then returns false without touching native code.
 		/// </summary>
-		internal unsafe IFacData2Dim* Reference;
+		internal unsafe CalteVik.IFacData2Dim* Reference;
 
 		public unsafe CWIFacData2Dim()
 		{
@@ -36,7 +36,7 @@ namespace DordeNia
 		/// Stores the given pointer as is; a null pointer yields a wrapper whose data calls all
 		/// return false.
 		/// </summary>
-		public unsafe CWIFacData2Dim(IFacData2Dim* pIFacData2Dim)
+		public unsafe CWIFacData2Dim(CalteVik.IFacData2Dim* pIFacData2Dim)
 		{
 			Reference = pIFacData2Dim;
 		}
@@ -49,7 +49,7 @@ namespace DordeNia
 		[return: MarshalAs(UnmanagedType.U1)]
 		public virtual unsafe bool SetData(Fac2DimDataAxis eDataAxis, Array DataArray, int uXOffset, int uYOffset)
 		{
-			IFacData2Dim* reference = Reference;
+			CalteVik.IFacData2Dim* reference = Reference;
 			if (reference == null)
 			{
 				return false;
@@ -81,7 +81,7 @@ namespace DordeNia
 		[return: MarshalAs(UnmanagedType.U1)]
 		public virtual unsafe bool SetData(Fac2DimDataAxis eDataAxis, Array DataArray)
 		{
-			IFacData2Dim* reference = Reference;
+			CalteVik.IFacData2Dim* reference = Reference;
 			if (reference == null)
 			{
 				return false;
@@ -110,7 +110,7 @@ namespace DordeNia
 		[return: MarshalAs(UnmanagedType.U1)]
 		public virtual unsafe bool AppendData(Fac2DimDataAxis eDataAxis, Array DataArray)
 		{
-			IFacData2Dim* reference = Reference;
+			CalteVik.IFacData2Dim* reference = Reference;
 			if (reference == null)
 			{
 				return false;
@@ -140,7 +140,7 @@ namespace DordeNia
 		[return: MarshalAs(UnmanagedType.U1)]
 		public virtual unsafe bool SetRows(Fac2DimDataAxis eDataAxis, Array DataArray, int iRowCount, int iRowOffset)
 		{
-			IFacData2Dim* reference = Reference;
+			CalteVik.IFacData2Dim* reference = Reference;
 			if (reference == null)
 			{
 				return false;
@@ -166,7 +166,7 @@ namespace DordeNia
 			return false;
 		}
 
-		internal unsafe void SetIFReference(IFacData2Dim* pIFacData2Dim)
+		internal unsafe void SetIFReference(CalteVik.IFacData2Dim* pIFacData2Dim)
 		{
 			Reference = pIFacData2Dim;
 		}

@@ -32,6 +32,97 @@ public partial class CWrapperHelper : IDisposable
     /// </summary>
     private List<ObjectInfo> m_ObjMemory = null;
     /// <summary>
+    /// Object has been disposed (set in Dispose only); kept from the namespaced copy that was
+    /// merged into this one.
+    /// </summary>
+    protected bool m_disposed;
+    /// <summary>
+    /// A native object created by a translator conversion method, with the name of the
+    /// TypeConverter method that deletes it.
+    /// </summary>
+    internal class ObjectInfo
+    {
+        public IntPtr pObject;
+        public string DeleteMethodName;
+    }
+    public CWrapperHelper()
+    {
+        m_GlobalMemory = new List<IntPtr>();
+        m_ObjMemory = new List<ObjectInfo>();
+    }
+    /// <summary>
+    /// The flag is kept for wrappers that pass it; both forms create the same empty lists.
+    /// </summary>
+    public CWrapperHelper([MarshalAsAttribute(UnmanagedType.U1)] bool bUnused) : this()
+    {
+    }
+    /// <summary>
+    /// Sets the native smart-pointer base that IsValid, ClassName and IsA ask about; the
+    /// CSmartPtr_* wrappers pass their Reference here.
+    /// </summary>
+    internal unsafe void SetSPBase(void* pSPBase)
+    {
+        m_pSPBase = (CalteVik.CSmartPtrBase*)pSPBase;
+    }
+    internal unsafe CalteVik.CSmartPtrBase* SPBase
+    {
+        get { return m_pSPBase; }
+        set { m_pSPBase = value; }
+    }
+    /// <summary>
+    /// Copies Size bytes of the native object at pSource into a new block of the native allocator
+    /// (NativeMethods.@new), so the wrapper owns its copy and releases it with NativeMethods.delete.
+    /// A null source gives a zeroed block.
+    /// </summary>
+    internal unsafe void* CopyObject(void* pSource, ulong Size)
+    {
+        return NativeMethods.CopyObject(pSource, Size);
+    }
+    internal unsafe void* CopyObject(void* pSource, long Size)
+    {
+        return NativeMethods.CopyObject(pSource, (ulong)Size);
+    }
+    /// <summary>
+    /// Releases what belongs to the native side of this wrapper; wrappers that own a native block
+    /// release it in their own Dispose. Safe to call more than once.
+    /// </summary>
+    protected virtual void ReleaseUnmanaged()
+    {
+        ExplicitUnload();
+    }
+    /// <summary>
+    /// Kept from the namespaced copy: throws once the object is disposed.
+    /// </summary>
+    protected void ThrowIfDisposed()
+    {
+        if(m_disposed)
+        {
+            throw new System.ObjectDisposedException(ToString());
+        }
+    }
+    public virtual void ExplicitUnload()
+    {
+    }
+    /// <summary>
+    /// Runs the library's call sequence for one native member: ConvertArgs, the member call on the
+    /// native object through NativeMethods.Invoke, ConvertReturn, ReConvertArgs and FreeMemory.
+    /// The converted by-ref arguments are copied back into args.
+    /// </summary>
+    internal unsafe object CallNative(void* self, string member, System.Collections.Generic.List<string> signature,
+                                      System.Reflection.MethodBase method, System.Type returnType, string nativeReturnType, object[] args)
+    {
+        List<object> __Arguments = new List<object>(args);
+        List<object> __InOutArguments = ConvertArgs(__Arguments, method, signature);
+        NativeMethods.SetCallInfo(method, returnType);
+        IntPtr __Result = NativeMethods.Invoke(self, member, signature, __InOutArguments, nativeReturnType);
+        object __RetVal = (returnType == typeof(void)) ? null : ConvertReturn(returnType, nativeReturnType, __Result);
+        ReConvertArgs(__Arguments, __InOutArguments, method, signature);
+        for(int i = 0; i < args.Length && i < __Arguments.Count; i++)
+            args[i] = __Arguments[i];
+        FreeMemory();
+        return __RetVal;
+    }
+    /// <summary>
     /// Returns the untrimmed, comma-split text between the first '&lt;' and the last '&gt;', or
     /// null when there is no '&lt;'; "Map&lt;String^, Int32&gt;" gives "String^" and " Int32".
     /// </summary>
@@ -125,7 +216,7 @@ public partial class CWrapperHelper : IDisposable
         {
             for(int i = PointerLevel; i > 0; i--)
             {
-                ptr = Marshal.AllocHGlobal(4);
+                ptr = Marshal.AllocHGlobal(IntPtr.Size);
                 Marshal.StructureToPtr(tmpPtr, ptr, false);
                 m_GlobalMemory.Add(ptr);
                 tmpPtr = ptr;
@@ -290,6 +381,18 @@ public partial class CWrapperHelper : IDisposable
                             outArgs.Add(tmpInd);
                         }
                     }
+                    else if(ParamType.IsArray && ParamType.GetElementType().IsValueType)
+                    {
+                        // Arrays of values (double[] for "double*") are copied into one block of the
+                        // native heap, so the engine knows their length; the block is released by
+                        // FreeMemory through TypeConverter.DestroyArrayBlock.
+                        IntPtr locArr = CodeDomTypeConverter.TypeConverter.ArrayToBlock((Array)Args[i]);
+                        ObjectInfo ainfo = new ObjectInfo();
+                        ainfo.pObject = locArr;
+                        ainfo.DeleteMethodName = "DestroyArrayBlock";
+                        m_ObjMemory.Add(ainfo);
+                        outArgs.Add(MakeIndirection(locArr, TargetPointerLevel-1));
+                    }
                     else if(ParamType.IsEnum)
                     {
                         // enum instances
@@ -329,11 +432,13 @@ public partial class CWrapperHelper : IDisposable
                     }
                 }
             } else {
-                // A null by-ref argument gets a fresh four-byte slot for the native side to write
+                // A null by-ref argument gets a fresh zeroed slot for the native side to write
                 // into; any other null argument passes as IntPtr.Zero.
                 if(Parameters[i].ParameterType.IsByRef)
                 {
-                    IntPtr locVal = Marshal.AllocHGlobal(4);
+                    // Sized for the widest value a native out slot holds (double, pointer).
+                    IntPtr locVal = Marshal.AllocHGlobal(Math.Max(IntPtr.Size, 8));
+                    Marshal.WriteInt64(locVal, 0);
                     m_GlobalMemory.Add(locVal);
                     outArgs.Add(locVal);
                 } else {
@@ -405,6 +510,10 @@ public partial class CWrapperHelper : IDisposable
                 {
                     string strRes = Marshal.PtrToStringAnsi(SpPtr);
                     Args[i] = strRes;
+                }
+                else if(ParamType.IsArray && ParamType.GetElementType().IsValueType)
+                {
+                    Args[i] = CodeDomTypeConverter.TypeConverter.BlockToArray(SpPtr, ParamType.GetElementType(), Args[i] as Array);
                 }
                 else if(ParamType.IsEnum)
                 {
@@ -530,12 +639,15 @@ public partial class CWrapperHelper : IDisposable
     /// </summary>
     protected virtual void Dispose([MarshalAsAttribute(UnmanagedType.U1)] bool disposing)
     {
+        if(m_disposed)
+            return;
         if(disposing)
         {
             CleanGlobalMemory();
         } else {
             ReleaseUnmanaged();
         }
+        m_disposed = true;
     }
     public void Dispose()
     {

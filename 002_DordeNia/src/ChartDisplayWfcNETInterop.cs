@@ -138,6 +138,42 @@ namespace DordeNia {
 			ReturnList.Add ("char*");
 			return ReturnList;
 		}
+
+		public virtual unsafe bool RegisterFactory(ref IObjectFactory pObjectFactories, string pModuleName, string pModuleVersion)
+		{
+			object[] __Args = new object[] { pObjectFactories, pModuleName, pModuleVersion };
+			object __RetVal = CallNative(Reference, "RegisterFactory", RegisterFactory0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			pObjectFactories = (IObjectFactory)__Args[0];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe CSmartPtr_CBaseObject_IBaseObject CreateObject(string pClassName, string pId)
+		{
+			object[] __Args = new object[] { pClassName, pId };
+			object __RetVal = CallNative(Reference, "CreateObject", CreateObject1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+			return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+		}
+
+		public virtual unsafe bool DestroyObject(string pId)
+		{
+			object[] __Args = new object[] { pId };
+			object __RetVal = CallNative(Reference, "DestroyObject", DestroyObject2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void GetClassNames(ref List<string> classNameVector)
+		{
+			object[] __Args = new object[] { classNameVector };
+			CallNative(Reference, "GetClassNames", GetClassNames3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			classNameVector = (List<string>)__Args[0];
+		}
+
+		public virtual unsafe bool HasClassName(string pClassName)
+		{
+			object[] __Args = new object[] { pClassName };
+			object __RetVal = CallNative(Reference, "HasClassName", HasClassName4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
 	}
 
 	/// <summary>
@@ -222,6 +258,32 @@ namespace DordeNia {
 		private List<string> GetChangeCounter3_Signature () {
 			var ReturnList = new List<string> ();
 			return ReturnList;
+		}
+
+		public virtual unsafe UInt32 GetLayerCount()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetLayerCount", GetLayerCount0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(UInt32), "unsigned int", __Args);
+			return (UInt32)__RetVal;
+		}
+
+		public virtual unsafe void FreeAllLayers()
+		{
+			object[] __Args = new object[] { };
+			CallNative(Reference, "FreeAllLayers", FreeAllLayers1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe void PrepareLayersForDestruct()
+		{
+			object[] __Args = new object[] { };
+			CallNative(Reference, "PrepareLayersForDestruct", PrepareLayersForDestruct2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+		}
+
+		public virtual unsafe UInt32 GetChangeCounter()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetChangeCounter", GetChangeCounter3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(UInt32), "unsigned int", __Args);
+			return (UInt32)__RetVal;
 		}
 	}
 
@@ -398,6 +460,56 @@ namespace DordeNia {
 			ReturnList.Add ("std::vector<char,std::allocator<char> >*");
 			ReturnList.Add ("int");
 			return ReturnList;
+		}
+
+		public virtual unsafe bool Resize(int iWidth, int iHeight)
+		{
+			object[] __Args = new object[] { iWidth, iHeight };
+			object __RetVal = CallNative(Reference, "Resize", Resize0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe int Width()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "Width", Width1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+			return (int)__RetVal;
+		}
+
+		public virtual unsafe int Height()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "Height", Height2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+			return (int)__RetVal;
+		}
+
+		public virtual unsafe int GetResolution()
+		{
+			object[] __Args = new object[] { };
+			object __RetVal = CallNative(Reference, "GetResolution", GetResolution3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(int), "int", __Args);
+			return (int)__RetVal;
+		}
+
+		public virtual unsafe void SetOutputFilename(ref string sFilename, int iScale)
+		{
+			object[] __Args = new object[] { sFilename, iScale };
+			CallNative(Reference, "SetOutputFilename", SetOutputFilename4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			sFilename = (string)__Args[0];
+		}
+
+		public virtual unsafe bool GetOutputFilename(ref string sFilename, ref int iScale)
+		{
+			object[] __Args = new object[] { sFilename, iScale };
+			object __RetVal = CallNative(Reference, "GetOutputFilename", GetOutputFilename5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+			sFilename = (string)__Args[0]; iScale = (int)__Args[1];
+			return (bool)__RetVal;
+		}
+
+		public virtual unsafe void SetOutputImageData(ref global::System.Collections.Generic.List<sbyte> pImageData, int iScale)
+		{
+			object[] __Args = new object[] { pImageData, iScale };
+			CallNative(Reference, "SetOutputImageData", SetOutputImageData6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+			pImageData = (global::System.Collections.Generic.List<sbyte>)__Args[0];
 		}
 	}
 }

@@ -2,8 +2,6 @@ using System;
 using System.Collections.Generic;
 using System.Runtime.InteropServices;
 using CalteVik;
-using ZallaRen;
-using ZallaRenObj;
 namespace DordeNia
 {
 public class CI3DChartDisplaySupplier : CWrapperHelper, I3DChartDisplaySupplier
@@ -247,6 +245,206 @@ private List<string> GetZoom3DSymbols29_Signature()
 	List<string> signature = new List<string>();
 	signature.Add("std::vector<char const *,std::allocator<char const *> >");
 	return signature;
+}
+
+public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+   return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+}
+
+public virtual unsafe CSmartPtr_CChartDisplaySupplier_IChartDisplaySupplier ChartDisplaySupplier()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "ChartDisplaySupplier", ChartDisplaySupplier1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CChartDisplaySupplier_IChartDisplaySupplier), "CalteVik::CSmartPtr<CalteVik::CChartDisplaySupplier,CalteVik::IChartDisplaySupplier>", __Args);
+   return (CSmartPtr_CChartDisplaySupplier_IChartDisplaySupplier)__RetVal;
+}
+
+public virtual unsafe void SetMouseLeftBtn3DAction(Move3DAction eMove3DAction)
+{
+   object[] __Args = new object[] { eMove3DAction };
+   CallNative(Reference, "SetMouseLeftBtn3DAction", SetMouseLeftBtn3DAction2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe Move3DAction GetMouseLeftBtn3DAction()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetMouseLeftBtn3DAction", GetMouseLeftBtn3DAction3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(Move3DAction), "CalteVik::I3DChartDisplaySupplier::Move3DAction", __Args);
+   return (Move3DAction)__RetVal;
+}
+
+public virtual unsafe void SetMouseRightBtn3DAction(Move3DAction eMove3DAction)
+{
+   object[] __Args = new object[] { eMove3DAction };
+   CallNative(Reference, "SetMouseRightBtn3DAction", SetMouseRightBtn3DAction4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe Move3DAction GetMouseRightBtn3DAction()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetMouseRightBtn3DAction", GetMouseRightBtn3DAction5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(Move3DAction), "CalteVik::I3DChartDisplaySupplier::Move3DAction", __Args);
+   return (Move3DAction)__RetVal;
+}
+
+public virtual unsafe void SetMouseWheel3DAction(Move3DAction eMove3DAction)
+{
+   object[] __Args = new object[] { eMove3DAction };
+   CallNative(Reference, "SetMouseWheel3DAction", SetMouseWheel3DAction6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe Move3DAction GetMouseWheel3DAction()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetMouseWheel3DAction", GetMouseWheel3DAction7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(Move3DAction), "CalteVik::I3DChartDisplaySupplier::Move3DAction", __Args);
+   return (Move3DAction)__RetVal;
+}
+
+public virtual unsafe void SetTouchPinch3DAction(Move3DAction eMove3DAction)
+{
+   object[] __Args = new object[] { eMove3DAction };
+   CallNative(Reference, "SetTouchPinch3DAction", SetTouchPinch3DAction8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe Move3DAction GetTouchPinch3DAction()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetTouchPinch3DAction", GetTouchPinch3DAction9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(Move3DAction), "CalteVik::I3DChartDisplaySupplier::Move3DAction", __Args);
+   return (Move3DAction)__RetVal;
+}
+
+public virtual unsafe void SetKeyboardCursor3DAction(Move3DAction eMove3DAction)
+{
+   object[] __Args = new object[] { eMove3DAction };
+   CallNative(Reference, "SetKeyboardCursor3DAction", SetKeyboardCursor3DAction10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe Move3DAction GetKeyboardCursor3DAction()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetKeyboardCursor3DAction", GetKeyboardCursor3DAction11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(Move3DAction), "CalteVik::I3DChartDisplaySupplier::Move3DAction", __Args);
+   return (Move3DAction)__RetVal;
+}
+
+public virtual unsafe void SetKeyboardCursorScrollLock3DAction(Move3DAction eMove3DAction)
+{
+   object[] __Args = new object[] { eMove3DAction };
+   CallNative(Reference, "SetKeyboardCursorScrollLock3DAction", SetKeyboardCursorScrollLock3DAction12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe Move3DAction GetKeyboardCursorScrollLock3DAction()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetKeyboardCursorScrollLock3DAction", GetKeyboardCursorScrollLock3DAction13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(Move3DAction), "CalteVik::I3DChartDisplaySupplier::Move3DAction", __Args);
+   return (Move3DAction)__RetVal;
+}
+
+public virtual unsafe void SetKeyboardPgUpDown3DAction(Move3DAction eMove3DAction)
+{
+   object[] __Args = new object[] { eMove3DAction };
+   CallNative(Reference, "SetKeyboardPgUpDown3DAction", SetKeyboardPgUpDown3DAction14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe Move3DAction GetKeyboardPgUpDown3DAction()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetKeyboardPgUpDown3DAction", GetKeyboardPgUpDown3DAction15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(Move3DAction), "CalteVik::I3DChartDisplaySupplier::Move3DAction", __Args);
+   return (Move3DAction)__RetVal;
+}
+
+public virtual unsafe void SetKeyboardModifier3DSelectedAxis(ModifierKey eModifierXAxis, ModifierKey eModifierYAxis, ModifierKey eModifierZAxis)
+{
+   object[] __Args = new object[] { eModifierXAxis, eModifierYAxis, eModifierZAxis };
+   CallNative(Reference, "SetKeyboardModifier3DSelectedAxis", SetKeyboardModifier3DSelectedAxis16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe void GetKeyboardModifier3DSelectedAxis(ref ModifierKey eModifierXAxis, ref ModifierKey eModifierYAxis, ref ModifierKey eModifierZAxis)
+{
+   object[] __Args = new object[] { eModifierXAxis, eModifierYAxis, eModifierZAxis };
+   CallNative(Reference, "GetKeyboardModifier3DSelectedAxis", GetKeyboardModifier3DSelectedAxis17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+   eModifierXAxis = (ModifierKey)__Args[0]; eModifierYAxis = (ModifierKey)__Args[1]; eModifierZAxis = (ModifierKey)__Args[2];
+}
+
+public virtual unsafe bool SetSelectedAxis(AxesFor3DAction eRotationsAxis, AxesFor3DAction ePanAxes, AxesFor3DAction eZoomAxes)
+{
+   object[] __Args = new object[] { eRotationsAxis, ePanAxes, eZoomAxes };
+   object __RetVal = CallNative(Reference, "SetSelectedAxis", SetSelectedAxis18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+   return (bool)__RetVal;
+}
+
+public virtual unsafe void GetSelectedAxis(ref AxesFor3DAction eRotationsAxis, ref AxesFor3DAction ePanAxes, ref AxesFor3DAction eZoomAxes)
+{
+   object[] __Args = new object[] { eRotationsAxis, ePanAxes, eZoomAxes };
+   CallNative(Reference, "GetSelectedAxis", GetSelectedAxis19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+   eRotationsAxis = (AxesFor3DAction)__Args[0]; ePanAxes = (AxesFor3DAction)__Args[1]; eZoomAxes = (AxesFor3DAction)__Args[2];
+}
+
+public virtual unsafe void SetZoomCenterObject(string pId)
+{
+   object[] __Args = new object[] { pId };
+   CallNative(Reference, "SetZoomCenterObject", SetZoomCenterObject20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe string GetZoomCenterObject()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetZoomCenterObject", GetZoomCenterObject21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+   return (string)__RetVal;
+}
+
+public virtual unsafe void SetFlyIntoZoom(bool bFlyIntoZoom)
+{
+   object[] __Args = new object[] { bFlyIntoZoom };
+   CallNative(Reference, "SetFlyIntoZoom", SetFlyIntoZoom22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+}
+
+public virtual unsafe bool GetFlyIntoZoom()
+{
+   object[] __Args = new object[] { };
+   object __RetVal = CallNative(Reference, "GetFlyIntoZoom", GetFlyIntoZoom23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+   return (bool)__RetVal;
+}
+
+public virtual unsafe void SetRotation3DSymbols(ref List<string> vRotationSymbols)
+{
+   object[] __Args = new object[] { vRotationSymbols };
+   CallNative(Reference, "SetRotation3DSymbols", SetRotation3DSymbols24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+   vRotationSymbols = (List<string>)__Args[0];
+}
+
+public virtual unsafe void GetRotation3DSymbols(ref List<string> vRotationSymbols)
+{
+   object[] __Args = new object[] { vRotationSymbols };
+   CallNative(Reference, "GetRotation3DSymbols", GetRotation3DSymbols25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+   vRotationSymbols = (List<string>)__Args[0];
+}
+
+public virtual unsafe void SetPan3DSymbols(ref List<string> vPanSymbols)
+{
+   object[] __Args = new object[] { vPanSymbols };
+   CallNative(Reference, "SetPan3DSymbols", SetPan3DSymbols26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+   vPanSymbols = (List<string>)__Args[0];
+}
+
+public virtual unsafe void GetPan3DSymbols(ref List<string> vPanSymbols)
+{
+   object[] __Args = new object[] { vPanSymbols };
+   CallNative(Reference, "GetPan3DSymbols", GetPan3DSymbols27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+   vPanSymbols = (List<string>)__Args[0];
+}
+
+public virtual unsafe void SetZoom3DSymbols(ref List<string> vZoomSymbols)
+{
+   object[] __Args = new object[] { vZoomSymbols };
+   CallNative(Reference, "SetZoom3DSymbols", SetZoom3DSymbols28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+   vZoomSymbols = (List<string>)__Args[0];
+}
+
+public virtual unsafe void GetZoom3DSymbols(ref List<string> vZoomSymbols)
+{
+   object[] __Args = new object[] { vZoomSymbols };
+   CallNative(Reference, "GetZoom3DSymbols", GetZoom3DSymbols29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+   vZoomSymbols = (List<string>)__Args[0];
 }
 }
 public class CDContextMenuOnOpeningArgs : EventArgs, IDisposable

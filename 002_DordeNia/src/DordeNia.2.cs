@@ -12,50 +12,6 @@ namespace DordeNia
     #region Enums
 
     /// <summary>
-    /// The numeric values are fixed explicitly, so a value cannot shift when members are reordered;
-    /// keep existing numbers unchanged.
-    /// </summary>
-    public enum ViewConstraint
-    {
-        NONE_VC = 0,
-        ONLY_X_ZOOM_VC = 1,
-        ONLY_Y_ZOOM_VC = 2,
-        SYNCHRON_ZOOM_VC = 3,
-        SYNCHRON_ZOOM_PPM_VC = 4,
-        ASYNCHRON_ZOOM_PPM_VC = 5,
-        ONLY_TOP_Y_ZOOM_VC = 6
-    }
-
-    /// <summary>
-    /// Values are fixed explicitly, so inserting a member cannot renumber the existing ones.
-    /// </summary>
-    public enum ScaleType
-    {
-        ST_Linear = 0,
-        ST_Logarithmic = 1,
-        ST_Reverse = 2
-    }
-
-    /// <summary>
-    /// Selects one of four evaluation modes by explicit value; a new mode needs a new number, not a
-    /// reused one.
-    /// </summary>
-    public enum ParameterEvaluation
-    {
-        ARG_VALUE = 0,
-        ARG_COLUMN = 1,
-        ARG_ROW = 2,
-        ARG_BLOCK = 3
-    }
-
-    public enum ScaleOrientation
-    {
-        SO_Horizontal = 0,
-        SO_Vertical = 1,
-        SO_Both = 2
-    }
-
-    /// <summary>
     /// CT_unknown is the last value, 3; a new coordinate kind placed before it would change its
     /// number.
     /// </summary>
@@ -65,29 +21,6 @@ namespace DordeNia
         CT_r_x_based = 1,
         CT_3d_Euler_angle_based = 2,
         CT_unknown = 3
-    }
-
-    /// <summary>
-    /// In both optimisation enums, the "auto" member is 0, which is also the default of an
-    /// uninitialised enum field or variable.
-    /// </summary>
-    public enum OptimizeDrawing
-    {
-        OptimizeDrawing_auto = 0,
-        OptimizeDrawing_none = 1,
-        OptimizeDrawing_downsample = 2
-    }
-
-    /// <summary>
-    /// OptimizeAsBitmap_combined (3) is a separate value, not the sum of the bitmap and none flags;
-    /// the enum is not a flag set.
-    /// </summary>
-    public enum OptimizeAsBitmap
-    {
-        OptimizeAsBitmap_auto = 0,
-        OptimizeAsBitmap_none = 1,
-        OptimizeAsBitmap_bitmap = 2,
-        OptimizeAsBitmap_combined = 3
     }
 
     #endregion

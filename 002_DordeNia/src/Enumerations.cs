@@ -597,5 +597,57 @@ namespace DordeNia
 		Z = 2
 	}
 
+	/// <summary>
+	/// Native IChartDisplaySupplier::ZoomDirection: the axes a zoom, pinch or scale drag acts on.
+	/// </summary>
+	public enum ZoomDirection
+	{
+		ZD_XY = 0,
+		ZD_X = 1,
+		ZD_Y = 2
+	}
+
+	/// <summary>
+	/// Native IZoomRect::ZoomMode: the axes a zoom rectangle spans.
+	/// </summary>
+	public enum ZoomMode
+	{
+		ZM_XY = 0,
+		ZM_X = 1,
+		ZM_Y = 2
+	}
+
+	/// <summary>
+	/// Native IChartDisplaySupplier::ZoomMultipleDiagrams: whether a zoom in one diagram also zooms
+	/// the diagrams that share its axes.
+	/// </summary>
+	public enum ZoomMultipleDiagrams
+	{
+		ZMD_SINGLE = 0,
+		ZMD_SAME_X = 1,
+		ZMD_SAME_Y = 2,
+		ZMD_ALL = 3
+	}
+
+	/// <summary>
+	/// Native IChartDisplaySupplier::ZoomStartPolicy: the point the zoom rectangle is calculated
+	/// from. ZSP_CENTER_POINT is zero, the default.
+	/// </summary>
+	public enum ZoomStartPolicy
+	{
+		ZSP_CENTER_POINT = 0,
+		ZSP_CORNER_POINT = 1
+	}
+
+	/// <summary>
+	/// Native ICoreTypes::ZPosition: places an object above or below the one it is added or moved
+	/// next to (IContextGroup.Add/MoveTo, IObjectManagement).
+	/// </summary>
+	public enum ZPosition
+	{
+		ZP_ABOVE = 0,
+		ZP_BELOW = 1
+	}
+
 	#endregion Enums
 }

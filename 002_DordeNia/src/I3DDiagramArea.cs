@@ -230,5 +230,157 @@ namespace DordeNia
         {
             return new List<string>();
         }
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CLayoutableObject_ILayoutableObject LayoutableObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "LayoutableObject", LayoutableObject1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLayoutableObject_ILayoutableObject), "CalteVik::CSmartPtr<CalteVik::CLayoutableObject,CalteVik::ILayoutableObject>", __Args);
+            return (CSmartPtr_CLayoutableObject_ILayoutableObject)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CDiagramArea_IDiagramArea DiagramArea()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "DiagramArea", DiagramArea2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CDiagramArea_IDiagramArea), "CalteVik::CSmartPtr<CalteVik::CDiagramArea,CalteVik::IDiagramArea>", __Args);
+            return (CSmartPtr_CDiagramArea_IDiagramArea)__RetVal;
+        }
+
+        public virtual unsafe void SetAspectRatioEnable(bool bEnable)
+        {
+            object[] __Args = new object[] { bEnable };
+            CallNative(Reference, "SetAspectRatioEnable", SetAspectRatioEnable3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetAspectRatioEnable()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetAspectRatioEnable", GetAspectRatioEnable4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetFillFullSpace(bool bFillFullSpace)
+        {
+            object[] __Args = new object[] { bFillFullSpace };
+            CallNative(Reference, "SetFillFullSpace", SetFillFullSpace5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetFillFullSpace()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetFillFullSpace", GetFillFullSpace6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetViewRangeAutomatic(bool bEnable)
+        {
+            object[] __Args = new object[] { bEnable };
+            CallNative(Reference, "SetViewRangeAutomatic", SetViewRangeAutomatic7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetViewRangeAutomatic()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetViewRangeAutomatic", GetViewRangeAutomatic8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetViewRangeWorld(C3DPoint_float ViewWorldMin, C3DPoint_float ViewWorldMax)
+        {
+            object[] __Args = new object[] { ViewWorldMin, ViewWorldMax };
+            object __RetVal = CallNative(Reference, "SetViewRangeWorld", SetViewRangeWorld9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetViewRangeWorld(ref C3DPoint_float ViewWorldMin, ref C3DPoint_float ViewWorldMax)
+        {
+            object[] __Args = new object[] { ViewWorldMin, ViewWorldMax };
+            object __RetVal = CallNative(Reference, "GetViewRangeWorld", GetViewRangeWorld10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            ViewWorldMin = (C3DPoint_float)__Args[0]; ViewWorldMax = (C3DPoint_float)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetCameraDirection(double dPolarTheta, double dAzimuthPhi)
+        {
+            object[] __Args = new object[] { dPolarTheta, dAzimuthPhi };
+            object __RetVal = CallNative(Reference, "SetCameraDirection", SetCameraDirection11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetCameraDirection(ref double dPolarTheta, ref double dAzimuthPhi)
+        {
+            object[] __Args = new object[] { dPolarTheta, dAzimuthPhi };
+            object __RetVal = CallNative(Reference, "GetCameraDirection", GetCameraDirection12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            dPolarTheta = (double)__Args[0]; dAzimuthPhi = (double)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetCameraDistance(double dDistance)
+        {
+            object[] __Args = new object[] { dDistance };
+            object __RetVal = CallNative(Reference, "SetCameraDistance", SetCameraDistance13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void ResetCameraDistance()
+        {
+            object[] __Args = new object[] { };
+            CallNative(Reference, "ResetCameraDistance", ResetCameraDistance14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe double GetCameraDistance()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetCameraDistance", GetCameraDistance15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+            return (double)__RetVal;
+        }
+
+        public virtual unsafe bool SetUpDirection(C3DPoint_float UpDirection)
+        {
+            object[] __Args = new object[] { UpDirection };
+            object __RetVal = CallNative(Reference, "SetUpDirection", SetUpDirection16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetUpDirection(ref C3DPoint_float UpDirection)
+        {
+            object[] __Args = new object[] { UpDirection };
+            object __RetVal = CallNative(Reference, "GetUpDirection", GetUpDirection17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            UpDirection = (C3DPoint_float)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetOrthogonalProjection(bool bOrthogonal)
+        {
+            object[] __Args = new object[] { bOrthogonal };
+            CallNative(Reference, "SetOrthogonalProjection", SetOrthogonalProjection18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetOrthogonalProjection()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetOrthogonalProjection", GetOrthogonalProjection19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetPreferredRotationMode3D(PreferredRotationMode3D ePreferredRotationMode3D)
+        {
+            object[] __Args = new object[] { ePreferredRotationMode3D };
+            object __RetVal = CallNative(Reference, "SetPreferredRotationMode3D", SetPreferredRotationMode3D20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe PreferredRotationMode3D GetPreferredRotationMode3D()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetPreferredRotationMode3D", GetPreferredRotationMode3D21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(PreferredRotationMode3D), "CalteVik::I3DDiagramArea::PreferredRotationMode3D", __Args);
+            return (PreferredRotationMode3D)__RetVal;
+        }
     }
 }

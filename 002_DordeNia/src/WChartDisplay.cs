@@ -6,7 +6,6 @@ using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
 
-using WDataAccess;
 using DordeNia;
 using CalteVik;
 
@@ -450,7 +449,7 @@ namespace DordeNia {
 		internal  WChartDisplayCore m_pWCDCore;
 	
 	internal  unsafe  CWChartDisplaySupplier*	m_pWCDSupplier;
-	internal unsafe IChartDisplaySupplier* m_pIChartDisplaySupplier;
+	internal unsafe CalteVik.IChartDisplaySupplier* m_pIChartDisplaySupplier;
 		internal ContextMenuStrip m_pCurrentContextMenu;
 		internal Stopwatch m_MyStopwatch;
 		internal Dictionary<string, CloneUsers> m_CloneOriginIds;
@@ -1035,7 +1034,7 @@ namespace DordeNia {
 	/// </summary>
 	public event CDContextMenuOnOpeningHandler CDContextMenuOnOpening;
 
-	protected void raise_CDContextMenuOnOpening(object value0, CalteVik.CDContextMenuOnOpeningArgs value1){
+	protected void raise_CDContextMenuOnOpening(object value0, CDContextMenuOnOpeningArgs value1){
 		// Copy to a temporary variable to be thread-safe.
 		CDContextMenuOnOpeningHandler temp = CDContextMenuOnOpening;
 		if (temp != null)
@@ -1051,7 +1050,7 @@ namespace DordeNia {
 	/// </summary>
 	public event MouseBeginHandler MouseDownStart;
 
-	protected void raise_MouseDownStart(object value0, CalteVik.MouseEventBeginArgs value1){
+	protected void raise_MouseDownStart(object value0, MouseEventBeginArgs value1){
 		// Copy to a temporary variable to be thread-safe.
 		MouseBeginHandler temp = MouseDownStart;
 		if (temp != null)
@@ -1065,7 +1064,7 @@ namespace DordeNia {
 	/// </summary>
 	public event MouseBeginHandler MouseMoveStart;
 
-	protected void raise_MouseMoveStart(object value0, CalteVik.MouseEventBeginArgs value1){
+	protected void raise_MouseMoveStart(object value0, MouseEventBeginArgs value1){
 		// Copy to a temporary variable to be thread-safe.
 		MouseBeginHandler temp = MouseMoveStart;
 		if (temp != null)
@@ -1079,7 +1078,7 @@ namespace DordeNia {
 	/// </summary>
 	public event MouseBeginHandler MouseUpStart;
 
-	protected void raise_MouseUpStart(object value0, CalteVik.MouseEventBeginArgs value1){
+	protected void raise_MouseUpStart(object value0, MouseEventBeginArgs value1){
 		// Copy to a temporary variable to be thread-safe.
 		MouseBeginHandler temp = MouseUpStart;
 		if (temp != null)
@@ -1093,7 +1092,7 @@ namespace DordeNia {
 	/// </summary>
 	public event MouseBeginHandler MouseDoubleClickStart;
 
-	protected void raise_MouseDoubleClickStart(object value0, CalteVik.MouseEventBeginArgs value1){
+	protected void raise_MouseDoubleClickStart(object value0, MouseEventBeginArgs value1){
 		// Copy to a temporary variable to be thread-safe.
 		MouseBeginHandler temp = MouseDoubleClickStart;
 		if (temp != null)
@@ -1542,48 +1541,48 @@ namespace DordeNia {
 
     /// <summary>
     /// Maps the keys the chart engine understands. For any other key it returns false and leaves
-    /// both outputs untouched. PageUp and PageDown become Key_Prior and Key_Next. The modifier mask
+    /// both outputs untouched. PageUp and PageDown become KEY_PAGEUP and KEY_PAGEDOWN. The modifier mask
     /// is built up from zero so no earlier value carries over.
     /// </summary>
-    private unsafe bool TranslateKey (KeyEventArgs e, IInputDeviceEventHandling.Key *eKey, IInputDeviceEventHandling.ModifierKey *eModifierKey)
+    private unsafe bool TranslateKey (KeyEventArgs e, Key *eKey, ModifierKey *eModifierKey)
 	{
 		switch (e.KeyCode)
 		{
 		case Keys.Cancel:
-			*eKey = IInputDeviceEventHandling.Key.Key_Cancel;
+			*eKey = Key.KEY_CANCEL;
 			break;
 		case Keys.Enter:
-			*eKey = IInputDeviceEventHandling.Key.Key_Enter;
+			*eKey = Key.KEY_ENTER;
 			break;
 		case Keys.Escape:
-			*eKey = IInputDeviceEventHandling.Key.Key_Escape;
+			*eKey = Key.KEY_ESCAPE;
 			break;
 		case Keys.PageUp:
-			*eKey = IInputDeviceEventHandling.Key.Key_Prior;
+			*eKey = Key.KEY_PAGEUP;
 			break;
 		case Keys.PageDown:
-			*eKey = IInputDeviceEventHandling.Key.Key_Next;
+			*eKey = Key.KEY_PAGEDOWN;
 			break;
 		case Keys.Left:
-			*eKey = IInputDeviceEventHandling.Key.Key_Left;
+			*eKey = Key.KEY_LEFT;
 			break;
 		case Keys.Up:
-			*eKey = IInputDeviceEventHandling.Key.Key_Up;
+			*eKey = Key.KEY_UP;
 			break;
 		case Keys.Right:
-			*eKey = IInputDeviceEventHandling.Key.Key_Right;
+			*eKey = Key.KEY_RIGHT;
 			break;
 		case Keys.Down:
-			*eKey = IInputDeviceEventHandling.Key.Key_Down;
+			*eKey = Key.KEY_DOWN;
 			break;
 		default:
 			return false;
 		}
 
 		*eModifierKey = 0;
-		*eModifierKey |= e.Shift ? IInputDeviceEventHandling.ModifierKey.ModifierKey_Shift : 0;
-		*eModifierKey |= e.Control ? IInputDeviceEventHandling.ModifierKey.ModifierKey_Ctrl : 0;
-		*eModifierKey |= e.Alt ? IInputDeviceEventHandling.ModifierKey.ModifierKey_Alt : 0;
+		*eModifierKey |= e.Shift ? ModifierKey.MOK_SHIFT : 0;
+		*eModifierKey |= e.Control ? ModifierKey.MOK_CONTROL : 0;
+		*eModifierKey |= e.Alt ? ModifierKey.MOK_ALT : 0;
 		return true;
 	}
 
@@ -1591,16 +1590,16 @@ namespace DordeNia {
 	/// Reads Control.ModifierKeys, the keyboard state at the moment of the call, for callers whose
 	/// event carries no modifier information.
 	/// </summary>
-	IInputDeviceEventHandling.ModifierKey GetCurrentModifierKey ()
+	ModifierKey GetCurrentModifierKey ()
 	{
-		IInputDeviceEventHandling.ModifierKey eModifierKey = (IInputDeviceEventHandling.ModifierKey)(0);
-		eModifierKey |= ((ModifierKeys & Keys.Shift) != 0) ? IInputDeviceEventHandling.ModifierKey.ModifierKey_Shift : 0;
-		eModifierKey |= ((ModifierKeys & Keys.Control) != 0) ? IInputDeviceEventHandling.ModifierKey.ModifierKey_Ctrl : 0;
-		eModifierKey |= ((ModifierKeys & Keys.Alt) != 0) ? IInputDeviceEventHandling.ModifierKey.ModifierKey_Alt : 0;
+		ModifierKey eModifierKey = (ModifierKey)(0);
+		eModifierKey |= ((ModifierKeys & Keys.Shift) != 0) ? ModifierKey.MOK_SHIFT : 0;
+		eModifierKey |= ((ModifierKeys & Keys.Control) != 0) ? ModifierKey.MOK_CONTROL : 0;
+		eModifierKey |= ((ModifierKeys & Keys.Alt) != 0) ? ModifierKey.MOK_ALT : 0;
 		return eModifierKey;
 	}
 
-	private Boolean TranslateDragDataModifierKeys(DragEventArgs e, IInputDeviceEventHandling.ModifierKey eModifierKeys)
+	private Boolean TranslateDragDataModifierKeys(DragEventArgs e, ModifierKey eModifierKeys)
 	{
 		return true;
 	}

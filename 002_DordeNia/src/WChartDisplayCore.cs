@@ -1,7 +1,6 @@
 using System;
 
 using CalteVik;
-using CalteVikComfort;
 using System.Runtime.InteropServices;
 using System.Windows.Forms;
 using System.Drawing;
@@ -74,7 +73,7 @@ namespace DordeNia
               sbyte* sFontName_sbyte;
               IntPtr pTmp = Marshal.StringToHGlobalAnsi(sFontName);
               sFontName_sbyte= (sbyte*)pTmp.ToPointer();
-              CalteVik.Module1.RemoveCustomFontResource(sFontName_sbyte);
+              Module1.RemoveCustomFontResource(sFontName_sbyte);
               IntPtr handletofree = new IntPtr(sFontName_sbyte);
               Marshal.FreeHGlobal(handletofree);
 
@@ -154,7 +153,7 @@ namespace DordeNia
 
          unsafe internal CalteVik.IErrorCallback* GetErrorHandler()
          {
-           return (IErrorCallback*) m_pErrorHandler;
+           return (CalteVik.IErrorCallback*) m_pErrorHandler;
          }
           [HandleProcessCorruptedStateExceptions]
          protected virtual void Dispose([MarshalAs(UnmanagedType.U1)]bool A_0)

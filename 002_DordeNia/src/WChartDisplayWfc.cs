@@ -1,5 +1,4 @@
 using CalteVik;
-using CalteVikComfort;
 using System.Windows;
 using System.Windows.Controls;
 using System.Windows.Media;
@@ -9,7 +8,6 @@ using System.Windows.Input ;
 using System.Windows.Interop ;
 using System.Drawing;
 using System.Windows.Threading;
-using Rs;
 
 
 namespace DordeNia

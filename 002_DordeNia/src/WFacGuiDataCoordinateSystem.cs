@@ -1,4 +1,3 @@
-using ClassLibrary;
 
 namespace DordeNia
 {

@@ -1,9 +1,4 @@
 using System.Windows.Forms;
-using BellefenPrisatorMessages.DataModel;
-using BellefenPrisatorMessages.DataModel.Aspects;
-using BellefenPrisatorMessages.DataModel.Components;
-using BellefenPrisatorMessages.DataModel.Descriptors;
-using BellefenPrisatorMessages.DataModel.Components.ZenviNex;
 
 namespace DordeNia
 {

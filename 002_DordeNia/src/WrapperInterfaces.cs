@@ -225,6 +225,166 @@ namespace DordeNia {
             
             return lResult;
         }
+
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject BaseObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "BaseObject", BaseObject0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CContextGroup_IContextGroup ContextGroup()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "ContextGroup", ContextGroup1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CContextGroup_IContextGroup), "CalteVik::CSmartPtr<CalteVik::CContextGroup,CalteVik::IContextGroup>", __Args);
+            return (CSmartPtr_CContextGroup_IContextGroup)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CDisplayObject_IDisplayObject DisplayObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "DisplayObject", DisplayObject2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CDisplayObject_IDisplayObject), "CalteVik::CSmartPtr<CalteVik::CDisplayObject,CalteVik::IDisplayObject>", __Args);
+            return (CSmartPtr_CDisplayObject_IDisplayObject)__RetVal;
+        }
+
+        public virtual unsafe CSmartPtr_CLayoutableObject_ILayoutableObject LayoutableObject()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "LayoutableObject", LayoutableObject3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CLayoutableObject_ILayoutableObject), "CalteVik::CSmartPtr<CalteVik::CLayoutableObject,CalteVik::ILayoutableObject>", __Args);
+            return (CSmartPtr_CLayoutableObject_ILayoutableObject)__RetVal;
+        }
+
+        public virtual unsafe bool SetLineStyle(String pStyleId)
+        {
+            object[] __Args = new object[] { pStyleId };
+            object __RetVal = CallNative(Reference, "SetLineStyle", SetLineStyle4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe String GetLineStyle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetLineStyle", GetLineStyle5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(String), "char*", __Args);
+            return (String)__RetVal;
+        }
+
+        public virtual unsafe bool SetFillStyle(String pStyleId)
+        {
+            object[] __Args = new object[] { pStyleId };
+            object __RetVal = CallNative(Reference, "SetFillStyle", SetFillStyle6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe String GetFillStyle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetFillStyle", GetFillStyle7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(String), "char*", __Args);
+            return (String)__RetVal;
+        }
+
+        public virtual unsafe bool SetPosition(ref CPoint_float pos1, ref CPoint_float pos2)
+        {
+            object[] __Args = new object[] { pos1, pos2 };
+            object __RetVal = CallNative(Reference, "SetPosition", SetPosition8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            pos1 = (CPoint_float)__Args[0]; pos2 = (CPoint_float)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetPosition(ref CPoint_float pos1, ref CPoint_float pos2)
+        {
+            object[] __Args = new object[] { pos1, pos2 };
+            object __RetVal = CallNative(Reference, "GetPosition", GetPosition9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            pos1 = (CPoint_float)__Args[0]; pos2 = (CPoint_float)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetZoomPosition(ref CPoint_float leftTop, ref CPoint_float rightBottom)
+        {
+            object[] __Args = new object[] { leftTop, rightBottom };
+            object __RetVal = CallNative(Reference, "GetZoomPosition", GetZoomPosition10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            leftTop = (CPoint_float)__Args[0]; rightBottom = (CPoint_float)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetValues(ref CPoint_double pos1, ref CPoint_double pos2)
+        {
+            object[] __Args = new object[] { pos1, pos2 };
+            object __RetVal = CallNative(Reference, "SetValues", SetValues11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            pos1 = (CPoint_double)__Args[0]; pos2 = (CPoint_double)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetValues(ref CPoint_double val1, ref CPoint_double val2)
+        {
+            object[] __Args = new object[] { val1, val2 };
+            object __RetVal = CallNative(Reference, "GetValues", GetValues12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            val1 = (CPoint_double)__Args[0]; val2 = (CPoint_double)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetZoomValues(ref CPoint_double leftTop, ref CPoint_double rightBottom)
+        {
+            object[] __Args = new object[] { leftTop, rightBottom };
+            object __RetVal = CallNative(Reference, "GetZoomValues", GetZoomValues13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            leftTop = (CPoint_double)__Args[0]; rightBottom = (CPoint_double)__Args[1];
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetBlocking(Blocking eBlocking)
+        {
+            object[] __Args = new object[] { eBlocking };
+            object __RetVal = CallNative(Reference, "SetBlocking", SetBlocking14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe Blocking GetBlocking()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetBlocking", GetBlocking15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(Blocking), "CalteVik::IZoomRect::Blocking", __Args);
+            return (Blocking)__RetVal;
+        }
+
+        public virtual unsafe bool SetZoomMode(ZoomMode eZoomMode)
+        {
+            object[] __Args = new object[] { eZoomMode };
+            object __RetVal = CallNative(Reference, "SetZoomMode", SetZoomMode16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe ZoomMode GetZoomMode()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetZoomMode", GetZoomMode17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(ZoomMode), "CalteVik::IZoomRect::ZoomMode", __Args);
+            return (ZoomMode)__RetVal;
+        }
+
+        public virtual unsafe bool SetInvertedDrawMode(bool bInvertedDrawMode)
+        {
+            object[] __Args = new object[] { bInvertedDrawMode };
+            object __RetVal = CallNative(Reference, "SetInvertedDrawMode", SetInvertedDrawMode18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool GetInvertedDrawMode()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetInvertedDrawMode", GetInvertedDrawMode19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetOuterBorderStyle(String pStyleId)
+        {
+            object[] __Args = new object[] { pStyleId };
+            object __RetVal = CallNative(Reference, "SetOuterBorderStyle", SetOuterBorderStyle20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe String GetOuterBorderStyle()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetOuterBorderStyle", GetOuterBorderStyle21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(String), "char*", __Args);
+            return (String)__RetVal;
+        }
     }
 
     /// <summary>
@@ -415,6 +575,369 @@ namespace DordeNia {
             List<string> lResult = new List<string>();
             
             return lResult;
+        }
+
+        private System.Collections.Generic.List<string> Set2DimValues17_Signature()
+        {
+            System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+            Signature.Add("double*");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            return Signature;
+        }
+
+        public virtual unsafe bool Set2DimValues(ref double[] Values, uint uXOffset, uint uXCount, uint uYOffset, uint uYCount, uint uPadByteCount)
+        {
+            object[] __Args = new object[] { Values, uXOffset, uXCount, uYOffset, uYCount, uPadByteCount };
+            object __RetVal = CallNative(Reference, "Set2DimValues", Set2DimValues17_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            Values = (double[])__Args[0];
+            return (bool)__RetVal;
+        }
+
+        private System.Collections.Generic.List<string> Set2DimValues18_Signature()
+        {
+            System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+            Signature.Add("std::vector<double,std::allocator<double> >");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            return Signature;
+        }
+
+        public virtual unsafe bool Set2DimValues(ref List<double> Values, uint uXOffset, uint uXCount, uint uYOffset, uint uYCount, uint uPadByteCount)
+        {
+            object[] __Args = new object[] { Values, uXOffset, uXCount, uYOffset, uYCount, uPadByteCount };
+            object __RetVal = CallNative(Reference, "Set2DimValues", Set2DimValues18_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            Values = (List<double>)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        private System.Collections.Generic.List<string> Set2DimValuesAndAdjustCount19_Signature()
+        {
+            System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+            Signature.Add("double*");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            return Signature;
+        }
+
+        public virtual unsafe bool Set2DimValuesAndAdjustCount(ref double[] Values, uint uXOffset, uint uXCount, uint uYOffset, uint uYCount, uint uPadByteCount)
+        {
+            object[] __Args = new object[] { Values, uXOffset, uXCount, uYOffset, uYCount, uPadByteCount };
+            object __RetVal = CallNative(Reference, "Set2DimValuesAndAdjustCount", Set2DimValuesAndAdjustCount19_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            Values = (double[])__Args[0];
+            return (bool)__RetVal;
+        }
+
+        private System.Collections.Generic.List<string> Set2DimValuesAndAdjustCount20_Signature()
+        {
+            System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+            Signature.Add("std::vector<double,std::allocator<double> >");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            return Signature;
+        }
+
+        public virtual unsafe bool Set2DimValuesAndAdjustCount(ref List<double> Values, uint uXOffset, uint uXCount, uint uYOffset, uint uYCount, uint uPadByteCount)
+        {
+            object[] __Args = new object[] { Values, uXOffset, uXCount, uYOffset, uYCount, uPadByteCount };
+            object __RetVal = CallNative(Reference, "Set2DimValuesAndAdjustCount", Set2DimValuesAndAdjustCount20_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            Values = (List<double>)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        private System.Collections.Generic.List<string> Overwrite2DimValues21_Signature()
+        {
+            System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+            Signature.Add("double*");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("double");
+            return Signature;
+        }
+
+        public virtual unsafe bool Overwrite2DimValues(ref double[] Values, uint uSrcCountX, uint uSrcOffsetX, uint uSrcOffsetY, uint uDestOffsetX, uint uDestOffsetY, uint uCountToCopyX, uint uCountToCopyY, double fillValue)
+        {
+            object[] __Args = new object[] { Values, uSrcCountX, uSrcOffsetX, uSrcOffsetY, uDestOffsetX, uDestOffsetY, uCountToCopyX, uCountToCopyY, fillValue };
+            object __RetVal = CallNative(Reference, "Overwrite2DimValues", Overwrite2DimValues21_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            Values = (double[])__Args[0];
+            return (bool)__RetVal;
+        }
+
+        private System.Collections.Generic.List<string> Overwrite2DimValues22_Signature()
+        {
+            System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+            Signature.Add("std::vector<double,std::allocator<double> >");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            Signature.Add("double");
+            return Signature;
+        }
+
+        public virtual unsafe bool Overwrite2DimValues(ref List<double> Values, uint uSrcCountX, uint uSrcOffsetX, uint uSrcOffsetY, uint uDestOffsetX, uint uDestOffsetY, uint uCountToCopyX, uint uCountToCopyY, double fillValue)
+        {
+            object[] __Args = new object[] { Values, uSrcCountX, uSrcOffsetX, uSrcOffsetY, uDestOffsetX, uDestOffsetY, uCountToCopyX, uCountToCopyY, fillValue };
+            object __RetVal = CallNative(Reference, "Overwrite2DimValues", Overwrite2DimValues22_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            Values = (List<double>)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        private System.Collections.Generic.List<string> SetRowValues23_Signature()
+        {
+            System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+            Signature.Add("double*");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            return Signature;
+        }
+
+        public virtual unsafe bool SetRowValues(ref double[] Values, uint uXOffset, uint uYOffset)
+        {
+            object[] __Args = new object[] { Values, uXOffset, uYOffset };
+            object __RetVal = CallNative(Reference, "SetRowValues", SetRowValues23_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            Values = (double[])__Args[0];
+            return (bool)__RetVal;
+        }
+
+        private System.Collections.Generic.List<string> SetRowValues24_Signature()
+        {
+            System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+            Signature.Add("std::vector<double,std::allocator<double> >");
+            Signature.Add("unsigned int");
+            Signature.Add("unsigned int");
+            return Signature;
+        }
+
+        public virtual unsafe bool SetRowValues(ref List<double> Values, uint uXOffset, uint uYOffset)
+        {
+            object[] __Args = new object[] { Values, uXOffset, uYOffset };
+            object __RetVal = CallNative(Reference, "SetRowValues", SetRowValues24_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            Values = (List<double>)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        private System.Collections.Generic.List<string> AppendRowValues25_Signature()
+        {
+            System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+            Signature.Add("double*");
+            Signature.Add("unsigned int");
+            return Signature;
+        }
+
+        public virtual unsafe bool AppendRowValues(ref double[] Values, uint uRowCount)
+        {
+            object[] __Args = new object[] { Values, uRowCount };
+            object __RetVal = CallNative(Reference, "AppendRowValues", AppendRowValues25_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            Values = (double[])__Args[0];
+            return (bool)__RetVal;
+        }
+
+        private System.Collections.Generic.List<string> AppendRowValues26_Signature()
+        {
+            System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+            Signature.Add("std::vector<double,std::allocator<double> >");
+            Signature.Add("unsigned int");
+            return Signature;
+        }
+
+        public virtual unsafe bool AppendRowValues(ref List<double> Values, uint uRowCount)
+        {
+            object[] __Args = new object[] { Values, uRowCount };
+            object __RetVal = CallNative(Reference, "AppendRowValues", AppendRowValues26_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            Values = (List<double>)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        private System.Collections.Generic.List<string> PrependRowValues27_Signature()
+        {
+            System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+            Signature.Add("double*");
+            Signature.Add("unsigned int");
+            return Signature;
+        }
+
+        public virtual unsafe bool PrependRowValues(ref double[] Values, uint uRowCount)
+        {
+            object[] __Args = new object[] { Values, uRowCount };
+            object __RetVal = CallNative(Reference, "PrependRowValues", PrependRowValues27_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            Values = (double[])__Args[0];
+            return (bool)__RetVal;
+        }
+
+        private System.Collections.Generic.List<string> PrependRowValues28_Signature()
+        {
+            System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+            Signature.Add("std::vector<double,std::allocator<double> >");
+            Signature.Add("unsigned int");
+            return Signature;
+        }
+
+        public virtual unsafe bool PrependRowValues(ref List<double> Values, uint uRowCount)
+        {
+            object[] __Args = new object[] { Values, uRowCount };
+            object __RetVal = CallNative(Reference, "PrependRowValues", PrependRowValues28_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            Values = (List<double>)__Args[0];
+            return (bool)__RetVal;
+        }
+
+        private System.Collections.Generic.List<string> SetDataStartYIndex29_Signature()
+        {
+            System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+            Signature.Add("unsigned int");
+            return Signature;
+        }
+
+        public virtual unsafe void SetDataStartYIndex(uint uStartYIndex)
+        {
+            object[] __Args = new object[] { uStartYIndex };
+            CallNative(Reference, "SetDataStartYIndex", SetDataStartYIndex29_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        private System.Collections.Generic.List<string> GetDataStartYIndex30_Signature()
+        {
+            System.Collections.Generic.List<string> Signature = new System.Collections.Generic.List<string>();
+            return Signature;
+        }
+
+        public virtual unsafe uint GetDataStartYIndex()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetDataStartYIndex", GetDataStartYIndex30_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+            return (uint)__RetVal;
+        }
+
+        public virtual unsafe void SetEvaluationType(ParameterEvaluation Arg1)
+        {
+            object[] __Args = new object[] { Arg1 };
+            CallNative(Reference, "SetEvaluationType", SetEvaluationType0_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool SetIndexCount(uint Arg1, uint Arg2, uint Arg3, bool Arg4, bool Arg5)
+        {
+            object[] __Args = new object[] { Arg1, Arg2, Arg3, Arg4, Arg5 };
+            object __RetVal = CallNative(Reference, "SetIndexCount", SetIndexCount1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void GetIndexCount(ref uint Arg1, ref uint Arg2, ref uint Arg3)
+        {
+            object[] __Args = new object[] { Arg1, Arg2, Arg3 };
+            CallNative(Reference, "GetIndexCount", GetIndexCount2_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            Arg1 = (uint)__Args[0]; Arg2 = (uint)__Args[1]; Arg3 = (uint)__Args[2];
+        }
+
+        public virtual unsafe bool SetReservedDataCount(uint Arg1, bool Arg2, bool Arg3)
+        {
+            object[] __Args = new object[] { Arg1, Arg2, Arg3 };
+            object __RetVal = CallNative(Reference, "SetReservedDataCount", SetReservedDataCount3_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe uint GetReservedDataCount()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetReservedDataCount", GetReservedDataCount4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+            return (uint)__RetVal;
+        }
+
+        public virtual unsafe void SetRingbufferMode(Boolean Arg1)
+        {
+            object[] __Args = new object[] { Arg1 };
+            CallNative(Reference, "SetRingbufferMode", SetRingbufferMode5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe bool GetRingbufferMode()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetRingbufferMode", GetRingbufferMode6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetRingbufferCapacity(uint Arg1, bool Arg2)
+        {
+            object[] __Args = new object[] { Arg1, Arg2 };
+            CallNative(Reference, "SetRingbufferCapacity", SetRingbufferCapacity7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe uint GetRingbufferCapacity()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetRingbufferCapacity", GetRingbufferCapacity8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(uint), "unsigned int", __Args);
+            return (uint)__RetVal;
+        }
+
+        public virtual unsafe bool AppendNewRows(double Arg1, uint Arg2)
+        {
+            object[] __Args = new object[] { Arg1, Arg2 };
+            object __RetVal = CallNative(Reference, "AppendNewRows", AppendNewRows9_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe bool SetValue(uint Arg1, uint Arg2, double Arg3)
+        {
+            object[] __Args = new object[] { Arg1, Arg2, Arg3 };
+            object __RetVal = CallNative(Reference, "SetValue", SetValue10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        public virtual unsafe void SetAxisType(AxisType Arg1)
+        {
+            object[] __Args = new object[] { Arg1 };
+            CallNative(Reference, "SetAxisType", SetAxisType11_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe AxisType GetAxisType()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetAxisType", GetAxisType12_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(AxisType), "CalteVik::ICoreTypes::AxisType", __Args);
+            return (AxisType)__RetVal;
+        }
+
+        public virtual unsafe void SetScaleType(ScaleType Arg1)
+        {
+            object[] __Args = new object[] { Arg1 };
+            CallNative(Reference, "SetScaleType", SetScaleType13_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe ScaleType GetScaleType()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetScaleType", GetScaleType14_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(ScaleType), "CalteVik::ICoreTypes::ScaleType", __Args);
+            return (ScaleType)__RetVal;
+        }
+
+        public virtual unsafe void SetNotANumberValue(double Arg1)
+        {
+            object[] __Args = new object[] { Arg1 };
+            CallNative(Reference, "SetNotANumberValue", SetNotANumberValue15_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe double GetNotANumberValue()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetNotANumberValue", GetNotANumberValue16_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(double), "double", __Args);
+            return (double)__RetVal;
         }
     }
 }

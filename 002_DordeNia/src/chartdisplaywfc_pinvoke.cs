@@ -106,7 +106,7 @@ namespace CodeDomTypeConverter {
             AdditionalInfo = AddedInfo;
         }
     }
-    public class TypeConverter {
+    public partial class TypeConverter {
         public TypeConverter() {
         }
 

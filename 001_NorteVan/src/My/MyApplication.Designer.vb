@@ -13,12 +13,11 @@ Namespace My
             Me.EnableVisualStyles = true
             Me.SaveMySettingsOnExit = true
             Me.ShutDownStyle = Global.Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterMainFormCloses
-            Me.UseCompatibleTextRendering = false
         End Sub
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.NorteVan.My.Forms.IPConn
+            Me.MainForm = Global.NorteVan.My.Forms.Form1
         End Sub
     End Class
 End Namespace

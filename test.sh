@@ -1,0 +1,10 @@
+#!/usr/bin/env bash
+# Builds everything and runs all tests (under Mono; needs an X display in DISPLAY).
+set -euo pipefail
+cd "$(dirname "$0")"
+make -s -C stubs/Visa
+export MONO_IOMAP=all
+export LD_LIBRARY_PATH="$PWD/stubs/Visa${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
+export PATH="$PWD/stubs/bin:$PATH"
+dotnet build stubs/Instrument/Instrument.csproj -nologo -v q
+dotnet test All.slnx -nologo
