@@ -595,7 +595,7 @@ Partial Public Class Form1
                             LatestFLogFile = .FileName
                             ' Everything before the last backslash, i.e. the folder of the chosen
                             ' file.
-                            FileSourceFolder = .FileName.Substring(0, .FileName.LastIndexOf("\"c))
+                            FileSourceFolder = .FileName.Substring(0, .FileName.LastIndexOfAny({"\"c, "/"c}))
                             If .FileName.ToLower.EndsWith("raw") Then
                                 If SingleFileRadioButton.Checked Then
                                     Dim MeasChart1 As RSMeasurementChart

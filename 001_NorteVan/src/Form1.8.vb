@@ -97,7 +97,7 @@ Partial Public Class Form1
                         NewName = .FileName
 
                         ' Remembers the folder so the next browse dialog opens there.
-                        FileSourceFolder = .FileName.Substring(0, .FileName.LastIndexOf("\"c))
+                        FileSourceFolder = .FileName.Substring(0, .FileName.LastIndexOfAny({"\"c, "/"c}))
 
                         If IO.File.Exists(TempFile) Then
                             FileOpen(12, TempFile, OpenMode.Input)

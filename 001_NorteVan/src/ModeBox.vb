@@ -43,10 +43,6 @@ Public Class ModeBox
 
             _ModeResults = value
             ModeResultsDisplay = New TableCollection.OperationModeResultsDisplayDataTable
-            ' The grid is rebound to a table of formatted strings. Its columns bind by
-            ' DataPropertyName, so the display table's column names must match those set on the
-            ' grid columns.
-            DataGridView1.DataSource = ModeResultsDisplay
             ReDim ModeNames(0 To _ModeResults.Rows.Count - 1)
             ReDim ChargeShares(0 To _ModeResults.Rows.Count - 1)
             ReDim EnergyShares(0 To _ModeResults.Rows.Count - 1)
@@ -76,6 +72,10 @@ Public Class ModeBox
                 ModeResultsDisplay.Rows.Add(ResultsRow)
             Next
 
+            ' The grid is rebound to a table of formatted strings. Its columns bind by
+            ' DataPropertyName, so the display table's column names must match those set on the
+            ' grid columns.
+            DataGridView1.DataSource = ModeResultsDisplay
             AdjustTableHeight()
             ' Series(0) is the outer doughnut and Series(1) the inner pie of Chart1, so charge is
             ' drawn as the ring and energy in the centre. Each point gets one Y value, the share

@@ -844,7 +844,37 @@ Partial Public Class RSMeasurementChart
 
 
     Public Sub ClearTraces()
-
+        ' Removes every trace and its data objects from the display, so the chart can be filled
+        ' anew (AddTrace/StartTrace reuse the ids from index 0). Cursors and markers stay.
+        Try
+            If LayoutMade Then
+                For Each Curve As WP_FacCurve In AllCurves
+                    MyChartDisplay.DestroyObject(Curve.Id)
+                Next
+                For Each KindName As String In New String() {"Voltage", "Current", "Power"}
+                    For Index As Integer = 0 To Math.Max(Math.Max(VoltTraceCount, CurrentTraceCount), PowerTraceCount) - 1
+                        MyChartDisplay.DestroyObject(KindName & "XData" & Index.ToString)
+                        MyChartDisplay.DestroyObject(KindName & "YData" & Index.ToString)
+                    Next
+                Next
+                CurrentChart.SetVisible(False)
+                VoltageChart.SetVisible(False)
+                PowerChart.SetVisible(False)
+                MyChartDisplay.Invalidate()
+            End If
+        Catch ex As Exception
+            Form1.ProgramLogging(ex.ToString)
+        End Try
+        AllCurves = New WP_FacCurve() {}
+        AllNames = New String() {}
+        VoltTraceCount = 0
+        CurrentTraceCount = 0
+        PowerTraceCount = 0
+        _ShowVoltage = False
+        _ShowCurrent = False
+        _ShowPower = False
+        _XInterval = -1
+        _IsNew = True
     End Sub
 
 #End Region 'Properties

@@ -596,5 +596,67 @@ namespace DordeNia
             List<string> __Signature = new List<string>();
             return __Signature;
         }
+        /// <summary>
+        /// The object with the id pId, as a smart pointer that is empty when there is none.
+        /// </summary>
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject FindObject(string pId)
+        {
+            object[] __Args = new object[] { pId };
+            object __RetVal = CallNative(Reference, "FindObject", FindObject4_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        /// <summary>
+        /// The object with the id pId; when there is none, a new object of the class pClassName.
+        /// </summary>
+        public virtual unsafe CSmartPtr_CBaseObject_IBaseObject GetOrCreateObject(string pClassName, string pId)
+        {
+            object[] __Args = new object[] { pClassName, pId };
+            object __RetVal = CallNative(Reference, "GetOrCreateObject", GetOrCreateObject5_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(CSmartPtr_CBaseObject_IBaseObject), "CalteVik::CSmartPtr<CalteVik::CBaseObject,CalteVik::IBaseObject>", __Args);
+            return (CSmartPtr_CBaseObject_IBaseObject)__RetVal;
+        }
+
+        public virtual unsafe bool IsValidObject(string pId)
+        {
+            object[] __Args = new object[] { pId };
+            object __RetVal = CallNative(Reference, "IsValidObject", IsValidObject6_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(bool), "bool", __Args);
+            return (bool)__RetVal;
+        }
+
+        /// <summary>
+        /// Fills objectIdVector with the ids of all objects of this chart display.
+        /// </summary>
+        public virtual unsafe void GetAllObjectIds(ref List<string> objectIdVector)
+        {
+            object[] __Args = new object[] { objectIdVector };
+            CallNative(Reference, "GetAllObjectIds", GetAllObjectIds7_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            objectIdVector = (List<string>)__Args[0];
+        }
+
+        public virtual unsafe void GetFilteredObjectIds(string pFilterString, FilterMethod eFilterMethod, ref List<string> objectIdVector)
+        {
+            object[] __Args = new object[] { pFilterString, eFilterMethod, objectIdVector };
+            CallNative(Reference, "GetFilteredObjectIds", GetFilteredObjectIds8_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+            objectIdVector = (List<string>)__Args[2];
+        }
+
+        public virtual unsafe void Update()
+        {
+            object[] __Args = new object[] { };
+            CallNative(Reference, "Update", Update10_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe void UpdatePainting()
+        {
+            object[] __Args = new object[] { };
+            CallNative(Reference, "UpdatePainting", UpdatePainting38_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(void), "void", __Args);
+        }
+
+        public virtual unsafe string GetClass()
+        {
+            object[] __Args = new object[] { };
+            object __RetVal = CallNative(Reference, "GetClass", GetClass44_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(string), "char*", __Args);
+            return (string)__RetVal;
+        }
     }
 }

@@ -75,6 +75,17 @@ namespace DordeNia
       }
 
       /// <summary>
+      /// The colour packed as ARGB: alpha in the high byte, then red, green and blue. Read from the
+      /// four channel bytes of the native CColor.
+      /// </summary>
+      public virtual unsafe uint GetColorAsInt()
+      {
+         if (Reference == null)
+            return 0;
+         return ((uint)Reference->alpha << 24) | ((uint)Reference->red << 16) | ((uint)Reference->green << 8) | (uint)Reference->blue;
+      }
+
+      /// <summary>
       /// A zeroed native colour (black, transparent).
       /// </summary>
       public unsafe CColor()

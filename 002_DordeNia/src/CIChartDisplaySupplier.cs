@@ -2521,7 +2521,7 @@ namespace DordeNia
     public virtual unsafe global::DordeNia.CurveExportMode GetLegendDrawCurveMode()
     {
       object[] __Args = new object[] { };
-      object __RetVal = CallNative(Reference, "GetLegendDrawCurveMode", GetLegendDrawCurveMode101_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.CurveExportMode), "CalteVik::CurveExportMode", __Args);
+      object __RetVal = CallNative(Reference, "GetLegendDrawCurveMode", GetLegendDrawCurveMode101_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(global::DordeNia.CurveExportMode), "CalteVik::CExportSettings::CurveExportMode", __Args);
       return (global::DordeNia.CurveExportMode)__RetVal;
     }
 

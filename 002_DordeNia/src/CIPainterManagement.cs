@@ -184,7 +184,7 @@ namespace DordeNia
 		public virtual unsafe I3DPainter Get3DPainter()
 		{
 			object[] __Args = new object[] { };
-			object __RetVal = CallNative(Reference, "Get3DPainter", Get3DPainter1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(I3DPainter), "CalteVik::I3DPainter", __Args);
+			object __RetVal = CallNative(Reference, "Get3DPainter", Get3DPainter1_Signature(), System.Reflection.MethodInfo.GetCurrentMethod(), typeof(I3DPainter), "CalteVik::I3DPainter*", __Args);
 			return (I3DPainter)__RetVal;
 		}
 

@@ -152,7 +152,10 @@ namespace DordeNia
             ReleaseValues();
             int Available = Values == null ? 0 : Values.Length;
             int Used = (int)System.Math.Min((long)Count, (long)Available);
-            System.IntPtr Data = System.Runtime.InteropServices.Marshal.AllocHGlobal(System.Math.Max(1, Used * 1));
+            // One zero element more than the values, so the char data also reads as a C string.
+            System.IntPtr Data = System.Runtime.InteropServices.Marshal.AllocHGlobal((Used + 1) * 1);
+            for (int i = 0; i < 1; i++)
+                System.Runtime.InteropServices.Marshal.WriteByte(Data, Used * 1 + i, 0);
             for (int i = 0; i < Used; i++)
                 System.Runtime.InteropServices.Marshal.WriteByte(Data, i, Values[i]);
             *(long*)Reference = Data.ToInt64();

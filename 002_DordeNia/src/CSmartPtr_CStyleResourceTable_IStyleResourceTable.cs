@@ -138,6 +138,14 @@ namespace DordeNia
         }
 
         /// <summary>
+        /// The wrapped object, as op_MemberSelection gives it (the native operator->).
+        /// </summary>
+        public IStyleResourceTable Mem
+        {
+           get { return op_MemberSelection(); }
+        }
+
+        /// <summary>
         /// The operator-> of the native smart pointer: the wrapped object, as its interface. The
         /// object pointer is the one the smart pointer held when it was attached.
         /// </summary>

@@ -103,6 +103,41 @@ public partial class CWrapperHelper : IDisposable
     public virtual void ExplicitUnload()
     {
     }
+    private static readonly Dictionary<FieldInfo, Func<object, IntPtr>> s_ReferenceReaders = new Dictionary<FieldInfo, Func<object, IntPtr>>();
+    /// <summary>
+    /// The address held in the wrapper's pointer field "Reference". Read through a small dynamic
+    /// method rather than FieldInfo.GetValue/Pointer.Unbox, because Mono's boxing of pointer fields
+    /// hands back the pointed-to value instead of the address.
+    /// </summary>
+    internal static IntPtr ReferenceAddress(object wrapper, Type type)
+    {
+        if (wrapper == null)
+            return IntPtr.Zero;
+        FieldInfo f = (type ?? wrapper.GetType()).GetField("Reference", BindingFlags.Public | BindingFlags.NonPublic | BindingFlags.Instance);
+        if (f == null)
+            f = wrapper.GetType().GetField("Reference", BindingFlags.Public | BindingFlags.NonPublic | BindingFlags.Instance);
+        if (f == null)
+            throw new MissingFieldException(wrapper.GetType().FullName, "Reference");
+        if (f.FieldType == typeof(IntPtr))
+            return (IntPtr)f.GetValue(wrapper);
+        Func<object, IntPtr> reader;
+        lock (s_ReferenceReaders)
+        {
+            if (!s_ReferenceReaders.TryGetValue(f, out reader))
+            {
+                var dm = new System.Reflection.Emit.DynamicMethod("ReadReference", typeof(IntPtr), new Type[] { typeof(object) }, typeof(CWrapperHelper).Module, true);
+                var il = dm.GetILGenerator();
+                il.Emit(System.Reflection.Emit.OpCodes.Ldarg_0);
+                il.Emit(System.Reflection.Emit.OpCodes.Castclass, f.DeclaringType);
+                il.Emit(System.Reflection.Emit.OpCodes.Ldfld, f);
+                il.Emit(System.Reflection.Emit.OpCodes.Conv_I);
+                il.Emit(System.Reflection.Emit.OpCodes.Ret);
+                reader = (Func<object, IntPtr>)dm.CreateDelegate(typeof(Func<object, IntPtr>));
+                s_ReferenceReaders[f] = reader;
+            }
+        }
+        return reader(wrapper);
+    }
     /// <summary>
     /// Runs the library's call sequence for one native member: ConvertArgs, the member call on the
     /// native object through NativeMethods.Invoke, ConvertReturn, ReConvertArgs and FreeMemory.
@@ -414,8 +449,7 @@ public partial class CWrapperHelper : IDisposable
 						// Wrapper classes expose the native pointer through a field named
 						// "Reference". The address is not added to m_GlobalMemory, so the wrapper
 						// keeps ownership of it.
-						object ptrVal = (object)ParamType.InvokeMember("Reference", BindingFlags.GetField, null, Args[i], locArgs);
-						IntPtr exPtr = new IntPtr(System.Reflection.Pointer.Unbox(ptrVal));
+						IntPtr exPtr = ReferenceAddress(Args[i], ParamType);
 						SpPtr = exPtr;
 						IntPtr tmpInd = MakeIndirection(exPtr, TargetPointerLevel-1);
 						outArgs.Add(tmpInd);
@@ -521,6 +555,10 @@ public partial class CWrapperHelper : IDisposable
                     // Enum.Parse on the decimal text yields the value even when it matches no
                     // named member.
                     Args[i] = Enum.Parse(ParamType, tmpPtrVal.ToString());
+                } else if(ParamType.IsInterface)
+                {
+                    // An interface argument goes in as its wrapper's Reference; the native side
+                    // cannot replace it, so the wrapper passed in stays.
                 } else if(ParamType.IsClass && 0==ParamType.Namespace.CompareTo("DordeNia"))
                 {
                     // Wrapper classes are rebuilt through a constructor that takes the native

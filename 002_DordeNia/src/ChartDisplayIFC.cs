@@ -376,7 +376,7 @@ namespace DordeNia
 
   /* --Backbone--------------------------------------------------------------*/
   #region WP_1DMeasDataInfo
-    public class WP_1DMeasDataInfo : CI1DMeasDataInfo { unsafe public ez* pSPReference; public CI1DMeasDataInfo m_Object; }
+    public partial class WP_1DMeasDataInfo : CI1DMeasDataInfo { unsafe public ez* pSPReference; public CI1DMeasDataInfo m_Object; }
   #endregion
   #region WP_2DMeasDataInfo
     /// <summary>
@@ -384,259 +384,259 @@ namespace DordeNia
     /// The garbage collector neither tracks nor frees what pSPReference points to, so the pointer
     /// can outlive the object it refers to. Code that copies a wrapper copies the pointer only.
     /// </summary>
-    public class WP_2DMeasDataInfo : CI2DMeasDataInfo { unsafe public fa* pSPReference; public CI2DMeasDataInfo m_Object; }
+    public partial class WP_2DMeasDataInfo : CI2DMeasDataInfo { unsafe public fa* pSPReference; public CI2DMeasDataInfo m_Object; }
   #endregion
   #region WP_3DAxisLabel
-    public class WP_3DAxisLabel : CI3DAxisLabel { unsafe public fn* pSPReference; public CI3DAxisLabel m_Object; }
+    public partial class WP_3DAxisLabel : CI3DAxisLabel { unsafe public fn* pSPReference; public CI3DAxisLabel m_Object; }
   #endregion
   #region WP_3DChartDisplaySupplier
-    public class WP_3DChartDisplaySupplier : CI3DChartDisplaySupplier { unsafe public fw* pSPReference; public CI3DChartDisplaySupplier m_Object; }
+    public partial class WP_3DChartDisplaySupplier : CI3DChartDisplaySupplier { unsafe public fw* pSPReference; public CI3DChartDisplaySupplier m_Object; }
   #endregion
   #region WP_3DCoordinateSystem
-    public class WP_3DCoordinateSystem : CI3DCoordinateSystem { unsafe public cr* pSPReference; public CI3DCoordinateSystem m_Object; }
+    public partial class WP_3DCoordinateSystem : CI3DCoordinateSystem { unsafe public cr* pSPReference; public CI3DCoordinateSystem m_Object; }
   #endregion
   #region WP_3DCoordinateSystemCartesian
-    public class WP_3DCoordinateSystemCartesian : CI3DCoordinateSystemCartesian { unsafe public ee* pSPReference; public CI3DCoordinateSystemCartesian m_Object; }
+    public partial class WP_3DCoordinateSystemCartesian : CI3DCoordinateSystemCartesian { unsafe public ee* pSPReference; public CI3DCoordinateSystemCartesian m_Object; }
   #endregion
   #region WP_3DCoordinateSystemCylindrical
-    public class WP_3DCoordinateSystemCylindrical : CI3DCoordinateSystemCylindrical { unsafe public dr* pSPReference; public CI3DCoordinateSystemCylindrical m_Object; }
+    public partial class WP_3DCoordinateSystemCylindrical : CI3DCoordinateSystemCylindrical { unsafe public dr* pSPReference; public CI3DCoordinateSystemCylindrical m_Object; }
   #endregion
   #region WP_3DCoordinateSystemSpherical
-    public class WP_3DCoordinateSystemSpherical : CI3DCoordinateSystemSpherical { unsafe public ed* pSPReference; public CI3DCoordinateSystemSpherical m_Object; }
+    public partial class WP_3DCoordinateSystemSpherical : CI3DCoordinateSystemSpherical { unsafe public ed* pSPReference; public CI3DCoordinateSystemSpherical m_Object; }
   #endregion
   #region WP_3DCurve
-    public class WP_3DCurve : CI3DCurve { unsafe public ec* pSPReference; public CI3DCurve m_Object; }
+    public partial class WP_3DCurve : CI3DCurve { unsafe public ec* pSPReference; public CI3DCurve m_Object; }
   #endregion
   #region WP_3DDiagramArea
-    public class WP_3DDiagramArea : CI3DDiagramArea { unsafe public dq* pSPReference; public CI3DDiagramArea m_Object; }
+    public partial class WP_3DDiagramArea : CI3DDiagramArea { unsafe public dq* pSPReference; public CI3DDiagramArea m_Object; }
   #endregion
   #region WP_3DGridCartesian
-    public class WP_3DGridCartesian : CI3DGridCartesian { unsafe public ds* pSPReference; public CI3DGridCartesian m_Object; }
+    public partial class WP_3DGridCartesian : CI3DGridCartesian { unsafe public ds* pSPReference; public CI3DGridCartesian m_Object; }
   #endregion
   #region WP_3DHotSpotLine
-    public class WP_3DHotSpotLine : CI3DHotSpotLine { unsafe public dz* pSPReference; public CI3DHotSpotLine m_Object; }
+    public partial class WP_3DHotSpotLine : CI3DHotSpotLine { unsafe public dz* pSPReference; public CI3DHotSpotLine m_Object; }
   #endregion
   #region WP_3DHotSpotObject
-    public class WP_3DHotSpotObject : CI3DHotSpotObject { unsafe public du* pSPReference; public CI3DHotSpotObject m_Object; }
+    public partial class WP_3DHotSpotObject : CI3DHotSpotObject { unsafe public du* pSPReference; public CI3DHotSpotObject m_Object; }
   #endregion
   #region WP_3DHotSpotPlane
-    public class WP_3DHotSpotPlane : CI3DHotSpotPlane { unsafe public ea* pSPReference; public CI3DHotSpotPlane m_Object; }
+    public partial class WP_3DHotSpotPlane : CI3DHotSpotPlane { unsafe public ea* pSPReference; public CI3DHotSpotPlane m_Object; }
   #endregion
   #region WP_3DHotSpotSymbol
-    public class WP_3DHotSpotSymbol : CI3DHotSpotSymbol { unsafe public dw* pSPReference; public CI3DHotSpotSymbol m_Object; }
+    public partial class WP_3DHotSpotSymbol : CI3DHotSpotSymbol { unsafe public dw* pSPReference; public CI3DHotSpotSymbol m_Object; }
   #endregion
   #region WP_3DHotSpotText
-    public class WP_3DHotSpotText : CI3DHotSpotText { unsafe public eb* pSPReference; public CI3DHotSpotText m_Object; }
+    public partial class WP_3DHotSpotText : CI3DHotSpotText { unsafe public eb* pSPReference; public CI3DHotSpotText m_Object; }
   #endregion
   #region WP_3DMarkerExt
-    public class WP_3DMarkerExt : CI3DMarkerExt { unsafe public dv* pSPReference; public CI3DMarkerExt m_Object; }
+    public partial class WP_3DMarkerExt : CI3DMarkerExt { unsafe public dv* pSPReference; public CI3DMarkerExt m_Object; }
   #endregion
   #region WP_3DShapeGeometrical
-    public class WP_3DShapeGeometrical : CI3DShapeGeometrical { unsafe public fo* pSPReference; public CI3DShapeGeometrical m_Object; }
+    public partial class WP_3DShapeGeometrical : CI3DShapeGeometrical { unsafe public fo* pSPReference; public CI3DShapeGeometrical m_Object; }
   #endregion
   #region WP_3DShapeUserDefined
-    public class WP_3DShapeUserDefined : CI3DShapeUserDefined { unsafe public fp* pSPReference; public CI3DShapeUserDefined m_Object; }
+    public partial class WP_3DShapeUserDefined : CI3DShapeUserDefined { unsafe public fp* pSPReference; public CI3DShapeUserDefined m_Object; }
   #endregion
   #region WP_3DSurface
-    public class WP_3DSurface : CI3DSurface { unsafe public dt* pSPReference; public CI3DSurface m_Object; }
+    public partial class WP_3DSurface : CI3DSurface { unsafe public dt* pSPReference; public CI3DSurface m_Object; }
   #endregion
   #region WP_Annotation
-    public class WP_Annotation : CIAnnotation { unsafe public dn* pSPReference; public CIAnnotation m_Object; }
+    public partial class WP_Annotation : CIAnnotation { unsafe public dn* pSPReference; public CIAnnotation m_Object; }
   #endregion
   #region WP_AutoFontsizeHelper
-    public class WP_AutoFontsizeHelper : CIAutoFontsizeHelper { unsafe public fi* pSPReference; public CIAutoFontsizeHelper m_Object; }
+    public partial class WP_AutoFontsizeHelper : CIAutoFontsizeHelper { unsafe public fi* pSPReference; public CIAutoFontsizeHelper m_Object; }
   #endregion
   #region WP_AutoScaleHelper
-    public class WP_AutoScaleHelper : CIAutoScaleHelper { unsafe public fj* pSPReference; public CIAutoScaleHelper m_Object; }
+    public partial class WP_AutoScaleHelper : CIAutoScaleHelper { unsafe public fj* pSPReference; public CIAutoScaleHelper m_Object; }
   #endregion
   #region WP_AxisLabel
-    public class WP_AxisLabel : CIAxisLabel { unsafe public ct* pSPReference; public CIAxisLabel m_Object; }
+    public partial class WP_AxisLabel : CIAxisLabel { unsafe public ct* pSPReference; public CIAxisLabel m_Object; }
   #endregion
   #region WP_BaseObject
-    public class WP_BaseObject : CIBaseObject { unsafe public au* pSPReference; public CIBaseObject m_Object; }
+    public partial class WP_BaseObject : CIBaseObject { unsafe public au* pSPReference; public CIBaseObject m_Object; }
   #endregion
   #region WP_BufferDisplayObject
-    public class WP_BufferDisplayObject : CIBufferDisplayObject { unsafe public bk* pSPReference; public CIBufferDisplayObject m_Object; }
+    public partial class WP_BufferDisplayObject : CIBufferDisplayObject { unsafe public bk* pSPReference; public CIBufferDisplayObject m_Object; }
   #endregion
   #region WP_ChartDisplaySupplier
-    public class WP_ChartDisplaySupplier : CIChartDisplaySupplier { unsafe public ef* pSPReference; public CIChartDisplaySupplier m_Object; }
+    public partial class WP_ChartDisplaySupplier : CIChartDisplaySupplier { unsafe public ef* pSPReference; public CIChartDisplaySupplier m_Object; }
   #endregion
   #region WP_ColorLegend
-    public class WP_ColorLegend : CIColorLegend { unsafe public ej* pSPReference; public CIColorLegend m_Object; }
+    public partial class WP_ColorLegend : CIColorLegend { unsafe public ej* pSPReference; public CIColorLegend m_Object; }
   #endregion
   #region WP_ColorMap
-    public class WP_ColorMap : CIColorMap { unsafe public dj* pSPReference; public CIColorMap m_Object; }
+    public partial class WP_ColorMap : CIColorMap { unsafe public dj* pSPReference; public CIColorMap m_Object; }
   #endregion
   #region WP_ColorPalette
-    public class WP_ColorPalette : CIColorPalette { unsafe public cz* pSPReference; public CIColorPalette m_Object; }
+    public partial class WP_ColorPalette : CIColorPalette { unsafe public cz* pSPReference; public CIColorPalette m_Object; }
   #endregion
   #region WP_ContextGroup
-    public class WP_ContextGroup : CIContextGroup { unsafe public bb* pSPReference; public CIContextGroup m_Object; }
+    public partial class WP_ContextGroup : CIContextGroup { unsafe public bb* pSPReference; public CIContextGroup m_Object; }
   #endregion
   #region WP_CoordinateSystem
-    public class WP_CoordinateSystem : CICoordinateSystem { unsafe public cl* pSPReference; public CICoordinateSystem m_Object; }
+    public partial class WP_CoordinateSystem : CICoordinateSystem { unsafe public cl* pSPReference; public CICoordinateSystem m_Object; }
   #endregion
   #region WP_CoordinateSystemCartesian
-    public class WP_CoordinateSystemCartesian : CICoordinateSystemCartesian { unsafe public dg* pSPReference; public CICoordinateSystemCartesian m_Object; }
+    public partial class WP_CoordinateSystemCartesian : CICoordinateSystemCartesian { unsafe public dg* pSPReference; public CICoordinateSystemCartesian m_Object; }
   #endregion
   #region WP_CoordinateSystemPolar
-    public class WP_CoordinateSystemPolar : CICoordinateSystemPolar { unsafe public cn* pSPReference; public CICoordinateSystemPolar m_Object; }
+    public partial class WP_CoordinateSystemPolar : CICoordinateSystemPolar { unsafe public cn* pSPReference; public CICoordinateSystemPolar m_Object; }
   #endregion
   #region WP_CoordinateSystemSmith
-    public class WP_CoordinateSystemSmith : CICoordinateSystemSmith { unsafe public dk* pSPReference; public CICoordinateSystemSmith m_Object; }
+    public partial class WP_CoordinateSystemSmith : CICoordinateSystemSmith { unsafe public dk* pSPReference; public CICoordinateSystemSmith m_Object; }
   #endregion
   #region WP_CurveCartesian
-    public class WP_CurveCartesian : CICurveCartesian { unsafe public cy* pSPReference; public CICurveCartesian m_Object; }
+    public partial class WP_CurveCartesian : CICurveCartesian { unsafe public cy* pSPReference; public CICurveCartesian m_Object; }
   #endregion
   #region WP_Data2DimArrayD
-    public class WP_Data2DimArrayD : CIData2DimArray_double { unsafe public el* pSPReference; public CIData2DimArray_double m_Object; }
+    public partial class WP_Data2DimArrayD : CIData2DimArray_double { unsafe public el* pSPReference; public CIData2DimArray_double m_Object; }
   #endregion
   #region WP_Data2DimArrayF
-    public class WP_Data2DimArrayF : CIData2DimArray_float { unsafe public em* pSPReference; public CIData2DimArray_float m_Object; }
+    public partial class WP_Data2DimArrayF : CIData2DimArray_float { unsafe public em* pSPReference; public CIData2DimArray_float m_Object; }
   #endregion
   #region WP_Data2DimArrayS
-    public class WP_Data2DimArrayS : CIData2DimArray_short { unsafe public en* pSPReference; public CIData2DimArray_short m_Object; }
+    public partial class WP_Data2DimArrayS : CIData2DimArray_short { unsafe public en* pSPReference; public CIData2DimArray_short m_Object; }
   #endregion
   #region WP_DataArrayD
-    public class WP_DataArrayD : CIDataArray_double { unsafe public eo* pSPReference; public CIDataArray_double m_Object; }
+    public partial class WP_DataArrayD : CIDataArray_double { unsafe public eo* pSPReference; public CIDataArray_double m_Object; }
   #endregion
   #region WP_DataArrayF
-    public class WP_DataArrayF : CIDataArray_float { unsafe public ep* pSPReference; public CIDataArray_float m_Object; }
+    public partial class WP_DataArrayF : CIDataArray_float { unsafe public ep* pSPReference; public CIDataArray_float m_Object; }
   #endregion
   #region WP_DataArrayS
-    public class WP_DataArrayS : CIDataArray_short { unsafe public eq* pSPReference; public CIDataArray_short m_Object; }
+    public partial class WP_DataArrayS : CIDataArray_short { unsafe public eq* pSPReference; public CIDataArray_short m_Object; }
   #endregion
   #region WP_DataEquidistantD
-    public class WP_DataEquidistantD : CIDataEquidistant_double { unsafe public er* pSPReference; public CIDataEquidistant_double m_Object; }
+    public partial class WP_DataEquidistantD : CIDataEquidistant_double { unsafe public er* pSPReference; public CIDataEquidistant_double m_Object; }
   #endregion
   #region WP_DataTripleArrayD
-    public class WP_DataTripleArrayD : CIDataTripleArray_double { unsafe public ew* pSPReference; public CIDataTripleArray_double m_Object; }
+    public partial class WP_DataTripleArrayD : CIDataTripleArray_double { unsafe public ew* pSPReference; public CIDataTripleArray_double m_Object; }
   #endregion
   #region WP_DataTripleArrayF
-    public class WP_DataTripleArrayF : CIDataTripleArray_float { unsafe public ex* pSPReference; public CIDataTripleArray_float m_Object; }
+    public partial class WP_DataTripleArrayF : CIDataTripleArray_float { unsafe public ex* pSPReference; public CIDataTripleArray_float m_Object; }
   #endregion
   #region WP_DataTripleArrayS
-    public class WP_DataTripleArrayS : CIDataTripleArray_short { unsafe public ey* pSPReference; public CIDataTripleArray_short m_Object; }
+    public partial class WP_DataTripleArrayS : CIDataTripleArray_short { unsafe public ey* pSPReference; public CIDataTripleArray_short m_Object; }
   #endregion
   #region WP_DataTripleD
-    public class WP_DataTripleD : CIDataTriple_double { unsafe public es* pSPReference; public CIDataTriple_double m_Object; }
+    public partial class WP_DataTripleD : CIDataTriple_double { unsafe public es* pSPReference; public CIDataTriple_double m_Object; }
   #endregion
   #region WP_DataTupleArrayD
-    public class WP_DataTupleArrayD : CIDataTupleArray_double { unsafe public et* pSPReference; public CIDataTupleArray_double m_Object; }
+    public partial class WP_DataTupleArrayD : CIDataTupleArray_double { unsafe public et* pSPReference; public CIDataTupleArray_double m_Object; }
   #endregion
   #region WP_DataTupleArrayF
-    public class WP_DataTupleArrayF : CIDataTupleArray_float { unsafe public eu* pSPReference; public CIDataTupleArray_float m_Object; }
+    public partial class WP_DataTupleArrayF : CIDataTupleArray_float { unsafe public eu* pSPReference; public CIDataTupleArray_float m_Object; }
   #endregion
   #region WP_DataTupleArrayS
-    public class WP_DataTupleArrayS : CIDataTupleArray_short { unsafe public ev* pSPReference; public CIDataTupleArray_short m_Object; }
+    public partial class WP_DataTupleArrayS : CIDataTupleArray_short { unsafe public ev* pSPReference; public CIDataTupleArray_short m_Object; }
   #endregion
   #region WP_DiagramArea
-    public class WP_DiagramArea : CIDiagramArea { unsafe public co* pSPReference; public CIDiagramArea m_Object; }
+    public partial class WP_DiagramArea : CIDiagramArea { unsafe public co* pSPReference; public CIDiagramArea m_Object; }
   #endregion
   #region WP_DisplayObject
-    public class WP_DisplayObject : CIDisplayObject { unsafe public bj* pSPReference; public CIDisplayObject m_Object; }
+    public partial class WP_DisplayObject : CIDisplayObject { unsafe public bj* pSPReference; public CIDisplayObject m_Object; }
   #endregion
   #region WP_Fac3DChartCartesian
-    public class WP_Fac3DChartCartesian : CIFac3DChartCartesian { unsafe public ft* pSPReference; public CIFac3DChartCartesian m_Object; }
+    public partial class WP_Fac3DChartCartesian : CIFac3DChartCartesian { unsafe public ft* pSPReference; public CIFac3DChartCartesian m_Object; }
   #endregion
   #region WP_Fac3DChartCylindrical
-    public class WP_Fac3DChartCylindrical : CIFac3DChartCylindrical { unsafe public fv* pSPReference; public CIFac3DChartCylindrical m_Object; }
+    public partial class WP_Fac3DChartCylindrical : CIFac3DChartCylindrical { unsafe public fv* pSPReference; public CIFac3DChartCylindrical m_Object; }
   #endregion
   #region WP_Fac3DChartSpherical
-    public class WP_Fac3DChartSpherical : CIFac3DChartSpherical { unsafe public fu* pSPReference; public CIFac3DChartSpherical m_Object; }
+    public partial class WP_Fac3DChartSpherical : CIFac3DChartSpherical { unsafe public fu* pSPReference; public CIFac3DChartSpherical m_Object; }
   #endregion
   #region WP_FacChartCartesian
-    public class WP_FacChartCartesian : CIFacChartCartesian { unsafe public fq* pSPReference; public CIFacChartCartesian m_Object; }
+    public partial class WP_FacChartCartesian : CIFacChartCartesian { unsafe public fq* pSPReference; public CIFacChartCartesian m_Object; }
   #endregion
   #region WP_FacChartPolar
-    public class WP_FacChartPolar : CIFacChartPolar { unsafe public fr* pSPReference; public CIFacChartPolar m_Object; }
+    public partial class WP_FacChartPolar : CIFacChartPolar { unsafe public fr* pSPReference; public CIFacChartPolar m_Object; }
   #endregion
   #region WP_FacChartSmith
-    public class WP_FacChartSmith : CIFacChartSmith { unsafe public fs* pSPReference; public CIFacChartSmith m_Object; }
+    public partial class WP_FacChartSmith : CIFacChartSmith { unsafe public fs* pSPReference; public CIFacChartSmith m_Object; }
   #endregion
   #region WP_FocusControl
-    public class WP_FocusControl : CIFocusControl { unsafe public fb* pSPReference; public CIFocusControl m_Object; }
+    public partial class WP_FocusControl : CIFocusControl { unsafe public fb* pSPReference; public CIFocusControl m_Object; }
   #endregion
   #region WP_FontResource
-    public class WP_FontResource : CIFontResource { unsafe public cv* pSPReference; public CIFontResource m_Object; }
+    public partial class WP_FontResource : CIFontResource { unsafe public cv* pSPReference; public CIFontResource m_Object; }
   #endregion
   #region WP_FontResourceSet
-    public class WP_FontResourceSet : CIFontResourceSet { unsafe public fk* pSPReference; public CIFontResourceSet m_Object; }
+    public partial class WP_FontResourceSet : CIFontResourceSet { unsafe public fk* pSPReference; public CIFontResourceSet m_Object; }
   #endregion
   #region WP_GridCartesian
-    public class WP_GridCartesian : CIGridCartesian { unsafe public cs* pSPReference; public CIGridCartesian m_Object; }
+    public partial class WP_GridCartesian : CIGridCartesian { unsafe public cs* pSPReference; public CIGridCartesian m_Object; }
   #endregion
   #region WP_GridPolar
-    public class WP_GridPolar : CIGridPolar { unsafe public dm* pSPReference; public CIGridPolar m_Object; }
+    public partial class WP_GridPolar : CIGridPolar { unsafe public dm* pSPReference; public CIGridPolar m_Object; }
   #endregion
   #region WP_GridSmith
-    public class WP_GridSmith : CIGridSmith { unsafe public dl* pSPReference; public CIGridSmith m_Object; }
+    public partial class WP_GridSmith : CIGridSmith { unsafe public dl* pSPReference; public CIGridSmith m_Object; }
   #endregion
   #region WP_Histogram
-    public class WP_Histogram : CIHistogram { unsafe public db* pSPReference; public CIHistogram m_Object; }
+    public partial class WP_Histogram : CIHistogram { unsafe public db* pSPReference; public CIHistogram m_Object; }
   #endregion
   #region WP_HotSpotAnnotation
-    public class WP_HotSpotAnnotation : CIHotSpotAnnotation { unsafe public dp* pSPReference; public CIHotSpotAnnotation m_Object; }
+    public partial class WP_HotSpotAnnotation : CIHotSpotAnnotation { unsafe public dp* pSPReference; public CIHotSpotAnnotation m_Object; }
   #endregion
   #region WP_HotSpotLine
-    public class WP_HotSpotLine : CIHotSpotLine { unsafe public dd* pSPReference; public CIHotSpotLine m_Object; }
+    public partial class WP_HotSpotLine : CIHotSpotLine { unsafe public dd* pSPReference; public CIHotSpotLine m_Object; }
   #endregion
   #region WP_HotSpotObject
-    public class WP_HotSpotObject : CIHotSpotObject { unsafe public bt* pSPReference; public CIHotSpotObject m_Object; }
+    public partial class WP_HotSpotObject : CIHotSpotObject { unsafe public bt* pSPReference; public CIHotSpotObject m_Object; }
   #endregion
   #region WP_HotSpotRange
-    public class WP_HotSpotRange : CIHotSpotRange { unsafe public de* pSPReference; public CIHotSpotRange m_Object; }
+    public partial class WP_HotSpotRange : CIHotSpotRange { unsafe public de* pSPReference; public CIHotSpotRange m_Object; }
   #endregion
   #region WP_HotSpotSymbol
-    public class WP_HotSpotSymbol : CIHotSpotSymbol { unsafe public dc* pSPReference; public CIHotSpotSymbol m_Object; }
+    public partial class WP_HotSpotSymbol : CIHotSpotSymbol { unsafe public dc* pSPReference; public CIHotSpotSymbol m_Object; }
   #endregion
   #region WP_HotSpotText
-    public class WP_HotSpotText : CIHotSpotText { unsafe public cd* pSPReference; public CIHotSpotText m_Object; }
+    public partial class WP_HotSpotText : CIHotSpotText { unsafe public cd* pSPReference; public CIHotSpotText m_Object; }
   #endregion
   #region WP_Image
-    public class WP_Image : CIImage { unsafe public fc* pSPReference; public CIImage m_Object; }
+    public partial class WP_Image : CIImage { unsafe public fc* pSPReference; public CIImage m_Object; }
   #endregion
   #region WP_ImageData
-    public class WP_ImageData : CIImageData { unsafe public ck* pSPReference; public CIImageData m_Object; }
+    public partial class WP_ImageData : CIImageData { unsafe public ck* pSPReference; public CIImageData m_Object; }
   #endregion
   #region WP_LabelFormatter
-    public class WP_LabelFormatter : CILabelFormatter { unsafe public dh* pSPReference; public CILabelFormatter m_Object; }
+    public partial class WP_LabelFormatter : CILabelFormatter { unsafe public dh* pSPReference; public CILabelFormatter m_Object; }
   #endregion
   #region WP_LabelFormatterBase
-    public class WP_LabelFormatterBase : CILabelFormatterBase { unsafe public bh* pSPReference; public CILabelFormatterBase m_Object; }
+    public partial class WP_LabelFormatterBase : CILabelFormatterBase { unsafe public bh* pSPReference; public CILabelFormatterBase m_Object; }
   #endregion
   #region WP_LabelFormatterDayTime
-    public class WP_LabelFormatterDayTime : CILabelFormatterDayTime { unsafe public ei* pSPReference; public CILabelFormatterDayTime m_Object; }
+    public partial class WP_LabelFormatterDayTime : CILabelFormatterDayTime { unsafe public ei* pSPReference; public CILabelFormatterDayTime m_Object; }
   #endregion
   #region WP_LayerDescription
-    public class WP_LayerDescription : CILayerDescription { unsafe public eg* pSPReference; public CILayerDescription m_Object; }
+    public partial class WP_LayerDescription : CILayerDescription { unsafe public eg* pSPReference; public CILayerDescription m_Object; }
   #endregion
   #region WP_LayoutCell
-    public class WP_LayoutCell : CILayoutCell { unsafe public cw* pSPReference; public CILayoutCell m_Object; }
+    public partial class WP_LayoutCell : CILayoutCell { unsafe public cw* pSPReference; public CILayoutCell m_Object; }
   #endregion
   #region WP_LayoutableItem
-    public class WP_LayoutableItem : CILayoutableItem { unsafe public fd* pSPReference; public CILayoutableItem m_Object; }
+    public partial class WP_LayoutableItem : CILayoutableItem { unsafe public fd* pSPReference; public CILayoutableItem m_Object; }
   #endregion
   #region WP_LayoutableObject
-    public class WP_LayoutableObject : CILayoutableObject { unsafe public be* pSPReference; public CILayoutableObject m_Object; }
+    public partial class WP_LayoutableObject : CILayoutableObject { unsafe public be* pSPReference; public CILayoutableObject m_Object; }
   #endregion
   #region WP_Legend
-    public class WP_Legend : CILegend { unsafe public df* pSPReference; public CILegend m_Object; }
+    public partial class WP_Legend : CILegend { unsafe public df* pSPReference; public CILegend m_Object; }
   #endregion
   #region WP_MarkerExt
-    public class WP_MarkerExt : CIMarkerExt { unsafe public cx* pSPReference; public CIMarkerExt m_Object; }
+    public partial class WP_MarkerExt : CIMarkerExt { unsafe public cx* pSPReference; public CIMarkerExt m_Object; }
   #endregion
   #region WP_OffsetManager
-    public class WP_OffsetManager : CIOffsetManager { unsafe public fe* pSPReference; public CIOffsetManager m_Object; }
+    public partial class WP_OffsetManager : CIOffsetManager { unsafe public fe* pSPReference; public CIOffsetManager m_Object; }
   #endregion
   #region WP_PieChart
-    public class WP_PieChart : CIPieChart { unsafe public ff* pSPReference; public CIPieChart m_Object; }
+    public partial class WP_PieChart : CIPieChart { unsafe public ff* pSPReference; public CIPieChart m_Object; }
   #endregion
   #region WP_PolygonList
-    public class WP_PolygonList : CIPolygonList { unsafe public fg* pSPReference; public CIPolygonList m_Object; }
+    public partial class WP_PolygonList : CIPolygonList { unsafe public fg* pSPReference; public CIPolygonList m_Object; }
   #endregion
   #region WP_PolygonShape
-    public class WP_PolygonShape : CIPolygonShape { unsafe public eh* pSPReference; public CIPolygonShape m_Object; }
+    public partial class WP_PolygonShape : CIPolygonShape { unsafe public eh* pSPReference; public CIPolygonShape m_Object; }
   #endregion
 
 }

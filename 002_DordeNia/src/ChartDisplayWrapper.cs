@@ -520,6 +520,7 @@ private bool m_bInNotify;
 /// </summary>
 private unsafe void ReleaseResources()
 {
+	ReleaseNativeCallback();
 	m_pIFacGuiData = null;
 	m_pCDSupplier = null;
 	m_pWCD = null;

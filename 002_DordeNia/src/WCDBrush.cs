@@ -182,6 +182,39 @@ namespace DordeNia
         }
 
         /// <summary>
+        /// Links the brush to a display under ResourceId (the first non-empty id names it in every
+        /// display); the display's style resource of that id is set from the brush now and on each
+        /// change of its brushes.
+        /// </summary>
+        public virtual void SetWChartDisplayReference(WChartDisplay pWCD, string ResourceId)
+        {
+            if (String.IsNullOrEmpty(m_sResourceId) && !String.IsNullOrEmpty(ResourceId))
+            {
+                m_sResourceId = ResourceId;
+            }
+            if (pWCD == null)
+            {
+                return;
+            }
+            if (!m_pWCDList.Contains(pWCD))
+            {
+                m_pWCDList.Add(pWCD);
+            }
+            pWCD.CheckAddReferencedResource(this, m_sResourceId);
+            if (m_BackgroundBrushChanged == null && Background != null && !Background.IsFrozen)
+            {
+                m_BackgroundBrushChanged = new EventHandler(WCDBrush_BrushChanged);
+                Background.Changed += m_BackgroundBrushChanged;
+            }
+            if (m_PatternBrushChanged == null && PatternForeground != null && !PatternForeground.IsFrozen)
+            {
+                m_PatternBrushChanged = new EventHandler(WCDBrush_BrushChanged);
+                PatternForeground.Changed += m_PatternBrushChanged;
+            }
+            WCDBrush_BrushChanged(this, EventArgs.Empty);
+        }
+
+        /// <summary>
         /// Destroys this brush's object in the chart only when the id is non-empty and the chart
         /// still holds it.
         /// </summary>

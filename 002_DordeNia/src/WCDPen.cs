@@ -49,6 +49,90 @@ namespace DordeNia
 			m_ResourceHelper.m_iIsResourceDecided = iIsResource;
 		}
 
+		/// <summary>
+		/// Links the pen to a display under ResourceId (the first non-empty id names it in every
+		/// display). The display gets the style resource of that id, set from the pen now and again
+		/// whenever the pen or one of its brushes changes.
+		/// </summary>
+		public virtual void SetWChartDisplayReference(WChartDisplay pWCD, string ResourceId)
+		{
+			if (String.IsNullOrEmpty(m_sResourceId) && !String.IsNullOrEmpty(ResourceId))
+			{
+				m_sResourceId = ResourceId;
+			}
+			if (pWCD == null)
+			{
+				return;
+			}
+			if (!m_pWCDList.Contains(pWCD))
+			{
+				m_pWCDList.Add(pWCD);
+			}
+			pWCD.CheckAddReferencedResource(this, m_sResourceId);
+			if (m_BrushChanged == null && Brush != null && !Brush.IsFrozen)
+			{
+				m_BrushChanged = new EventHandler(WCDPen_Changed);
+				Brush.Changed += m_BrushChanged;
+			}
+			if (m_BackgroundBrushChanged == null && BackgroundBrush != null && !BackgroundBrush.IsFrozen)
+			{
+				m_BackgroundBrushChanged = new EventHandler(WCDPen_Changed);
+				BackgroundBrush.Changed += m_BackgroundBrushChanged;
+			}
+			if (m_PenChanged == null && WindowsPen != null && !WindowsPen.IsFrozen)
+			{
+				m_PenChanged = new EventHandler(WCDPen_Changed);
+				WindowsPen.Changed += m_PenChanged;
+			}
+			WCDPen_Changed(this, EventArgs.Empty);
+		}
+
+		/// <summary>
+		/// Sets the style resource of every display from the pen: foreground from Brush (or the
+		/// WindowsPen's brush), background, line pattern and thickness in pixels.
+		/// </summary>
+		internal void WCDPen_Changed(object sender, EventArgs e)
+		{
+			if (m_pWCDList.Count == 0 || String.IsNullOrEmpty(m_sResourceId))
+			{
+				return;
+			}
+			SolidColorBrush Foreground = Brush;
+			double dThickness = Thickness;
+			if (WindowsPen != null)
+			{
+				if (WindowsPen.Brush is SolidColorBrush)
+				{
+					Foreground = (SolidColorBrush)WindowsPen.Brush;
+				}
+				dThickness = WindowsPen.Thickness;
+			}
+			foreach (WChartDisplay pWCD in m_pWCDList)
+			{
+				if (pWCD == null || pWCD.m_pWCDCore == null)
+				{
+					continue;
+				}
+				using (WP_StyleResource pStyleResource = new WP_StyleResource(WChartDisplay.CLASS_CStyleResource, m_sResourceId, (CChartDisplay)pWCD))
+				{
+					if (Foreground != null)
+					{
+						CColor colRef = new CColor(Foreground.Color.R, Foreground.Color.G, Foreground.Color.B, Foreground.Color.A);
+						pStyleResource.SetForeground(ref colRef);
+					}
+					if (BackgroundBrush != null)
+					{
+						CColor colRef = new CColor(BackgroundBrush.Color.R, BackgroundBrush.Color.G, BackgroundBrush.Color.B, BackgroundBrush.Color.A);
+						pStyleResource.SetBackground(ref colRef);
+					}
+					pStyleResource.SetLineStyle(LinePattern);
+					CQuantity Width = new CQuantity(dThickness, QuantityUnit.QU_PIXEL);
+					pStyleResource.SetLineWidth(ref Width);
+				}
+				pWCD.SetChanged();
+			}
+		}
+
 		public virtual void RemoveWChartDisplayReference(WChartDisplay pWCD)
 		{
 			// Only a display that holds this pen loses its resource object. The id must be

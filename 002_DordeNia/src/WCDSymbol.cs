@@ -89,6 +89,44 @@ namespace DordeNia
         }
 
         /// <summary>
+        /// Links the symbol to a display under ResourceId (the first non-empty id names it in every
+        /// display); the display's symbol resource of that id gets type, size (pixels) and centring.
+        /// </summary>
+        public virtual void SetWChartDisplayReference(WChartDisplay pWCD, string ResourceId)
+        {
+            if (String.IsNullOrEmpty(m_sResourceId) && !String.IsNullOrEmpty(ResourceId))
+            {
+                m_sResourceId = ResourceId;
+            }
+            if (pWCD == null || pWCD.m_pWCDCore == null)
+            {
+                return;
+            }
+            if (!m_pWCDList.Contains(pWCD))
+            {
+                m_pWCDList.Add(pWCD);
+            }
+            pWCD.CheckAddReferencedResource(this, m_sResourceId);
+            if (String.IsNullOrEmpty(m_sResourceId))
+            {
+                return;
+            }
+            using (WP_SymbolResource pSymbolResource = new WP_SymbolResource(WChartDisplay.CLASS_CSymbolResource, m_sResourceId, (CChartDisplay)pWCD))
+            {
+                // The facade symbol names the same shape as the resource symbol: FSYT_X is ST_X.
+                SymbolType eType;
+                if (Enum.TryParse<SymbolType>("ST_" + SymbolType.ToString().Substring(5), out eType))
+                {
+                    pSymbolResource.SetSymbolType(eType);
+                }
+                CQuantity Size = new CQuantity(SymbolSize, QuantityUnit.QU_PIXEL);
+                pSymbolResource.SetSize(ref Size);
+                pSymbolResource.SetDrawSymbolCentered(DrawSymbolCentered);
+            }
+            pWCD.SetChanged();
+        }
+
+        /// <summary>
         /// Destroys the chart's object for this symbol only when the id is non-empty and the chart
         /// still holds it, then drops the chart from the list.
         /// </summary>

@@ -518,9 +518,17 @@ namespace DordeNia {
 
 		private System.Windows.Forms.Cursor m_CurrentCursor;
 		private bool m_bShowDragIcon;
-		private System.Windows.Controls.Image m_pOutputImage;
+		/// <summary>
+		/// WPF output image (System.Windows.Controls.Image) on the WPF path only. Typed object so that
+		/// the class loads where WPF is absent (Mono); the WPF path casts it.
+		/// </summary>
+		private object m_pOutputImage;
 		private unsafe CWRenderBitmap* m_pRenderBitmap;
-		private System.Windows.Media.Imaging.WriteableBitmap m_pWriteableBitmap;
+		/// <summary>
+		/// WPF bitmap (System.Windows.Media.Imaging.WriteableBitmap) behind m_pOutputImage; typed
+		/// object for the same reason.
+		/// </summary>
+		private object m_pWriteableBitmap;
 
 	EventHandler m_MyTimerHandler;
 	EventHandler m_MyUpdateTimerHandler;
@@ -1192,11 +1200,13 @@ namespace DordeNia {
 	public bool UseKeyboardFocus
 	{
 		get { return m_bUseKeyboardFocus; }
+		set { m_bUseKeyboardFocus = value; }
 	}
 
 	public bool DragObjectsUseTextData
 	{
 		get { return m_bDragObjectsUseTextData; }
+		set { m_bDragObjectsUseTextData = value; }
 	}
 
 	public WPinchGestureRecognizer GetPinchGestureRecognizer()

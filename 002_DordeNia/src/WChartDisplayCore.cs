@@ -117,6 +117,10 @@ namespace DordeNia
               {
                   return m_eDebugAnalyseMode;
               }
+              set
+              {
+                  m_eDebugAnalyseMode = value;
+              }
           }
  
           public virtual void SetSize(System.ValueType NewSize)

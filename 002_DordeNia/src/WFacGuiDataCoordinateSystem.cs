@@ -324,6 +324,25 @@ namespace DordeNia
         /// </summary>
         private WIFacGuiData m_pGuiDataObject;    // Interface
         private WFacGuiDataCallback m_pFacGuiDataCallbackObject;
+
+        /// <summary>
+        /// Watches the coordinate system (or chart) sId of the chart display pWCD: viewport and
+        /// zoom state, with the events ViewportChanged and ZoomstateChanged.
+        /// </summary>
+        public WFacGuiDataCoordinateSystem(WChartDisplay pWCD, string sId)
+        {
+            WFacGuiData pGuiData = new WFacGuiData(pWCD, sId);
+            this.m_pFacGuiDataCallbackObject = new WFacGuiDataCallback(this);
+            if (pGuiData.IsValid())
+            {
+                pGuiData.Connect(this.m_pFacGuiDataCallbackObject, 0);
+                this.m_pGuiDataObject = pGuiData;
+            }
+            else
+            {
+                this.m_pGuiDataObject = null;
+            }
+        }
         //
         // Interface WFacGuiData
         //

@@ -16,6 +16,25 @@ namespace DordeNia
         private WFacGuiDataCallback m_pFacGuiDataCallbackObject;
 
         /// <summary>
+        /// Watches the display object sId (a marker, cursor or curve) of the chart display pWCD:
+        /// the events report changes of its position, index, enable state and referenced trace.
+        /// </summary>
+        public WFacGuiDataDisplayObject(WChartDisplay pWCD, string sId)
+        {
+            WFacGuiData pGuiData = new WFacGuiData(pWCD, sId);
+            m_pFacGuiDataCallbackObject = new WFacGuiDataCallback(this);
+            if (pGuiData.IsValid())
+            {
+                pGuiData.Connect(m_pFacGuiDataCallbackObject, 0);
+                m_pGuiDataObject = pGuiData;
+            }
+            else
+            {
+                m_pGuiDataObject = null;
+            }
+        }
+
+        /// <summary>
         /// Clears the data object first so that any change notification arriving while the callback
         /// is disposed finds a null reference and is ignored by GuiDataChangedImpl.
         /// </summary>

@@ -18,6 +18,24 @@ namespace DordeNia
 
         private WFacGuiDataCallback m_pFacGuiDataCallbackObject;
 
+        /// <summary>
+        /// Watches the scale sId of the chart display pWCD.
+        /// </summary>
+        public WFacGuiDataScale(WChartDisplay pWCD, string sId)
+        {
+            WFacGuiData pGuiData = new WFacGuiData(pWCD, sId);
+            m_pFacGuiDataCallbackObject = new WFacGuiDataCallback(this);
+            if (pGuiData.IsValid())
+            {
+                pGuiData.Connect(m_pFacGuiDataCallbackObject, 0);
+                m_pGuiDataObject = pGuiData;
+            }
+            else
+            {
+                m_pGuiDataObject = null;
+            }
+        }
+
         public double GetScaleMinValue()
         {
             // The field is copied to a local so a concurrent ReleaseObjects cannot null it between

@@ -87,5 +87,20 @@ namespace DordeNia
 
         #endregion // native resolvers
 
+        /// <summary>
+        /// Handles a WM_TOUCH message: iInputCount touch points behind the touch input handle
+        /// pTouchInputHandle. The points can only be read through the system's touch input API
+        /// (GetTouchInputInfo/CloseTouchInputHandle), resolved into DoGetTouchInputInfo and
+        /// DoCloseTouchInputHandle; where it is not available (0) the message is left to the
+        /// default processing and no gesture starts.
+        /// </summary>
+        internal unsafe void DoWndProcTouch(int iInputCount, void* pTouchInputHandle)
+        {
+            if (DoGetTouchInputInfo == 0 || DoCloseTouchInputHandle == 0 || iInputCount <= 0 || pTouchInputHandle == null)
+            {
+                return;
+            }
+        }
+
     }
 }

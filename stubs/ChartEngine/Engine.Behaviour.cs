@@ -32,6 +32,7 @@ namespace ChartEngine
         {
             string b; int l; Engine.SplitType(nat, out b, out l);
             if (l >= 1 && b.StartsWith("CalteVik::I")) return true;
+            if (b.StartsWith("CalteVik::CSmartPtr")) return true;
             return managedRet != null && (managedRet.IsInterface || (managedRet.Name.StartsWith("CI") && managedRet.IsClass) || managedRet.Name.StartsWith("WP_"));
         }
         static string ClassOfReturn(string nat, Type managedRet)
@@ -78,13 +79,15 @@ namespace ChartEngine
             if (iface && v is string && self.Display != null) return (object)self.Display.Find((string)v) ?? null;
             return v;
         }
+        /// <summary>Setter names that carry a suffix their getter lacks (SetScaleRangeManually -> GetScaleRange).</summary>
+        static readonly HashSet<string> s_SetterSuffixes = new HashSet<string> { "Manually", "Manual", "Value", "Values", "Ex", "Ext" };
         static Entry Lookup(EngineObject self, string p, IList<object> keys)
         {
             Entry e = self.Find(p, keys);
             if (e != null) return e;
             // a getter reads what the longest-named matching setter stored (GetScaleRange <- SetScaleRangeManually)
             foreach (var kv in self.Store)
-                if (kv.Key.StartsWith(p, StringComparison.Ordinal) && kv.Key != p)
+                if (kv.Key.StartsWith(p, StringComparison.Ordinal) && s_SetterSuffixes.Contains(kv.Key.Substring(p.Length)))
                 {
                     e = self.Find(kv.Key, keys);
                     if (e != null) return e;
@@ -122,6 +125,8 @@ namespace ChartEngine
             switch (member)
             {
                 case "GetId": r = self.Id; return true;
+                case "IsValid": r = !self.Destroyed; return true;
+                case "IsA": if (strs.Count < 1) return false; r = self.IsA(strs[0]); return true;
                 case "GetClass": case "GetClassName": case "ClassName": r = self.ClassName; return true;
                 case "CreateObject":
                     if (d == null || strs.Count < 2) return false;
@@ -583,8 +588,13 @@ namespace ChartEngine
                         {
                             g.Callbacks.Add(new KeyValuePair<IntPtr, int>(addr, cookie));
                             Snap(g);
+                            lock (s_Watched) if (!s_Watched.Contains(g)) s_Watched.Add(g);
                         }
-                        else g.Callbacks.RemoveAll(kv => kv.Key == addr && kv.Value == cookie);
+                        else
+                        {
+                            g.Callbacks.RemoveAll(kv => kv.Key == addr && kv.Value == cookie);
+                            if (g.Callbacks.Count == 0) lock (s_Watched) s_Watched.Remove(g);
+                        }
                         r = true; return true;
                     }
                 case "GetObjectId":
@@ -618,10 +628,14 @@ namespace ChartEngine
         /// last heard tells them (GuiDataChanged per changed sub item).</summary>
         public static void NotifyWatchers()
         {
-            var all = Engine.AllGuiData();
+            GuiData[] all;
+            lock (s_Watched)
+            {
+                s_Watched.RemoveAll(x => x.Destroyed || x.Target.Destroyed || x.Callbacks.Count == 0);
+                all = s_Watched.ToArray();
+            }
             foreach (GuiData g in all)
             {
-                if (g.Destroyed || g.Target.Destroyed || g.Callbacks.Count == 0) continue;
                 var now = Current(g);
                 var changed = now.Where(kv => { string old; return !g.Snapshot.TryGetValue(kv.Key, out old) || old != kv.Value; }).Select(kv => kv.Key).ToList();
                 g.Snapshot = now;

@@ -79,7 +79,10 @@ namespace ChartEngine
         }
         /// <summary>The engine object at an address: an object block, a byte copy of one, or a
         /// smart-pointer block pointing at one.</summary>
-        public static EngineObject Resolve(IntPtr p)
+        public static EngineObject Resolve(IntPtr p) { return Resolve(p, false); }
+        /// <param name="smartPtr">p is known to be a smart-pointer block (its first word may be read even
+        /// when the block is not from the engine heap).</param>
+        public static EngineObject Resolve(IntPtr p, bool smartPtr)
         {
             if (p == IntPtr.Zero) return null;
             EngineObject o;
@@ -94,7 +97,7 @@ namespace ChartEngine
                 if (size >= 8 || size < 0)
                 {
                     // smart-pointer block: first word is the object's address
-                    IntPtr inner = size >= 8 ? Marshal.ReadIntPtr(p) : IntPtr.Zero;
+                    IntPtr inner = size >= 8 || smartPtr ? Marshal.ReadIntPtr(p) : IntPtr.Zero;
                     if (inner != IntPtr.Zero)
                         lock (s_Lock) if (s_ByBlock.TryGetValue(inner.ToInt64(), out o)) return o.Destroyed ? null : o;
                 }
@@ -165,7 +168,8 @@ namespace ChartEngine
 
         public static void SplitType(string t, out string bas, out int level)
         {
-            t = (t ?? "").Replace("const ", "").Replace("&", "").Trim();
+            t = (t ?? "").Replace("&", "").Trim();
+            if (t.StartsWith("const ")) t = t.Substring(6).Trim();
             level = 0;
             while (t.EndsWith("*")) { level++; t = t.Substring(0, t.Length - 1).TrimEnd(); }
             bas = t;
@@ -195,7 +199,13 @@ namespace ChartEngine
                 EngineObject obj = Resolve(self);
                 bool handled = false;
                 result = null;
-                if (obj == null)
+                if (obj == null && self == IntPtr.Zero && (member == "Create" || member == "Find"))
+                {
+                    // static CSmartPtr<C,I>::Create(class, id, display) / Find(id, display)
+                    handled = true;
+                    result = CreateOrFind(member, decoded);
+                }
+                if (obj == null && !handled)
                     handled = Values.TryInvoke(self, declaring, member, decoded, returnType, managedRet, out result);
                 if (!handled)
                 {
@@ -210,6 +220,19 @@ namespace ChartEngine
                 return r;
             }
             finally { t_Depth--; }
+        }
+        static EngineObject CreateOrFind(string member, List<Arg> args)
+        {
+            Display d = null;
+            var strs = new List<string>();
+            foreach (Arg a in args)
+            {
+                if (a.Value is EngineObject && d == null) d = (a.Value as Display) ?? ((EngineObject)a.Value).Display;
+                else if (a.Value is string) strs.Add((string)a.Value);
+            }
+            if (d == null) return null;
+            if (member == "Create") return strs.Count >= 2 ? d.Create(strs[0], strs[1]) : null;
+            return strs.Count >= 1 ? d.Find(strs[strs.Count - 1]) : null;
         }
         public static bool IsQuery(string m)
         {

@@ -54,9 +54,11 @@ namespace ChartEngine
             }
             return p;
         }
+        private static readonly byte[] s_Zeros = new byte[4096];
         public static void Zero(IntPtr p, long n)
         {
-            for (long i = 0; i < n; i++) Marshal.WriteByte(p, (int)i, 0);
+            for (long i = 0; i < n; i += s_Zeros.Length)
+                Marshal.Copy(s_Zeros, 0, p + (int)i, (int)Math.Min(s_Zeros.Length, n - i));
         }
         public static byte[] Read(IntPtr p, int n)
         {

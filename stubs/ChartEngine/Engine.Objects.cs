@@ -127,9 +127,10 @@ namespace ChartEngine
         }
         public EngineObject Create(string className, string id)
         {
+            // An id names one object: creating with an id in use takes the existing object (facade and
+            // data views of one object, e.g. a marker and its data, are created under the same id).
             EngineObject o = Find(id);
-            if (o != null && o.IsA(className)) return o;
-            if (o != null) Destroy(id);
+            if (o != null) return o;
             o = new EngineObject(className, id, this, IntPtr.Zero);
             Objects[id ?? ""] = o;
             Order.Add(id ?? "");

@@ -16,13 +16,9 @@ namespace ChartEngine
         // colour @12, background colour @16, line width CQuantity @24.
         const int ColorDefinitionSize = 80;
 
-        public static unsafe IntPtr ReferenceOf(object wrapper)
+        public static IntPtr ReferenceOf(object wrapper)
         {
-            if (wrapper == null) return IntPtr.Zero;
-            FieldInfo f = wrapper.GetType().GetField("Reference", BindingFlags.Public | BindingFlags.NonPublic | BindingFlags.Instance);
-            if (f == null) return IntPtr.Zero;
-            object v = f.GetValue(wrapper);
-            return v is Pointer ? new IntPtr(Pointer.Unbox(v)) : (v is IntPtr ? (IntPtr)v : IntPtr.Zero);
+            return wrapper == null ? IntPtr.Zero : CWrapperHelper.ReferenceAddress(wrapper, wrapper.GetType());
         }
         static object ElementOf(object item, Elem e)
         {

@@ -37,7 +37,13 @@ public static unsafe partial class NativeMethods
     public static CalteVik.ILayerFrame* ChartDisplayLayerFrame(CalteVik.CChartDisplay* cd) { return Block<CalteVik.ILayerFrame>(Part(cd, "CLayerFrame")); }
     public static CalteVik.IObjectManagement* ChartDisplayObjectManager(CalteVik.CChartDisplay* cd) { return Block<CalteVik.IObjectManagement>(Part(cd, "CObjectManagement")); }
     public static CalteVik.IPainterManagement* ChartDisplayGetExportPainterManagement(CalteVik.CChartDisplay* cd) { return Block<CalteVik.IPainterManagement>(Part(cd, "CExportPainterManagement")); }
-    public static CalteVik.IRenderer* ChartDisplayGetDefaultRenderer(CalteVik.CChartDisplay* cd) { return Block<CalteVik.IRenderer>(Part(cd, "CRenderer")); }
+    /// <summary>Id of the default renderer (what SetDefaultRenderer stored on the display); null when none.</summary>
+    public static sbyte* ChartDisplayGetDefaultRenderer(CalteVik.CChartDisplay* cd)
+    {
+        Display d = Engine.ResolveDisplay((IntPtr)cd);
+        object v = d == null ? null : d.Latest("DefaultRenderer", 0);
+        return v == null ? null : (sbyte*)Scratch.Ansi(v is EngineObject ? ((EngineObject)v).Id : v.ToString()).ToPointer();
+    }
 
     // ---------------------------------------------------------------- objects by class and id
     /// <summary>Creates (or returns the existing) object of the class with the id on the display; its block
@@ -85,19 +91,19 @@ public static unsafe partial class NativeMethods
     /// <summary>The object a smart pointer points at (null when none or destroyed).</summary>
     public static void* SmartPtrGet(void* sp)
     {
-        EngineObject o = Engine.Resolve((IntPtr)sp);
+        EngineObject o = Engine.Resolve((IntPtr)sp, true);
         return o == null ? null : o.Block.ToPointer();
     }
     public static void SmartPtrRelease(void* sp) { if (sp != null && Heap.SizeOf((IntPtr)sp) >= 8) Marshal.WriteIntPtr((IntPtr)sp, IntPtr.Zero); }
-    public static bool SmartPtrIsValid(CalteVik.CSmartPtrBase* sp) { return sp != null && Engine.Resolve((IntPtr)sp) != null; }
+    public static bool SmartPtrIsValid(CalteVik.CSmartPtrBase* sp) { return sp != null && Engine.Resolve((IntPtr)sp, true) != null; }
     public static sbyte* SmartPtrClassName(CalteVik.CSmartPtrBase* sp)
     {
-        EngineObject o = Engine.Resolve((IntPtr)sp);
+        EngineObject o = Engine.Resolve((IntPtr)sp, true);
         return (sbyte*)Scratch.Ansi(o == null ? "" : o.ClassName).ToPointer();
     }
     public static bool SmartPtrIsA(CalteVik.CSmartPtrBase* sp, sbyte* name)
     {
-        EngineObject o = Engine.Resolve((IntPtr)sp);
+        EngineObject o = Engine.Resolve((IntPtr)sp, true);
         return o != null && name != null && o.IsA(Marshal.PtrToStringAnsi((IntPtr)name));
     }
     public static CalteVik.ILayoutableObject* SmartPtr_LayoutableObject_MemberSelection(void* sp) { return (CalteVik.ILayoutableObject*)SmartPtrGet(sp); }

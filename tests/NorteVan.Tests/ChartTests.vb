@@ -180,6 +180,26 @@ Public Class ChartTests
     End Sub
 
     <Fact>
+    Public Sub ClearTracesEmptiesTheChartForNewTraces()
+        Dim Chart As RSMeasurementChart = NewChartWithRamp()
+        Try
+            Assert.False(Chart.IsNew)
+            Chart.ClearTraces()
+            Assert.True(Chart.IsNew)
+            Dim Flat As Form1.Curve
+            Flat.XArray = New Double() {0.0, 0.2, 0.4}
+            Flat.YArray = New Double() {1.0, 1.0, 1.0}
+            Chart.AddTrace(Flat, "Current", RSMeasurementChart.TraceType.Current, 1)
+            Dim XData As New DordeNia.WP_DataEquidistantD("CurrentXData0", Chart.MyChartDisplay)
+            Dim YData As New DordeNia.WP_DataArrayD("CurrentYData0", Chart.MyChartDisplay)
+            Assert.Equal(0.2, XData.GetDelta, 9)
+            Assert.Equal(3UI, YData.GetCount)
+        Finally
+            Chart.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub CalculateValuesGivesAveragesRmsAndEnergyOfTheData()
         ' A fast-log .raw file: per sample a Single voltage then a Single current. Voltage ramps
         ' 0 .. 9.99 V, current is a square pulse of 2 A for the first half, 0 A after.

@@ -71,6 +71,16 @@ Public NotInheritable Class InstrumentStandIn
         Throw New DirectoryNotFoundException("stubs/Instrument not found above the test assembly.")
     End Function
 
+    ''' <summary>The repository folder (the one holding stubs/), found upwards from the test assembly.</summary>
+    Public Shared Function RepositoryFolder() As String
+        Dim Folder As New DirectoryInfo(Path.GetDirectoryName(GetType(InstrumentStandIn).Assembly.Location))
+        Do While Folder IsNot Nothing
+            If Directory.Exists(Path.Combine(Folder.FullName, "stubs", "Instrument")) Then Return Folder.FullName
+            Folder = Folder.Parent
+        Loop
+        Throw New DirectoryNotFoundException("stubs/ not found above the test assembly.")
+    End Function
+
     ''' <summary>The VISA resource of the stand-in (VXI-11 form).</summary>
     Public ReadOnly Property Resource As String
         Get
@@ -363,6 +373,41 @@ Public Class RemoteTests
         Assert.Contains("Could not open connection", Messages(1))
         Assert.False(Main.DisconnectButton.Enabled)
         Assert.Equal("", Main.InstrumentTypeTextBox.Text)
+    End Sub
+
+    <Fact>
+    Public Sub WebPageVncAndFtpButtons_OpenTheInstrumentsAddresses()
+        Dim Fields() As String = Instrument.Query("*IDN?").Split(","c)
+        Dim Host As String = InstrumentStandIn.Host
+        Dim Launches As String = Path.Combine(ConfigFolder, "launch.log")
+        Dim Bin As String = Path.Combine(InstrumentStandIn.RepositoryFolder(), "stubs", "bin")
+        ' The stand-in launchers (stubs/bin): explorer.exe, and executables named after the two
+        ' http:// addresses, all on PATH; each records what it was asked to open.
+        Dim Maker As New ProcessStartInfo(Path.Combine(Bin, "make-url-launchers"), """" & Path.Combine(ConfigFolder, "url") & """ " & Host) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim UrlPaths As String
+        Using Made As Process = Process.Start(Maker)
+            UrlPaths = Made.StandardOutput.ReadToEnd().Trim()
+            Made.WaitForExit()
+        End Using
+        SetSetting("PATH", UrlPaths & Path.PathSeparator & Bin & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
+        SetSetting("STUB_LAUNCH_LOG", Launches)
+        Connect()
+
+        Click(Main.LXIButton)
+        Click(Main.VNCButton)
+        Click(Main.FTPButton)
+
+        Dim Watch As Stopwatch = Stopwatch.StartNew()
+        Dim Lines() As String = {}
+        Do While Watch.ElapsedMilliseconds < 10000
+            If File.Exists(Launches) Then Lines = File.ReadAllLines(Launches)
+            If Lines.Length >= 3 Then Exit Do
+            Threading.Thread.Sleep(50)
+        Loop
+        Assert.Contains("url" & vbTab & "http://" & Host, Lines)
+        Assert.Contains("url" & vbTab & "http://" & Host & "/common/novnc/vnc_lite.html?port=5900", Lines)
+        Assert.Contains("explorer.exe" & vbTab & "ftp://" & Fields(1) & ":" & Fields(2).Split("/"c)(1) & "@" & Host, Lines)
     End Sub
 
 End Class
