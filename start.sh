@@ -4,10 +4,11 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 make -s -C stubs/Visa
+sh stubs/ChartEngine/native/build.sh stubs/ChartEngine/native
 dotnet build stubs/Instrument/Instrument.csproj -nologo -v q
 dotnet build 001_NorteVan/src/NorteVan.vbproj -nologo -v q
 export MONO_IOMAP=all
-export LD_LIBRARY_PATH="$PWD/stubs/Visa${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
+export LD_LIBRARY_PATH="$PWD/stubs/Visa:$PWD/stubs/ChartEngine/native${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
 export VISA_STUB_PORT="${VISA_STUB_PORT:-5025}"
 export VISA_STUB_RESOURCES="${VISA_STUB_RESOURCES:-TCPIP0::127.0.0.1::inst0::INSTR;TCPIP0::127.0.0.1::hislip0::INSTR}"
 export PATH="$(stubs/bin/make-url-launchers "${TMPDIR:-/tmp}/url-launchers" 127.0.0.1):$PWD/stubs/bin:$PATH"

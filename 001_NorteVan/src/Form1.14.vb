@@ -427,19 +427,19 @@ Partial Public Class Form1
             SampleRateComboBox.Items.Clear()
 
             If LoggingCh1CheckBox.Checked And LoggingCh2CheckBox.Checked Then
-                ' With both channels 1 and 2 logged, the last entry of NewSRateString is left out
+                ' With both channels 1 and 2 logged, the last entry of SRateString is left out
                 ' of the list.
-                For k As Integer = 0 To NewSRateString.Length - 2
+                For k As Integer = 0 To SRateString.Length - 2
                     ' The first character is dropped, then up to two leading zeros, e.g. "a010"
                     ' becomes "010" and then "10".
-                    temp = NewSRateString(k).Substring(1)
+                    temp = SRateString(k).Substring(1)
                     If temp.StartsWith("0") Then temp = temp.Substring(1)
                     If temp.StartsWith("0") Then temp = temp.Substring(1)
                     SampleRateComboBox.Items.Add(temp)
                 Next
             Else
-                For k As Integer = 0 To NewSRateString.Length - 1
-                    temp = NewSRateString(k).Substring(1)
+                For k As Integer = 0 To SRateString.Length - 1
+                    temp = SRateString(k).Substring(1)
                     If temp.StartsWith("0") Then temp = temp.Substring(1)
                     If temp.StartsWith("0") Then temp = temp.Substring(1)
                     SampleRateComboBox.Items.Add(temp)

@@ -301,26 +301,26 @@ Partial Public Class RSMeasurementChart
                 XCursor.SetChartId(TChartId)
                 ' Places the cursor 40% of the way from _XAxisMin to _XAxisMax, e.g. min 0 and max
                 ' 10 give 4. The O cursor uses 60%, giving 6.
-                XCursor.Data.SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, 0, 0.4 * _XAxisMax + 0.6 * _XAxisMin, 1)
+                XCursor.Data.SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, 0UI, 0.4 * _XAxisMax + 0.6 * _XAxisMin, 1.0)
                 XCursor.SetVisible(False)
 
                 OCursorDisplayObject = New DordeNia.WFacGuiDataDisplayObject(MyChartDisplay, OCursor.GetSPMarkerExt.Id)
 
                 OCursor.SetChartId(TChartId)
-                OCursor.Data.SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, 0, 0.6 * _XAxisMax + 0.4 * _XAxisMin, 1)
+                OCursor.Data.SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, 0UI, 0.6 * _XAxisMax + 0.4 * _XAxisMin, 1.0)
                 OCursor.SetVisible(False)
 
                 XMarker1.GetSPMarkerExt.SetReferencedTrace(Curve.GetSPCurveCartesian.Id)
                 XMarker1DisplayObject = New DordeNia.WFacGuiDataDisplayObject(MyChartDisplay, XMarker1.GetSPMarkerExt.Id)
                 XMarker1.SetChartId(TChartId)
                 XMarker1.SetVisible(False)
-                XMarker1.Data.SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, 0, 0.4 * _XAxisMax + 0.6 * _XAxisMin, 1)
+                XMarker1.Data.SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, 0UI, 0.4 * _XAxisMax + 0.6 * _XAxisMin, 1.0)
 
                 OMarker1.GetSPMarkerExt.SetReferencedTrace(Curve.GetSPCurveCartesian.Id)
                 OMarker1DisplayObject = New DordeNia.WFacGuiDataDisplayObject(MyChartDisplay, OMarker1.GetSPMarkerExt.Id)
                 OMarker1.SetChartId(TChartId)
                 OMarker1.SetVisible(False)
-                OMarker1.Data.SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, 0, 0.6 * _XAxisMax + 0.4 * _XAxisMin, 1)
+                OMarker1.Data.SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, 0UI, 0.6 * _XAxisMax + 0.4 * _XAxisMin, 1.0)
 
             Else
 
@@ -328,12 +328,12 @@ Partial Public Class RSMeasurementChart
                 XMarker2DisplayObject = New DordeNia.WFacGuiDataDisplayObject(MyChartDisplay, XMarker2.GetSPMarkerExt.Id)
                 XMarker2.SetChartId(TChartId)
                 XMarker2.SetVisible(False)
-                XMarker2.Data.SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, 0, 0.4 * _XAxisMax + 0.6 * _XAxisMin, 1)
+                XMarker2.Data.SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, 0UI, 0.4 * _XAxisMax + 0.6 * _XAxisMin, 1.0)
                 OMarker2.GetSPMarkerExt.SetReferencedTrace(Curve.GetSPCurveCartesian.Id)
                 OMarker2DisplayObject = New DordeNia.WFacGuiDataDisplayObject(MyChartDisplay, OMarker2.GetSPMarkerExt.Id)
                 OMarker2.SetChartId(TChartId)
                 OMarker2.SetVisible(False)
-                OMarker2.Data.SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, 0, 0.6 * _XAxisMax + 0.4 * _XAxisMin, 1)
+                OMarker2.Data.SetTuple(DordeNia.FacTupleDataAxes.FTDA_XY, 0UI, 0.6 * _XAxisMax + 0.4 * _XAxisMin, 1.0)
 
             End If
 

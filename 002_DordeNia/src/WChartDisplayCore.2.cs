@@ -249,11 +249,17 @@ namespace DordeNia
        }
 
        /// <summary>
-       /// The object with the id; IsValid() of the result is false when there is none.
+       /// The object with the id, or null when the chart display has none.
        /// </summary>
        public virtual WP_BaseObject FindObject(String pId)
        {
-           return new WP_BaseObject(pId, m_pChartDisplayWrapper);
+           if (m_pChartDisplayWrapper == null || pId == null)
+               return null;
+           WP_BaseObject pObject = new WP_BaseObject(pId, m_pChartDisplayWrapper);
+           if (pObject.IsValid())
+               return pObject;
+           pObject.Dispose();
+           return null;
        }
 
        public virtual void GetAllObjectIds(List<String> objectIdList)

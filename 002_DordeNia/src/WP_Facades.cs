@@ -71,15 +71,16 @@ namespace DordeNia
             CWrapperHelper pHelper = pObject as CWrapperHelper;
             if (pHelper == null) return null;
             if (pHelper.SPBase != null) return pHelper.SPBase->m_pObject.ToPointer();
-            for (Type t = pObject.GetType(); t != null; t = t.BaseType)
+            // The most-derived "Reference" field; read by CWrapperHelper, since Mono's boxing of
+            // pointer fields (Pointer.Unbox) gives the pointed-to value instead of the address.
+            try
             {
-                System.Reflection.FieldInfo f = t.GetField("Reference", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.Public | System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.DeclaredOnly);
-                if (f != null && f.FieldType.IsPointer)
-                {
-                    return System.Reflection.Pointer.Unbox(f.GetValue(pObject));
-                }
+                return CWrapperHelper.ReferenceAddress(pObject, null).ToPointer();
             }
-            return null;
+            catch (MissingFieldException)
+            {
+                return null;
+            }
         }
     }
 

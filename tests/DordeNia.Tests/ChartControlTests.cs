@@ -113,6 +113,13 @@ namespace DordeNia.Tests
                 foreach (string id in new[] { "Chart1", "X0", "Y0", "Curve0", "Style0", "Legend", "XCursor", "XMarker1" })
                     Assert.Contains(id, ids);
                 Assert.False(new WP_FacMarker("NoSuchMarker", display).IsValid());
+                Assert.Null(display.FindObject("NoSuchMarker"));
+
+                // ids of smart-pointer returns, and facades taking the object another wrapper holds
+                Assert.Equal("Curve0", curve.GetSPCurveCartesian().Id());
+                Assert.Equal("XCursor", cursor.GetSPMarkerExt().Id());
+                Assert.Equal("XCursor", new WP_DisplayObject(display.FindObject("XCursor")).Id());
+                Assert.Equal("XMarker1", new WP_FacDataMarker((CWrapperHelper)marker.Data(), display).Id());
             }
             finally
             {
