@@ -283,6 +283,7 @@ Partial Public Class RSMeasurementChart
             With HCursor1
                 .SetMarkerType(FacMarkerType.FMT_CURSOR)
                 .SetLineOrientation(FacLineOrientation.FLO_HLINE)
+                .SetFollowYData(False)
                 .SetSymbolType(FacSymbolType.FSYT_NONE)
                 .SetSymbolVisible(False)
                 .SetTextAlignment(0, FacTextHorizontalAlignment.FTHA_VIEWMIN_INSIDE, _
@@ -295,6 +296,7 @@ Partial Public Class RSMeasurementChart
             With HCursor2
                 .SetMarkerType(FacMarkerType.FMT_CURSOR)
                 .SetLineOrientation(FacLineOrientation.FLO_HLINE)
+                .SetFollowYData(False)
                 .SetSymbolType(FacSymbolType.FSYT_NONE)
                 .SetSymbolVisible(False)
                 .SetTextAlignment(0, FacTextHorizontalAlignment.FTHA_VIEWMIN_INSIDE, _

@@ -154,7 +154,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -229,7 +237,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -304,7 +320,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -379,7 +403,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -454,7 +486,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -529,7 +569,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -604,7 +652,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -679,7 +735,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -754,7 +818,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -829,7 +901,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -904,7 +984,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -979,7 +1067,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -1054,7 +1150,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -1129,7 +1233,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -1204,7 +1316,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -1279,7 +1399,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -1354,7 +1482,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -1429,7 +1565,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -1504,7 +1648,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -1579,7 +1731,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -1654,7 +1814,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -1729,7 +1897,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -1804,7 +1980,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -1879,7 +2063,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -1954,7 +2146,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -2029,7 +2229,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -2104,7 +2312,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -2179,7 +2395,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -2254,7 +2478,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -2329,7 +2561,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -2404,7 +2644,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -2479,7 +2727,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -2554,7 +2810,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -2629,7 +2893,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -2704,7 +2976,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -2779,7 +3059,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -2854,7 +3142,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -2929,7 +3225,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -3004,7 +3308,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -3079,7 +3391,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -3154,7 +3474,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -3229,7 +3557,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -3304,7 +3640,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -3379,7 +3723,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -3454,7 +3806,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -3529,7 +3889,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -3604,7 +3972,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -3679,7 +4055,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -3754,7 +4138,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -3829,7 +4221,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -3904,7 +4304,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -3979,7 +4387,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -4054,7 +4470,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -4129,7 +4553,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -4204,7 +4636,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -4523,7 +4963,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -4598,7 +5046,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -4673,7 +5129,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -4750,7 +5214,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -5132,7 +5604,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -5392,7 +5872,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -5589,7 +6077,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -5664,7 +6160,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -5739,7 +6243,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -5814,7 +6326,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -5889,7 +6409,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -5964,7 +6492,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -6039,7 +6575,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -6114,7 +6658,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -6189,7 +6741,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -6264,7 +6824,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -6339,7 +6907,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -6414,7 +6990,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -6489,7 +7073,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -6564,7 +7156,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -6639,7 +7239,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -6714,7 +7322,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -6789,7 +7405,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -6864,7 +7488,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -6939,7 +7571,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -7014,7 +7654,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -7089,7 +7737,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -7164,7 +7820,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -7239,7 +7903,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -7314,7 +7986,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -7389,7 +8069,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -7464,7 +8152,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -7539,7 +8235,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -7614,7 +8318,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -7691,7 +8403,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -7768,7 +8488,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }
@@ -7845,7 +8573,15 @@ namespace DordeNia
             }
             else
             {
-                base.Dispose(false);
+                // The holder is native memory only, so the finalizer releases it as well.
+                try
+                {
+                    ReleaseHolder();
+                }
+                finally
+                {
+                    base.Dispose(false);
+                }
             }
         }
     }

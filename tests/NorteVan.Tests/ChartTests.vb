@@ -313,6 +313,27 @@ Public Class ChartTests
     End Sub
 
     <Fact>
+    Public Sub ContainerAlignsTheViewsOfItsCharts()
+        Dim ChartA As RSMeasurementChart = NewChartWithRamp(True)
+        Dim ChartB As RSMeasurementChart = NewChartWithRamp(True)
+        Dim Container As New ChartContainer
+        Try
+            Container.Show()
+            Container.ChartCount = 2
+            Container.AddElement(ChartA)
+            Container.AddElement(ChartB)
+            ChartA.ChangeViewport(2.0, 4.0, False)
+            Container.AlignViews()
+            Assert.Equal(2.0, ChartB.XViewMin, 9)
+            Assert.Equal(4.0, ChartB.XViewMax, 9)
+            Assert.Equal(2.0, ChartA.XViewMin, 9)
+            Assert.Equal(4.0, ChartA.XViewMax, 9)
+        Finally
+            Container.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ValueEntryShowsAndReadsTheValue()
         Using Entry As New ValueEntry
             Entry.DecimalPlaces = 2

@@ -282,6 +282,58 @@ Public Class LoggingTests
     End Sub
 
     <Fact>
+    Public Sub FastLog_LiveChartAndLiveStatistics_FollowTheRecords()
+        Start()
+        Main.LiveChartCheckBox.Checked = True
+        Main.LiveStatisticsCheckBox.Checked = True
+        Main.CurrentDataCheckBox.Checked = True
+        Main.VoltageDataCheckBox.Checked = True
+        RunFastLog("S001K", 2D, True, False)
+        AssertNothingRunning()
+        Dim Samples = Records(CStr(GetField("FLogFileName")) & "-ch1.raw")
+        Assert.Equal(2000, Samples.Count)
+
+        Dim Chart As RSMeasurementChart = CType(GetField("RSRollingChart"), RSMeasurementChart())(0)
+        Assert.NotNull(Chart)
+        Assert.False(Chart.IsNew)
+        Assert.True(Chart.ControlBox)
+        ' The statistics saw the recorded samples (the last block may come after the final update).
+        Dim Stats As Object = CType(GetField("LiveStatistics"), Array).GetValue(0)
+        Dim IMin As Double = Samples.Min(Function(r) r(1)), IMax As Double = Samples.Max(Function(r) r(1))
+        Assert.InRange(CDbl(Stats.IMax), IMin, IMax + 0.000001)
+        Assert.InRange(CDbl(Stats.IMin), IMin - 0.000001, IMax)
+        Assert.InRange(CDbl(Stats.IAvg), IMin - 0.000001, IMax + 0.000001)
+        ' The live value box shows them with an SI prefix.
+        Dim Box As ValueBox = CType(GetField("LiveValueBox"), ValueBox())(0)
+        Assert.EndsWith("A", Box.MaximumCurrentTextBox.Text)
+    End Sub
+
+    <Fact>
+    Public Sub DataCollection_LiveChart_GetsTheCollectedValues()
+        Start()
+        SetCollection(3)
+        Main.LiveChartCheckBox.Checked = True
+        Main.CurrentDataCheckBox.Checked = True
+        Main.VoltageDataCheckBox.Checked = True
+        Main.CommonFileRadioButton.Checked = True
+        Main.DCCh1CheckBox.Checked = True
+        Main.DCCh2CheckBox.Checked = False
+        Main.DCCh3CheckBox.Checked = False
+        Main.DCCh4CheckBox.Checked = False
+        Dim Answering = AnswerMessageBoxes()
+        Click(Main.LoggingStartButton)
+        Assert.True(WaitFor(Function() Not Main.LogTimer.Enabled, 15000), "data collection did not end")
+        Answering.Stop()
+        Assert.Empty(Messages)
+        AssertNothingRunning()
+        Dim Chart As RSMeasurementChart = CType(GetField("RSRollingChart"), RSMeasurementChart())(0)
+        Assert.NotNull(Chart)
+        Assert.False(Chart.IsNew)
+        Dim Header As String = Nothing
+        Assert.Equal(3, DataRows(Directory.GetFiles(DataFolder, "log-*.csv").Single(), Header).Length)
+    End Sub
+
+    <Fact>
     Public Sub FastLog_OldRateTable_TwoChannelsStartedTogether()
         Start("INSTRUMENT_VERSION", "02.100.000")
         Assert.Equal(CByte(0), CByte(GetField("SRateVersion")))
