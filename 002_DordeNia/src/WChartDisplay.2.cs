@@ -61,7 +61,6 @@ namespace DordeNia {
 				ContextMenuStrip = new ContextMenuStrip();
 				ContextMenuStrip.Opening += new System.ComponentModel.CancelEventHandler(WChartDisplay_ContextMenuOpening);
 				m_ContextMenuChangedHandler = new ToolStripDropDownClosedEventHandler(WChartDisplay_ContextMenuClosed);
-				ContextMenuStrip.Closed += m_ContextMenuChangedHandler;
 				try
 				{
 					m_UserPrefChanged = new Microsoft.Win32.UserPreferenceChangedEventHandler(WChartDisplay_SystemEvents_UserPreferenceChanged);
@@ -458,42 +457,46 @@ namespace DordeNia {
 
 		// ------------------------------------------------------------------------ context menu
 		/// <summary>
-		/// Fills the context menu with the allowed actions unless a handler of CDContextMenuOnOpening
-		/// or the event mapper takes over; an empty menu is not shown.
+		/// Shows the chart's context menu instead of the control's: the control's own entries (moved
+		/// into m_pCurrentContextMenu, and back by WChartDisplay_ContextMenuClosed) followed by the
+		/// allowed actions, unless the event mapper fills it. CDContextMenuOnOpening is raised first.
 		/// </summary>
 		private void WChartDisplay_ContextMenuOpening(Object sender, System.ComponentModel.CancelEventArgs e)
 		{
-			ContextMenuStrip pMenu = ContextMenuStrip;
-			if (pMenu == null)
+			ContextMenuStrip pMenu = sender as ContextMenuStrip;
+			// the control's menu itself is not shown
+			e.Cancel = true;
+			if (pMenu == null || pMenu != ContextMenuStrip)
 				return;
 			Point MousePos = PointToClient(Control.MousePosition);
-			m_pCurrentContextMenu = new ContextMenuStrip();
-			m_iStaticContextMenuEntriesCount = pMenu.Items.Count;
-			// keep the caller's own entries for WChartDisplay_ContextMenuClosed
-			for (int i = 0; i < m_iStaticContextMenuEntriesCount; i++)
-				m_pCurrentContextMenu.Items.Add(pMenu.Items[0]);
 
 			using (CDContextMenuOnOpeningArgs pArgs = new CDContextMenuOnOpeningArgs(MousePos.X, MousePos.Y))
 			{
 				raise_CDContextMenuOnOpening(this, pArgs);
 			}
-			pMenu.Items.Clear();
-			for (int i = 0; i < m_pCurrentContextMenu.Items.Count; i++)
-				pMenu.Items.Add(m_pCurrentContextMenu.Items[i].Text, m_pCurrentContextMenu.Items[i].Image);
+
+			m_pCurrentContextMenu = new ContextMenuStrip();
+			m_iStaticContextMenuEntriesCount = pMenu.Items.Count;
+			while (pMenu.Items.Count > 0)
+				m_pCurrentContextMenu.Items.Add(pMenu.Items[0]);
 
 			WChartDisplayEventMapper pCustomMapper = m_pWChartDisplayEventMapper;
-			if (pCustomMapper == null || !pCustomMapper.DecideContextMenuFilterAndAdd(MousePos.X, MousePos.Y, pMenu))
+			if (pCustomMapper == null || !pCustomMapper.DecideContextMenuFilterAndAdd(MousePos.X, MousePos.Y, m_pCurrentContextMenu))
 			{
-				if (m_bUseContextMenuSeparator && pMenu.Items.Count > 0 && m_AllowedContextMenuActions.Count > 0)
-					pMenu.Items.Add(new ToolStripSeparator());
+				if (m_bUseContextMenuSeparator && m_pCurrentContextMenu.Items.Count > 0 && m_AllowedContextMenuActions.Count > 0)
+					m_pCurrentContextMenu.Items.Add(new ToolStripSeparator());
 				foreach (KeyValuePair<ContextMenuActions, ContextMenuActionDescription> Action in m_AllowedContextMenuActions)
 				{
 					ContextMenuActions eAction = Action.Key;
-					ToolStripItem pItem = pMenu.Items.Add(Action.Value.m_sActionDescription, Action.Value.m_ActionIcon);
+					ToolStripItem pItem = m_pCurrentContextMenu.Items.Add(Action.Value.m_sActionDescription, Action.Value.m_ActionIcon);
 					pItem.Click += delegate(object s, EventArgs a) { DoContextMenuAction(eAction); };
 				}
 			}
-			e.Cancel = pMenu.Items.Count == 0;
+			m_pCurrentContextMenu.Closed += m_ContextMenuChangedHandler;
+			if (m_pCurrentContextMenu.Items.Count > 0)
+				m_pCurrentContextMenu.Show(this, MousePos);
+			else
+				WChartDisplay_ContextMenuClosed(m_pCurrentContextMenu, null);
 		}
 
 		/// <summary>

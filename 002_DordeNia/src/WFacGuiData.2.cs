@@ -278,8 +278,18 @@ public virtual unsafe bool Disconnect(WIFacGuiDataCallback pICallback, int iCall
 	return true;
 }
 
+/// <summary>
+/// A change reported by the engine. Reported on another thread than the chart display's, the
+/// callbacks run on the chart display's thread (posted to its message loop).
+/// </summary>
 private void OnNativeChanged(IntPtr pGuiData, int iSubItemIdx, int iCookie)
 {
+	WChartDisplay pWCD = m_pWCD;
+	if (pWCD != null && pWCD.IsHandleCreated && !pWCD.IsDisposed && pWCD.InvokeRequired)
+	{
+		pWCD.BeginInvoke(new Action<IntPtr, int, int>(OnNativeChanged), new object[] { pGuiData, iSubItemIdx, iCookie });
+		return;
+	}
 	if (!m_bInNotify)
 		NotifyCallbacks(iSubItemIdx);
 }

@@ -22,6 +22,7 @@ namespace ChartEngine
             if (self is GuiData && GuiDataCall((GuiData)self, member, args, out r)) return r;
             if (self is CallbackObject && CallbackCall((CallbackObject)self, member, args)) return null;
             if (ObjectsCall(self, member, args, nat, out r)) return r;
+            if (Persistence.Call(self, member, args, out r)) return r;
             if (DataCall(self, member, args, nat, out r)) return r;
             if (MarkerCall(self, member, args, out r)) return r;
             if (ExportCall(self, member, args, out r)) return r;
@@ -232,6 +233,22 @@ namespace ChartEngine
                 r = nat == "bool" ? (object)true : null;
                 return true;
             }
+            if ((member.StartsWith("AppendValues") || member.StartsWith("AppendData")) && listAt >= 0 && !(self is GuiData))
+            {
+                // AppendValues(values[, count]) / AppendData(axis, values[, srcOffset, count]): the values go after the
+                // ones there are (a count of 0 takes them all)
+                var values = Doubles(NumberList(ins[listAt].Value));
+                var nums = ins.Skip(listAt + 1).Where(a => a.Value != null && !(a.Value is string) && !a.IsEnum).Select(a => (int)Engine.Num(a.Value)).ToList();
+                int from = nums.Count >= 2 ? Math.Max(0, nums[0]) : 0, take = nums.Count >= 1 ? nums[nums.Count - 1] : 0;
+                values = values.Skip(from).Take(take > 0 ? take : values.Count).ToList();
+                var before = ins.Take(listAt).Where(a => a.IsEnum).ToList();
+                var l = Axis(self, before.Count > 0 ? AxisOf(self, before[0]) : 0, true);
+                l.AddRange(values);
+                Trim(self, l);
+                self.Put("Count", new object[] { (uint)l.Count });
+                r = nat == "bool" ? (object)true : null;
+                return true;
+            }
             switch (member)
             {
                 case "SetCount":
@@ -261,6 +278,22 @@ namespace ChartEngine
                         if (ins.Count == 1) { var l = Axis(self, 0, true); l.Add(Engine.Num(ins[0].Value)); Trim(self, l); }
                         else if (ins.Count >= 2) { var l = Axis(self, AxisOf(self, ins[0]), true); l.Add(Engine.Num(ins[1].Value)); Trim(self, l); }
                         else return false;
+                        r = nat == "bool" ? (object)true : null;
+                        return true;
+                    }
+                case "AppendTriple":
+                case "SetTriple":
+                    {
+                        // (FacTripleDataAxes, [index,] x, y, z): the x, y and z axes
+                        bool set = member == "SetTriple";
+                        if (ins.Count < (set ? 5 : 4)) return false;
+                        int o = ins.Count - 3;
+                        int idx = set ? (int)Engine.Num(ins[o - 1].Value) : -1;
+                        for (int k = 0; k < 3; k++)
+                        {
+                            var l = Axis(self, k + 1, true);
+                            if (set) SetAt(l, idx, Engine.Num(ins[o + k].Value)); else { l.Add(Engine.Num(ins[o + k].Value)); Trim(self, l); }
+                        }
                         r = nat == "bool" ? (object)true : null;
                         return true;
                     }

@@ -7,7 +7,7 @@ Imports NorteVan
 ''' the ChartContainer keeping its charts in step, and the small dialogs the chart opens.
 ''' Needs an X display (Xvfb) under Mono.
 ''' </summary>
-<Collection("WinForms")>
+<Collection("NorteVan UI")>
 Public Class ChartTests
 
     Private Const Tolerance As Double = 0.000000001
@@ -245,6 +245,170 @@ Public Class ChartTests
             Assert.Equal(0.0, Calc.IMin, 9)
             Assert.Equal(ISum * Period, Calc.Charge, 9)
             Assert.Equal(PSum * Period, Calc.Energy, 6)
+        Finally
+            Chart.Close()
+            Directory.Delete(Folder, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CalculateValuesWindowShowsTheSamplesAtTheCursorsAndTheStatisticsBetween()
+        ' The recording: 1000 samples at 1 ms, voltage ramp 0.01 V per sample, current 2 A for the
+        ' first 500 samples and 0 A after. The chart shows it as ImportData does (current, then
+        ' voltage) and reads the statistics from the .raw file.
+        Const Samples As Integer = 1000
+        Const Period As Double = 0.001
+        Dim Folder As String = Path.Combine(Path.GetTempPath(), "h7docalc" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Folder)
+        Dim BaseName As String = Path.Combine(Folder, "pulse")
+        Dim V(Samples - 1) As Single, I(Samples - 1) As Single
+        Dim CCurve, VCurve As Form1.Curve
+        ReDim CCurve.XArray(Samples - 1) : ReDim CCurve.YArray(Samples - 1)
+        ReDim VCurve.XArray(Samples - 1) : ReDim VCurve.YArray(Samples - 1)
+        Using Writer As New BinaryWriter(File.Create(BaseName & ".raw"))
+            For n As Integer = 0 To Samples - 1
+                V(n) = CSng(n * 0.01)
+                I(n) = If(n < Samples \ 2, 2.0F, 0.0F)
+                Writer.Write(V(n))
+                Writer.Write(I(n))
+                CCurve.XArray(n) = n * Period : CCurve.YArray(n) = I(n)
+                VCurve.XArray(n) = n * Period : VCurve.YArray(n) = V(n)
+            Next
+        End Using
+        Dim Chart As New RSMeasurementChart
+        Try
+            Chart.Show()
+            Application.DoEvents()
+            Chart.XAxisMin = 0
+            Chart.XAxisMax = (Samples - 1) * Period
+            Chart.YAxisMin = 0 : Chart.YAxisMax = 2
+            Chart.AddTrace(CCurve, "Current", RSMeasurementChart.TraceType.Current, 1)
+            Chart.Y2AxisMin = 0 : Chart.Y2AxisMax = 10
+            Chart.AddTrace(VCurve, "Voltage", RSMeasurementChart.TraceType.Voltage, 1)
+            Chart.SetYAxes()
+            Chart.SetXAxis()
+            Chart.FileCount = 1
+            Chart.CoreFileName = BaseName
+            Chart.FileType = "raw"
+            Chart.ValueCount = Samples
+            Chart.Period = Period
+            Chart.ShowX(True)
+            Chart.ShowO(True)
+            Chart.XCursorPosition = 0.1
+            Chart.OCursorPosition = 0.7
+
+            Chart.DoCalc()
+            Dim Box As ValueBox = Application.OpenForms.OfType(Of ValueBox)().Last()
+            Try
+                Dim Eng As Func(Of Double, String) = Function(x) CStr(CallPrivate(Box, "Engineeringstring", New Object() {x}))
+                ' Values at the cursors are the recorded samples at 0.1 s (n = 100) and 0.7 s (n = 700).
+                Assert.Equal(Eng(0.1) & "s", Box.LeftTimeTextBox.Text)
+                Assert.Equal(Eng(0.7) & "s", Box.RightTimeTextBox.Text)
+                Assert.Equal(Eng(I(100)) & "A", Box.LeftCurrentTextBox.Text)
+                Assert.Equal(Eng(I(700)) & "A", Box.RightCurrentTextBox.Text)
+                Assert.Equal(Eng(V(100)) & "V", Box.LeftVoltageTextBox.Text)
+                Assert.Equal(Eng(V(700)) & "V", Box.RightVoltageTextBox.Text)
+                ' Statistics over samples 100 .. 700.
+                Dim Count As Integer = 0
+                Dim ISum, VSum, ISq, PSum As Double
+                For n As Integer = 100 To 700
+                    Count += 1
+                    ISum += I(n) : VSum += V(n) : ISq += CDbl(I(n) * I(n)) : PSum += CDbl(I(n) * V(n))
+                Next
+                Assert.Equal(Eng(ISum / Count) & "A", Box.AverageCurrentTextBox.Text)
+                Assert.Equal(Eng(VSum / Count) & "V", Box.AverageVoltageTextBox.Text)
+                Assert.Equal(Eng(PSum * Period) & "Ws", Box.EnergyTextBox.Text)
+                Assert.Equal(Eng(ISum * Period) & "As", Box.ChargeTextBox.Text)
+                Assert.Equal(Eng(Math.Sqrt(ISq / Count)) & "A", Box.RMSCurrentTextBox.Text)
+            Finally
+                Box.Close()
+            End Try
+        Finally
+            Chart.Close()
+            Directory.Delete(Folder, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PulseMeasurementFindsTheHighAndLowLevels()
+        ' A square pulse: 5 V / 2 A for 300 samples, 1 V / 0.5 A for the other 700.
+        Const Samples As Integer = 1000
+        Const Period As Double = 0.001
+        Dim Folder As String = Path.Combine(Path.GetTempPath(), "h7pulse" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Folder)
+        Dim BaseName As String = Path.Combine(Folder, "square")
+        Using Writer As New BinaryWriter(File.Create(BaseName & ".raw"))
+            For n As Integer = 0 To Samples - 1
+                Dim High As Boolean = (n Mod 100) < 30
+                Writer.Write(If(High, 5.0F, 1.0F))
+                Writer.Write(If(High, 2.0F, 0.5F))
+            Next
+        End Using
+        Dim Chart As New RSMeasurementChart
+        Try
+            Chart.FileType = "raw"
+            Chart.CoreFileName = BaseName
+            Chart.FileCount = 1
+            Chart.ValueCount = Samples
+            Chart.Period = Period
+            Dim Pulse As New PulseResults
+            Dim Args As Object() = {0.0, (Samples - 1) * Period, Pulse}
+            Assert.True(CBool(CallPrivate(Chart, "CalculatePulse", Args)))
+            Pulse = CType(Args(2), PulseResults)
+            Assert.True(Pulse.Valid)
+            Assert.Equal(5.0, Pulse.VHigh, 6)
+            Assert.Equal(1.0, Pulse.VLow, 6)
+            Assert.Equal(2.0, Pulse.IHigh, 6)
+            Assert.Equal(0.5, Pulse.ILow, 6)
+            Assert.Equal(5.0, Pulse.VMax, 6)
+            Assert.Equal(0.5, Pulse.IMin, 6)
+        Finally
+            Chart.Close()
+            Directory.Delete(Folder, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OperationModesShareTimeCapacityAndEnergy()
+        ' 5 V / 2 A for 30 % of the samples ("Active"), 1 V / 0.5 A for 70 % ("Idle").
+        Const Samples As Integer = 1000
+        Const Period As Double = 0.001
+        Dim Folder As String = Path.Combine(Path.GetTempPath(), "h7modes" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Folder)
+        Dim BaseName As String = Path.Combine(Folder, "square")
+        Using Writer As New BinaryWriter(File.Create(BaseName & ".raw"))
+            For n As Integer = 0 To Samples - 1
+                Dim High As Boolean = (n Mod 100) < 30
+                Writer.Write(If(High, 5.0F, 1.0F))
+                Writer.Write(If(High, 2.0F, 0.5F))
+            Next
+        End Using
+        Dim Chart As New RSMeasurementChart
+        Try
+            Chart.FileType = "raw"
+            Chart.CoreFileName = BaseName
+            Chart.FileCount = 1
+            Chart.ValueCount = Samples
+            Chart.Period = Period
+            Dim Modes As New TableCollection.OperationModesDataTable
+            For Each Mode As Object() In {New Object() {"Idle", 0.0, 1.0}, New Object() {"Active", 1.0, 3.0}}
+                Dim Row As DataRow = Modes.NewRow()
+                Row("ModeName") = Mode(0) : Row("MinValue") = Mode(1) : Row("MaxValue") = Mode(2)
+                Modes.Rows.Add(Row)
+            Next
+            Dim Results As New TableCollection.OperationModeResultsDataTable
+            Dim Args As Object() = {0.0, (Samples - 1) * Period, Modes, Results}
+            Assert.True(CBool(CallPrivate(Chart, "CalculateMode", Args)))
+            Results = CType(Args(3), TableCollection.OperationModeResultsDataTable)
+            Assert.Equal(2, Results.Rows.Count)
+            Assert.Equal(0.7, CDbl(Results.Rows(0)("TimeShare")), 6)
+            Assert.Equal(0.3, CDbl(Results.Rows(1)("TimeShare")), 6)
+            Assert.Equal(0.5, CDbl(Results.Rows(0)("AverageCurrent")), 6)
+            Assert.Equal(2.0, CDbl(Results.Rows(1)("AverageCurrent")), 6)
+            Assert.Equal(0.35, CDbl(Results.Rows(0)("UsedCapacity")), 6)
+            Assert.Equal(0.6, CDbl(Results.Rows(1)("UsedCapacity")), 6)
+            Assert.Equal(0.35, CDbl(Results.Rows(0)("UsedEnergy")), 6)
+            Assert.Equal(3.0, CDbl(Results.Rows(1)("UsedEnergy")), 6)
         Finally
             Chart.Close()
             Directory.Delete(Folder, True)

@@ -71,14 +71,19 @@ Public NotInheritable Class InstrumentStandIn
         Throw New DirectoryNotFoundException("stubs/Instrument not found above the test assembly.")
     End Function
 
-    ''' <summary>The repository folder (the one holding stubs/), found upwards from the test assembly.</summary>
+    ''' <summary>
+    ''' The repository folder (the one holding stubs/), found upwards from the test assembly or the
+    ''' current folder.
+    ''' </summary>
     Public Shared Function RepositoryFolder() As String
-        Dim Folder As New DirectoryInfo(Path.GetDirectoryName(GetType(InstrumentStandIn).Assembly.Location))
-        Do While Folder IsNot Nothing
-            If Directory.Exists(Path.Combine(Folder.FullName, "stubs", "Instrument")) Then Return Folder.FullName
-            Folder = Folder.Parent
-        Loop
-        Throw New DirectoryNotFoundException("stubs/ not found above the test assembly.")
+        For Each Start As String In {Path.GetDirectoryName(GetType(InstrumentStandIn).Assembly.Location), Environment.CurrentDirectory}
+            Dim Folder As New DirectoryInfo(Start)
+            Do While Folder IsNot Nothing
+                If Directory.Exists(Path.Combine(Folder.FullName, "stubs", "Instrument")) Then Return Folder.FullName
+                Folder = Folder.Parent
+            Loop
+        Next
+        Throw New DirectoryNotFoundException("stubs/ not found above the test assembly or the current folder.")
     End Function
 
     ''' <summary>The VISA resource of the stand-in (VXI-11 form).</summary>
