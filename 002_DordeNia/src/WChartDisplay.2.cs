@@ -476,9 +476,13 @@ namespace DordeNia {
 			}
 
 			m_pCurrentContextMenu = new ContextMenuStrip();
-			m_iStaticContextMenuEntriesCount = pMenu.Items.Count;
-			while (pMenu.Items.Count > 0)
-				m_pCurrentContextMenu.Items.Add(pMenu.Items[0]);
+			// Moved explicitly: Mono's ToolStripItemCollection.Add does not take an item out of the
+			// collection of its former owner.
+			ToolStripItem[] StaticItems = new ToolStripItem[pMenu.Items.Count];
+			pMenu.Items.CopyTo(StaticItems, 0);
+			m_iStaticContextMenuEntriesCount = StaticItems.Length;
+			pMenu.Items.Clear();
+			m_pCurrentContextMenu.Items.AddRange(StaticItems);
 
 			WChartDisplayEventMapper pCustomMapper = m_pWChartDisplayEventMapper;
 			if (pCustomMapper == null || !pCustomMapper.DecideContextMenuFilterAndAdd(MousePos.X, MousePos.Y, m_pCurrentContextMenu))

@@ -1658,11 +1658,11 @@ namespace DordeNia {
 
 
 	/// <summary>
-	/// Restores the static entries after the menu closes. Adding an item to another ToolStrip
-	/// removes it from its current owner, so taking Items[0] repeatedly moves the first nCnt
-	/// entries of m_pCurrentContextMenu back in their original order. The count is capped at what
-	/// that menu still holds. m_pCurrentContextMenu must be set whenever the static count is above
-	/// zero.
+	/// Restores the static entries after the menu closes: the first nCnt entries of
+	/// m_pCurrentContextMenu move back in their original order. The count is capped at what that
+	/// menu still holds. m_pCurrentContextMenu must be set whenever the static count is above zero.
+	/// Each entry is removed from m_pCurrentContextMenu explicitly, because Mono's Add does not take
+	/// it out of the collection of its former owner.
 	/// </summary>
 	public void WChartDisplay_ContextMenuClosed(Object sender, ToolStripDropDownClosedEventArgs e)
 	{
@@ -1679,7 +1679,9 @@ namespace DordeNia {
 			{
 				for (int i=nCnt ; (i--)>0 ;)
 				{
-					ContextMenuStrip.Items.Add(m_pCurrentContextMenu.Items[0]);
+					ToolStripItem pItem = m_pCurrentContextMenu.Items[0];
+					m_pCurrentContextMenu.Items.RemoveAt(0);
+					ContextMenuStrip.Items.Add(pItem);
 				}
 			}
 		}

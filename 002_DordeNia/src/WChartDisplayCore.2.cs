@@ -386,62 +386,43 @@ namespace DordeNia
        }
 
        // -------------------------------------------------------------------- serialization
+       private const string BasicString = "std::basic_string<char,std::char_traits<char>,std::allocator<char> >";
+
        /// <summary>
-       /// Replaces every object by the ones the XML lists (see SaveToXml).
+       /// Replaces every object of the chart display by the ones the XML (see SaveToXml) lists, with
+       /// their values.
        /// </summary>
        [return: MarshalAs(UnmanagedType.U1)]
        public virtual bool CreateFromXml(string xmlStream)
        {
-           if (m_pChartDisplayWrapper == null)
+           if (ParseXml(xmlStream) == null)
                return false;
-           XmlDocument Doc = ParseXml(xmlStream);
-           if (Doc == null)
-               return false;
-           Clear();
-           return AddObjects(Doc);
+           object r = CallChartDisplay("CreateFromXml", Signature(BasicString), MethodBase.GetCurrentMethod(), typeof(bool), "bool", new object[] { xmlStream });
+           return r != null && (bool)r;
        }
 
        /// <summary>
-       /// Adds the objects the XML lists (see SaveToXml) to the ones there are.
+       /// Adds the objects the XML (see SaveToXml) lists; an id in use keeps its object and gets the
+       /// listed values back.
        /// </summary>
        [return: MarshalAs(UnmanagedType.U1)]
        public virtual bool AddFromXml(string xmlStream)
        {
-           if (m_pChartDisplayWrapper == null)
+           if (ParseXml(xmlStream) == null)
                return false;
-           XmlDocument Doc = ParseXml(xmlStream);
-           return Doc != null && AddObjects(Doc);
+           object r = CallChartDisplay("AddFromXml", Signature(BasicString), MethodBase.GetCurrentMethod(), typeof(bool), "bool", new object[] { xmlStream });
+           return r != null && (bool)r;
        }
 
        /// <summary>
-       /// The objects of the chart display, in z-order, by class and id:
-       /// &lt;ChartDisplay&gt;&lt;Object Class="CFacMarker" Id="Cursor1"/&gt;...&lt;/ChartDisplay&gt;.
+       /// The objects of the chart display by class and id, with the values set on them, as XML
+       /// (written by the chart display).
        /// </summary>
        public virtual void SaveToXml(ref string xmlStream)
        {
-           StringBuilder Xml = new StringBuilder();
-           XmlWriterSettings Settings = new XmlWriterSettings();
-           Settings.OmitXmlDeclaration = true;
-           Settings.Indent = true;
-           using (XmlWriter Writer = XmlWriter.Create(Xml, Settings))
-           {
-               Writer.WriteStartElement("ChartDisplay");
-               if (m_pChartDisplayWrapper != null)
-               {
-                   foreach (string sId in NativeMethods.AllObjectIds(m_pChartDisplayWrapper.Reference))
-                   {
-                       using (WP_BaseObject pObject = new WP_BaseObject(sId, m_pChartDisplayWrapper))
-                       {
-                           Writer.WriteStartElement("Object");
-                           Writer.WriteAttributeString("Class", pObject.ClassName());
-                           Writer.WriteAttributeString("Id", sId);
-                           Writer.WriteEndElement();
-                       }
-                   }
-               }
-               Writer.WriteEndElement();
-           }
-           xmlStream = Xml.ToString();
+           object[] Args = new object[] { xmlStream };
+           CallChartDisplay("SaveToXml", Signature(BasicString), MethodBase.GetCurrentMethod(), typeof(void), "void", Args);
+           xmlStream = (string)Args[0] ?? "";
        }
 
        [return: MarshalAs(UnmanagedType.U1)]
@@ -496,26 +477,6 @@ namespace DordeNia
            {
                return null;
            }
-       }
-
-       private bool AddObjects(XmlDocument Doc)
-       {
-           bool bRet = true;
-           foreach (XmlNode Node in Doc.SelectNodes("//Object"))
-           {
-               XmlAttribute Class = Node.Attributes["Class"];
-               XmlAttribute Id = Node.Attributes["Id"];
-               if (Class == null || Id == null)
-               {
-                   bRet = false;
-                   continue;
-               }
-               using (WP_BaseObject pObject = new WP_BaseObject(Class.Value, Id.Value, m_pChartDisplayWrapper))
-               {
-                   bRet = bRet && pObject.IsValid();
-               }
-           }
-           return bRet;
        }
 
        // -------------------------------------------------------------------- fonts (all displays)

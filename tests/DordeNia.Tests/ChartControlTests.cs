@@ -77,6 +77,33 @@ namespace DordeNia.Tests
         }
 
         [Fact]
+        public void ContextMenuShowsOwnEntriesAndActionsAndGivesTheEntriesBack()
+        {
+            Form form;
+            WChartDisplay display = ShowDisplay(out form);
+            try
+            {
+                display.ContextMenuStrip.Items.Add("Own entry");
+                display.ContextMenuStrip.Show(display, new Point(10, 10));
+                Application.DoEvents();
+                var shown = (ContextMenuStrip)typeof(WChartDisplay)
+                    .GetField("m_pCurrentContextMenu", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance)
+                    .GetValue(display);
+                Assert.Equal("Own entry", shown.Items[0].Text);
+                // own entry, separator, one entry per allowed action
+                Assert.Equal(2 + display.AllowedContextMenuActions.Count, shown.Items.Count);
+                shown.Close();
+                Application.DoEvents();
+                Assert.Single(display.ContextMenuStrip.Items);
+                Assert.Equal("Own entry", display.ContextMenuStrip.Items[0].Text);
+            }
+            finally
+            {
+                Close(form, display);
+            }
+        }
+
+        [Fact]
         public void CartesianChartWithCurveMarkersLegendAndStyleIsCreated()
         {
             Form form;
