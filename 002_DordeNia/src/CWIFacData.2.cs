@@ -13,7 +13,10 @@ namespace DordeNia
     /// </summary>
     public partial class CWIFacData
     {
-        /// <summary>The native IFacData behind Reference, as its wrapper (null without Reference).</summary>
+        /// <summary>
+        /// The native IFacData behind Reference, as a wrapper for one call (null without Reference);
+        /// disposing it frees the call's argument memory.
+        /// </summary>
         private unsafe CIFacData NativeData()
         {
             return Reference == null ? null : new CIFacData(Reference);
@@ -43,28 +46,34 @@ namespace DordeNia
         [return: MarshalAs(UnmanagedType.U1)]
         private bool SetDoubleData(FacTupleDataAxes eTupleDataAxes, IEnumerable Data, UInt32 uDestOffset, bool bAppend, UInt32 uSrcOffset, UInt32 uCountToCopy)
         {
-            CIFacData pData = NativeData();
-            if (pData == null) return false;
-            double[] Values = Slice<double>(Data, uSrcOffset, uCountToCopy);
-            return bAppend ? pData.AppendData(eTupleDataAxes, ref Values) : pData.SetData(eTupleDataAxes, ref Values, uDestOffset);
+            using (CIFacData pData = NativeData())
+            {
+                if (pData == null) return false;
+                double[] Values = Slice<double>(Data, uSrcOffset, uCountToCopy);
+                return bAppend ? pData.AppendData(eTupleDataAxes, ref Values) : pData.SetData(eTupleDataAxes, ref Values, uDestOffset);
+            }
         }
 
         [return: MarshalAs(UnmanagedType.U1)]
         private bool SetFloatData(FacTupleDataAxes eTupleDataAxes, IEnumerable Data, UInt32 uDestOffset, bool bAppend, UInt32 uSrcOffset, UInt32 uCountToCopy)
         {
-            CIFacData pData = NativeData();
-            if (pData == null) return false;
-            float[] Values = Slice<float>(Data, uSrcOffset, uCountToCopy);
-            return bAppend ? pData.AppendData(eTupleDataAxes, ref Values) : pData.SetData(eTupleDataAxes, ref Values, uDestOffset);
+            using (CIFacData pData = NativeData())
+            {
+                if (pData == null) return false;
+                float[] Values = Slice<float>(Data, uSrcOffset, uCountToCopy);
+                return bAppend ? pData.AppendData(eTupleDataAxes, ref Values) : pData.SetData(eTupleDataAxes, ref Values, uDestOffset);
+            }
         }
 
         [return: MarshalAs(UnmanagedType.U1)]
         private bool SetShortData(FacTupleDataAxes eTupleDataAxes, IEnumerable Data, UInt32 uDestOffset, bool bAppend, UInt32 uSrcOffset, UInt32 uCountToCopy)
         {
-            CIFacData pData = NativeData();
-            if (pData == null) return false;
-            short[] Values = Slice<short>(Data, uSrcOffset, uCountToCopy);
-            return bAppend ? pData.AppendData(eTupleDataAxes, ref Values) : pData.SetData(eTupleDataAxes, ref Values, uDestOffset);
+            using (CIFacData pData = NativeData())
+            {
+                if (pData == null) return false;
+                short[] Values = Slice<short>(Data, uSrcOffset, uCountToCopy);
+                return bAppend ? pData.AppendData(eTupleDataAxes, ref Values) : pData.SetData(eTupleDataAxes, ref Values, uDestOffset);
+            }
         }
 
         /// <summary>Overwrite writes the slice from uDestOffset on, without appending.</summary>
@@ -90,28 +99,34 @@ namespace DordeNia
         [return: MarshalAs(UnmanagedType.U1)]
         private bool SetDoubleData(FacDataAxis eDataAxis, IEnumerable Data, UInt32 uDestOffset, bool bAppend, UInt32 uSrcOffset, UInt32 uCountToCopy)
         {
-            CIFacData pData = NativeData();
-            if (pData == null) return false;
-            double[] Values = Slice<double>(Data, uSrcOffset, uCountToCopy);
-            return bAppend ? pData.AppendData(eDataAxis, ref Values) : pData.SetData(eDataAxis, ref Values, uDestOffset);
+            using (CIFacData pData = NativeData())
+            {
+                if (pData == null) return false;
+                double[] Values = Slice<double>(Data, uSrcOffset, uCountToCopy);
+                return bAppend ? pData.AppendData(eDataAxis, ref Values) : pData.SetData(eDataAxis, ref Values, uDestOffset);
+            }
         }
 
         [return: MarshalAs(UnmanagedType.U1)]
         private bool SetFloatData(FacDataAxis eDataAxis, IEnumerable Data, UInt32 uDestOffset, bool bAppend, UInt32 uSrcOffset, UInt32 uCountToCopy)
         {
-            CIFacData pData = NativeData();
-            if (pData == null) return false;
-            float[] Values = Slice<float>(Data, uSrcOffset, uCountToCopy);
-            return bAppend ? pData.AppendData(eDataAxis, ref Values) : pData.SetData(eDataAxis, ref Values, uDestOffset);
+            using (CIFacData pData = NativeData())
+            {
+                if (pData == null) return false;
+                float[] Values = Slice<float>(Data, uSrcOffset, uCountToCopy);
+                return bAppend ? pData.AppendData(eDataAxis, ref Values) : pData.SetData(eDataAxis, ref Values, uDestOffset);
+            }
         }
 
         [return: MarshalAs(UnmanagedType.U1)]
         private bool SetShortData(FacDataAxis eDataAxis, IEnumerable Data, UInt32 uDestOffset, bool bAppend, UInt32 uSrcOffset, UInt32 uCountToCopy)
         {
-            CIFacData pData = NativeData();
-            if (pData == null) return false;
-            short[] Values = Slice<short>(Data, uSrcOffset, uCountToCopy);
-            return bAppend ? pData.AppendData(eDataAxis, ref Values) : pData.SetData(eDataAxis, ref Values, uDestOffset);
+            using (CIFacData pData = NativeData())
+            {
+                if (pData == null) return false;
+                short[] Values = Slice<short>(Data, uSrcOffset, uCountToCopy);
+                return bAppend ? pData.AppendData(eDataAxis, ref Values) : pData.SetData(eDataAxis, ref Values, uDestOffset);
+            }
         }
 
         [return: MarshalAs(UnmanagedType.U1)]
@@ -136,38 +151,46 @@ namespace DordeNia
         [return: MarshalAs(UnmanagedType.U1)]
         public virtual bool SetData(FacTupleDataAxes eTupleDataAxes, double dX, double dY)
         {
-            CIFacData pData = NativeData();
-            return pData != null && pData.SetData(eTupleDataAxes, dX, dY);
+            using (CIFacData pData = NativeData())
+            {
+                return pData != null && pData.SetData(eTupleDataAxes, dX, dY);
+            }
         }
 
         /// <summary>Equidistant data: start value and step of the axis.</summary>
         [return: MarshalAs(UnmanagedType.U1)]
         public virtual bool SetData(FacDataAxis eDataAxis, double dStart, double dDelta)
         {
-            CIFacData pData = NativeData();
-            return pData != null && pData.SetData(eDataAxis, dStart, dDelta);
+            using (CIFacData pData = NativeData())
+            {
+                return pData != null && pData.SetData(eDataAxis, dStart, dDelta);
+            }
         }
 
         [return: MarshalAs(UnmanagedType.U1)]
         public virtual bool SetValue<T>(FacDataAxis eDataAxis, uint uIndex, T Value)
         {
-            CIFacData pData = NativeData();
-            if (pData == null) return false;
-            object pValue = Value;
-            if (pValue is short) return pData.SetValue(eDataAxis, uIndex, (short)pValue);
-            if (pValue is float) return pData.SetValue(eDataAxis, uIndex, (float)pValue);
-            return pData.SetValue(eDataAxis, uIndex, Convert.ToDouble(pValue, System.Globalization.CultureInfo.InvariantCulture));
+            using (CIFacData pData = NativeData())
+            {
+                if (pData == null) return false;
+                object pValue = Value;
+                if (pValue is short) return pData.SetValue(eDataAxis, uIndex, (short)pValue);
+                if (pValue is float) return pData.SetValue(eDataAxis, uIndex, (float)pValue);
+                return pData.SetValue(eDataAxis, uIndex, Convert.ToDouble(pValue, System.Globalization.CultureInfo.InvariantCulture));
+            }
         }
 
         [return: MarshalAs(UnmanagedType.U1)]
         public virtual bool AppendValue<T>(FacDataAxis eDataAxis, T Value)
         {
-            CIFacData pData = NativeData();
-            if (pData == null) return false;
-            object pValue = Value;
-            if (pValue is short) return pData.AppendValue(eDataAxis, (short)pValue);
-            if (pValue is float) return pData.AppendValue(eDataAxis, (float)pValue);
-            return pData.AppendValue(eDataAxis, Convert.ToDouble(pValue, System.Globalization.CultureInfo.InvariantCulture));
+            using (CIFacData pData = NativeData())
+            {
+                if (pData == null) return false;
+                object pValue = Value;
+                if (pValue is short) return pData.AppendValue(eDataAxis, (short)pValue);
+                if (pValue is float) return pData.AppendValue(eDataAxis, (float)pValue);
+                return pData.AppendValue(eDataAxis, Convert.ToDouble(pValue, System.Globalization.CultureInfo.InvariantCulture));
+            }
         }
 
         /// <summary>
@@ -176,47 +199,57 @@ namespace DordeNia
         [return: MarshalAs(UnmanagedType.U1)]
         public virtual bool SetTuple<T>(FacTupleDataAxes eTupleDataAxes, uint uIndex, T Value0, T Value1)
         {
-            CIFacData pData = NativeData();
-            if (pData == null) return false;
-            object p0 = Value0, p1 = Value1;
-            if (p0 is short) return pData.SetTuple(eTupleDataAxes, uIndex, (short)p0, (short)p1);
-            if (p0 is float) return pData.SetTuple(eTupleDataAxes, uIndex, (float)p0, (float)p1);
-            return pData.SetTuple(eTupleDataAxes, uIndex, Convert.ToDouble(p0, System.Globalization.CultureInfo.InvariantCulture), Convert.ToDouble(p1, System.Globalization.CultureInfo.InvariantCulture));
+            using (CIFacData pData = NativeData())
+            {
+                if (pData == null) return false;
+                object p0 = Value0, p1 = Value1;
+                if (p0 is short) return pData.SetTuple(eTupleDataAxes, uIndex, (short)p0, (short)p1);
+                if (p0 is float) return pData.SetTuple(eTupleDataAxes, uIndex, (float)p0, (float)p1);
+                return pData.SetTuple(eTupleDataAxes, uIndex, Convert.ToDouble(p0, System.Globalization.CultureInfo.InvariantCulture), Convert.ToDouble(p1, System.Globalization.CultureInfo.InvariantCulture));
+            }
         }
 
         [return: MarshalAs(UnmanagedType.U1)]
         public virtual bool AppendTuple<T>(FacTupleDataAxes eTupleDataAxes, T Value0, T Value1)
         {
-            CIFacData pData = NativeData();
-            if (pData == null) return false;
-            object p0 = Value0, p1 = Value1;
-            if (p0 is short) return pData.AppendTuple(eTupleDataAxes, (short)p0, (short)p1);
-            if (p0 is float) return pData.AppendTuple(eTupleDataAxes, (float)p0, (float)p1);
-            return pData.AppendTuple(eTupleDataAxes, Convert.ToDouble(p0, System.Globalization.CultureInfo.InvariantCulture), Convert.ToDouble(p1, System.Globalization.CultureInfo.InvariantCulture));
+            using (CIFacData pData = NativeData())
+            {
+                if (pData == null) return false;
+                object p0 = Value0, p1 = Value1;
+                if (p0 is short) return pData.AppendTuple(eTupleDataAxes, (short)p0, (short)p1);
+                if (p0 is float) return pData.AppendTuple(eTupleDataAxes, (float)p0, (float)p1);
+                return pData.AppendTuple(eTupleDataAxes, Convert.ToDouble(p0, System.Globalization.CultureInfo.InvariantCulture), Convert.ToDouble(p1, System.Globalization.CultureInfo.InvariantCulture));
+            }
         }
 
         [return: MarshalAs(UnmanagedType.U1)]
         public virtual bool SetStateValue(FacStateDataTarget eStateDataTarget, uint uIndex, Int16 Value)
         {
-            CIFacData pData = NativeData();
-            return pData != null && pData.SetStateValue(eStateDataTarget, uIndex, Value);
+            using (CIFacData pData = NativeData())
+            {
+                return pData != null && pData.SetStateValue(eStateDataTarget, uIndex, Value);
+            }
         }
 
         [return: MarshalAs(UnmanagedType.U1)]
         public virtual bool AppendStateValue(FacStateDataTarget eStateDataTarget, Int16 Value)
         {
-            CIFacData pData = NativeData();
-            return pData != null && pData.AppendStateValue(eStateDataTarget, Value);
+            using (CIFacData pData = NativeData())
+            {
+                return pData != null && pData.AppendStateValue(eStateDataTarget, Value);
+            }
         }
 
         // ---------------------------------------------------------------- state data
         [return: MarshalAs(UnmanagedType.U1)]
         private bool DoSetStateData(FacStateDataTarget eStateDataTarget, IEnumerable Data, UInt32 uDestOffset, bool bAppend, UInt32 uSrcOffset, UInt32 uCountToCopy)
         {
-            CIFacData pData = NativeData();
-            if (pData == null) return false;
-            short[] Values = Slice<short>(Data, uSrcOffset, uCountToCopy);
-            return bAppend ? pData.AppendStateData(eStateDataTarget, ref Values) : pData.SetStateData(eStateDataTarget, ref Values, uDestOffset);
+            using (CIFacData pData = NativeData())
+            {
+                if (pData == null) return false;
+                short[] Values = Slice<short>(Data, uSrcOffset, uCountToCopy);
+                return bAppend ? pData.AppendStateData(eStateDataTarget, ref Values) : pData.SetStateData(eStateDataTarget, ref Values, uDestOffset);
+            }
         }
 
         [return: MarshalAs(UnmanagedType.U1)]
@@ -280,10 +313,12 @@ namespace DordeNia
             IEnumerator pEnum = Data.GetEnumerator();
             if (pEnum.MoveNext() && pEnum.Current is uint)
             {
-                CIFacData pData = NativeData();
-                if (pData == null) return false;
-                uint[] Values = Slice<uint>(Data, 0, 0);
-                return pData.SetStateData(eStateDataTarget, ref Values, 0);
+                using (CIFacData pData = NativeData())
+                {
+                    if (pData == null) return false;
+                    uint[] Values = Slice<uint>(Data, 0, 0);
+                    return pData.SetStateData(eStateDataTarget, ref Values, 0);
+                }
             }
             return DoSetStateData(eStateDataTarget, Data, 0, false, 0, 0);
         }

@@ -32,58 +32,68 @@ namespace DordeNia
 		[return: MarshalAs(UnmanagedType.U1)]
 		private bool era(Fac2DimDataAxis eDataAxis, Array DataArray, int iXOffset, int iYOffset, bool bAdjustCount)
 		{
-			CIFacData2Dim pData = NativeData();
-			if (pData == null) return false;
-			uint uX, uY;
-			double[] Values = Flatten<double>(DataArray, out uX, out uY);
-			return pData.SetData(eDataAxis, ref Values, uX, uY, bAdjustCount, iXOffset, iYOffset);
+			using (CIFacData2Dim pData = NativeData())
+			{
+				if (pData == null) return false;
+				uint uX, uY;
+				double[] Values = Flatten<double>(DataArray, out uX, out uY);
+				return pData.SetData(eDataAxis, ref Values, uX, uY, bAdjustCount, iXOffset, iYOffset);
+			}
 		}
 
 		[return: MarshalAs(UnmanagedType.U1)]
 		private bool erb(Fac2DimDataAxis eDataAxis, Array DataArray, int iXOffset, int iYOffset, bool bAdjustCount)
 		{
-			CIFacData2Dim pData = NativeData();
-			if (pData == null) return false;
-			uint uX, uY;
-			float[] Values = Flatten<float>(DataArray, out uX, out uY);
-			return pData.SetData(eDataAxis, ref Values, uX, uY, bAdjustCount, iXOffset, iYOffset);
+			using (CIFacData2Dim pData = NativeData())
+			{
+				if (pData == null) return false;
+				uint uX, uY;
+				float[] Values = Flatten<float>(DataArray, out uX, out uY);
+				return pData.SetData(eDataAxis, ref Values, uX, uY, bAdjustCount, iXOffset, iYOffset);
+			}
 		}
 
 		[return: MarshalAs(UnmanagedType.U1)]
 		private bool erc(Fac2DimDataAxis eDataAxis, Array DataArray, int iXOffset, int iYOffset, bool bAdjustCount)
 		{
-			CIFacData2Dim pData = NativeData();
-			if (pData == null) return false;
-			uint uX, uY;
-			short[] Values = Flatten<short>(DataArray, out uX, out uY);
-			return pData.SetData(eDataAxis, ref Values, uX, uY, bAdjustCount, iXOffset, iYOffset);
+			using (CIFacData2Dim pData = NativeData())
+			{
+				if (pData == null) return false;
+				uint uX, uY;
+				short[] Values = Flatten<short>(DataArray, out uX, out uY);
+				return pData.SetData(eDataAxis, ref Values, uX, uY, bAdjustCount, iXOffset, iYOffset);
+			}
 		}
 
 		[return: MarshalAs(UnmanagedType.U1)]
 		private bool erd(Fac2DimDataAxis eDataAxis, Array DataArray, int iXOffset, int iYOffset, bool bAdjustCount)
 		{
-			CIFacData2Dim pData = NativeData();
-			if (pData == null) return false;
-			uint uX, uY;
-			byte[] Values = Flatten<byte>(DataArray, out uX, out uY);
-			return pData.SetData(eDataAxis, ref Values, uX, uY, bAdjustCount, iXOffset, iYOffset);
+			using (CIFacData2Dim pData = NativeData())
+			{
+				if (pData == null) return false;
+				uint uX, uY;
+				byte[] Values = Flatten<byte>(DataArray, out uX, out uY);
+				return pData.SetData(eDataAxis, ref Values, uX, uY, bAdjustCount, iXOffset, iYOffset);
+			}
 		}
 
 		/// <summary>iRowCount rows of equal length from DataArray, the first at row iRowOffset.</summary>
 		private bool SetRowsOf<T>(Fac2DimDataAxis eDataAxis, Array DataArray, int iRowCount, int iRowOffset, Func<CIFacData2Dim, T[], int, bool> SetRow)
 		{
-			CIFacData2Dim pData = NativeData();
-			if (pData == null || iRowCount <= 0) return false;
-			int iLength = DataArray.Length / iRowCount;
-			for (int r = 0; r < iRowCount; r++)
+			using (CIFacData2Dim pData = NativeData())
 			{
-				T[] Row = new T[iLength];
-				for (int i = 0; i < iLength; i++)
-					Row[i] = (T)Convert.ChangeType(DataArray.GetValue(r * iLength + i), typeof(T), System.Globalization.CultureInfo.InvariantCulture);
-				if (!SetRow(pData, Row, iRowOffset + r))
-					return false;
+				if (pData == null || iRowCount <= 0) return false;
+				int iLength = DataArray.Length / iRowCount;
+				for (int r = 0; r < iRowCount; r++)
+				{
+					T[] Row = new T[iLength];
+					for (int i = 0; i < iLength; i++)
+						Row[i] = (T)Convert.ChangeType(DataArray.GetValue(r * iLength + i), typeof(T), System.Globalization.CultureInfo.InvariantCulture);
+					if (!SetRow(pData, Row, iRowOffset + r))
+						return false;
+				}
+				return true;
 			}
-			return true;
 		}
 
 		[return: MarshalAs(UnmanagedType.U1)]
@@ -113,13 +123,15 @@ namespace DordeNia
 		[return: MarshalAs(UnmanagedType.U1)]
 		public virtual bool SetValue<T>(Fac2DimDataAxis eDataAxis, uint uXIndex, uint uYIndex, T Value)
 		{
-			CIFacData2Dim pData = NativeData();
-			if (pData == null) return false;
-			object pValue = Value;
-			if (pValue is byte) return pData.SetValue(eDataAxis, uXIndex, uYIndex, (byte)pValue);
-			if (pValue is short) return pData.SetValue(eDataAxis, uXIndex, uYIndex, (short)pValue);
-			if (pValue is float) return pData.SetValue(eDataAxis, uXIndex, uYIndex, (float)pValue);
-			return pData.SetValue(eDataAxis, uXIndex, uYIndex, Convert.ToDouble(pValue, System.Globalization.CultureInfo.InvariantCulture));
+			using (CIFacData2Dim pData = NativeData())
+			{
+				if (pData == null) return false;
+				object pValue = Value;
+				if (pValue is byte) return pData.SetValue(eDataAxis, uXIndex, uYIndex, (byte)pValue);
+				if (pValue is short) return pData.SetValue(eDataAxis, uXIndex, uYIndex, (short)pValue);
+				if (pValue is float) return pData.SetValue(eDataAxis, uXIndex, uYIndex, (float)pValue);
+				return pData.SetValue(eDataAxis, uXIndex, uYIndex, Convert.ToDouble(pValue, System.Globalization.CultureInfo.InvariantCulture));
+			}
 		}
 
 		/// <summary>A [x, y] array of double, float, short or byte for the axis iDataAxis.</summary>

@@ -190,13 +190,25 @@ namespace DordeNia {
 			SetChanged();
 		}
 
+		/// <summary>
+		/// Runs a member of the chart display's supplier object (pMethod is the calling member, whose
+		/// parameters describe Args). A wrapper made for the one call, and disposed after it, carries
+		/// the argument memory, so frequent events (mouse moves) leave nothing behind.
+		/// </summary>
+		private unsafe void CallSupplier(string sMember, List<string> Signature, MethodBase pMethod, object[] Args)
+		{
+			if (m_pIChartDisplaySupplier == null)
+				return;
+			using (CIChartDisplaySupplier pSupplier = new CIChartDisplaySupplier(m_pIChartDisplaySupplier))
+			{
+				pSupplier.CallNative(m_pIChartDisplaySupplier, sMember, Signature, pMethod, typeof(void), "void", Args);
+			}
+		}
+
 		/// <summary>Tells the supplier object of the chart display that its timer ticked.</summary>
 		private unsafe void SupplierTimerEvent(int iTimerId)
 		{
-			CChartDisplay pWrapper = m_pChartDisplayWrapper;
-			if (pWrapper == null || m_pIChartDisplaySupplier == null)
-				return;
-			pWrapper.CallNative(m_pIChartDisplaySupplier, "TimerEvent", new List<string> { "int" }, MethodBase.GetCurrentMethod(), typeof(void), "void", new object[] { iTimerId });
+			CallSupplier("TimerEvent", new List<string> { "int" }, MethodBase.GetCurrentMethod(), new object[] { iTimerId });
 		}
 
 		/// <summary>
@@ -205,32 +217,17 @@ namespace DordeNia {
 		/// </summary>
 		private unsafe void SendMouseEvent(MouseEventType eType, float fX, float fY, ModifierKey eModifierKey)
 		{
-			CChartDisplay pWrapper = m_pChartDisplayWrapper;
-			if (pWrapper == null || m_pIChartDisplaySupplier == null)
-				return;
-			pWrapper.CallNative(m_pIChartDisplaySupplier, "MouseEvent",
-				new List<string> { "CalteVik::IInputDeviceEventHandling::MouseEventType", "float", "float", "CalteVik::IInputDeviceEventHandling::ModifierKey" },
-				MethodBase.GetCurrentMethod(), typeof(void), "void", new object[] { eType, fX, fY, eModifierKey });
+			CallSupplier("MouseEvent", new List<string> { "CalteVik::IInputDeviceEventHandling::MouseEventType", "float", "float", "CalteVik::IInputDeviceEventHandling::ModifierKey" }, MethodBase.GetCurrentMethod(), new object[] { eType, fX, fY, eModifierKey });
 		}
 
 		private unsafe void SendWheelEvent(float fDelta, float fX, float fY, ModifierKey eModifierKey)
 		{
-			CChartDisplay pWrapper = m_pChartDisplayWrapper;
-			if (pWrapper == null || m_pIChartDisplaySupplier == null)
-				return;
-			pWrapper.CallNative(m_pIChartDisplaySupplier, "WheelEvent",
-				new List<string> { "float", "float", "float", "CalteVik::IInputDeviceEventHandling::ModifierKey" },
-				MethodBase.GetCurrentMethod(), typeof(void), "void", new object[] { fDelta, fX, fY, eModifierKey });
+			CallSupplier("WheelEvent", new List<string> { "float", "float", "float", "CalteVik::IInputDeviceEventHandling::ModifierKey" }, MethodBase.GetCurrentMethod(), new object[] { fDelta, fX, fY, eModifierKey });
 		}
 
 		private unsafe void SendKeyEvent(KeyboardEvent eEvent, Key eKey, ModifierKey eModifierKey)
 		{
-			CChartDisplay pWrapper = m_pChartDisplayWrapper;
-			if (pWrapper == null || m_pIChartDisplaySupplier == null)
-				return;
-			pWrapper.CallNative(m_pIChartDisplaySupplier, "KeyEvent",
-				new List<string> { "CalteVik::IInputDeviceEventHandling::KeyboardEvent", "CalteVik::IInputDeviceEventHandling::Key", "CalteVik::IInputDeviceEventHandling::ModifierKey" },
-				MethodBase.GetCurrentMethod(), typeof(void), "void", new object[] { eEvent, eKey, eModifierKey });
+			CallSupplier("KeyEvent", new List<string> { "CalteVik::IInputDeviceEventHandling::KeyboardEvent", "CalteVik::IInputDeviceEventHandling::Key", "CalteVik::IInputDeviceEventHandling::ModifierKey" }, MethodBase.GetCurrentMethod(), new object[] { eEvent, eKey, eModifierKey });
 		}
 
 		// ------------------------------------------------------------------------ paint and size
@@ -508,12 +505,7 @@ namespace DordeNia {
 		/// </summary>
 		private unsafe void DoContextMenuAction(ContextMenuActions eAction)
 		{
-			CChartDisplay pWrapper = m_pChartDisplayWrapper;
-			if (pWrapper == null || m_pIChartDisplaySupplier == null)
-				return;
-			pWrapper.CallNative(m_pIChartDisplaySupplier, "DoContextMenuAction",
-				new List<string> { "CalteVik::IChartDisplaySupplier::ContextMenuActions" },
-				MethodBase.GetCurrentMethod(), typeof(void), "void", new object[] { eAction });
+			CallSupplier("DoContextMenuAction", new List<string> { "CalteVik::IChartDisplaySupplier::ContextMenuActions" }, MethodBase.GetCurrentMethod(), new object[] { eAction });
 			SetChanged();
 		}
 

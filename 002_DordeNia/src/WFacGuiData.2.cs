@@ -13,9 +13,9 @@ namespace DordeNia
 public partial class WFacGuiData
 {
 /// <summary>
-/// The native view as a wrapper, a new one per call: a change notification arriving during a call
-/// may call back into this view, and the nested call must not release the argument memory the
-/// outer call still uses.
+/// The native view as a wrapper, a new one per call and disposed after it: a change notification
+/// arriving during a call may call back into this view, and the nested call must not release the
+/// argument memory the outer call still uses; disposing frees the call's argument memory.
 /// </summary>
 private unsafe CIFacGuiData m_pCIFacGuiData
 {
@@ -52,7 +52,7 @@ public virtual bool SetData(GuiDataSubItem eSubItem, string sValue, uint uDataIn
 {
 	if (!IsValid()) return false;
 	string sTmp = sValue;
-	return m_pCIFacGuiData.SetData((int)eSubItem, ref sTmp, uDataIndex);
+	using (CIFacGuiData pView = m_pCIFacGuiData) return pView.SetData((int)eSubItem, ref sTmp, uDataIndex);
 }
 [return: MarshalAs (UnmanagedType.U1)]
 public virtual bool SetData(GuiDataSubItem eSubItem, double dValue)
@@ -63,7 +63,7 @@ public virtual bool SetData(GuiDataSubItem eSubItem, double dValue)
 public virtual bool SetData(GuiDataSubItem eSubItem, double dValue, uint uDataIndex)
 {
 	if (!IsValid()) return false;
-	return m_pCIFacGuiData.SetData((int)eSubItem, dValue, uDataIndex);
+	using (CIFacGuiData pView = m_pCIFacGuiData) return pView.SetData((int)eSubItem, dValue, uDataIndex);
 }
 [return: MarshalAs (UnmanagedType.U1)]
 public virtual bool SetData(GuiDataSubItem eSubItem, int iValue)
@@ -74,7 +74,7 @@ public virtual bool SetData(GuiDataSubItem eSubItem, int iValue)
 public virtual bool SetData(GuiDataSubItem eSubItem, int iValue, uint uDataIndex)
 {
 	if (!IsValid()) return false;
-	return m_pCIFacGuiData.SetData((int)eSubItem, iValue, uDataIndex);
+	using (CIFacGuiData pView = m_pCIFacGuiData) return pView.SetData((int)eSubItem, iValue, uDataIndex);
 }
 [return: MarshalAs (UnmanagedType.U1)]
 public virtual bool SetData(GuiDataSubItem eSubItem, [MarshalAs (UnmanagedType.U1)] bool bValue)
@@ -85,47 +85,47 @@ public virtual bool SetData(GuiDataSubItem eSubItem, [MarshalAs (UnmanagedType.U
 public virtual bool SetData(GuiDataSubItem eSubItem, [MarshalAs (UnmanagedType.U1)] bool bValue, uint uDataIndex)
 {
 	if (!IsValid()) return false;
-	return m_pCIFacGuiData.SetData((int)eSubItem, bValue, uDataIndex);
+	using (CIFacGuiData pView = m_pCIFacGuiData) return pView.SetData((int)eSubItem, bValue, uDataIndex);
 }
 [return: MarshalAs (UnmanagedType.U1)]
 public virtual bool SetDataArray(GuiDataSubItem eSubItem, string[] vsValues)
 {
 	if (!IsValid() || vsValues == null) return false;
 	List<string> Values = new List<string>(vsValues);
-	return m_pCIFacGuiData.SetDataArray((int)eSubItem, ref Values);
+	using (CIFacGuiData pView = m_pCIFacGuiData) return pView.SetDataArray((int)eSubItem, ref Values);
 }
 [return: MarshalAs (UnmanagedType.U1)]
 public virtual bool SetDataArray(GuiDataSubItem eSubItem, double[] vdValues)
 {
 	if (!IsValid() || vdValues == null) return false;
 	List<double> Values = new List<double>(vdValues);
-	return m_pCIFacGuiData.SetDataArray((int)eSubItem, ref Values);
+	using (CIFacGuiData pView = m_pCIFacGuiData) return pView.SetDataArray((int)eSubItem, ref Values);
 }
 [return: MarshalAs (UnmanagedType.U1)]
 public virtual bool SetDataArray(GuiDataSubItem eSubItem, int[] viValues)
 {
 	if (!IsValid() || viValues == null) return false;
 	List<int> Values = new List<int>(viValues);
-	return m_pCIFacGuiData.SetDataArray((int)eSubItem, ref Values);
+	using (CIFacGuiData pView = m_pCIFacGuiData) return pView.SetDataArray((int)eSubItem, ref Values);
 }
 [return: MarshalAs (UnmanagedType.U1)]
 public virtual bool SetDataArray(GuiDataSubItem eSubItem, bool[] vbValues)
 {
 	if (!IsValid() || vbValues == null) return false;
 	List<bool> Values = new List<bool>(vbValues);
-	return m_pCIFacGuiData.SetDataArray((int)eSubItem, ref Values);
+	using (CIFacGuiData pView = m_pCIFacGuiData) return pView.SetDataArray((int)eSubItem, ref Values);
 }
 [return: MarshalAs (UnmanagedType.U1)]
 public virtual bool SetDataLimits(GuiDataSubItem eSubItem, double dValueMin, double dValueMax, double dResolution, [MarshalAs (UnmanagedType.U1)] bool bLimitsChangeable)
 {
 	if (!IsValid()) return false;
-	return m_pCIFacGuiData.SetDataLimits((int)eSubItem, dValueMin, dValueMax, dResolution, bLimitsChangeable);
+	using (CIFacGuiData pView = m_pCIFacGuiData) return pView.SetDataLimits((int)eSubItem, dValueMin, dValueMax, dResolution, bLimitsChangeable);
 }
 [return: MarshalAs (UnmanagedType.U1)]
 public virtual bool SetDataLimits(GuiDataSubItem eSubItem, int iValueMin, int iValueMax, [MarshalAs (UnmanagedType.U1)] bool bLimitsChangeable)
 {
 	if (!IsValid()) return false;
-	return m_pCIFacGuiData.SetDataLimits((int)eSubItem, iValueMin, iValueMax, bLimitsChangeable);
+	using (CIFacGuiData pView = m_pCIFacGuiData) return pView.SetDataLimits((int)eSubItem, iValueMin, iValueMax, bLimitsChangeable);
 }
 
 // ------------------------------------------------------------------------------------- getters
@@ -136,7 +136,9 @@ public virtual bool SetDataLimits(GuiDataSubItem eSubItem, int iValueMin, int iV
 public virtual bool GetDataLimits(GuiDataSubItem eSubItem, ref double dValueMin, ref double dValueMax, ref double dResolution, ref bool bLimitsChangeable)
 {
 	if (!IsValid()) return false;
-	if (m_pCIFacGuiData.GetDataLimits((int)eSubItem, ref dValueMin, ref dValueMax, ref dResolution, ref bLimitsChangeable))
+	bool bFound;
+	using (CIFacGuiData pView = m_pCIFacGuiData) bFound = pView.GetDataLimits((int)eSubItem, ref dValueMin, ref dValueMax, ref dResolution, ref bLimitsChangeable);
+	if (bFound)
 		return true;
 	return GetMinMaxRes_Double((int)eSubItem, ref dValueMin, ref dValueMax, ref dResolution);
 }
@@ -144,7 +146,9 @@ public virtual bool GetDataLimits(GuiDataSubItem eSubItem, ref double dValueMin,
 public virtual bool GetDataLimits(GuiDataSubItem eSubItem, ref int iValueMin, ref int iValueMax, ref bool bLimitsChangeable)
 {
 	if (!IsValid()) return false;
-	if (m_pCIFacGuiData.GetDataLimits((int)eSubItem, ref iValueMin, ref iValueMax, ref bLimitsChangeable))
+	bool bFound;
+	using (CIFacGuiData pView = m_pCIFacGuiData) bFound = pView.GetDataLimits((int)eSubItem, ref iValueMin, ref iValueMax, ref bLimitsChangeable);
+	if (bFound)
 		return true;
 	return GetMinMax_Int((int)eSubItem, ref iValueMin, ref iValueMax);
 }
@@ -152,25 +156,25 @@ public virtual bool GetDataLimits(GuiDataSubItem eSubItem, ref int iValueMin, re
 public virtual bool GetData(GuiDataSubItem eSubItem, ref string sValue, uint uDataIndex)
 {
 	if (!IsValid()) return false;
-	return m_pCIFacGuiData.GetData((int)eSubItem, ref sValue, uDataIndex);
+	using (CIFacGuiData pView = m_pCIFacGuiData) return pView.GetData((int)eSubItem, ref sValue, uDataIndex);
 }
 [return: MarshalAs (UnmanagedType.U1)]
 public virtual bool GetData(GuiDataSubItem eSubItem, ref double dValue, uint uDataIndex)
 {
 	if (!IsValid()) return false;
-	return m_pCIFacGuiData.GetData((int)eSubItem, ref dValue, uDataIndex);
+	using (CIFacGuiData pView = m_pCIFacGuiData) return pView.GetData((int)eSubItem, ref dValue, uDataIndex);
 }
 [return: MarshalAs (UnmanagedType.U1)]
 public virtual bool GetData(GuiDataSubItem eSubItem, ref int iValue, uint uDataIndex)
 {
 	if (!IsValid()) return false;
-	return m_pCIFacGuiData.GetData((int)eSubItem, ref iValue, uDataIndex);
+	using (CIFacGuiData pView = m_pCIFacGuiData) return pView.GetData((int)eSubItem, ref iValue, uDataIndex);
 }
 [return: MarshalAs (UnmanagedType.U1)]
 public virtual bool GetData(GuiDataSubItem eSubItem, ref bool bValue, uint uDataIndex)
 {
 	if (!IsValid()) return false;
-	return m_pCIFacGuiData.GetData((int)eSubItem, ref bValue, uDataIndex);
+	using (CIFacGuiData pView = m_pCIFacGuiData) return pView.GetData((int)eSubItem, ref bValue, uDataIndex);
 }
 [return: MarshalAs (UnmanagedType.U1)]
 public virtual bool GetBoolValue(GuiDataSubItem eSubItem, uint uDataIndex)
@@ -203,7 +207,9 @@ public virtual bool GetDataArray(GuiDataSubItem eSubItem, ref string[] vsValues)
 {
 	if (!IsValid()) return false;
 	List<string> Values = new List<string>();
-	if (!m_pCIFacGuiData.GetDataArray((int)eSubItem, ref Values) || Values == null) return false;
+	bool bOk;
+	using (CIFacGuiData pView = m_pCIFacGuiData) bOk = pView.GetDataArray((int)eSubItem, ref Values);
+	if (!bOk || Values == null) return false;
 	vsValues = Values.ToArray();
 	return true;
 }
@@ -212,7 +218,9 @@ public virtual bool GetDataArray(GuiDataSubItem eSubItem, ref double[] vdValues)
 {
 	if (!IsValid()) return false;
 	List<double> Values = new List<double>();
-	if (!m_pCIFacGuiData.GetDataArray((int)eSubItem, ref Values) || Values == null) return false;
+	bool bOk;
+	using (CIFacGuiData pView = m_pCIFacGuiData) bOk = pView.GetDataArray((int)eSubItem, ref Values);
+	if (!bOk || Values == null) return false;
 	vdValues = Values.ToArray();
 	return true;
 }
@@ -221,7 +229,9 @@ public virtual bool GetDataArray(GuiDataSubItem eSubItem, ref int[] viValues)
 {
 	if (!IsValid()) return false;
 	List<int> Values = new List<int>();
-	if (!m_pCIFacGuiData.GetDataArray((int)eSubItem, ref Values) || Values == null) return false;
+	bool bOk;
+	using (CIFacGuiData pView = m_pCIFacGuiData) bOk = pView.GetDataArray((int)eSubItem, ref Values);
+	if (!bOk || Values == null) return false;
 	viValues = Values.ToArray();
 	return true;
 }
@@ -230,7 +240,9 @@ public virtual bool GetDataArray(GuiDataSubItem eSubItem, ref bool[] vbValues)
 {
 	if (!IsValid()) return false;
 	List<bool> Values = new List<bool>();
-	if (!m_pCIFacGuiData.GetDataArray((int)eSubItem, ref Values) || Values == null) return false;
+	bool bOk;
+	using (CIFacGuiData pView = m_pCIFacGuiData) bOk = pView.GetDataArray((int)eSubItem, ref Values);
+	if (!bOk || Values == null) return false;
 	vbValues = Values.ToArray();
 	return true;
 }
@@ -251,7 +263,9 @@ public virtual unsafe bool Connect(WIFacGuiDataCallback pICallback, int iCallerC
 		m_pNativeCallback = NativeMethods.GuiDataCallbackNew(m_NativeChanged, m_NativeTerminated);
 		m_pCINativeCallback = new CIFacGuiDataCallback(m_pNativeCallback);
 		IFacGuiDataCallback pNative = m_pCINativeCallback;
-		if (!m_pCIFacGuiData.Connect(ref pNative, 0))
+		bool bConnected;
+		using (CIFacGuiData pView = m_pCIFacGuiData) bConnected = pView.Connect(ref pNative, 0);
+		if (!bConnected)
 		{
 			ReleaseNativeCallback();
 			return false;
@@ -304,10 +318,10 @@ private void OnNativeTerminated(IntPtr pGuiData, int iCookie)
 private unsafe void ReleaseNativeCallback()
 {
 	if (m_pNativeCallback == null) return;
-	if (m_pCIFacGuiData != null && m_pIFacGuiData != null)
+	if (m_pIFacGuiData != null)
 	{
 		IFacGuiDataCallback pNative = m_pCINativeCallback;
-		m_pCIFacGuiData.Disconnect(ref pNative, 0);
+		using (CIFacGuiData pView = m_pCIFacGuiData) pView.Disconnect(ref pNative, 0);
 	}
 	NativeMethods.GuiDataCallbackDelete(m_pNativeCallback);
 	m_pNativeCallback = null;

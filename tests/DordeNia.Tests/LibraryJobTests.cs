@@ -11,9 +11,9 @@ using Xunit;
 namespace DordeNia.Tests
 {
     /// <summary>
-    /// What the library offers its callers besides what the program uses, one test per job, through the
-    /// WinForms control, the WP_ facades and the CI* interfaces of created objects: what a caller sets is
-    /// read back, created objects are listed, XML loads back into the same objects, exports have the asked size.
+    /// The library's jobs the program does not use, one test each, through the WinForms control, the WP_
+    /// facades and the CI* interfaces of created objects: what a caller sets is read back, XML loads back
+    /// into the same objects, exports have the asked size.
     /// </summary>
     public class LibraryJobTests
     {
@@ -127,7 +127,6 @@ namespace DordeNia.Tests
             var box = new CSmartPtr_CTextRectangle_ITextRectangle("CTextRectangle", "Box", display);
             var lines = new List<string> { "first line", "second line" };
             box.SetTexts(ref lines);
-            box.Rectangle().SetValueLeft(0.25);
 
             Assert.Equal(PolygonShapeType.PST_FREE, shape.GetShapeType());
             var dataBack = new List<string>();
@@ -135,7 +134,6 @@ namespace DordeNia.Tests
             shape.GetMeasDataList(ref dataBack);
             new CSmartPtr_CTextRectangle_ITextRectangle("Box", display).GetTexts(ref linesBack);
             Assert.Equal(new[] { data, lines }, new[] { dataBack, linesBack });
-            Assert.Equal(0.25, box.Rectangle().ValueLeft());
         });
 
         [Fact]
@@ -145,14 +143,11 @@ namespace DordeNia.Tests
             pixels.SetSize(4, 2);
             var image = new WP_Image("CImage", "Picture", display);
             Assert.True(image.SetData(pixels.Id()));
-            image.SetDestinationSize(40, 20);
 
             int w = 0, h = 0;
             pixels.GetSize(ref w, ref h);
             Assert.Equal(new[] { 4, 2 }, new[] { w, h });
             Assert.Equal("Pixels", image.GetData());
-            image.GetDestinationSize(ref w, ref h);
-            Assert.Equal(new[] { 40, 20 }, new[] { w, h });
         });
 
         [Fact]

@@ -309,6 +309,26 @@ Public Class LoggingTests
     End Sub
 
     <Fact>
+    Public Sub FastLog_TwoChannelsLive_InOneChartContainer()
+        Start()
+        Main.LiveChartCheckBox.Checked = True
+        Main.CurrentDataCheckBox.Checked = True
+        Main.VoltageDataCheckBox.Checked = False
+        RunFastLog("S001K", 1D, True, True)
+        AssertNothingRunning()
+        Dim Container As ChartContainer = CType(GetField("RSLiveChartContainer"), ChartContainer)
+        Assert.NotNull(Container)
+        Assert.True(Container.ControlBox)
+        Dim Charts() As RSMeasurementChart = CType(GetField("RSRollingChart"), RSMeasurementChart())
+        For ch As Integer = 0 To 1
+            Assert.NotNull(Charts(ch))
+            Assert.True(Charts(ch).IsContained)
+            Assert.False(Charts(ch).IsNew)
+            Assert.Equal(1000L * 8, New FileInfo(CStr(GetField("FLogFileName")) & "-ch" & (ch + 1) & ".raw").Length)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub DataCollection_LiveChart_GetsTheCollectedValues()
         Start()
         SetCollection(3)
@@ -498,6 +518,76 @@ Public Class LoggingTests
         Dim HeaderIndex As Integer = Array.FindIndex(Lines, Function(l) l.StartsWith("Timestamp"))
         Assert.True(HeaderIndex > 0)
         Assert.Equal(5, Lines.Skip(HeaderIndex + 1).Count(Function(l) l.Length > 0))
+    End Sub
+
+    ''' <summary>
+    ''' Needs the stand-in to report the trigger of an instrument log in the questionable
+    ''' instrument-summary condition (&amp;H1000 of &amp;H1800), as it does for a triggered fast log.
+    ''' </summary>
+    <Fact>
+    Public Sub StandardLog_Triggered_WaitsForTheTrigger_ThenLogs()
+        Start("INSTRUMENT_TRIGGER_DELAY", "2")
+        Main.StandardSpeedRadioButton.Checked = True
+        Main.CountModeRadioButton.Checked = True
+        Main.LoggingCountNumericUpDown.Value = 3D
+        Main.LoggingIntervalNumericUpDown.Value = 0.2D
+        Main.LoggingCh1CheckBox.Checked = True
+        Main.TriggeredLoggingCheckBox.Checked = True
+        Dim Answering = AnswerMessageBoxes()
+        Click(Main.LoggingSetButton)
+        Dim Armed As DateTime = DateTime.Now
+        Dim SawWindow As Boolean = False
+        Dim Watch As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler Watch.Tick, Sub() SawWindow = SawWindow Or Application.OpenForms.OfType(Of WaitingForTrigger)().Any(Function(w) w.Visible)
+        Watch.Start()
+        ' A trigger that never shows is given up after 15 s (Cancel), so the test fails instead of hanging.
+        Dim GiveUp As New Windows.Forms.Timer With {.Interval = 15000}
+        AddHandler GiveUp.Tick,
+            Sub()
+                GiveUp.Stop()
+                For Each Waiting As WaitingForTrigger In Application.OpenForms.OfType(Of WaitingForTrigger)().ToArray()
+                    Waiting.CancelWaitButton.PerformClick()
+                Next
+            End Sub
+        GiveUp.Start()
+        Click(Main.LoggingStartButton)
+        Assert.True(WaitFor(Function() Not Main.LogTimer.Enabled, 20000), "triggered logging did not end")
+        GiveUp.Stop()
+        Watch.Stop()
+        Answering.Stop()
+        Assert.Empty(Messages)
+        Assert.True(SawWindow)
+        Assert.True(DateTime.Now.Subtract(Armed).TotalSeconds >= 2.0)
+        AssertNothingRunning()
+        Dim Newest As String = Instrument.Query("DATA:LIST?").Split(","c).Last().Trim(""""c)
+        Assert.Equal("3", Instrument.Query("DATA:POIN? '" & Newest & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub StandardLog_TriggerWait_Cancelled_GivesTheProgramsMessage()
+        Start("INSTRUMENT_TRIGGER_DELAY", "-1")
+        Main.StandardSpeedRadioButton.Checked = True
+        Main.UnlimitedModeRadioButton.Checked = True
+        Main.LoggingCh1CheckBox.Checked = True
+        Main.TriggeredLoggingCheckBox.Checked = True
+        Dim Answering = AnswerMessageBoxes()
+        Click(Main.LoggingSetButton)
+        Dim Cancel As New Windows.Forms.Timer With {.Interval = 300}
+        AddHandler Cancel.Tick,
+            Sub()
+                For Each Waiting As WaitingForTrigger In Application.OpenForms.OfType(Of WaitingForTrigger)().ToArray()
+                    Cancel.Stop()
+                    Waiting.CancelWaitButton.PerformClick()
+                Next
+            End Sub
+        Cancel.Start()
+        Click(Main.LoggingStartButton)
+        Assert.True(WaitFor(Function() Messages.Count > 0, 10000))
+        Answering.Stop()
+        Cancel.Stop()
+        Assert.Contains("Triggered logging cancelled by user.", Messages(0))
+        Assert.Equal("0", Instrument.Query("LOG?"))
+        Assert.Equal("UNL", Instrument.Query("LOG:MODE?"))
     End Sub
 
     <Fact>
