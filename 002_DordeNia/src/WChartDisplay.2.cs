@@ -153,8 +153,10 @@ namespace DordeNia {
 				m_bNeedFollowupUpdate = false;
 				// values changed by the update are told to the GUI-data listeners
 				NativeMethods.GuiDataNotify();
+				// The redraw is left to the message loop; with a refresh delay the surface is redrawn
+				// at once when the delay since the last redraw has passed.
 				Invalidate();
-				if (m_iRefreshDelayTimeMS <= 0 || iNow - m_iLastRefresh >= m_iRefreshDelayTimeMS)
+				if (m_iRefreshDelayTimeMS > 0 && iNow - m_iLastRefresh >= m_iRefreshDelayTimeMS)
 				{
 					if (IsHandleCreated && Visible)
 						Update();

@@ -86,6 +86,7 @@ namespace InstrumentStandIn
         private double _logDuration = 10, _logInterval = 1;
         private DateTime _logSTime = DateTime.MinValue;
         private bool _logTriggered, _logArmed, _logOn;
+        private bool _logTriggerSeen;   // the current log was started by its trigger (until LOG 0 or re-arming)
         private double _logArmTime, _logStartMono, _logWaitUntil = -1;
         private LogFile _logCurrent;
         private readonly List<LogFile> _logFiles = new List<LogFile>();
@@ -171,7 +172,7 @@ namespace InstrumentStandIn
         }
 
         // ------------------------------------------------------------------ fast logging model
-        private long FlogLimit(Channel c) => c.Duration > 0 ? (long)Math.Round(c.Duration * c.Rate) : long.MaxValue;
+        private long FlogLimit(Channel c) => c.Duration > 0 ? (long)Math.Floor(c.Duration * c.Rate + 1e-6) : long.MaxValue;
 
         private long FlogProduced(Channel c, double now)
         {
@@ -217,14 +218,15 @@ namespace InstrumentStandIn
         {
             foreach (Channel c in _ch)
                 if (c.FlogArmed) StartFlog(c, now, true);
-            if (_logArmed) StartLog(now);
+            if (_logArmed) StartLog(now, true);
         }
 
         // ------------------------------------------------------------------ instrument logging model
-        private void StartLog(double now)
+        private void StartLog(double now, bool triggered = false)
         {
             _logArmed = false;
             _logOn = true;
+            _logTriggerSeen = triggered;
             _logStartMono = now;
             _logWaitUntil = -1;
             if (_logMode == "SPAN")
@@ -264,6 +266,7 @@ namespace InstrumentStandIn
         private void StopLog(double now)
         {
             _logArmed = false;
+            _logTriggerSeen = false;
             if (_logOn && _logCurrent != null && now < _logCurrent.EndMono) _logCurrent.EndMono = now;
             _logOn = false;
         }
@@ -303,7 +306,7 @@ namespace InstrumentStandIn
             {
                 foreach (Channel c in _ch)
                     if (c.FlogArmed && now - c.ArmTime >= _triggerDelay) StartFlog(c, now, true);
-                if (_logArmed && now - _logArmTime >= _triggerDelay) StartLog(now);
+                if (_logArmed && now - _logArmTime >= _triggerDelay) StartLog(now, true);
             }
             if (_logOn && !LogRunning(now) && _logCurrent != null) _logOn = false;
 
@@ -316,7 +319,9 @@ namespace InstrumentStandIn
                 bool ready = c.FlogOn && c.Target == "SCPI" && (pending >= threshold || (pending > 0 && !FlogRunning(c, now)));
                 int opCond = ready ? 0x1000 : 0;
                 _operIsum[k].Set(opCond);
-                int quCond = (c.Overflow ? 0x0800 : 0) | (c.TriggerSeen && c.FlogOn ? 0x1000 : 0);
+                // 0x1000: running after a trigger (a triggered fast log of this channel, or a triggered instrument log,
+                // which records every channel)
+                int quCond = (c.Overflow ? 0x0800 : 0) | (c.TriggerSeen && c.FlogOn ? 0x1000 : 0) | (_logTriggerSeen ? 0x1000 : 0);
                 _quesIsum[k].Set(quCond);
                 if (_operIsum[k].Summary) operInst |= 1 << (k + 1);
                 if (_quesIsum[k].Summary) quesInst |= 1 << (k + 1);
@@ -428,14 +433,40 @@ namespace InstrumentStandIn
 
         private Channel Sel => _ch[_selected - 1];
 
+        /// <summary>
+        /// The sample rate a FLOG:SRAT token names: S&lt;number&gt;[K|M], where a K or M inside the number is its decimal
+        /// point (S1K953 = 1.953 kS/s, S62K5 = 62.5 kS/s; S010K = 10 kS/s). The old table's rates are the 500 kS/s
+        /// clock divided by 2^k, written with their digits cut off (S976, S1K953, S15K625, S31K25); a token that
+        /// reads like that (no leading zero, within 2 %) is the exact divided rate (S1K953 = 1953.125 S/s, S976 = 976.5625 S/s,
+        /// S15 = 15.2587... S/s); other tokens are the number itself (S100, S001K, S050K, S1K = 1000 S/s).
+        /// </summary>
         private static double RateFromToken(string token)
         {
             string t = token.Trim().ToUpperInvariant();
-            double mult = 1;
             if (t.StartsWith("S")) t = t.Substring(1);
-            if (t.EndsWith("K")) { mult = 1000; t = t.Substring(0, t.Length - 1); }
-            else if (t.EndsWith("M")) { mult = 1e6; t = t.Substring(0, t.Length - 1); }
-            if (!double.TryParse(t, NumberStyles.Float, Scpi.Inv, out double v) || v <= 0 || v * mult > 1e6) throw new ScpiError(-224, "Illegal parameter value");
+            double mult = 1;
+            int unit = t.IndexOfAny(new[] { 'K', 'M' });
+            if (unit > 0)
+            {
+                mult = t[unit] == 'K' ? 1000 : 1e6;
+                string tail = t.Substring(unit + 1);
+                if (tail.Length > 0 && !tail.All(char.IsDigit)) throw new ScpiError(-224, "Illegal parameter value");
+                t = t.Substring(0, unit) + (tail.Length > 0 ? "." + tail : "");
+            }
+            if (t.Length == 0 || !t.All(ch => char.IsDigit(ch) || ch == '.') || t.Count(ch => ch == '.') > 1
+                || !double.TryParse(t, NumberStyles.Float, Scpi.Inv, out double v) || v <= 0 || v * mult > 1e6)
+                throw new ScpiError(-224, "Illegal parameter value");
+            int dot = t.IndexOf('.');
+            int decimals = dot < 0 ? 0 : t.Length - dot - 1;
+            // the new table writes fixed fields with leading zeros (S001K, S010K, S050K): those are exact
+            if (t.StartsWith("0")) return v * mult;
+            for (int k = 0; k <= 20; k++)
+            {
+                double exact = 500000.0 / Math.Pow(2, k);
+                double scale = Math.Pow(10, decimals) / mult;
+                bool cutOff = Math.Abs(Math.Floor(exact * scale + 1e-9) - Math.Round(v * Math.Pow(10, decimals))) < 0.5;
+                if (cutOff && exact - v * mult < 0.02 * exact) return exact;
+            }
             return v * mult;
         }
 
@@ -603,7 +634,7 @@ namespace InstrumentStandIn
             {
                 if (c.Bool())
                 {
-                    if (_logTriggered) { _logArmed = true; _logArmTime = Mono; }
+                    if (_logTriggered) { StopLog(Mono); _logArmed = true; _logArmTime = Mono; }
                     else StartLog(Mono);
                 }
                 else StopLog(Mono);
