@@ -421,6 +421,7 @@ Public Class ChartContainer
                         Next
                     End If
                     AlignOrdinates()
+                    If _SectionVisible AndAlso Not RSChartElements.Item(0).Live Then UpdateSection()
                 End If
             End If
         Catch ex As Exception
@@ -497,6 +498,7 @@ Public Class ChartContainer
                     For i = 0 To RSChartElements.Count - 1
                         RSChartElements.Item(i).ChangeViewport(MaxXMin, MinXMax, ZoomState)
                     Next
+                    If _SectionVisible Then UpdateSection()
                 End If
             End If
             ViewportChanging = False

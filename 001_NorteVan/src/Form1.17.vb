@@ -299,6 +299,12 @@ Partial Public Class Form1
         Dim Range As String
 
         Try
+            ' One queue per channel between the acquisition thread and the live chart. They are made
+            ' before the checks, as Start stays available after a Set that is refused.
+            ReDim ReceiveBuffer(1)
+            For i As Integer = 0 To ReceiveBuffer.Length - 1
+                ReceiveBuffer(i) = New ConcurrentQueue(Of SamplePair)
+            Next
             If RateIndex < 0 OrElse RateIndex >= SRate.Length OrElse RateIndex >= SRateString.Length Then
                 MessageBox.Show("Select sample rate first!", Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Return
@@ -309,12 +315,6 @@ Partial Public Class Form1
             End If
             ' Samples per second of the coming fast log (.inf, .meta, chart and statistics timing).
             SampleRate = CInt(SRate(RateIndex))
-
-            ' One queue per channel between the acquisition thread and the live chart.
-            ReDim ReceiveBuffer(1)
-            For i As Integer = 0 To ReceiveBuffer.Length - 1
-                ReceiveBuffer(i) = New ConcurrentQueue(Of SamplePair)
-            Next
 
             If NGx.IsOpen OrElse OpenVISA(NGx, TORNETRAResource, 1000) Then
                 Range = SelectedCurrentRange()

@@ -323,7 +323,7 @@ Partial Public Class Form1
 
                     If FirstLineOfLogFile(1).Substring(1, 1) = "1" Then ' if column 2 = Current Ch1
                         ' HorScaleMarks holds the zero-based column of a channel's first
-                        ' value; the code then reads current, voltage and power at +0, +1 and
+                        ' value; the code then reads voltage, current and power at +0, +1 and
                         ' +2. Channel 1 starts at column 1, channel 2 at 4, channel 3 at 7.
                         HorScaleMarks(0) = 1
                     End If
@@ -435,8 +435,8 @@ Partial Public Class Form1
 
                                 If Checkboxes(idx).Checked And HorScaleMarks(idx) > -1 Then
 
-                                    curCurrent = Val(substrings(HorScaleMarks(idx)).Replace(",", "."))
-                                    curVoltage = Val(substrings(HorScaleMarks(idx) + 1).Replace(",", "."))
+                                    curVoltage = Val(substrings(HorScaleMarks(idx)).Replace(",", "."))
+                                    curCurrent = Val(substrings(HorScaleMarks(idx) + 1).Replace(",", "."))
                                     curPower = Val(substrings(HorScaleMarks(idx) + 2).Replace(",", "."))
 
                                     ' Readings at or above 10000 V, 300 A or 300000 W are left

@@ -86,7 +86,7 @@ Partial Public Class Form1
 
 #End Region
 
-    Private TORNETRAResource As String
+    Private TORNETRAResource As String = ""
 
     Private LoggingProgress As Double
 

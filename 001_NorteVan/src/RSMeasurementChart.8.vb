@@ -109,7 +109,6 @@ Partial Public Class RSMeasurementChart
                             Do
                                 If Line <> "" Then
                                     Values = Line.Split(_ValueSeparator)
-                                    I += 1
                                     T_Label = Convert.ToDateTime(Values(0)).Subtract(Start_Time).TotalSeconds
                                     I += 1
                                     ' Cells starting with "nan" are left out, so voltage, current
@@ -143,7 +142,7 @@ Partial Public Class RSMeasurementChart
                                 End If
                                 Line = LineInput(12)
                                 ProgressWindow.ProgressValue = I
-                            Loop While I < Range And EOF(12) = False
+                            Loop While I < Range * _CompressionFactor And EOF(12) = False
                             .IAvg = .IAvg / P_cnt
                             .VAvg = .VAvg / U_cnt
                             .PAVg = .PAVg / L
@@ -350,7 +349,6 @@ Partial Public Class RSMeasurementChart
                             Do
                                 If Line <> "" Then
                                     Values = Line.Split(_ValueSeparator)
-                                    I += 1
                                     T_Label = Convert.ToDateTime(Values(0)).Subtract(Start_Time).TotalSeconds
                                     I += 1
                                     ' Power sits at offset 2 of the channel block; "nan" cells are
@@ -366,7 +364,7 @@ Partial Public Class RSMeasurementChart
                                 End If
                                 Line = LineInput(12)
                                 ProgressWindow.ProgressValue = I
-                            Loop While I < Range And EOF(12) = False
+                            Loop While I < Range * _CompressionFactor And EOF(12) = False
                             .PAvg(_ChannelNumber) = .PAvg(_ChannelNumber) / L
                             .Valid = True
                             FileClose(12)

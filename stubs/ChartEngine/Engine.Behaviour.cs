@@ -1,8 +1,9 @@
 // Stand-in for the native chart engine "ChartDisplayWfc.Net": what members do. Generic rule: SetX stores its
 // arguments under X; GetX/IsX/X answer the latest stored X whose leading (key) arguments match, writing the
 // remaining stored values to the out arguments and/or returning the next one. Specific behaviours, computed
-// from what callers handed in: object creation/lookup by class and id, scale range per orientation, the GUI
-// data view (viewport, zoom state, marker position) with its callbacks, data arrays (values, count, ring
+// from what callers handed in: object creation/lookup by class and id, scale range per orientation (automatic,
+// i.e. the extent of the chart's curve data, until one is set), the GUI data view (viewport, its scaled corners,
+// zoom state, marker position) with its callbacks, data arrays (values, count, ring
 // buffer, tuples), equidistant data, the marker position from its tuple or its referenced trace, and blank
 // image export. The list of special member names is in /tmp/team/H2.md and below (s_Special).
 using System;
@@ -26,6 +27,7 @@ namespace ChartEngine
             if (DataCall(self, member, args, nat, out r)) return r;
             if (MarkerCall(self, member, args, out r)) return r;
             if (ExportCall(self, member, args, out r)) return r;
+            if (member == "GetViewportScaled" && ViewportScaled(self, args, out r)) return r;
             return Generic(self, member, args, nat, managedRet);
         }
 
@@ -60,6 +62,7 @@ namespace ChartEngine
             var outs = args.Where(a => a.Out).ToList();
             Entry e = Lookup(self, p, keys);
             if (e == null && member.StartsWith("Is")) e = Lookup(self, member, keys);
+            if (e == null && p == "ScaleRange" && keys.Count > 0) e = AutoRange(self, keys[0]);
             bool iface = IsInterfaceReturn(nat, managedRet);
             if (e != null)
             {
@@ -418,6 +421,30 @@ namespace ChartEngine
             }
             return null;
         }
+        /// <summary>The automatic scale range of a chart whose range was never set manually: the extent of the
+        /// data of its curves in the orientation (1 horizontal = x, 2 vertical = y), as (orientation, min, max). A
+        /// single value v gives v - 0.5 .. v + 0.5; no data gives null.</summary>
+        static Entry AutoRange(EngineObject chart, object orientation)
+        {
+            double min = double.MaxValue, max = double.MinValue;
+            bool x = Engine.Num(orientation) == 1;
+            if (chart.Display == null || !(x || Engine.Num(orientation) == 2)) return null;
+            foreach (EngineObject c in chart.Display.Objects.Values)
+            {
+                if (c.Destroyed || !Engine.SameValue(c.Latest("ChartId", 0), chart.Id)) continue;
+                EngineObject xs = Source(c, 0), ys = Source(c, 1);
+                List<double> yl = ys != null ? (Axis(ys, 0, false) ?? Axis(ys, 2, false)) : null;
+                for (int i = 0; yl != null && i < yl.Count; i++)
+                {
+                    double? v = x ? XAt(xs, i) : yl[i];
+                    if (v == null || double.IsNaN(v.Value)) continue;
+                    min = Math.Min(min, v.Value); max = Math.Max(max, v.Value);
+                }
+            }
+            if (max < min) return null;
+            if (max == min) { min -= 0.5; max += 0.5; }
+            return new Entry(new object[] { orientation, min, max });
+        }
         static EngineObject Trace(EngineObject marker)
         {
             object v = marker.Latest("ReferencedTrace", 0);
@@ -494,6 +521,27 @@ namespace ChartEngine
             return true;
         }
 
+        /// <summary>GetViewportScaled(ref min, ref max, ...) of a coordinate system: the corners (x, y) of its
+        /// viewport, which is its scale range (horizontal x, vertical y) as the GUI data view answers it.</summary>
+        static bool ViewportScaled(EngineObject self, List<Arg> args, out object r)
+        {
+            r = null;
+            var corners = args.Where(a => a.Out && a.Value is byte[] && ((byte[])a.Value).Length >= 16).ToList();
+            if (corners.Count < 2) return false;
+            Entry x = Lookup(self, "ScaleRange", new object[] { 1 }) ?? AutoRange(self, 1);
+            Entry y = Lookup(self, "ScaleRange", new object[] { 2 }) ?? AutoRange(self, 2);
+            if (x == null || x.Values.Length < 3) { r = false; return true; }
+            for (int i = 0; i < 2; i++)
+            {
+                var b = (byte[])((byte[])corners[i].Value).Clone();
+                BitConverter.GetBytes(Engine.Num(x.Values[1 + i])).CopyTo(b, 0);
+                if (y != null && y.Values.Length >= 3) BitConverter.GetBytes(Engine.Num(y.Values[1 + i])).CopyTo(b, 8);
+                corners[i].Value = b;
+            }
+            r = true;
+            return true;
+        }
+
         // ------------------------------------------------------------------ GUI data
         public static GuiData GuiDataOf(EngineObject target)
         {
@@ -514,7 +562,7 @@ namespace ChartEngine
                 if (sub <= 2)
                 {
                     // viewport X/Y/Z = scale range of the horizontal / vertical / third orientation
-                    Entry e = Lookup(t, "ScaleRange", new object[] { sub + 1 });
+                    Entry e = Lookup(t, "ScaleRange", new object[] { sub + 1 }) ?? AutoRange(t, sub + 1);
                     if (e == null || e.Values.Length < 3) return null;
                     return new List<double> { Engine.Num(e.Values[1]), Engine.Num(e.Values[2]) };
                 }

@@ -24,6 +24,10 @@ Public Class HistogramTests
 
     Public Sub New()
         Directory.CreateDirectory(WorkFolder)
+        ' The windows' file dialogs start in the main window's data folder (Form1.DataDirectory, which
+        ' Form1_Load sets); the main window is not loaded here, so it is given this test's folder.
+        ' Without it Mono's dialog starts on the Desktop and stops on a message box if that is missing.
+        NorteVan.My.MyProject.Forms.Form1.DataDirectory = WorkFolder
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -31,6 +35,7 @@ Public Class HistogramTests
             If Not OpenForm.IsDisposed Then OpenForm.Close()
             OpenForm.Dispose()
         Next
+        NorteVan.My.MyProject.Forms.Form1 = Nothing
         Try
             Directory.Delete(WorkFolder, True)
         Catch ex As IOException
@@ -145,23 +150,36 @@ Public Class HistogramTests
 
     ''' <summary>
     ''' Answers the next showing of Dialog (Mono's managed file dialog) as a user who types FileName
-    ''' and presses Save. Gives up after about ten seconds and closes whatever modal form is open, so
-    ''' a test fails instead of hanging.
+    ''' and presses Save. The dialog starts in FileName's folder unless the window sets its own. Gives
+    ''' up after about ten seconds and closes whatever modal form is open, so a test fails instead of
+    ''' hanging.
     ''' </summary>
     Private Shared Sub AnswerFileDialog(Dialog As FileDialog, FileName As String)
+        ' Without a start folder Mono's dialog opens the last folder it saved in (a test folder that
+        ' is gone by now) or the Desktop, and stops on a message box if that folder is missing.
+        Dialog.InitialDirectory = Path.GetDirectoryName(FileName)
         Dim Ticks As Integer = 0
+        Dim Answered As Boolean = False
         Dim Poll As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler Poll.Tick,
             Sub()
                 Ticks += 1
                 Dim DialogForm As Form = CType(GetType(FileDialog).GetField("form", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Dialog), Form)
-                If DialogForm IsNot Nothing AndAlso DialogForm.Visible Then
-                    Poll.Stop()
+                If Not Answered AndAlso DialogForm IsNot Nothing AndAlso DialogForm.Visible Then
+                    Answered = True
                     Dim NameBox As ComboBox = CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Dialog), ComboBox)
                     NameBox.Text = FileName
-                    GetType(FileDialog).GetMethod("OnClickOpenSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Dialog, New Object() {Nothing, EventArgs.Empty})
+                    ' Pressed after this tick, so the timer keeps watching while Save runs.
+                    DialogForm.BeginInvoke(New MethodInvoker(
+                        Sub() GetType(FileDialog).GetMethod("OnClickOpenSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Dialog, New Object() {Nothing, EventArgs.Empty})))
+                ElseIf Answered AndAlso Not DialogForm.Visible Then
+                    Poll.Stop()
                 ElseIf Ticks > 200 Then
                     Poll.Stop()
+                    For Each OpenForm As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).Reverse().ToArray()
+                        OpenForm.DialogResult = DialogResult.Cancel
+                        OpenForm.Close()
+                    Next
                 End If
             End Sub
         Poll.Start()
