@@ -146,6 +146,8 @@ public partial class CWrapperHelper : IDisposable
     internal unsafe object CallNative(void* self, string member, System.Collections.Generic.List<string> signature,
                                       System.Reflection.MethodBase method, System.Type returnType, string nativeReturnType, object[] args)
     {
+        // A call made on this wrapper from a callback during Invoke (nested) frees only its own objects.
+        int __FirstObject = m_ObjMemory.Count;
         List<object> __Arguments = new List<object>(args);
         List<object> __InOutArguments = ConvertArgs(__Arguments, method, signature);
         NativeMethods.SetCallInfo(method, returnType);
@@ -154,7 +156,7 @@ public partial class CWrapperHelper : IDisposable
         ReConvertArgs(__Arguments, __InOutArguments, method, signature);
         for(int i = 0; i < args.Length && i < __Arguments.Count; i++)
             args[i] = __Arguments[i];
-        FreeMemory();
+        FreeMemory(__FirstObject);
         return __RetVal;
     }
     /// <summary>
@@ -293,12 +295,13 @@ public partial class CWrapperHelper : IDisposable
         FreeMemory();
         ReleaseUnmanaged();
     }
-    internal void FreeMemory()
+    internal void FreeMemory(int iFirst = 0)
     {
         Type tmpType = typeof(CodeDomTypeConverter.TypeConverter);
-        if(0 < m_ObjMemory.Count)
+        iFirst = Math.Min(iFirst, m_ObjMemory.Count);
+        if(iFirst < m_ObjMemory.Count)
         {
-            for(int i = 0; i < m_ObjMemory.Count; i++)
+            for(int i = iFirst; i < m_ObjMemory.Count; i++)
             {
                 ObjectInfo Current = m_ObjMemory[i];
                 // Static delete method on TypeConverter, looked up by name and given the pointer
@@ -306,7 +309,7 @@ public partial class CWrapperHelper : IDisposable
                 tmpType.InvokeMember(Current.DeleteMethodName, System.Reflection.BindingFlags.InvokeMethod, null, null, new object[] {Current.pObject});
             }
         }
-        m_ObjMemory.Clear();
+        m_ObjMemory.RemoveRange(iFirst, m_ObjMemory.Count - iFirst);
     }
     /// <summary>
     /// Not tracked in m_GlobalMemory; the caller must release the result with StringCleanup.

@@ -148,5 +148,34 @@ namespace DordeNia.Tests
                 Assert.Equal(QuantityUnit.QU_PIXEL, back.GetUnit());
             }
         }
+
+        [Fact]
+        public unsafe void CallOnTheSameWrapperFromAGuiDataCallbackLeavesTheOuterCallsListIntact()
+        {
+            using (var display = new CChartDisplay())
+            {
+                var chart = Create(display, "CFacChartCartesian", "chart1");
+                // One wrapper for the chart's GUI data: the viewport set through it is read back through
+                // it from the change callback, inside the setting call (as a ViewportChanged handler does).
+                var view = new CIFacGuiData(new IntPtr(NativeMethods.GuiDataOf(Address(chart).ToPointer())));
+                var readInCallback = new List<double>();
+                Action<IntPtr, int, int> changed = (guiData, subItem, cookie) =>
+                {
+                    if (subItem != 0) return;
+                    var inner = new List<double>();
+                    view.GetDataArray(0, ref inner);
+                    readInCallback.AddRange(inner);
+                };
+                Action<IntPtr, int> terminated = (guiData, cookie) => { };
+                IFacGuiDataCallback callback = new CIFacGuiDataCallback(new IntPtr(NativeMethods.GuiDataCallbackNew(changed, terminated)));
+                Assert.True(view.Connect(ref callback, 0));
+
+                var viewport = new List<double> { 2.0, 4.0 };
+                Assert.True(view.SetDataArray(0, ref viewport));
+                Assert.Equal(new List<double> { 2.0, 4.0 }, readInCallback);
+                Assert.Equal(new List<double> { 2.0, 4.0 }, viewport);
+                view.Disconnect(ref callback, 0);
+            }
+        }
     }
 }

@@ -72,11 +72,12 @@ Public NotInheritable Class InstrumentStandIn
     End Function
 
     ''' <summary>
-    ''' The repository folder (the one holding stubs/), found upwards from the test assembly or the
-    ''' current folder.
+    ''' The repository folder (the one holding stubs/), found upwards from the test assembly, the
+    ''' current folder or the stand-in build of setting INSTRUMENT_STANDIN_DLL (a build with
+    ''' --artifacts-path puts the test assembly outside the repository).
     ''' </summary>
     Public Shared Function RepositoryFolder() As String
-        For Each Start As String In {Path.GetDirectoryName(GetType(InstrumentStandIn).Assembly.Location), Environment.CurrentDirectory}
+        For Each Start As String In {Path.GetDirectoryName(GetType(InstrumentStandIn).Assembly.Location), Environment.CurrentDirectory, Path.GetDirectoryName(StandInAssembly())}
             Dim Folder As New DirectoryInfo(Start)
             Do While Folder IsNot Nothing
                 If Directory.Exists(Path.Combine(Folder.FullName, "stubs", "Instrument")) Then Return Folder.FullName
