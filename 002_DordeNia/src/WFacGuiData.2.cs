@@ -13,9 +13,9 @@ namespace DordeNia
 public partial class WFacGuiData
 {
 /// <summary>
-/// The native view as a wrapper, a new one per call and disposed after it: a change notification
-/// arriving during a call may call back into this view, and the nested call must not release the
-/// argument memory the outer call still uses; disposing frees the call's argument memory.
+/// The native view as a wrapper, a new one per call and disposed after it: a wrapper keeps the
+/// strings and value blocks of its calls' arguments until it is disposed, so a short-lived one keeps
+/// that memory from growing with every call on a long-lived view.
 /// </summary>
 private unsafe CIFacGuiData m_pCIFacGuiData
 {
