@@ -38,7 +38,7 @@ Partial Public Class Form1
                 CollectionOngoing(0) = True
                 If NGx.IsOpen OrElse OpenVISA(NGx, TORNETRAResource, 1000) Then
                     Dim ts As Date = Date.Now
-                    CollectedData = ts.ToString("hh:mm:ss.f")
+                    CollectedData = ts.ToString("HH:mm:ss.f")
                     If ActiveChannelCount > 1 Then
                         ' These model families are read one channel at a time. The output is
                         ' selected with INST OUT n before each voltage and current query pair.
@@ -142,7 +142,7 @@ Partial Public Class Form1
             If Not CollectionOngoing(Channel) Then
                 CollectionOngoing(Channel) = True
                 If NGx.IsOpen OrElse OpenVISA(NGx, TORNETRAResource, 1000) Then
-                    CollectedData = Date.Now.ToString("hh:mm:ss.f")
+                    CollectedData = Date.Now.ToString("HH:mm:ss.f")
                     If NGx.ChannelCount > 1 Then
                         ' Single-channel instruments get no INST command.
                         SCPIWrite(NGx, "INST OUT" & (Channel + 1).ToString)
@@ -377,7 +377,7 @@ Partial Public Class Form1
                 LoggingMode = "Span"
             End If
             PrintLine(FileNumber, "#Mode" & Separator & LoggingMode)
-            PrintLine(FileNumber, "#Start Time" & Separator & Date.Now.ToString("hh:mm:ss"))
+            PrintLine(FileNumber, "#Start Time" & Separator & Date.Now.ToString("HH:mm:ss"))
             PrintLine(FileNumber, "#Stop Time" & Separator)
             PrintLine(FileNumber, "#Actual Count" & Separator)
             PrintLine(FileNumber, "#Calibration Ch1" & Separator)

@@ -317,11 +317,11 @@ Partial Public Class Form1
                         ' refreshes can be chosen, so as not to overtax the computer.
 
                         ' Set the filename of the log file.
-                        MetaFile = "log-" & DateTime.Now.ToString("yyyyMMddThhmmss.fff") & ".csv"
+                        MetaFile = "log-" & DateTime.Now.ToString("yyyyMMddTHHmmss.fff") & ".csv"
 
+                        ActiveChannelCount = 0
                         If LiveChartCheckBox.Checked Then
                             LiveChartLength = Convert.ToDouble(ChartLengthNumericUpDown.Value)
-                            ActiveChannelCount = 0
                             For ch = 0 To ChannelMask.Length - 1
                                 If ChannelMask(ch) Then ActiveChannelCount += 1
                             Next

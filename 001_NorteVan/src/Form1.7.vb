@@ -180,7 +180,7 @@ Partial Public Class Form1
                     'Get the last data file index
                     Do
                         k = k + 1
-                        CurrentFlogFile = BaseName + k.ToString + ".raw"
+                        CurrentFlogFile = BaseName.Remove(BaseName.LastIndexOf("_") + 1) + k.ToString + ".raw"
                         If IO.File.Exists(CurrentFlogFile) Then
                             MaxBufferNumber = k
                         End If
@@ -232,7 +232,7 @@ Partial Public Class Form1
                 'Get the last data file index
                 Do
                     k = k + 1
-                    CurrentFlogFile = BaseName + k.ToString + ".raw"
+                    CurrentFlogFile = BaseName.Remove(BaseName.LastIndexOf("_") + 1) + k.ToString + ".raw"
                     If IO.File.Exists(CurrentFlogFile) Then
                         MaxBufferNumber = k
                     End If
@@ -286,7 +286,7 @@ Partial Public Class Form1
                 For i As Integer = 1 To MaxBufferNumber
 
                     'Open data file
-                    CurrentFlogFile = BaseName + i.ToString + ".raw"
+                    CurrentFlogFile = BaseName.Remove(BaseName.LastIndexOf("_") + 1) + i.ToString + ".raw"
                     FStream = New FileStream(CurrentFlogFile, FileMode.Open)
                     FReader = New BinaryReader(FStream)
                     FStream.Position = 0

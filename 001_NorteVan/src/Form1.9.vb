@@ -349,9 +349,9 @@ Partial Public Class Form1
                         .AutoScaleMode = AutoScaleMode.Dpi
                         .AutoScaleDimensions = New SizeF(96, 96)
                         .Show()
-                        ' BaseName is a prefix of PathName, so its last backslash index also cuts
+                        ' BaseName is a prefix of PathName, so its last \ or / index also cuts
                         ' the folder off PathName.
-                        .WindowTitle = PathName.Substring(BaseName.LastIndexOf("\") + 1)
+                        .WindowTitle = PathName.Substring(BaseName.LastIndexOfAny({"\"c, "/"c}) + 1)
                         .CoreFileName = BaseName
                         .XAxisMin = 0
                         .XAxisMax = CCurve.XArray(CCurve.XArray.Length - 1)
@@ -372,6 +372,7 @@ Partial Public Class Form1
                             .AddTrace(VCurve, "Voltage", RSMeasurementChart.TraceType.Voltage, 1)
                         End If
 
+                        .FileCount = LastFile
                         .FileType = "raw"
                         .CompressionFactor = CompressionFactor
                         .ValueCount = ValueCount
@@ -676,7 +677,7 @@ Partial Public Class Form1
 
                 .Show()
                 System.Windows.Forms.Application.DoEvents()
-                .WindowTitle = PathName.Substring(BaseName.LastIndexOf("\") + 1)
+                .WindowTitle = PathName.Substring(BaseName.LastIndexOfAny({"\"c, "/"c}) + 1)
                 .CoreFileName = BaseName
                 .XAxisMin = 0
                 .XAxisMax = CCurve.XArray(CCurve.XArray.Length - 1)

@@ -73,6 +73,7 @@ Public Class LoggingTests
             For Each Setting In SavedSettings
                 Environment.SetEnvironmentVariable(Setting.Key, Setting.Value)
             Next
+            TimeZoneInfo.ClearCachedData()
             If Instrument IsNot Nothing Then Instrument.Dispose()
             Try
                 Directory.Delete(ConfigFolder, True)
@@ -279,6 +280,30 @@ Public Class LoggingTests
             Assert.Equal(Samples(k)(0), Number(Fields(1)), Math.Max(0.00001, Math.Abs(Samples(k)(0)) * 0.000002))
             Assert.Equal(Samples(k)(1), Number(Fields(2)), Math.Max(0.00001, Math.Abs(Samples(k)(1)) * 0.000002))
         Next
+    End Sub
+
+    <Fact>
+    Public Sub Export_AllFiles_WritesTheRecordsOfAllNumberedFilesInOrder()
+        ' A set log_1.raw .. log_3.raw with log.meta, one record (U = n V, I = n / 4 A) per file; log_3.raw
+        ' is the one opened.
+        Dim Folder As String = Path.Combine(DataFolder, "run-1")
+        Directory.CreateDirectory(Folder)
+        File.WriteAllLines(Path.Combine(Folder, "log.meta"), {"CalibrationType" & vbTab & "factory", "Samplerate" & vbTab & "1000", "Time" & vbTab & "12:00:00"})
+        Dim AllRecords As New List(Of Byte)
+        For n As Integer = 1 To 3
+            Dim Record() As Byte = BitConverter.GetBytes(CSng(n)).Concat(BitConverter.GetBytes(CSng(n / 4))).ToArray()
+            File.WriteAllBytes(Path.Combine(Folder, "log_" & n & ".raw"), Record)
+            AllRecords.AddRange(Record)
+        Next
+        Main = New Form1()
+        Main.Show()
+        Dim Answering = AnswerMessageBoxes()
+        Assert.True(CBool(CallPrivate("SaveFlog", Path.Combine(Folder, "log_3.raw"), Path.Combine(Folder, "all.csv"), True)))
+        Assert.True(CBool(CallPrivate("SaveFlog", Path.Combine(Folder, "log_3.raw"), Path.Combine(Folder, "all.raw"), True)))
+        Answering.Stop()
+        Assert.Empty(Messages)
+        Assert.Equal({1.0, 2.0, 3.0}, File.ReadAllLines(Path.Combine(Folder, "all.csv")).Skip(3).Select(Function(l) Number(l.Split(","c)(1))))
+        Assert.Equal(AllRecords, File.ReadAllBytes(Path.Combine(Folder, "all.raw")))
     End Sub
 
     <Fact>
@@ -673,6 +698,62 @@ Public Class LoggingTests
             Dim U As Double = Number(Row(1)), I As Double = Number(Row(2)), P As Double = Number(Row(3))
             Assert.Equal(U * I, P, Math.Max(0.0001, Math.Abs(P) * 0.00001))
             Assert.Equal("nan", Row(7))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub DataCollection_StampsFileNamesStartTimesAndRowsOnThe24HourClock()
+        ' A local time zone in which it is now 15 h, where a 12-hour stamp would read 03.
+        Dim Offset As Integer = (15 - DateTime.UtcNow.Hour + 24) Mod 24
+        If Offset > 14 Then Offset -= 24
+        SetSetting("TZ", "Etc/GMT" & If(Offset > 0, "-", "+") & Math.Abs(Offset))
+        TimeZoneInfo.ClearCachedData()
+        Start()
+        SetCollection(1)
+        Main.CommonFileRadioButton.Checked = True
+        Main.DCCh1CheckBox.Checked = True
+        Dim Answering = AnswerMessageBoxes()
+        Click(Main.LoggingStartButton)
+        Assert.True(WaitFor(Function() Not Main.LogTimer.Enabled, 15000), "data collection did not end")
+        Main.SeparateFileRadioButton.Checked = True
+        Click(Main.DCCh1Button)
+        Assert.True(WaitFor(Function() Not CType(GetField("LogRunning"), Boolean())(0), 15000), "per-channel collection did not end")
+        Answering.Stop()
+        Assert.Empty(Messages)
+        Dim Hour As Func(Of String, Integer) = Function(Stamp) Integer.Parse(Stamp.Substring(0, 2), CultureInfo.InvariantCulture)
+        For Each LogFile As String In Directory.GetFiles(DataFolder, "log-*.csv")
+            Dim Name As String = Path.GetFileName(LogFile)
+            Assert.InRange(Hour(Name.Substring(Name.IndexOf("T"c) + 1)), 13, 23)
+            Assert.InRange(Hour(File.ReadAllLines(LogFile).Single(Function(l) l.StartsWith("#Start Time")).Split(ControlChars.Tab)(1)), 13, 23)
+            Dim Header As String = Nothing
+            Assert.InRange(Hour(DataRows(LogFile, Header).Single()(0)), 13, 23)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub DataCollection_WithoutLiveChart_AfterALiveRun_ReadsItsOwnChannels()
+        Start()
+        SetCollection(2)
+        Main.CommonFileRadioButton.Checked = True
+        Main.CurrentDataCheckBox.Checked = True
+        Main.VoltageDataCheckBox.Checked = True
+        Dim Answering = AnswerMessageBoxes()
+        For Each Live As Boolean In {True, False}
+            ' Channels 1 and 2 with the live chart, then channels 1 and 3 without it.
+            Main.LiveChartCheckBox.Checked = Live
+            Main.DCCh1CheckBox.Checked = True
+            Main.DCCh2CheckBox.Checked = Live
+            Main.DCCh3CheckBox.Checked = Not Live
+            Main.DCCh4CheckBox.Checked = False
+            Click(Main.LoggingStartButton)
+            Assert.True(WaitFor(Function() Not Main.LogTimer.Enabled, 15000), "data collection did not end")
+        Next
+        Answering.Stop()
+        Assert.Empty(Messages)
+        Dim Header As String = Nothing
+        ' The stand-in's channel 3 is set to 12 V.
+        For Each Row In DataRows(Directory.GetFiles(DataFolder, "log-*.csv").OrderBy(Function(f) f).Last(), Header)
+            Assert.InRange(Number(Row(7)), 11.0, 13.0)
         Next
     End Sub
 
