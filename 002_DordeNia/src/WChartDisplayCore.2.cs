@@ -445,22 +445,15 @@ namespace DordeNia
        }
 
        /// <summary>
-       /// Creates NewCloneId as an object of the class of OriginalId.
+       /// Has the chart display clone OriginalId as NewCloneId (see IBaseObject.CloneObject).
        /// </summary>
        [return: MarshalAs(UnmanagedType.U1)]
        public virtual bool CloneObject(string OriginalId, string NewCloneId, BaseCloneOptions eBaseCloneOptions)
        {
            if (m_pChartDisplayWrapper == null || String.IsNullOrEmpty(NewCloneId))
                return false;
-           using (WP_BaseObject pOriginal = new WP_BaseObject(OriginalId, m_pChartDisplayWrapper))
-           {
-               if (!pOriginal.IsValid())
-                   return false;
-               using (WP_BaseObject pClone = new WP_BaseObject(pOriginal.ClassName(), NewCloneId, m_pChartDisplayWrapper))
-               {
-                   return pClone.IsValid();
-               }
-           }
+           object r = CallChartDisplay("CloneObject", Signature("char*", "char*", "CalteVik::IBaseObject::BaseCloneOptions"), MethodBase.GetCurrentMethod(), typeof(bool), "bool", new object[] { OriginalId, NewCloneId, eBaseCloneOptions });
+           return r != null && (bool)r;
        }
 
        private static XmlDocument ParseXml(string xmlStream)

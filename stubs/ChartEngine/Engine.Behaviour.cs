@@ -1,8 +1,9 @@
 // Stand-in for the native chart engine "ChartDisplayWfc.Net": what members do. Generic rule: SetX stores its
 // arguments under X; GetX/IsX/X answer the latest stored X whose leading (key) arguments match, writing the
 // remaining stored values to the out arguments and/or returning the next one. Specific behaviours, computed
-// from what callers handed in: object creation/lookup by class and id, scale range per orientation (automatic,
-// i.e. the extent of the chart's curve data, until one is set), the GUI data view (viewport, its scaled corners,
+// from what callers handed in: object creation/lookup by class and id, clones (copies of the stored values),
+// scale range per orientation (automatic, i.e. the extent of the chart's curve data, until one is set), the
+// GUI data view (viewport, its scaled corners,
 // zoom state, marker position) with its callbacks, data arrays (values, count, ring
 // buffer, tuples), equidistant data, the marker position from its tuple or its referenced trace, and blank
 // image export. The list of special member names is in /tmp/team/H2.md and below (s_Special).
@@ -160,8 +161,41 @@ namespace ChartEngine
                     r = true; return true;
                 case "Clone":
                     return false;
+                case "CloneObject":
+                    {
+                        // CChartDisplay::CloneObject(original, new id, options) / IBaseObject::CloneObject(new id, options)
+                        EngineObject orig = self is Display ? d.Find(strs.FirstOrDefault()) : self;
+                        if (d == null || orig == null || strs.Count < (self is Display ? 2 : 1)) { r = false; return true; }
+                        Clone(orig, strs.Last(), args.Any(a => a.IsEnum && Engine.Num(a.Value) == 1));
+                        r = true; return true;
+                    }
             }
             return false;
+        }
+        /// <summary>A new object newId of the original's class with copies of the values stored on it, in the
+        /// order they were set. BCO_DEEP also gives it its own (shallow) copies, "newId.refId", of the objects its
+        /// values name, the charts it is placed in aside.</summary>
+        static EngineObject Clone(EngineObject orig, string newId, bool deep)
+        {
+            var copies = new Dictionary<string, EngineObject>(StringComparer.Ordinal);
+            var entries = orig.Store.SelectMany(kv => kv.Value.Select(e => new KeyValuePair<string, Entry>(kv.Key, e))).OrderBy(kv => kv.Value.Seq).ToList();
+            foreach (object v in entries.SelectMany(kv => kv.Value.Values))
+            {
+                EngineObject o = v as EngineObject ?? orig.Display.Find(v as string);
+                if (deep && o != null && o != orig && !IsCoordinateSystem(o) && !copies.ContainsKey(o.Id))
+                    copies[o.Id] = Clone(o, newId + "." + o.Id, false);
+            }
+            EngineObject c = orig.Display.Create(orig.ClassName, newId);
+            foreach (var kv in entries) c.Put(kv.Key, kv.Value.Values.Select(v => Copy(v, copies)).ToArray());
+            return c;
+        }
+        static object Copy(object v, Dictionary<string, EngineObject> copies)
+        {
+            EngineObject to;
+            if ((v is string || v is EngineObject) && copies.TryGetValue(Engine.Show(v), out to)) return v is string ? (object)to.Id : to;
+            if (v is List<double>) return new List<double>((List<double>)v);
+            if (v is List<object>) return new List<object>((List<object>)v);
+            return v is byte[] ? ((byte[])v).Clone() : v;
         }
 
         // ------------------------------------------------------------------ data arrays

@@ -11,7 +11,10 @@ namespace ChartEngine
     /// <summary>One stored setter call: its decoded argument values in order.</summary>
     internal sealed class Entry
     {
+        private static long s_NextSeq;
         public object[] Values;
+        /// <summary>Order of the setter calls across properties: the latest has the highest.</summary>
+        public readonly long Seq = System.Threading.Interlocked.Increment(ref s_NextSeq);
         public Entry(object[] v) { Values = v; }
     }
 

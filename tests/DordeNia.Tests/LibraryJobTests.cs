@@ -82,6 +82,25 @@ namespace DordeNia.Tests
         });
 
         [Fact]
+        public void ClonesHaveThePiesValuesAndADeepCloneItsOwnData() => OnDisplay(display =>
+        {
+            var shares = new WP_DataArrayD("CDataArrayD", "Shares", display);
+            double[] values = { 50, 30, 20 };
+            shares.SetValuesAndAdjustCount(ref values, 0);
+            var pie = new WP_PieChart("CPieChart", "Pie", display);
+            pie.SetData(shares.Id());
+            pie.SetStartAngle(90f);
+
+            Assert.True(display.CloneObject("Pie", "Pie2", BaseCloneOptions.BCO_DEEP));
+            Assert.True(display.FindObject("Pie").CloneObject("Pie3", BaseCloneOptions.BCO_SHALLOW));
+            var deep = new WP_PieChart("Pie2", display);
+            Assert.Equal(90f, deep.GetStartAngle());
+            Assert.NotEqual("Shares", deep.GetData());
+            Assert.Equal(3u, new WP_DataArrayD(deep.GetData(), display).GetCount());
+            Assert.Equal("Shares", new WP_PieChart("Pie3", display).GetData());
+        });
+
+        [Fact]
         public void ColorMapAndColorLegendUseOnePalette() => OnDisplay(display =>
         {
             var palette = new WP_ColorPalette("CColorPalette", "Palette", display);
