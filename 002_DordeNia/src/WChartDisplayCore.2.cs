@@ -346,20 +346,22 @@ namespace DordeNia
            return NativeMethods.RenderToBitmap((CalteVik.CChartDisplay*)m_pCD, m_ClientSize.Width * iFactor, m_ClientSize.Height * iFactor);
        }
 
+       /// <summary>
+       /// Has the chart display write its surface as SVG in NewSize (as in ExportToFile) to the file.
+       /// </summary>
        [return: MarshalAs(UnmanagedType.U1)]
        public virtual bool ExportToSvg(string sFilename, int iSvgFeatureVersion, double dDataPixelResolution, [MarshalAs(UnmanagedType.U1)] bool bScaleLinewidth, ValueType NewSize)
        {
-           if (String.IsNullOrEmpty(sFilename))
+           if (m_pCD == null || String.IsNullOrEmpty(sFilename))
                return false;
-           string sSvg = ExportToSvgString(iSvgFeatureVersion, dDataPixelResolution, bScaleLinewidth, NewSize);
-           if (sSvg == null)
+           System.Drawing.Size Size = NewSize is System.Drawing.Size ? (System.Drawing.Size)NewSize : m_ClientSize;
+           if (Size.Width <= 0 || Size.Height <= 0)
                return false;
-           System.IO.File.WriteAllText(sFilename, sSvg, new UTF8Encoding(false));
-           return true;
+           return NativeMethods.ExportToSvg((CalteVik.CChartDisplay*)m_pCD, sFilename, iSvgFeatureVersion, dDataPixelResolution, bScaleLinewidth, Size.Width, Size.Height);
        }
 
        /// <summary>
-       /// The surface as SVG: the blank page of the chart display in the asked size.
+       /// The surface as SVG in the asked size, as the chart display writes it.
        /// </summary>
        public virtual string ExportToSvgString(int iSvgFeatureVersion, double dDataPixelResolution, [MarshalAs(UnmanagedType.U1)] bool bScaleLinewidth, ValueType NewSize)
        {
@@ -368,21 +370,7 @@ namespace DordeNia
            System.Drawing.Size Size = NewSize is System.Drawing.Size ? (System.Drawing.Size)NewSize : m_ClientSize;
            if (Size.Width <= 0 || Size.Height <= 0)
                return null;
-           m_bForSvgExport = true;
-           try
-           {
-               using (System.Drawing.Bitmap pSurface = NativeMethods.RenderToBitmap((CalteVik.CChartDisplay*)m_pCD, 1, 1))
-               {
-                   System.Drawing.Color Background = pSurface.GetPixel(0, 0);
-                   return String.Format(CultureInfo.InvariantCulture,
-                       "<?xml version=\"1.0\" encoding=\"UTF-8\"?>\n<svg xmlns=\"http://www.w3.org/2000/svg\" version=\"1.1\" width=\"{0}\" height=\"{1}\" viewBox=\"0 0 {0} {1}\">\n  <rect x=\"0\" y=\"0\" width=\"{0}\" height=\"{1}\" fill=\"#{2:X2}{3:X2}{4:X2}\"/>\n</svg>\n",
-                       Size.Width, Size.Height, Background.R, Background.G, Background.B);
-               }
-           }
-           finally
-           {
-               m_bForSvgExport = false;
-           }
+           return NativeMethods.ExportToSvgString((CalteVik.CChartDisplay*)m_pCD, iSvgFeatureVersion, dDataPixelResolution, bScaleLinewidth, Size.Width, Size.Height);
        }
 
        // -------------------------------------------------------------------- serialization

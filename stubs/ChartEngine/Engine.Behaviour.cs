@@ -550,8 +550,7 @@ namespace ChartEngine
             int w = nums.Count >= 2 ? nums[0] : (d != null && d.Width > 0 ? d.Width : 0);
             int h = nums.Count >= 2 ? nums[1] : (d != null && d.Height > 0 ? d.Height : 0);
             if (w <= 0 || h <= 0) { r = false; return true; }
-            using (var bmp = Render.Blank(d, w, h)) bmp.Save(file, Render.FormatFor(file));
-            r = true;
+            using (var bmp = Render.Blank(d, w, h)) r = Render.Write(() => bmp.Save(file, Render.FormatFor(file)));
             return true;
         }
 

@@ -253,12 +253,11 @@ namespace ChartEngine
     }
 
     /// <summary>The renderer: a blank surface of the asked size in the display's background colour
-    /// (SetBackgroundColor/SetBackground on the display, else white).</summary>
+    /// (SetBackgroundColor/SetBackground on the display, else white), as a bitmap or as SVG.</summary>
     internal static class Render
     {
-        public static Bitmap Blank(Display d, int width, int height)
+        static Color Background(Display d)
         {
-            var bmp = new Bitmap(Math.Max(1, width), Math.Max(1, height), PixelFormat.Format32bppArgb);
             Color c = Color.White;
             if (d != null)
             {
@@ -266,8 +265,27 @@ namespace ChartEngine
                 byte[] b = v as byte[];
                 if (b != null && b.Length >= 4) c = Color.FromArgb(b[3] == 0 ? 255 : b[3], b[0], b[1], b[2]);
             }
-            using (var g = Graphics.FromImage(bmp)) g.Clear(c);
+            return c;
+        }
+        public static Bitmap Blank(Display d, int width, int height)
+        {
+            var bmp = new Bitmap(Math.Max(1, width), Math.Max(1, height), PixelFormat.Format32bppArgb);
+            using (var g = Graphics.FromImage(bmp)) g.Clear(Background(d));
             return bmp;
+        }
+        public static string Svg(Display d, int width, int height)
+        {
+            Color c = Background(d);
+            return string.Format(System.Globalization.CultureInfo.InvariantCulture,
+                "<?xml version=\"1.0\" encoding=\"UTF-8\"?>\n<svg xmlns=\"http://www.w3.org/2000/svg\" version=\"1.1\" width=\"{0}\" height=\"{1}\" viewBox=\"0 0 {0} {1}\">\n  <rect x=\"0\" y=\"0\" width=\"{0}\" height=\"{1}\" fill=\"#{2:X2}{3:X2}{4:X2}\"/>\n</svg>\n",
+                width, height, c.R, c.G, c.B);
+        }
+        /// <summary>Writes a file; false when it cannot be written (a missing folder, no access, a failing
+        /// encoder).</summary>
+        public static bool Write(Action write)
+        {
+            try { write(); return true; }
+            catch (Exception) { return false; }
         }
         public static ImageFormat FormatFor(string file)
         {

@@ -159,9 +159,21 @@ public static unsafe partial class NativeMethods
         if (height <= 0 && d != null) height = d.Height;
         return Render.Blank(d, Math.Max(1, width), Math.Max(1, height));
     }
+    /// <summary>Writes the rendered surface to the file in the format its extension names; false when the file
+    /// cannot be written.</summary>
     public static bool ExportToFile(CalteVik.CChartDisplay* cd, string file, int width, int height)
     {
-        using (var b = RenderToBitmap(cd, width, height)) b.Save(file, Render.FormatFor(file));
-        return true;
+        using (var b = RenderToBitmap(cd, width, height)) return Render.Write(() => b.Save(file, Render.FormatFor(file)));
+    }
+    /// <summary>The surface as SVG: a blank page of the asked size in the display's background colour (the SVG
+    /// options change nothing on a blank page).</summary>
+    public static string ExportToSvgString(CalteVik.CChartDisplay* cd, int svgFeatureVersion, double dataPixelResolution, bool scaleLinewidth, int width, int height)
+    {
+        return Render.Svg(Engine.ResolveDisplay((IntPtr)cd), width, height);
+    }
+    public static bool ExportToSvg(CalteVik.CChartDisplay* cd, string file, int svgFeatureVersion, double dataPixelResolution, bool scaleLinewidth, int width, int height)
+    {
+        string svg = ExportToSvgString(cd, svgFeatureVersion, dataPixelResolution, scaleLinewidth, width, height);
+        return Render.Write(() => System.IO.File.WriteAllText(file, svg, new System.Text.UTF8Encoding(false)));
     }
 }

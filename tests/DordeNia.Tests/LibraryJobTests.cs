@@ -225,6 +225,14 @@ namespace DordeNia.Tests
         });
 
         [Fact]
+        public void ExportsToAMissingFolderAnswerFalse() => OnDisplay(display =>
+        {
+            string folder = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"));
+            Assert.False(display.ExportToFile(Path.Combine(folder, "chart.png"), 1));
+            Assert.False(display.ExportToSvg(Path.Combine(folder, "chart.svg"), 1, 1.0, false, new Size(150, 90)));
+        });
+
+        [Fact]
         public void XmlLoadsBackIntoTheSameObjects() => OnDisplay(display =>
         {
             var chart = new WP_FacChartCartesian("CFacChartCartesian", "Chart", display);
