@@ -1,9 +1,11 @@
 // Stand-in for the native chart engine "ChartDisplayWfc.Net": what members do. Generic rule: SetX stores its
 // arguments under X; GetX/IsX/X answer the latest stored X whose leading (key) arguments match, writing the
-// remaining stored values to the out arguments and/or returning the next one. Specific behaviours, computed
+// remaining stored values to the out arguments and/or returning the next one; IsXSetY tells whether SetXY was
+// the latest setter of X. Specific behaviours, computed
 // from what callers handed in: object creation/lookup by class and id, clones (copies of the stored values),
-// scale range per orientation (automatic, i.e. the extent of the chart's curve data, until one is set), the
-// GUI data view (viewport, its scaled corners,
+// scale range per orientation (automatic, i.e. the extent of the chart's curve data, until one is set and after
+// SetScaleRangeAutomatically), a curve's facade data in the data objects it shows, the GUI data view (viewport,
+// its scaled corners,
 // zoom state, marker position) with its callbacks, data arrays (values, count, ring
 // buffer, tuples), equidistant data, the marker position from its tuple or its referenced trace, and blank
 // image export. The list of special member names is in /tmp/team/H2.md and below (s_Special).
@@ -61,9 +63,16 @@ namespace ChartEngine
             string p = member.StartsWith("Get") ? member.Substring(3) : member.StartsWith("Is") ? member.Substring(2) : member;
             var keys = args.Where(a => !a.Out).Select(a => a.Value).ToList();
             var outs = args.Where(a => a.Out).ToList();
+            int set = member.StartsWith("Is") ? p.IndexOf("Set", StringComparison.Ordinal) : -1;
+            if (set > 0)
+            {
+                // IsXSetY: whether the latest setter of X is SetXY; before any, the automatic form is in force
+                Entry last = Lookup(self, p.Substring(0, set), keys);
+                return last == null ? p.EndsWith("Automatically") : last == self.Find(p.Remove(set, 3), keys);
+            }
             Entry e = Lookup(self, p, keys);
             if (e == null && member.StartsWith("Is")) e = Lookup(self, member, keys);
-            if (e == null && p == "ScaleRange" && keys.Count > 0) e = AutoRange(self, keys[0]);
+            if (p == "ScaleRange" && keys.Count > 0) e = ScaleRange(self, keys[0]);
             bool iface = IsInterfaceReturn(nat, managedRet);
             if (e != null)
             {
@@ -85,19 +94,19 @@ namespace ChartEngine
             return v;
         }
         /// <summary>Setter names that carry a suffix their getter lacks (SetScaleRangeManually -> GetScaleRange).</summary>
-        static readonly HashSet<string> s_SetterSuffixes = new HashSet<string> { "Manually", "Manual", "Value", "Values", "Ex", "Ext" };
+        static readonly HashSet<string> s_SetterSuffixes = new HashSet<string> { "Manually", "Automatically", "Manual", "Value", "Values", "Ex", "Ext" };
         static Entry Lookup(EngineObject self, string p, IList<object> keys)
         {
             Entry e = self.Find(p, keys);
-            if (e != null) return e;
-            // a getter reads what the longest-named matching setter stored (GetScaleRange <- SetScaleRangeManually)
+            // a getter reads what the latest of its matching setters stored (GetScaleRange <- SetScaleRangeManually,
+            // SetScaleRangeAutomatically)
             foreach (var kv in self.Store)
                 if (kv.Key.StartsWith(p, StringComparison.Ordinal) && s_SetterSuffixes.Contains(kv.Key.Substring(p.Length)))
                 {
-                    e = self.Find(kv.Key, keys);
-                    if (e != null) return e;
+                    Entry f = self.Find(kv.Key, keys);
+                    if (f != null && (e == null || f.Seq > e.Seq)) e = f;
                 }
-            return null;
+            return e;
         }
         /// <summary>Interface-typed members: without key arguments the object answers for itself (one object
         /// implements its facets); with keys, one sub-object per key.</summary>
@@ -199,9 +208,18 @@ namespace ChartEngine
         }
 
         // ------------------------------------------------------------------ data arrays
-        /// <summary>Data of an object per axis (0 = the array itself; FacDataAxis values for facades).</summary>
+        /// <summary>Data of an object per axis (0 = the array itself; FacDataAxis values for facades). A curve keeps
+        /// the data of its facade's axes in the data objects it shows (data index axis - 1), made as
+        /// "id.Data&lt;index&gt;" when it has none.</summary>
         public static List<double> Axis(EngineObject o, int axis, bool create)
         {
+            if (axis > 0 && o.Display != null && o.ClassName.Contains("Curve"))
+            {
+                EngineObject src = Source(o, axis - 1);
+                if (src == null && create)
+                    o.Put("Data", new object[] { (uint)(axis - 1), (src = o.Display.Create("CDataArrayD", o.Id + ".Data" + (axis - 1))).Id });
+                return src == null ? null : Axis(src, 0, create);
+            }
             object v = o.Latest("#Data" + axis, 0);
             var l = v as List<double>;
             if (l == null && create) { l = new List<double>(); o.Store["#Data" + axis] = new List<Entry> { new Entry(new object[] { l }) }; }
@@ -455,9 +473,16 @@ namespace ChartEngine
             }
             return null;
         }
-        /// <summary>The automatic scale range of a chart whose range was never set manually: the extent of the
-        /// data of its curves in the orientation (1 horizontal = x, 2 vertical = y), as (orientation, min, max). A
-        /// single value v gives v - 0.5 .. v + 0.5; no data gives null.</summary>
+        /// <summary>The scale range of a chart in an orientation: the one set manually, or the automatic one when
+        /// none was set or SetScaleRangeAutomatically came last.</summary>
+        static Entry ScaleRange(EngineObject chart, object orientation)
+        {
+            Entry e = Lookup(chart, "ScaleRange", new object[] { orientation });
+            return e == null || e == chart.Find("ScaleRangeAutomatically", new object[] { orientation }) ? AutoRange(chart, orientation) : e;
+        }
+        /// <summary>The automatic scale range of a chart: the extent of the data of its curves in the orientation
+        /// (1 horizontal = x, 2 vertical = y), as (orientation, min, max). A single value v gives v - 0.5 .. v + 0.5;
+        /// no data gives null.</summary>
         static Entry AutoRange(EngineObject chart, object orientation)
         {
             double min = double.MaxValue, max = double.MinValue;
@@ -561,8 +586,8 @@ namespace ChartEngine
             r = null;
             var corners = args.Where(a => a.Out && a.Value is byte[] && ((byte[])a.Value).Length >= 16).ToList();
             if (corners.Count < 2) return false;
-            Entry x = Lookup(self, "ScaleRange", new object[] { 1 }) ?? AutoRange(self, 1);
-            Entry y = Lookup(self, "ScaleRange", new object[] { 2 }) ?? AutoRange(self, 2);
+            Entry x = ScaleRange(self, 1);
+            Entry y = ScaleRange(self, 2);
             if (x == null || x.Values.Length < 3) { r = false; return true; }
             for (int i = 0; i < 2; i++)
             {
@@ -595,7 +620,7 @@ namespace ChartEngine
                 if (sub <= 2)
                 {
                     // viewport X/Y/Z = scale range of the horizontal / vertical / third orientation
-                    Entry e = Lookup(t, "ScaleRange", new object[] { sub + 1 }) ?? AutoRange(t, sub + 1);
+                    Entry e = ScaleRange(t, sub + 1);
                     if (e == null || e.Values.Length < 3) return null;
                     return new List<double> { Engine.Num(e.Values[1]), Engine.Num(e.Values[2]) };
                 }

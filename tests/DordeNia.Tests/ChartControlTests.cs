@@ -233,6 +233,39 @@ namespace DordeNia.Tests
         }
 
         [Fact]
+        public void AutomaticScaleRangeAfterAManualOneFollowsTheCurvesDataAndFacData()
+        {
+            Form form;
+            WChartDisplay display = ShowDisplay(out form);
+            try
+            {
+                BuildChart(display);
+                var chart = new WP_FacChartCartesian("Chart1", display);
+                chart.SetScaleRangeManually(FacScaleOrientation.FSO_VERTICAL, 0.0, 1.0);
+                var fac = new WP_FacCurve("CFacCurve", "Curve1", display);
+                fac.SetChartId("Chart1");
+                var facData = new WP_FacDataCurve("Curve1", display);
+                facData.SetData(FacDataAxis.FDA_X, new double[] { 1, 4 });
+                facData.SetData(FacDataAxis.FDA_Y, new double[] { -2, 3 });
+                Assert.True(chart.SetScaleRangeAutomatically(FacScaleOrientation.FSO_VERTICAL));
+
+                Assert.True(chart.IsScaleRangeSetAutomatically(FacScaleOrientation.FSO_VERTICAL));
+                double min = 0, max = 0;
+                FacScaleType type = FacScaleType.FST_LIN;
+                bool automatic = false;
+                chart.GetScaleRange(FacScaleOrientation.FSO_VERTICAL, ref min, ref max, ref type, ref automatic);
+                Assert.Equal(new[] { -2.0, 5.0 }, new[] { min, max });
+                chart.GetScaleRange(FacScaleOrientation.FSO_HORIZONTAL, ref min, ref max, ref type, ref automatic);
+                Assert.Equal(new[] { 0.0, 4.0 }, new[] { min, max });
+                Assert.Equal(2u, new WP_DataArrayD(fac.GetSPCurveCartesian().GetData(1u), display).GetCount());
+            }
+            finally
+            {
+                Close(form, display);
+            }
+        }
+
+        [Fact]
         public void ExportToFileWritesPngThreeTimesTheControlSize()
         {
             Form form;
