@@ -131,6 +131,7 @@ namespace DordeNia {
 		public const string	CLASS_WFac3DChartCartesian				= "CFac3DChartCartesian";	
 		public const string	CLASS_WFac3DChartSpherical				= "CFac3DChartSpherical";	
 		public const string	CLASS_WFac3DChartCylindrical				= "CFac3DChartCylindrical";	
+		public const string	CLASS_WFac3DCurve						= "CFac3DCurve";	
 		public const string	CLASS_WFac3DMarker						= "CFac3DMarker";	
 		public const string	CLASS_WFac3DSurface						= "CFac3DSurface";	
 		

@@ -1010,6 +1010,16 @@ namespace DordeNia
 		}
 
 		/// <summary>
+		/// Creates the native 3-D curve (id Name, in the chart m_sChartId) and hands it the present symbol.
+		/// </summary>
+		protected override void DoCreateItem()
+		{
+			m_WPFac3DCurve = new WP_Fac3DCurve(WChartDisplay.CLASS_WFac3DCurve, Name, m_pWCD);
+			m_WPFac3DCurve.SetChartId(m_sChartId);
+			UpdateSymbol();
+		}
+
+		/// <summary>
 		/// Destroy item and delete references.
 		/// </summary>
 		protected override void DoDestroyItem()

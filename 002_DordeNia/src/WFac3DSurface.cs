@@ -598,6 +598,26 @@ namespace DordeNia
         }
 
         /// <summary>
+        /// Creates the native 3-D surface (id Name, in the chart m_sChartId) and hands it the present
+        /// styles and data: x and y on their FacDataAxis, z and colour with the codes 0 and 1 that
+        /// TrySetTwoDimArray takes for them, the triangle indices as FSDT_INDEX state data.
+        /// </summary>
+        protected override void DoCreateItem()
+        {
+            m_WPFac3DSurface = new WP_Fac3DSurface(WChartDisplay.CLASS_WFac3DSurface, Name, m_pWCD);
+            m_WPFac3DSurface.SetChartId(m_sChartId);
+            UpdateSurfaceStyle();
+            UpdateSymbolStyle();
+            UpdateMeshStyle();
+            UpdateUserTriangleStyle();
+            if (DataX != null) TrySetOneDimArray(DataX, (int)FacDataAxis.FDA_X);
+            if (DataY != null) TrySetOneDimArray(DataY, (int)FacDataAxis.FDA_Y);
+            TrySetTwoDimArray(DataZ, 0);
+            TrySetTwoDimArray(DataColor, 1);
+            if (DataTriIndices != null) TrySetOneDimStateArray(DataTriIndices, (int)FacStateDataTarget.FSDT_INDEX);
+        }
+
+        /// <summary>
         /// Does the destroy item.
         /// </summary>
         protected override void DoDestroyItem()

@@ -16,6 +16,14 @@ namespace DordeNia
 		{
 			DoDestroyItem();
 		}
+		/// <summary>
+		/// Links this collection and its charts to pWCD, in the chart ChartId the caller made there
+		/// (for example with WP_FacChartCartesian), so that they create their chart objects.
+		/// </summary>
+		public void CreateCharts(WChartDisplay pWCD, string ChartId)
+		{
+			SetWChartDisplayReference(pWCD, ChartId);
+		}
 
 
 

@@ -234,6 +234,33 @@ namespace DordeNia
         {
         }
 
+        /// <summary>
+        /// For DoCreateItem: Handler watches each style table from now on (DoDestroyItem stops that)
+        /// and is handed the table's present content.
+        /// </summary>
+        protected void WatchTables(NotifyCollectionChangedEventHandler Handler, params INotifyCollectionChanged[] Tables)
+        {
+            foreach (INotifyCollectionChanged Table in Tables)
+            {
+                if (Table == null)
+                    continue;
+                Table.CollectionChanged += Handler;
+                Handler(Table, new NotifyCollectionChangedEventArgs(NotifyCollectionChangedAction.Reset));
+            }
+        }
+
+        /// <summary>
+        /// For DoCreateItem: Update is called with the name of each of the properties that is set.
+        /// </summary>
+        protected void UpdateProperties(Action<string> Update, params DependencyProperty[] Properties)
+        {
+            foreach (DependencyProperty Property in Properties)
+            {
+                if (GetValue(Property) != null)
+                    Update(Property.Name);
+            }
+        }
+
         protected virtual void DoDestroyItem()
         {
             foreach (WFacChartItem WFCI in m_ChartItems)

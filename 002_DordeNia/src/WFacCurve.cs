@@ -707,6 +707,19 @@ namespace DordeNia
         }  //~GetVisualChild
         #endregion
 
+        /// <summary>
+        /// Creates the native curve (id Name, in the chart m_sChartId) and hands it the present style
+        /// tables, data and state data through the update methods.
+        /// </summary>
+        protected override void DoCreateItem()
+        {
+            m_WPFacCurve = new WP_FacCurve(WChartDisplay.CLASS_WFacCurve, Name, m_pWCD);
+            m_WPFacCurve.SetChartId(m_sChartId);
+            WatchTables(m_CollectionChanged, LineStyleTable, SymbolFillColorTable, SymbolBorderColorTable);
+            UpdateProperties(UpdateCurveData, DataXProperty, DataYProperty, DataY2Property, DataXYProperty, DataYY2Property);
+            UpdateProperties(UpdateCurveStateData, DataStateLineProperty, DataStateSymbolProperty);
+        }
+
         protected override void DoDestroyItem()
         {
             // The gui data is disconnected from this curve before it is disposed, and it is

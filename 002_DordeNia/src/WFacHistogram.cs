@@ -850,6 +850,24 @@ namespace DordeNia
 		/// the data object and the observers it might update are released. The table handlers are
 		/// removed before the base class tears down.
 		/// </summary>
+		/// <summary>
+		/// Creates the native histogram (id Name, in the chart m_sChartId) and hands it the present
+		/// style tables, bar data, state data and bar text fonts and styles through the update methods.
+		/// </summary>
+		protected override void DoCreateItem()
+		{
+			m_WPFacHistogram = new WP_FacHistogram(WChartDisplay.CLASS_WFacHistogram, Name, m_pWCD);
+			m_WPFacHistogram.SetChartId(m_sChartId);
+			WatchTables(m_CollectionChanged, EdgeLineStyleTable, BarFillStyleTable);
+			UpdateProperties(UpdateBarData, DataXProperty, DataX2Property, DataXWidthProperty, DataYProperty, DataYGroundProperty, DataXX2Property, DataYTopYGroundProperty);
+			UpdateProperties(UpdateBarStateData, DataStateLineProperty, DataStateFillProperty);
+			for (int iTextIndex = 0; iTextIndex < 2; iTextIndex++)
+			{
+				UpdateFont(iTextIndex);
+				UpdateTextStyle(iTextIndex);
+			}
+		}
+
 		protected override void DoDestroyItem()
 		{
 			if (null != m_myChartGuiData)
