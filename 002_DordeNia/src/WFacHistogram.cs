@@ -846,11 +846,6 @@ namespace DordeNia
 		}
 		#endregion Visual child count/access overrides
 		/// <summary>
-		/// The order matters. The GUI data is disconnected and disposed before the platform object,
-		/// the data object and the observers it might update are released. The table handlers are
-		/// removed before the base class tears down.
-		/// </summary>
-		/// <summary>
 		/// Creates the native histogram (id Name, in the chart m_sChartId) and hands it the present
 		/// style tables, bar data, state data and bar text fonts and styles through the update methods.
 		/// </summary>
@@ -868,6 +863,11 @@ namespace DordeNia
 			}
 		}
 
+		/// <summary>
+		/// The order matters. The GUI data is disconnected and disposed before the platform object,
+		/// the data object and the observers it might update are released. The table handlers are
+		/// removed before the base class tears down.
+		/// </summary>
 		protected override void DoDestroyItem()
 		{
 			if (null != m_myChartGuiData)

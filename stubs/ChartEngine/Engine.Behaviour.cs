@@ -1,14 +1,12 @@
 // Stand-in for the native chart engine "ChartDisplayWfc.Net": what members do. Generic rule: SetX stores its
 // arguments under X; GetX/IsX/X answer the latest stored X whose leading (key) arguments match, writing the
 // remaining stored values to the out arguments and/or returning the next one; IsXSetY tells whether SetXY was
-// the latest setter of X. Specific behaviours, computed
-// from what callers handed in: object creation/lookup by class and id, clones (copies of the stored values),
-// scale range per orientation (automatic, i.e. the extent of the chart's curve data, until one is set and after
-// SetScaleRangeAutomatically), a curve's facade data in the data objects it shows, the GUI data view (viewport,
-// its scaled corners,
-// zoom state, marker position) with its callbacks, data arrays (values, count, ring
-// buffer, tuples), equidistant data, the marker position from its tuple or its referenced trace, and blank
-// image export. The list of special member names is in /tmp/team/H2.md and below (s_Special).
+// the latest setter of X. Specific behaviours, computed from what callers handed in: object creation/lookup by
+// class and id, clones (copies of the stored values), scale range per orientation (automatic, i.e. the extent
+// of the chart's curve data, until one is set and after SetScaleRangeAutomatically), a curve's facade data in
+// the data objects it shows, the GUI data view (viewport, its scaled corners, zoom state, marker position) with
+// its callbacks, data arrays (values, count, ring buffer, tuples), equidistant data, the marker position from
+// its tuple or its referenced trace, and blank image export. The list of special member names is in /tmp/team/H2.md and below (s_Special).
 using System;
 using System.Collections;
 using System.Collections.Generic;
