@@ -880,7 +880,8 @@ namespace DordeNia
 
         /// <summary>
         /// Sends one curve data property to the native curve. The axis code and wrapper field are
-        /// picked from PropName.
+        /// picked from PropName: a FacDataAxis value for single-axis data (DataX FDA_X, DataY
+        /// FDA_Y, DataY2 FDA_Z), a FacTupleDataAxes value for DataXY and DataYY2.
         /// </summary>
         private void UpdateCurveData(String PropName)
         {
@@ -896,19 +897,19 @@ namespace DordeNia
             if (PropName == "DataX" && DataXY == null)
             {
                 LocalEnumerable = DataX;
+                CmdIndex = (int)FacDataAxis.FDA_X;
             }
             else if (PropName == "DataY" && DataXY == null && DataYY2 == null)
             {
                 LocalEnumerable = DataY;
-                // Axis codes used here are DataX 0, DataXY 1, DataY 2, DataY2 3 and DataYY2 2;
                 // IsPar marks the paired sources DataXY and DataYY2.
-                CmdIndex = 2;
+                CmdIndex = (int)FacDataAxis.FDA_Y;
                 LocalWObsCollectionToArray = ref m_CollArrayForY;
             }
             else if (PropName == "DataY2" && DataYY2 == null)
             {
                 LocalEnumerable = DataY2;
-                CmdIndex = 3;
+                CmdIndex = (int)FacDataAxis.FDA_Z;
                 LocalWObsCollectionToArray = ref m_CollArrayForY2;
             }
             else if (PropName == "DataXY")

@@ -546,9 +546,10 @@ namespace DordeNia
 		}// on of _NotifyCollectionChanged
 
 		/// <summary>
-		/// Re-reads one bar data property and hands it to the platform. The axis numbers are: DataX
-		/// 0, DataX2 1, DataXWidth 4, DataY 5 and DataYGround 6. DataXX2 is tuple data on axis 0,
-		/// and DataYTopYGround is tuple data on axis 3.
+		/// Re-reads one bar data property and hands it to the platform. Single-axis data goes to the
+		/// FacDataAxis its property names: DataX FDA_X, DataY FDA_Y, DataXWidth FDA_SIZE, DataX2
+		/// FDA_Z and DataYGround FDA_EXTRA. DataXX2 is tuple data on FacTupleDataAxes 0, and
+		/// DataYTopYGround is tuple data on FacTupleDataAxes 3.
 		/// </summary>
 		private void UpdateBarData(string PropName)
 		{
@@ -559,13 +560,13 @@ namespace DordeNia
 			if (PropName == "DataX")
 			{
 				pPropData = DataX;
-				iDataAxis = 0;
+				iDataAxis = (int)FacDataAxis.FDA_X;
 				pCollArray = m_CollArrayForX;
 			}
 			else if (PropName == "DataX2")
 			{
 				pPropData = DataX2;
-				iDataAxis = 1;
+				iDataAxis = (int)FacDataAxis.FDA_Z;
 				pCollArray = m_CollArrayForX2;
 			}
 			else if (PropName == "DataXWidth")
@@ -574,19 +575,19 @@ namespace DordeNia
 				// the observed collection of the other. In the same way, DataXX2 shares a slot
 				// with DataX, and DataYTopYGround shares one with DataY.
 				pPropData = DataXWidth;
-				iDataAxis = 4;
+				iDataAxis = (int)FacDataAxis.FDA_SIZE;
 				pCollArray = m_CollArrayForX2;
 			}
 			else if (PropName == "DataY")
 			{
 				pPropData = DataY;
-				iDataAxis = 5;
+				iDataAxis = (int)FacDataAxis.FDA_Y;
 				pCollArray = m_CollArrayForBarTop;
 			}
 			else if (PropName == "DataYGround")
 			{
 				pPropData = DataYGround;
-				iDataAxis = 6;
+				iDataAxis = (int)FacDataAxis.FDA_EXTRA;
 				pCollArray = m_CollArrayForBarGround;
 			}
 			else if (PropName == "DataXX2")

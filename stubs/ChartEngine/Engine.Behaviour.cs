@@ -6,7 +6,7 @@
 // of the chart's curve data, until one is set and after SetScaleRangeAutomatically), a curve's facade data in
 // the data objects it shows, the GUI data view (viewport, its scaled corners, zoom state, marker position) with
 // its callbacks, data arrays (values, count, ring buffer, tuples), equidistant data, the marker position from
-// its tuple or its referenced trace, and blank image export. The list of special member names is in /tmp/team/H2.md and below (s_Special).
+// its tuple or its referenced trace, and blank image export. The list of special member names is below (s_Special).
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -62,15 +62,15 @@ namespace ChartEngine
             var keys = args.Where(a => !a.Out).Select(a => a.Value).ToList();
             var outs = args.Where(a => a.Out).ToList();
             int set = member.StartsWith("Is") ? p.IndexOf("Set", StringComparison.Ordinal) : -1;
-            if (set > 0)
-            {
-                // IsXSetY: whether the latest setter of X is SetXY; before any, the automatic form is in force
-                Entry last = Lookup(self, p.Substring(0, set), keys);
-                return last == null ? p.EndsWith("Automatically") : last == self.Find(p.Remove(set, 3), keys);
-            }
+            if (set > 0) return IsSet(self, p.Substring(0, set), p.Substring(set + 3), keys);
             Entry e = Lookup(self, p, keys);
             if (e == null && member.StartsWith("Is")) e = Lookup(self, member, keys);
-            if (p == "ScaleRange" && keys.Count > 0) e = ScaleRange(self, keys[0]);
+            if (p == "ScaleRange" && keys.Count > 0)
+            {
+                e = ScaleRange(self, keys[0]);
+                // GetScaleRange(..., bIsSetAutomatically) answers as IsScaleRangeSetAutomatically
+                if (outs.Count > 3) outs[3].Value = IsSet(self, p, "Automatically", keys);
+            }
             bool iface = IsInterfaceReturn(nat, managedRet);
             if (e != null)
             {
@@ -85,6 +85,12 @@ namespace ChartEngine
             }
             if (iface) return Facet(self, member, keys, nat, managedRet);
             return null;
+        }
+        /// <summary>IsXSetY: whether the latest setter of X is SetXY; before any, the automatic form is in force.</summary>
+        static bool IsSet(EngineObject self, string x, string y, IList<object> keys)
+        {
+            Entry last = Lookup(self, x, keys);
+            return last == null ? y.EndsWith("Automatically") : last == self.Find(x + y, keys);
         }
         static object Resolve(EngineObject self, object v, bool iface)
         {

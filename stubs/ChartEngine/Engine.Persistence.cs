@@ -85,16 +85,14 @@ namespace ChartEngine
         }
         static void WriteContent(XmlWriter w, EngineObject o)
         {
-            foreach (var kv in o.Store)
+            // in the order the values were set, so that loading keeps which setter came last
+            foreach (var kv in o.Store.SelectMany(p => p.Value.Select(e => new KeyValuePair<string, Entry>(p.Key, e))).OrderBy(p => p.Value.Seq))
             {
-                foreach (Entry e in kv.Value)
-                {
-                    if (!e.Values.All(CanWrite)) continue;
-                    w.WriteStartElement("Set");
-                    w.WriteAttributeString("Name", kv.Key);
-                    foreach (object v in e.Values) WriteValue(w, v);
-                    w.WriteEndElement();
-                }
+                if (!kv.Value.Values.All(CanWrite)) continue;
+                w.WriteStartElement("Set");
+                w.WriteAttributeString("Name", kv.Key);
+                foreach (object v in kv.Value.Values) WriteValue(w, v);
+                w.WriteEndElement();
             }
             foreach (var kv in o.Children)
             {

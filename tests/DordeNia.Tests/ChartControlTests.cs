@@ -255,8 +255,12 @@ namespace DordeNia.Tests
                 bool automatic = false;
                 chart.GetScaleRange(FacScaleOrientation.FSO_VERTICAL, ref min, ref max, ref type, ref automatic);
                 Assert.Equal(new[] { -2.0, 5.0 }, new[] { min, max });
+                Assert.True(automatic);
                 chart.GetScaleRange(FacScaleOrientation.FSO_HORIZONTAL, ref min, ref max, ref type, ref automatic);
                 Assert.Equal(new[] { 0.0, 4.0 }, new[] { min, max });
+                Assert.True(chart.SetScaleRangeManually(FacScaleOrientation.FSO_VERTICAL, 0.0, 1.0));
+                chart.GetScaleRange(FacScaleOrientation.FSO_VERTICAL, ref min, ref max, ref type, ref automatic);
+                Assert.False(automatic);
                 Assert.Equal(2u, new WP_DataArrayD(fac.GetSPCurveCartesian().GetData(1u), display).GetCount());
             }
             finally

@@ -238,6 +238,9 @@ namespace DordeNia.Tests
             var chart = new WP_FacChartCartesian("CFacChartCartesian", "Chart", display);
             string title = "Saved";
             chart.SetChartTitle(ref title);
+            chart.SetScaleRangeManually(FacScaleOrientation.FSO_HORIZONTAL, 0.0, 2.0);
+            chart.SetScaleRangeAutomatically(FacScaleOrientation.FSO_VERTICAL);
+            chart.SetScaleRangeManually(FacScaleOrientation.FSO_VERTICAL, 0.0, 1.0);
             var y = new WP_DataArrayD("CDataArrayD", "Y", display);
             double[] values = { 1, 2, 3 };
             y.SetValuesAndAdjustCount(ref values, 0);
@@ -249,6 +252,12 @@ namespace DordeNia.Tests
             Assert.True(display.DestroyObject("Y"));
             Assert.True(display.AddFromXml(xml));
             Assert.Equal("Saved", chart.GetChartTitle());
+            double min = -1, max = -1;
+            FacScaleType type = FacScaleType.FST_LIN;
+            bool automatic = true;
+            chart.GetScaleRange(FacScaleOrientation.FSO_VERTICAL, ref min, ref max, ref type, ref automatic);
+            Assert.Equal(new[] { 0.0, 1.0 }, new[] { min, max });
+            Assert.False(automatic);
             Assert.Equal(3u, new WP_DataArrayD("Y", display).GetCount());
 
             Assert.True(display.SetTemplatesFromXml(xml, true));
