@@ -191,7 +191,7 @@ namespace ChartEngine
         static EngineObject Clone(EngineObject orig, string newId, bool deep)
         {
             var copies = new Dictionary<string, EngineObject>(StringComparer.Ordinal);
-            var entries = orig.Store.SelectMany(kv => kv.Value.Select(e => new KeyValuePair<string, Entry>(kv.Key, e))).OrderBy(kv => kv.Value.Seq).ToList();
+            var entries = orig.InSetOrder().ToList();
             foreach (object v in entries.SelectMany(kv => kv.Value.Values))
             {
                 EngineObject o = v as EngineObject ?? orig.Display.Find(v as string);

@@ -4,6 +4,7 @@
 // from the data the caller handed in (see Engine.Behaviour.cs). It draws and hit-tests nothing.
 using System;
 using System.Collections.Generic;
+using System.Linq;
 using System.Runtime.InteropServices;
 
 namespace ChartEngine
@@ -93,6 +94,11 @@ namespace ChartEngine
                 if (ok) return e;
             }
             return null;
+        }
+        /// <summary>All stored setter calls, with their property names, in the order they were made.</summary>
+        public IEnumerable<KeyValuePair<string, Entry>> InSetOrder()
+        {
+            return Store.SelectMany(kv => kv.Value.Select(e => new KeyValuePair<string, Entry>(kv.Key, e))).OrderBy(kv => kv.Value.Seq);
         }
         public object Latest(string property, int index)
         {

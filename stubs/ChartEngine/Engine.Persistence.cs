@@ -86,7 +86,7 @@ namespace ChartEngine
         static void WriteContent(XmlWriter w, EngineObject o)
         {
             // in the order the values were set, so that loading keeps which setter came last
-            foreach (var kv in o.Store.SelectMany(p => p.Value.Select(e => new KeyValuePair<string, Entry>(p.Key, e))).OrderBy(p => p.Value.Seq))
+            foreach (var kv in o.InSetOrder())
             {
                 if (!kv.Value.Values.All(CanWrite)) continue;
                 w.WriteStartElement("Set");
