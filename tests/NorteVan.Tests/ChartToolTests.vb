@@ -82,7 +82,7 @@ Public Class ChartToolTests
         Table.Clear()
     End Sub
 
-    ' The time range only: the entered current range is overwritten by SetYAxes (see /tmp/team/H16.md).
+    ' The time range only: the entered current range is overwritten by SetYAxes.
     <Fact>
     Public Sub ChangeScaleTimeRangeBecomesTheAxisRange()
         Dim Chart As RSMeasurementChart = RampChart()
