@@ -191,17 +191,15 @@ namespace DordeNia
             [return: MarshalAs(UnmanagedType.U1)]
             get
             {
-                // The check counts entries and never compares them. An empty list or {0.5} gives
-                // true, while {0.5, 0.5} gives false even though both resolutions match. Reading
-                // this while the list is still null, as the constructor leaves it, throws
-                // NullReferenceException.
-                if(m_vResolutionList.Length < 2)
+                // True when the list is still null, has fewer than two entries, or all entries
+                // hold the same resolution.
+                if(m_vResolutionList == null || m_vResolutionList.Length < 2)
                 {
                     return true;
                 }
                 else
                 {
-                    return false;
+                    return Array.TrueForAll(m_vResolutionList, r => r == m_vResolutionList[0]);
                 }
             }
         }
