@@ -47,10 +47,10 @@ namespace DordeNia {
 		[return: MarshalAsAttribute(UnmanagedType.U1)] bool SetScaleRangeAutomatically( FacScaleOrientation eScaleOrientation, FacScaleType eFacScaleType );
 		[return: MarshalAsAttribute(UnmanagedType.U1)] bool IsScaleRangeSetAutomatically( FacScaleOrientation eScaleOrientation );
 		/// <summary>
-		/// Returns the range, type and mode all at once through ref parameters. The bool here has
-		/// no U1 attribute, unlike the return values.
+		/// Returns the range, type and mode all at once through ref parameters. The bool here is
+		/// passed as one byte, like the return values.
 		/// </summary>
-		void GetScaleRange( FacScaleOrientation eScaleOrientation, ref double dScaleMin, ref double dScaleMax, ref FacScaleType eFacScaleType, ref bool bIsSetAutomatically );
+		void GetScaleRange( FacScaleOrientation eScaleOrientation, ref double dScaleMin, ref double dScaleMax, ref FacScaleType eFacScaleType, [MarshalAs(UnmanagedType.U1)] ref bool bIsSetAutomatically );
 		/// <summary>
 		/// Sets a share of the radius, with lower and upper limits for that share and a timeout in
 		/// milliseconds. The SetAutoscaleRegionRMin pair does the same for the inner radius.
