@@ -37,7 +37,7 @@ namespace DordeNia {
 		/// the range.
 		/// </summary>
 		[return: MarshalAsAttribute(UnmanagedType.U1)] bool IsScaleRangeSetAutomatically( FacScaleOrientation eScaleOrientation );
-		void GetScaleRange( FacScaleOrientation eScaleOrientation, ref double dScaleMin, ref double dScaleMax, ref FacScaleType eFacScaleType, ref bool bIsSetAutomatically );
+		void GetScaleRange( FacScaleOrientation eScaleOrientation, ref double dScaleMin, ref double dScaleMax, ref FacScaleType eFacScaleType, [MarshalAs(UnmanagedType.U1)] ref bool bIsSetAutomatically );
 		/// <summary>
 		/// Radius share with its lower and upper limits, plus a timeout in milliseconds.
 		/// </summary>
