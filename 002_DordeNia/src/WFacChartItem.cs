@@ -65,7 +65,7 @@ namespace DordeNia
                 DoDestroyItem();
                 foreach (WFacChartItem WFCI in m_ChartItems)
                 {
-                    WFCI.SetWChartDisplayReference(null, "");
+                    if (WFCI != null) WFCI.SetWChartDisplayReference(null, "");
                 }
                 m_pWCD = null;
             }
@@ -81,7 +81,7 @@ namespace DordeNia
 
                     foreach (WFacChartItem WFCI in m_ChartItems)
                     {
-                        WFCI.SetWChartDisplayReference(m_pWCD, m_sChartId);
+                        if (WFCI != null) WFCI.SetWChartDisplayReference(m_pWCD, m_sChartId);
                     }
                 }
                 m_pWCD = pWCD;
@@ -265,7 +265,7 @@ namespace DordeNia
         {
             foreach (WFacChartItem WFCI in m_ChartItems)
             {
-                WFCI.SetWChartDisplayReference(null, "");
+                if (WFCI != null) WFCI.SetWChartDisplayReference(null, "");
             }
 
             foreach (IResourceHelper RH in m_ReferencedResources)
@@ -313,7 +313,7 @@ namespace DordeNia
                 {
                     // Children are renamed with this item as the parent, so generated names chain
                     // down the tree.
-                    WFCI.AdaptGeneratedName(this, pWCD);
+                    if (WFCI != null) WFCI.AdaptGeneratedName(this, pWCD);
                 }
             }
         }
@@ -463,7 +463,7 @@ namespace DordeNia
                         {
                             foreach (WFacChartItem subItem in Item.m_ChartItems)
                             {
-                                subItem.AdaptGeneratedName(Item, m_pWCD);
+                                if (subItem != null) subItem.AdaptGeneratedName(Item, m_pWCD);
                             }
                         }
                     }
