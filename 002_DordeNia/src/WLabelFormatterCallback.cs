@@ -48,10 +48,10 @@ namespace DordeNia
         {
             add
             {
-                // The native callback is created only while the chain is empty: on the first
-                // subscription, and again after every handler has been removed. Later subscribers
-                // only join the delegate chain.
-                if(m_FormatLabelHandler == null)
+                // The native callback is created only once, on the first subscription, and is
+                // kept when every handler has been removed. Later subscribers only join the
+                // delegate chain.
+                if(m_pCWLabelFormatterCallback == null)
                 {
                     // New takes an sbyte pointer, so the id is copied into a null-terminated ANSI
                     // buffer in unmanaged memory, which must be released with FreeHGlobal.
@@ -78,8 +78,7 @@ namespace DordeNia
             }
             remove
             {
-                // Removing the last handler leaves null, and that is the state the add accessor
-                // tests for.
+                // Removing the last handler leaves null; the native callback stays for reuse.
                 m_FormatLabelHandler = (FormatLabelHandler)System.Delegate.Remove(m_FormatLabelHandler, value);
             }
         }
