@@ -57,9 +57,9 @@ namespace DordeNia
         bool IsScaleRangeSetAutomatically(FacScaleOrientation3D eScaleOrientation3D);
 
         /// <summary>
-        /// bIsSetAutomatically is a ref bool without U1 marshalling, unlike the bool returns.
+        /// bIsSetAutomatically is passed as one byte (U1), like the bool returns.
         /// </summary>
-        void GetScaleRange(FacScaleOrientation3D eScaleOrientation3D, ref double dScaleMin, ref double dScaleMax, ref FacScaleType eFacScaleType, ref bool bIsSetAutomatically);
+        void GetScaleRange(FacScaleOrientation3D eScaleOrientation3D, ref double dScaleMin, ref double dScaleMax, ref FacScaleType eFacScaleType, [MarshalAs(UnmanagedType.U1)] ref bool bIsSetAutomatically);
 
         /// <summary>
         /// Sets the view share window for the given orientation, with its allowed minimum and

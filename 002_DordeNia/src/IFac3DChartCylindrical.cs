@@ -51,9 +51,9 @@ namespace DordeNia
         bool IsScaleRangeSetAutomatically(FacScaleOrientation3D eScaleOrientation3D);
 
         /// <summary>
-        /// bIsSetAutomatically is a plain ref bool, not U1-marshalled.
+        /// bIsSetAutomatically is passed as one byte (U1), like the bool returns.
         /// </summary>
-        void GetScaleRange(FacScaleOrientation3D eScaleOrientation3D, ref double dScaleMin, ref double dScaleMax, ref FacScaleType eFacScaleType, ref bool bIsSetAutomatically);
+        void GetScaleRange(FacScaleOrientation3D eScaleOrientation3D, ref double dScaleMin, ref double dScaleMax, ref FacScaleType eFacScaleType, [MarshalAs(UnmanagedType.U1)] ref bool bIsSetAutomatically);
 
         /// <summary>
         /// Sets the view share window with its allowed range, per orientation, with a timeout in

@@ -48,9 +48,9 @@ namespace DordeNia
         bool IsScaleRangeSetAutomatically(FacScaleOrientation3D eScaleOrientation3D);
 
         /// <summary>
-        /// bIsSetAutomatically is a plain ref bool, not U1-marshalled.
+        /// bIsSetAutomatically is passed as one byte (U1), like the bool returns.
         /// </summary>
-        void GetScaleRange(FacScaleOrientation3D eScaleOrientation3D, ref double dScaleMin, ref double dScaleMax, ref FacScaleType eFacScaleType, ref bool bIsSetAutomatically);
+        void GetScaleRange(FacScaleOrientation3D eScaleOrientation3D, ref double dScaleMin, ref double dScaleMax, ref FacScaleType eFacScaleType, [MarshalAs(UnmanagedType.U1)] ref bool bIsSetAutomatically);
 
         /// <summary>
         /// Autoscale region for the maximum radius share, with its allowed range and a timeout in

@@ -59,7 +59,7 @@ namespace DordeNia
         /// <summary>
         /// Returns min, max, type and the automatic flag in one call through ref parameters.
         /// </summary>
-        void GetScaleRange(FacScaleOrientation eScaleOrientation, ref double dScaleMin, ref double dScaleMax, ref FacScaleType eFacScaleType, ref bool bIsSetAutomatically);
+        void GetScaleRange(FacScaleOrientation eScaleOrientation, ref double dScaleMin, ref double dScaleMax, ref FacScaleType eFacScaleType, [MarshalAs(UnmanagedType.U1)] ref bool bIsSetAutomatically);
 
         // Scaling Manager
         [return: MarshalAs(UnmanagedType.U1)]
