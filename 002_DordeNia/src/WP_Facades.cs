@@ -8593,7 +8593,7 @@ namespace DordeNia
 /// Id() for every wrapper that names a chart object (CSmartPtr_* returns such as GetSPMarkerExt(),
 /// GetSPCurveCartesian(), GetSPAxisLabel(..)): the id of the object it holds, "" for none. A wrapper
 /// with its own Id() member uses that one. In the global namespace, so that callers without
-/// "Imports DordeNia" (RSMeasurementChart.15.vb) see it as well.
+/// "Imports DordeNia" (RSMeasurementChart.Traces.vb) see it as well.
 /// </summary>
 public static class WP_ObjectId
 {

@@ -10,7 +10,7 @@ namespace DordeNia.Tests
 {
     /// <summary>
     /// The WinForms chart control with the facade objects, built the way RSMeasurementChart builds its
-    /// charts (RSMeasurementChart.5.vb, .15.vb): a cartesian chart, a curve fed from a data array with an
+    /// charts (RSMeasurementChart.Layout.vb, .Traces.vb): a cartesian chart, a curve fed from a data array with an
     /// equidistant x, markers, a legend and a style resource; GUI-data events; export.
     /// </summary>
     public class ChartControlTests
@@ -128,7 +128,7 @@ namespace DordeNia.Tests
                     Assert.True(o.IsValid());
                 Assert.Equal("CFacLegend", legend.ClassName());
 
-                // the curve's data ids find the data objects again (RSMeasurementChart.16.vb)
+                // the curve's data ids find the data objects again (RSMeasurementChart.EventHandlers.vb)
                 var x = new WP_DataEquidistantD(curve.GetSPCurveCartesian().GetData(0u), display);
                 var y = new WP_DataArrayD(curve.GetSPCurveCartesian().GetData(1u), display);
                 Assert.Equal("X0", x.Id());
