@@ -6,7 +6,7 @@ cd "$(dirname "$0")"
 make -s -C stubs/Visa
 sh stubs/ChartEngine/native/build.sh stubs/ChartEngine/native
 dotnet build stubs/Instrument/Instrument.csproj -nologo -v q
-dotnet build 001_NorteVan/src/NorteVan.vbproj -nologo -v q
+dotnet build NorteVan/src/NorteVan.vbproj -nologo -v q
 export MONO_IOMAP=all
 export LD_LIBRARY_PATH="$PWD/stubs/Visa:$PWD/stubs/ChartEngine/native${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
 export VISA_STUB_PORT="${VISA_STUB_PORT:-5025}"
@@ -16,4 +16,4 @@ dotnet stubs/Instrument/bin/Debug/net10.0/Instrument.dll --port "$VISA_STUB_PORT
 INSTRUMENT=$!
 trap 'kill $INSTRUMENT 2>/dev/null || true' EXIT
 sleep 1
-mono 001_NorteVan/src/bin/Debug/net48/NorteVan.exe "$@"
+mono NorteVan/src/bin/Debug/net48/NorteVan.exe "$@"

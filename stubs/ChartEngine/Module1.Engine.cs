@@ -3,7 +3,7 @@
 // value classes, destructors of the std containers (one per container type, names kept as the library spells
 // them), rect normalise, matrix identity, quantity assignment and the graphic-engine switches.
 //
-// Module1.cla (rect normalise of a CRect<float>) stays the DllImport in 002_DordeNia/src/Module1.cs. It is
+// Module1.cla (rect normalise of a CRect<float>) stays the DllImport in DordeNia/src/Module1.cs. It is
 // reached by shipping a tiny native library built from stubs/ChartEngine/native/ChartDisplayWfc.Net.c
 // (stubs/ChartEngine/native/build.sh <outdir> writes libChartDisplayWfc.Net.so next to DordeNia.dll, where
 // Mono's DllImport probing finds "ChartDisplayWfc.Net"); nothing else of the engine is native.
