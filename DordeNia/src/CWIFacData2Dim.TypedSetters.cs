@@ -30,7 +30,7 @@ namespace DordeNia
 		}
 
 		[return: MarshalAs(UnmanagedType.U1)]
-		private bool era(Fac2DimDataAxis eDataAxis, Array DataArray, int iXOffset, int iYOffset, bool bAdjustCount)
+		private bool SetDoubleData(Fac2DimDataAxis eDataAxis, Array DataArray, int iXOffset, int iYOffset, bool bAdjustCount)
 		{
 			using (CIFacData2Dim pData = NativeData())
 			{
@@ -42,7 +42,7 @@ namespace DordeNia
 		}
 
 		[return: MarshalAs(UnmanagedType.U1)]
-		private bool erb(Fac2DimDataAxis eDataAxis, Array DataArray, int iXOffset, int iYOffset, bool bAdjustCount)
+		private bool SetFloatData(Fac2DimDataAxis eDataAxis, Array DataArray, int iXOffset, int iYOffset, bool bAdjustCount)
 		{
 			using (CIFacData2Dim pData = NativeData())
 			{
@@ -54,7 +54,7 @@ namespace DordeNia
 		}
 
 		[return: MarshalAs(UnmanagedType.U1)]
-		private bool erc(Fac2DimDataAxis eDataAxis, Array DataArray, int iXOffset, int iYOffset, bool bAdjustCount)
+		private bool SetShortData(Fac2DimDataAxis eDataAxis, Array DataArray, int iXOffset, int iYOffset, bool bAdjustCount)
 		{
 			using (CIFacData2Dim pData = NativeData())
 			{
@@ -66,7 +66,7 @@ namespace DordeNia
 		}
 
 		[return: MarshalAs(UnmanagedType.U1)]
-		private bool erd(Fac2DimDataAxis eDataAxis, Array DataArray, int iXOffset, int iYOffset, bool bAdjustCount)
+		private bool SetByteData(Fac2DimDataAxis eDataAxis, Array DataArray, int iXOffset, int iYOffset, bool bAdjustCount)
 		{
 			using (CIFacData2Dim pData = NativeData())
 			{
@@ -97,25 +97,25 @@ namespace DordeNia
 		}
 
 		[return: MarshalAs(UnmanagedType.U1)]
-		private bool ere(Fac2DimDataAxis eDataAxis, Array DataArray, int iRowCount, int iRowOffset, bool bUnused)
+		private bool SetDoubleRows(Fac2DimDataAxis eDataAxis, Array DataArray, int iRowCount, int iRowOffset, bool bUnused)
 		{
 			return SetRowsOf<double>(eDataAxis, DataArray, iRowCount, iRowOffset, (p, Row, y) => p.SetRow(eDataAxis, ref Row, y));
 		}
 
 		[return: MarshalAs(UnmanagedType.U1)]
-		private bool erf(Fac2DimDataAxis eDataAxis, Array DataArray, int iRowCount, int iRowOffset, bool bUnused)
+		private bool SetFloatRows(Fac2DimDataAxis eDataAxis, Array DataArray, int iRowCount, int iRowOffset, bool bUnused)
 		{
 			return SetRowsOf<float>(eDataAxis, DataArray, iRowCount, iRowOffset, (p, Row, y) => p.SetRow(eDataAxis, ref Row, y));
 		}
 
 		[return: MarshalAs(UnmanagedType.U1)]
-		private bool erg(Fac2DimDataAxis eDataAxis, Array DataArray, int iRowCount, int iRowOffset, bool bUnused)
+		private bool SetShortRows(Fac2DimDataAxis eDataAxis, Array DataArray, int iRowCount, int iRowOffset, bool bUnused)
 		{
 			return SetRowsOf<short>(eDataAxis, DataArray, iRowCount, iRowOffset, (p, Row, y) => p.SetRow(eDataAxis, ref Row, y));
 		}
 
 		[return: MarshalAs(UnmanagedType.U1)]
-		private bool erh(Fac2DimDataAxis eDataAxis, Array DataArray, int iRowCount, int iRowOffset, bool bUnused)
+		private bool SetByteRows(Fac2DimDataAxis eDataAxis, Array DataArray, int iRowCount, int iRowOffset, bool bUnused)
 		{
 			return SetRowsOf<byte>(eDataAxis, DataArray, iRowCount, iRowOffset, (p, Row, y) => p.SetRow(eDataAxis, ref Row, y));
 		}

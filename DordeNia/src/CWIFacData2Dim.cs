@@ -61,19 +61,19 @@ namespace DordeNia
 			{
 				// The final false places the block at the given X and Y offsets, unlike the
 				// overloads that pass true.
-				return era(eDataAxis, DataArray, uXOffset, uYOffset, false);
+				return SetDoubleData(eDataAxis, DataArray, uXOffset, uYOffset, false);
 			}
 			if (typeof(float[,]).IsAssignableFrom(type))
 			{
-				return erb(eDataAxis, DataArray, uXOffset, uYOffset, false);
+				return SetFloatData(eDataAxis, DataArray, uXOffset, uYOffset, false);
 			}
 			if (typeof(short[,]).IsAssignableFrom(type))
 			{
-				return erc(eDataAxis, DataArray, uXOffset, uYOffset, false);
+				return SetShortData(eDataAxis, DataArray, uXOffset, uYOffset, false);
 			}
 			if (typeof(byte[,]).IsAssignableFrom(type))
 			{
-				return erd(eDataAxis, DataArray, uXOffset, uYOffset, false);
+				return SetByteData(eDataAxis, DataArray, uXOffset, uYOffset, false);
 			}
 			return false;
 		}
@@ -90,19 +90,19 @@ namespace DordeNia
 			if (typeof(double[,]).IsAssignableFrom(type))
 			{
 				// Offsets 0 and 0 with true hand the whole array over starting at the origin.
-				return era(eDataAxis, DataArray, 0, 0, true);
+				return SetDoubleData(eDataAxis, DataArray, 0, 0, true);
 			}
 			if (typeof(float[,]).IsAssignableFrom(type))
 			{
-				return erb(eDataAxis, DataArray, 0, 0, true);
+				return SetFloatData(eDataAxis, DataArray, 0, 0, true);
 			}
 			if (typeof(short[,]).IsAssignableFrom(type))
 			{
-				return erc(eDataAxis, DataArray, 0, 0, true);
+				return SetShortData(eDataAxis, DataArray, 0, 0, true);
 			}
 			if (typeof(byte[,]).IsAssignableFrom(type))
 			{
-				return erd(eDataAxis, DataArray, 0, 0, true);
+				return SetByteData(eDataAxis, DataArray, 0, 0, true);
 			}
 			return false;
 		}
@@ -120,19 +120,19 @@ namespace DordeNia
 			{
 				// A Y offset of -1 is the marker that separates appending from SetData, which
 				// passes 0 here.
-				return era(eDataAxis, DataArray, 0, -1, true);
+				return SetDoubleData(eDataAxis, DataArray, 0, -1, true);
 			}
 			if (typeof(float[,]).IsAssignableFrom(type))
 			{
-				return erb(eDataAxis, DataArray, 0, -1, true);
+				return SetFloatData(eDataAxis, DataArray, 0, -1, true);
 			}
 			if (typeof(short[,]).IsAssignableFrom(type))
 			{
-				return erc(eDataAxis, DataArray, 0, -1, true);
+				return SetShortData(eDataAxis, DataArray, 0, -1, true);
 			}
 			if (typeof(byte[,]).IsAssignableFrom(type))
 			{
-				return erd(eDataAxis, DataArray, 0, -1, true);
+				return SetByteData(eDataAxis, DataArray, 0, -1, true);
 			}
 			return false;
 		}
@@ -149,19 +149,19 @@ namespace DordeNia
 			// Rows take one-dimensional arrays, so a two-dimensional array returns false here.
 			if (typeof(double[]).IsAssignableFrom(type))
 			{
-				return ere(eDataAxis, DataArray, iRowCount, iRowOffset, true);
+				return SetDoubleRows(eDataAxis, DataArray, iRowCount, iRowOffset, true);
 			}
 			if (typeof(float[]).IsAssignableFrom(type))
 			{
-				return erf(eDataAxis, DataArray, iRowCount, iRowOffset, true);
+				return SetFloatRows(eDataAxis, DataArray, iRowCount, iRowOffset, true);
 			}
 			if (typeof(short[]).IsAssignableFrom(type))
 			{
-				return erg(eDataAxis, DataArray, iRowCount, iRowOffset, true);
+				return SetShortRows(eDataAxis, DataArray, iRowCount, iRowOffset, true);
 			}
 			if (typeof(byte[]).IsAssignableFrom(type))
 			{
-				return erh(eDataAxis, DataArray, iRowCount, iRowOffset, true);
+				return SetByteRows(eDataAxis, DataArray, iRowCount, iRowOffset, true);
 			}
 			return false;
 		}

@@ -11,7 +11,7 @@ namespace DordeNia
 		public CIFac3DSurface m_Object;
 
 		/// <summary>
-		/// Explicit disposal runs eri first and base disposal afterwards, even when eri throws.
+		/// Explicit disposal runs CleanUp first and base disposal afterwards, even when CleanUp throws.
 		/// </summary>
 		[HandleProcessCorruptedStateExceptions]
 		protected override void Dispose([MarshalAs(UnmanagedType.U1)] bool A_0)
@@ -20,7 +20,7 @@ namespace DordeNia
 			{
 				try
 				{
-					eri();
+					CleanUp();
 				}
 				finally
 				{

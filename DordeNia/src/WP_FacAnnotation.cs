@@ -7,7 +7,7 @@ namespace DordeNia
 		public CIFacAnnotation m_Object;
 		/// <summary>
 		/// The attribute lets this method catch corrupted-state exceptions; the finally still runs
-		/// base disposal if esh throws.
+		/// base disposal if CleanUp throws.
 		/// </summary>
 		[System.Runtime.ExceptionServices.HandleProcessCorruptedStateExceptions]
 		protected override void Dispose([MarshalAs(UnmanagedType.U1)] bool a_bDisposing)
@@ -16,11 +16,11 @@ namespace DordeNia
 			{
 				try
 				{
-					esh();
+					CleanUp();
 				}
 				finally
 				{
-					// Base disposal always follows esh, even when it fails.
+					// Base disposal always follows CleanUp, even when it fails.
 					base.Dispose(true);
 				}
 			}

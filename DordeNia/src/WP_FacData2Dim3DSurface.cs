@@ -11,7 +11,7 @@ namespace DordeNia
 		public CWIFacData2Dim m_Object;
 
 		/// <summary>
-		/// Explicit disposal runs erk first and base disposal afterwards, even when erk throws.
+		/// Explicit disposal runs CleanUp first and base disposal afterwards, even when CleanUp throws.
 		/// </summary>
 		[HandleProcessCorruptedStateExceptions]
 		protected override void Dispose([MarshalAs(UnmanagedType.U1)] bool A_0)
@@ -20,7 +20,7 @@ namespace DordeNia
 			{
 				try
 				{
-					erk();
+					CleanUp();
 				}
 				finally
 				{

@@ -16,8 +16,8 @@ namespace DordeNia
 			{
 				try
 				{
-					// On finalizer calls esi is skipped; only base disposal runs.
-					esi();
+					// On finalizer calls CleanUp is skipped; only base disposal runs.
+					CleanUp();
 				}
 				finally
 				{

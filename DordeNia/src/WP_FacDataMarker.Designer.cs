@@ -19,7 +19,7 @@ namespace DordeNia
 			{
 				try
 				{
-					this.eiz();
+					this.CleanUp();
 				}
 				finally
 				{

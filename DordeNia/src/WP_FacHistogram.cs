@@ -16,7 +16,7 @@ namespace DordeNia
 			{
 				try
 				{
-					ejn();
+					CleanUp();
 				}
 				finally
 				{
@@ -25,7 +25,7 @@ namespace DordeNia
 			}
 			else
 			{
-				// With flag false, ejn is skipped and only base cleanup runs.
+				// With flag false, CleanUp is skipped and only base cleanup runs.
 				base.Dispose(false);
 			}
 		}
@@ -41,7 +41,7 @@ namespace DordeNia
 			{
 				try
 				{
-					ejo();
+					CleanUp();
 				}
 				finally
 				{

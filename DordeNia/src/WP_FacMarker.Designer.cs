@@ -19,7 +19,7 @@ namespace DordeNia
 			{
 				try
 				{
-					this.eiy();
+					this.CleanUp();
 				}
 				finally
 				{

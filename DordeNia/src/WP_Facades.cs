@@ -4826,7 +4826,7 @@ namespace DordeNia
         }
 
         /// <summary>Releases the holder (Dispose).</summary>
-        private void eri()
+        private void CleanUp()
         {
             ReleaseHolder();
         }
@@ -4887,7 +4887,7 @@ namespace DordeNia
         }
 
         /// <summary>Releases the holder (Dispose).</summary>
-        private void esh()
+        private void CleanUp()
         {
             ReleaseHolder();
         }
@@ -5282,7 +5282,7 @@ namespace DordeNia
         }
 
         /// <summary>Releases the holder (Dispose).</summary>
-        private void erk()
+        private void CleanUp()
         {
             ReleaseHolder();
         }
@@ -5465,7 +5465,7 @@ namespace DordeNia
         }
 
         /// <summary>Releases the holder (Dispose).</summary>
-        private void erj()
+        private void CleanUp()
         {
             ReleaseHolder();
         }
@@ -5526,7 +5526,7 @@ namespace DordeNia
         }
 
         /// <summary>Releases the holder (Dispose).</summary>
-        private void esi()
+        private void CleanUp()
         {
             ReleaseHolder();
         }
@@ -5672,7 +5672,7 @@ namespace DordeNia
         }
 
         /// <summary>Releases the holder (Dispose).</summary>
-        private void ejo()
+        private void CleanUp()
         {
             ReleaseHolder();
         }
@@ -5733,7 +5733,7 @@ namespace DordeNia
         }
 
         /// <summary>Releases the holder (Dispose).</summary>
-        private void eiz()
+        private void CleanUp()
         {
             ReleaseHolder();
         }
@@ -5794,7 +5794,7 @@ namespace DordeNia
         }
 
         /// <summary>Releases the holder (Dispose).</summary>
-        private void ejn()
+        private void CleanUp()
         {
             ReleaseHolder();
         }
@@ -5940,7 +5940,7 @@ namespace DordeNia
         }
 
         /// <summary>Releases the holder (Dispose).</summary>
-        private void eiy()
+        private void CleanUp()
         {
             ReleaseHolder();
         }
