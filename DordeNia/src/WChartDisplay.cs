@@ -1498,9 +1498,9 @@ namespace DordeNia {
 		    {
                 void *pBuffer = m.LParam.ToPointer();
                 // wParam carries the number of touch points; lParam is handed on unchanged.
-                int noe = m.WParam.ToInt32();
+                int iInputCount = m.WParam.ToInt32();
 					
-				m_pPinchGestureRecognizer.DoWndProcTouch(noe, pBuffer);
+				m_pPinchGestureRecognizer.DoWndProcTouch(iInputCount, pBuffer);
 		    }
 			   
 			base.WndProc(ref m);

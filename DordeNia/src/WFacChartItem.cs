@@ -146,7 +146,7 @@ namespace DordeNia
             {
                 // The index stays fixed because each RemoveAt shifts the next removed entry into
                 // the same slot. Removing 3 items at index 2 removes index 2 three times.
-                int iRemIdx = (int)e.OldStartingIndex;
+                int iRemIdx = e.OldStartingIndex;
 
                 for (int i = 0; i < e.OldItems.Count; ++i)
                 {
@@ -178,10 +178,10 @@ namespace DordeNia
                         while (e.NewStartingIndex + i >= m_ChartItems.Count);
                     }
 
-                    WFacChartItem MoveItem = m_ChartItems[(int)e.OldStartingIndex + i];
+                    WFacChartItem MoveItem = m_ChartItems[e.OldStartingIndex + i];
 
-                    m_ChartItems.RemoveAt((int)e.OldStartingIndex + i);
-                    m_ChartItems.Insert((int)e.NewStartingIndex + i, MoveItem);
+                    m_ChartItems.RemoveAt(e.OldStartingIndex + i);
+                    m_ChartItems.Insert(e.NewStartingIndex + i, MoveItem);
                 }
             }
 
@@ -227,7 +227,7 @@ namespace DordeNia
                 throw new ArgumentOutOfRangeException();
             }
 
-            return m_ChartItems[(int)index];
+            return m_ChartItems[index];
         }
 
         protected virtual void DoCreateItem()
@@ -429,10 +429,10 @@ namespace DordeNia
                     {
                         // A non-empty string Name on the data object is used as is. Otherwise the
                         // item gets a generated name, such as "Chart_Series12".
-                        PropertyInfo fi = MyObject.GetType().GetProperty("Name", System.Type.GetType("System.String"));
-                        if (fi != null && fi.GetValue(MyObject, null) != null)
+                        PropertyInfo NameProperty = MyObject.GetType().GetProperty("Name", System.Type.GetType("System.String"));
+                        if (NameProperty != null && NameProperty.GetValue(MyObject, null) != null)
                         {
-                            string newName = (string)fi.GetValue(MyObject, null);
+                            string newName = (string)NameProperty.GetValue(MyObject, null);
                             if (newName != null && newName != "")
                             {
                                 Item.Name = newName;

@@ -797,11 +797,11 @@ namespace DordeNia
                 // "C1::LineStyleTable_State2".
                 for (int LocalCount1 = 1; LocalCount1 <= LocalLineStyleTable.Count; LocalCount1++)
                 {
-                    string cs1 = LocalItemName + LocalCount1.ToString().Trim();
+                    string sResource = LocalItemName + LocalCount1.ToString();
                     // Each pen is handed to CheckAddReferencedResource under its slot name before
                     // the name list is set.
-                    CheckAddReferencedResource(LocalLineStyleTable[LocalCount1 - 1], cs1);
-                    StyleNames.Add(cs1);
+                    CheckAddReferencedResource(LocalLineStyleTable[LocalCount1 - 1], sResource);
+                    StyleNames.Add(sResource);
                 }
 
                 // The whole name list replaces the native table in one call, so the native table
@@ -855,18 +855,18 @@ namespace DordeNia
                 // Create the list of names of the resources
                 for(int LocalCount1 = 1; LocalCount1 <= LocalSmbColorTable.Count; LocalCount1++)
                 {
-                    String cs1 = LocalItemName + LocalCount1.ToString().Trim();
+                    String sResource = LocalItemName + LocalCount1.ToString();
                     // Each brush becomes a pen that uses the brush for both fill and line, with a
                     // thickness of 1.0.
                     WCDPen cPen1 = new WCDPen();
                     cPen1.BackgroundBrush = LocalSmbColorTable[LocalCount1 - 1];
                     cPen1.Brush  = LocalSmbColorTable[LocalCount1 - 1];
                     cPen1.Thickness = 1.0;
-                    CheckAddReferencedResource(cPen1, cs1);
+                    CheckAddReferencedResource(cPen1, sResource);
                     // The created pens are kept in the curve's pen list, which DoDestroyItem
                     // clears.
                     LocWCDArray.Add(cPen1);
-                    StyleNames.Add(cs1);
+                    StyleNames.Add(sResource);
                 }
             
                 // As for lines, the native symbol table receives the default name plus one name
@@ -916,14 +916,14 @@ namespace DordeNia
             {
                 LocalEnumerable = DataXY;
                 IsPar = true;
-                CmdIndex = 1;
+                CmdIndex = (int)FacTupleDataAxes.FTDA_XY;
                 LocalWObsCollectionToArray = ref m_CollArrayForX;
             }
             else if (PropName == "DataYY2")
             {
                 LocalEnumerable = DataYY2;
                 IsPar = true;
-                CmdIndex = 2;
+                CmdIndex = (int)FacTupleDataAxes.FTDA_YY2;
                 LocalWObsCollectionToArray = ref m_CollArrayForY2;
             }
             WObsCollectionToArray LocalWOCA1 = LocalWObsCollectionToArray;

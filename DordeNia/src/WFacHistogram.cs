@@ -387,18 +387,18 @@ namespace DordeNia
 				else if (GuiDataSubItem.SCALE_LIMITS == eSubItem)
 				{
 					// The SCALE_LIMITS integer is taken as the current bar index.
-					if (((int)pIGuiData.GetIntValue(GuiDataSubItem.SCALE_LIMITS)) != CurrentIndex)
+					if (pIGuiData.GetIntValue(GuiDataSubItem.SCALE_LIMITS) != CurrentIndex)
 					{
-						SetValue(WFacHistogram.CurrentIndexProperty, ((int)pIGuiData.GetIntValue(GuiDataSubItem.SCALE_LIMITS)));
+						SetValue(WFacHistogram.CurrentIndexProperty, pIGuiData.GetIntValue(GuiDataSubItem.SCALE_LIMITS));
 					}	// on of CurrentIndex property updated
 				}
 				else if (GuiDataSubItem.DISPLAYOBJECT_SELECT == eSubItem)
 				{
 					// HistogramSelectionChanged fires only when the state changes, and SelectState
 					// already holds the new value when it does.
-					if (((int)pIGuiData.GetIntValue(GuiDataSubItem.DISPLAYOBJECT_SELECT)) != SelectState)
+					if (pIGuiData.GetIntValue(GuiDataSubItem.DISPLAYOBJECT_SELECT) != SelectState)
 					{
-						int iNewState = ((int)pIGuiData.GetIntValue(GuiDataSubItem.DISPLAYOBJECT_SELECT));
+						int iNewState = pIGuiData.GetIntValue(GuiDataSubItem.DISPLAYOBJECT_SELECT);
 						SetValue(WFacHistogram.SelectStateProperty, (iNewState));
 						// raise the event
 						RaiseHistogramSelectionChanged(this, new DOIndexChangedArgs(iNewState));
@@ -408,10 +408,10 @@ namespace DordeNia
 				{
 					// The mapping is inverted. A value of 0 sets OutsideView to true, and any
 					// other value sets it to false.
-					if (((0 == pIGuiData.GetIntValue(GuiDataSubItem.DISPLAYOBJECT_OUTSIDE_VIEW)) ? true : false) != OutsideView)
+					if ((0 == pIGuiData.GetIntValue(GuiDataSubItem.DISPLAYOBJECT_OUTSIDE_VIEW)) != OutsideView)
 					{
-						bool bBoolProp = ((0 == pIGuiData.GetIntValue(GuiDataSubItem.DISPLAYOBJECT_OUTSIDE_VIEW)) ? true : false);
-						SetValue(WFacHistogram.OutsideViewProperty, ((bool)bBoolProp));
+						bool bBoolProp = (0 == pIGuiData.GetIntValue(GuiDataSubItem.DISPLAYOBJECT_OUTSIDE_VIEW));
+						SetValue(WFacHistogram.OutsideViewProperty, bBoolProp);
 					}	// on of OutsideView updated
 				}
 				m_bPropUpdateInProgress = false;
@@ -506,9 +506,9 @@ namespace DordeNia
 					// in stringList. pColl is read at iItem - 1.
 					for (int iItem = 1; iItem <= pColl.Count; iItem++)
 					{
-						string sResLabel = ((int)(iItem)).ToString().Trim();
+						string sResLabel = iItem.ToString();
 						string sResource = (sStateLabel + sResLabel);
-						this.CheckAddReferencedResource((WCDPen)pColl[iItem - 1], sResource);
+						this.CheckAddReferencedResource(pColl[iItem - 1], sResource);
 						stringList.Add(sResource);
 					}	// on of for all Items
 					List<string> styleResources = stringList;
@@ -534,9 +534,9 @@ namespace DordeNia
 					string sStateLabel = (Name + "::FillStyleTable_State");
 					for (int iItem = 1; iItem <= pColl.Count; iItem++)
 					{
-						string sResLabel = ((int)(iItem)).ToString().Trim();
+						string sResLabel = iItem.ToString();
 						string sResource = (sStateLabel + sResLabel);
-						this.CheckAddReferencedResource((WCDBrush)pColl[iItem - 1], sResource);
+						this.CheckAddReferencedResource(pColl[iItem - 1], sResource);
 						stringList.Add(sResource);
 					}	// on for all Items
 					List<string> styleResources = stringList;
@@ -594,14 +594,14 @@ namespace DordeNia
 			{
 				pPropData = DataXX2;
 				bTuples = true;
-				iDataAxis = 0;
+				iDataAxis = (int)FacTupleDataAxes.FTDA_XX2;
 				pCollArray = m_CollArrayForX;
 			}
 			else if (PropName == "DataYTopYGround")
 			{
 				pPropData = DataYTopYGround;
 				bTuples = true;
-				iDataAxis = 3;
+				iDataAxis = (int)FacTupleDataAxes.FTDA_BARVALUES;
 				pCollArray = m_CollArrayForBarTop;
 			}
 			else

@@ -102,8 +102,7 @@ namespace DordeNia
             // Without a chart wrapper there is nothing to refresh, so the call does nothing.
             if(m_pWCD.m_pChartDisplayWrapper != null)
             {
-                CChartDisplay cCwdpWR = m_pWCD.m_pChartDisplayWrapper;
-                WP_LabelFormatterBase xIF = new WP_LabelFormatterBase(m_sObjectId, cCwdpWR);
+                WP_LabelFormatterBase xIF = new WP_LabelFormatterBase(m_sObjectId, m_pWCD.m_pChartDisplayWrapper);
 
                 // Only a formatter object that resolves under this id is marked changed.
                 if(xIF.IsValid())
