@@ -751,7 +751,7 @@ Public Class DistributionChart
         Dim myGraphics As System.Drawing.Graphics
         Dim ptDevice As IntPtr
         Dim ptMemoryImage As IntPtr
-        Dim Bile As Image
+        Dim ChartImage As Image
         Dim GC As System.Drawing.Graphics
         Dim Index As Integer
         Dim SeriesColor As Color
@@ -794,8 +794,8 @@ Public Class DistributionChart
         Delay(10)
 
         myGraphics = Me.CreateGraphics()
-        Bile = New Bitmap(Me.Width, Me.Height, myGraphics)
-        GC = Graphics.FromImage(Bile)
+        ChartImage = New Bitmap(Me.Width, Me.Height, myGraphics)
+        GC = Graphics.FromImage(ChartImage)
         ptDevice = myGraphics.GetHdc()
         ptMemoryImage = GC.GetHdc()
 
@@ -804,24 +804,24 @@ Public Class DistributionChart
         myGraphics.ReleaseHdc(ptDevice)
         GC.ReleaseHdc(ptMemoryImage)
         ' Chart1 fills the form from (0, 0) and draws itself into the bitmap.
-        Me.Chart1.DrawToBitmap(Bile, Me.Chart1.Bounds)
+        Me.Chart1.DrawToBitmap(ChartImage, Me.Chart1.Bounds)
 
         'save image
         Select Case Extension
             ' Case-sensitive match on the last three characters of the name; "png" or the "PEG" of
             ' a ".jpeg" name saves nothing.
             Case "PNG"
-                Bile.Save(ImageFileName, Imaging.ImageFormat.Png)
+                ChartImage.Save(ImageFileName, Imaging.ImageFormat.Png)
             Case "BMP"
-                Bile.Save(ImageFileName, Imaging.ImageFormat.Bmp)
+                ChartImage.Save(ImageFileName, Imaging.ImageFormat.Bmp)
             Case "JPG"
-                Bile.Save(ImageFileName, Imaging.ImageFormat.Jpeg)
+                ChartImage.Save(ImageFileName, Imaging.ImageFormat.Jpeg)
             Case "GIF"
-                Bile.Save(ImageFileName, Imaging.ImageFormat.Gif)
+                ChartImage.Save(ImageFileName, Imaging.ImageFormat.Gif)
             Case "TIF"
-                Bile.Save(ImageFileName, Imaging.ImageFormat.Tiff)
+                ChartImage.Save(ImageFileName, Imaging.ImageFormat.Tiff)
             Case "WMF"
-                Bile.Save(ImageFileName, Imaging.ImageFormat.Wmf)
+                ChartImage.Save(ImageFileName, Imaging.ImageFormat.Wmf)
         End Select
 
 
@@ -865,14 +865,14 @@ Public Class DistributionChart
         Dim myGraphics As System.Drawing.Graphics = Me.CreateGraphics()
         ' Chart1 fills the form from (0, 0), so a chart-sized copy from the form's origin covers
         ' just the chart.
-        Dim Bile As New Bitmap(Me.Chart1.Width, Me.Chart1.Height, myGraphics)
-        Dim GC As Graphics = Graphics.FromImage(Bile)
+        Dim ChartImage As New Bitmap(Me.Chart1.Width, Me.Chart1.Height, myGraphics)
+        Dim GC As Graphics = Graphics.FromImage(ChartImage)
         Dim ptDevice As IntPtr = myGraphics.GetHdc()
         Dim ptMemoryImage As IntPtr = GC.GetHdc()
         myGraphics.ReleaseHdc(ptDevice)
         GC.ReleaseHdc(ptMemoryImage)
-        Me.Chart1.DrawToBitmap(Bile, Me.Chart1.Bounds)
-        Clipboard.SetImage(Bile)
+        Me.Chart1.DrawToBitmap(ChartImage, Me.Chart1.Bounds)
+        Clipboard.SetImage(ChartImage)
     End Sub
 
     Public ReadOnly Property Screenshot() As Image
@@ -882,15 +882,15 @@ Public Class DistributionChart
             Application.DoEvents()
 
             Dim myGraphics As System.Drawing.Graphics = Me.CreateGraphics()
-            Dim Bile As New Bitmap(Me.Width - 4, Me.Height - 7, myGraphics)
-            Dim GC As Graphics = Graphics.FromImage(Bile)
+            Dim ChartImage As New Bitmap(Me.Width - 4, Me.Height - 7, myGraphics)
+            Dim GC As Graphics = Graphics.FromImage(ChartImage)
             Dim ptDevice As IntPtr = myGraphics.GetHdc()
             Dim ptMemoryImage As IntPtr = GC.GetHdc()
 
             myGraphics.ReleaseHdc(ptDevice)
             GC.ReleaseHdc(ptMemoryImage)
-            Me.Chart1.DrawToBitmap(Bile, Me.Chart1.Bounds)
-            Return Bile
+            Me.Chart1.DrawToBitmap(ChartImage, Me.Chart1.Bounds)
+            Return ChartImage
         End Get
     End Property
 

@@ -598,7 +598,7 @@ Partial Public Class Form1
             Else
                 Builder.Append(NGx.Resource).Append(If(NGx.IsOpen, " (open)", " (closed)"))
             End If
-            If NGx.Status < 0 Then Builder.Append("  VISA status 0x").Append(NGx.Status.ToString("X8"))
+            If NGx.Status < VI_SUCCESS Then Builder.Append("  VISA status 0x").Append(NGx.Status.ToString("X8"))
             NGx.StatusLabel.Text = Builder.ToString
         Catch ex As Exception
             ProgramLogging(ex.ToString)

@@ -69,7 +69,7 @@ Partial Public Class Form1
         Dim PowerLastChannel As Boolean = False
         Dim LinesToRemove As Char() = {""""c}
         Dim Channels As Byte = 0
-        Dim CurFF As New TransferringData()
+        Dim Transfer As New TransferringData()
         Dim UnexpectedEOF As Boolean = False
 
         catchmessage = "Error while preparing Log Diagram"
@@ -151,13 +151,13 @@ Partial Public Class Form1
                     End If
 
                     ' show transfer progress window
-                    CurFF.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
-                    CurFF.AutoScaleDimensions = New SizeF(96.0!, 96.0!)
-                    CurFF.Show()
+                    Transfer.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
+                    Transfer.AutoScaleDimensions = New SizeF(96.0!, 96.0!)
+                    Transfer.Show()
 
                     ' Centres the progress window over the form. DoEvents lets it paint before
                     ' the blocking transfer starts.
-                    CurFF.Location = New Point(Location.X + CInt(0.5 * (Width - CurFF.Width)), Location.Y + CInt(0.5 * (Height - CurFF.Height)))
+                    Transfer.Location = New Point(Location.X + CInt(0.5 * (Width - Transfer.Width)), Location.Y + CInt(0.5 * (Height - Transfer.Height)))
                     Application.DoEvents()
 
                     ' execute TORNETRA command for requesting Log file
@@ -173,7 +173,7 @@ Partial Public Class Form1
                             MessageBox.Show("Error opening log file '" & TempFile & "'.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                             ProgramLogging(exc.ToString)
                             FileClose()
-                            CurFF.Close()
+                            Transfer.Close()
                             Return
                         End Try
 
@@ -187,7 +187,7 @@ Partial Public Class Form1
                                 If Not DetermineLineSeparator(PData, LineSeparator) Then
                                     ErrorMessage("Invalid line end marker.", "Evaluation aborted.")
                                     FileClose()
-                                    CurFF.Close()
+                                    Transfer.Close()
                                     Return
                                 End If
 
@@ -227,7 +227,7 @@ Partial Public Class Form1
                                             If Not DetermineValueSeparator(substrings(value), ValueSeparator) Then
                                                 ErrorMessage("Invalid field delimiter.", "Evaluation aborted.")
                                                 FileClose()
-                                                CurFF.Close()
+                                                Transfer.Close()
                                                 Return
                                             End If
 
@@ -256,12 +256,12 @@ Partial Public Class Form1
 
                         FileClose(11)
 
-                        CurFF.Close()
+                        Transfer.Close()
 
                     End If
                 Else
                     FileClose()
-                    CurFF.Close()
+                    Transfer.Close()
                     Return
                 End If
 
@@ -866,7 +866,7 @@ Partial Public Class Form1
         ImportProgressBar.Value = 0
 
         Try
-            If Not (CurFF Is Nothing) Then CurFF.Close()
+            If Not (Transfer Is Nothing) Then Transfer.Close()
         Catch exc As Exception
             ProgramLogging(exc.ToString)
         End Try

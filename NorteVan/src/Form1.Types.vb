@@ -70,7 +70,7 @@ Partial Public Class Form1
             Me.IDString = String.Empty
             Me.InstrumentHandle = 0
             Me.IsOpen = False
-            Me.Status = 0
+            Me.Status = VI_SUCCESS
             Me.StatusLabel = _label
             Me.InstalledOptions = "" 'initialized to blank string
         End Sub
@@ -833,8 +833,8 @@ Partial Public Class Form1
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
-        Dim Dodo As New RSMeasurementChart
-        Dodo.ShowDialog()
+        Dim MeasChart As New RSMeasurementChart
+        MeasChart.ShowDialog()
         Application.DoEvents()
 
     End Sub

@@ -129,7 +129,7 @@ Public Class ModeBox
     End Sub
 
     Public Sub SaveData()
-        Dim CharchterDlimiter As Char
+        Dim CharacterDelimiter As Char
         Dim DataValue As Double
         Dim FileCSV As Boolean
         Dim FileName As String
@@ -149,22 +149,22 @@ Public Class ModeBox
                     ' is written tab-separated.
                     FileCSV = FileName.Substring(FileName.Length - 3) = "csv"
                     If FileCSV Then
-                        CharchterDlimiter = ","
+                        CharacterDelimiter = ","
                     Else
-                        CharchterDlimiter = ControlChars.Tab
+                        CharacterDelimiter = ControlChars.Tab
                     End If
                     FileOpen(19, FileName, OpenMode.Output)
                     PrintLine(19, TitleString)
 
-                    LineString = "Operation Mode" & CharchterDlimiter & "Minimum Current" _
-                        & CharchterDlimiter & "Maximum Current" _
-                        & CharchterDlimiter & "Average Current" _
-                        & CharchterDlimiter & "Consumed Charge" _
-                        & CharchterDlimiter & "Charge Share" _
-                        & CharchterDlimiter & "Consumed Energy" _
-                        & CharchterDlimiter & "Energy Share" _
-                        & CharchterDlimiter & "Time" _
-                        & CharchterDlimiter & "Time Share"
+                    LineString = "Operation Mode" & CharacterDelimiter & "Minimum Current" _
+                        & CharacterDelimiter & "Maximum Current" _
+                        & CharacterDelimiter & "Average Current" _
+                        & CharacterDelimiter & "Consumed Charge" _
+                        & CharacterDelimiter & "Charge Share" _
+                        & CharacterDelimiter & "Consumed Energy" _
+                        & CharacterDelimiter & "Energy Share" _
+                        & CharacterDelimiter & "Time" _
+                        & CharacterDelimiter & "Time Share"
                     PrintLine(19, LineString)
 
                     For Index1 = 0 To _ModeResults.Rows.Count - 1
@@ -173,7 +173,7 @@ Public Class ModeBox
                         LineString = _ModeResults.Rows.Item(Index1).Item(0)
                         For Index2 = 1 To _ModeResults.Columns.Count - 1
                             DataValue = _ModeResults.Rows.Item(Index1).Item(Index2)
-                            LineString = LineString & CharchterDlimiter & DataValue.ToString("E6")
+                            LineString = LineString & CharacterDelimiter & DataValue.ToString("E6")
                         Next
                         PrintLine(19, LineString)
                     Next

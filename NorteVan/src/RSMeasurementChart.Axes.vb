@@ -674,10 +674,10 @@ Partial Public Class RSMeasurementChart
         Try
             If _Live = False Then
                 ' Needs at least one curve; otherwise the failure is only logged.
-                Dim PS1 As WP_DataEquidistantD = New WP_DataEquidistantD(CType(AllCurves(0).GetSPCurveCartesian, CICurveCartesian).GetData(0), MyChartDisplay)
-                Dim PSArray1 As WP_DataArrayD = New WP_DataArrayD(CType(AllCurves(0).GetSPCurveCartesian, CICurveCartesian).GetData(1), MyChartDisplay)
-                TraceStart = PS1.GetStart
-                TraceEnd = TraceStart + CType(PS1, CIDataEquidistant_double).GetDelta * (CType(PSArray1, CIDataArray_double).GetCount())
+                Dim XData As WP_DataEquidistantD = New WP_DataEquidistantD(CType(AllCurves(0).GetSPCurveCartesian, CICurveCartesian).GetData(0), MyChartDisplay)
+                Dim YData As WP_DataArrayD = New WP_DataArrayD(CType(AllCurves(0).GetSPCurveCartesian, CICurveCartesian).GetData(1), MyChartDisplay)
+                TraceStart = XData.GetStart
+                TraceEnd = TraceStart + CType(XData, CIDataEquidistant_double).GetDelta * (CType(YData, CIDataArray_double).GetCount())
                 If ((TraceStart > LeftXValue) And (TraceStart > _XLowest)) Or ((TraceEnd < RightXValue) And (TraceEnd < _XHighest)) Or Enforce Then
                     ' Adds a margin of five view widths on each side, clamped to the full extent.
                     ' Example: view 100..110 loads 50..160.

@@ -40,19 +40,19 @@ Partial Public Class RSMeasurementChart
     <System.Diagnostics.DebuggerStepThrough()> Private Sub ModeAnalysis(CursorMode As Boolean)
 
 #Disable Warning IDE0059 ' Wert der Zuweisung an "oXHighest" ist unnötig.
-        Dim oXHighest As Double = CDbl(0.0)
+        Dim oXHighest As Double = 0.0
 #Disable Warning IDE0059 ' Wert der Zuweisung an "oXLowest" ist unnötig.
-        Dim oXLowest As Double = CDbl(0.0)
+        Dim oXLowest As Double = 0.0
 #Enable Warning IDE0059 ' Wert der Zuweisung an "oXLowest" ist unnötig.
 #Enable Warning IDE0059 ' Wert der Zuweisung an "oXHighest" ist unnötig.
 #Disable Warning IDE0059 ' Wert der Zuweisung an "y" ist unnötig.
-        Dim y As Double = CDbl(0.0)
+        Dim y As Double = 0.0
 #Disable Warning IDE0059 ' Wert der Zuweisung an "x" ist unnötig.
-        Dim x As Double = CDbl(0.0)
+        Dim x As Double = 0.0
 #Enable Warning IDE0059 ' Wert der Zuweisung an "x" ist unnötig.
 #Enable Warning IDE0059 ' Wert der Zuweisung an "y" ist unnötig.
 #Disable Warning IDE0059 ' Wert der Zuweisung an "Z" ist unnötig.
-        Dim Z As Double = CDbl(0.0)
+        Dim Z As Double = 0.0
 #Enable Warning IDE0059 ' Wert der Zuweisung an "Z" ist unnötig.
         Dim pntIndex As UInteger = 0
 

@@ -260,7 +260,7 @@ Partial Public Class RSMeasurementChart
         Dim XA As Double
         Dim XB As Double
         Dim TempTime As Double
-        Dim HSN As UInteger = 0
+        Dim HotSpotIndex As UInteger = 0
 
         Try
 
@@ -268,8 +268,8 @@ Partial Public Class RSMeasurementChart
                 ' L is always the smaller cursor time and H the larger, whichever cursor is
                 ' leftmost.
                 If CursorMode Then
-                    XCursor.GetSPMarkerExt.DisplayObject.GetPhysicalHotSpotPosition3D(HSN, XA, TempTime, TempTime)
-                    OCursor.GetSPMarkerExt.DisplayObject.GetPhysicalHotSpotPosition3D(HSN, XB, TempTime, TempTime)
+                    XCursor.GetSPMarkerExt.DisplayObject.GetPhysicalHotSpotPosition3D(HotSpotIndex, XA, TempTime, TempTime)
+                    OCursor.GetSPMarkerExt.DisplayObject.GetPhysicalHotSpotPosition3D(HotSpotIndex, XB, TempTime, TempTime)
                     If XB > XA Then
                         L = XA
                         H = XB
@@ -617,15 +617,15 @@ Partial Public Class RSMeasurementChart
         Dim XA As Double
         Dim XB As Double
         Dim TempTime As Double
-        Dim HSN As UInteger = 0
+        Dim HotSpotIndex As UInteger = 0
 
         Try
 
 
             ' The span is ordered as in DoHist: L is the earlier cursor time and H the later one.
             If CursorMode Then
-                XCursor.GetSPMarkerExt.DisplayObject.GetPhysicalHotSpotPosition3D(HSN, XA, TempTime, TempTime)
-                OCursor.GetSPMarkerExt.DisplayObject.GetPhysicalHotSpotPosition3D(HSN, XB, TempTime, TempTime)
+                XCursor.GetSPMarkerExt.DisplayObject.GetPhysicalHotSpotPosition3D(HotSpotIndex, XA, TempTime, TempTime)
+                OCursor.GetSPMarkerExt.DisplayObject.GetPhysicalHotSpotPosition3D(HotSpotIndex, XB, TempTime, TempTime)
                 If XB > XA Then
                     L = XA
                     H = XB
