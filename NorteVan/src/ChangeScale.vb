@@ -125,6 +125,16 @@ Public Class ChangeScale
         Set(ByVal Value As Double)
             IMinNumericUpDown.Value = Value
             PrimaryMinLabel.Text = "Min.Power"
+            IMinNumericUpDown.Visible = True
+            IMaxNumericUpDown.Visible = True
+            PrimaryMinLabel.Visible = True
+            PrimaryMaxLabel.Visible = True
+            _ShowPower = True
+            If _ShowVoltage = True Then
+                Me.MaximumSize = New System.Drawing.Size(240, 240)
+                Me.Size = New System.Drawing.Size(240, 240)
+                Me.MinimumSize = New System.Drawing.Size(240, 240)
+            End If
         End Set
     End Property
     Public Property PMax() As Double
@@ -134,6 +144,16 @@ Public Class ChangeScale
         Set(ByVal Value As Double)
             IMaxNumericUpDown.Value = Value
             PrimaryMaxLabel.Text = "Max.Power"
+            IMinNumericUpDown.Visible = True
+            IMaxNumericUpDown.Visible = True
+            PrimaryMinLabel.Visible = True
+            PrimaryMaxLabel.Visible = True
+            _ShowPower = True
+            If _ShowVoltage = True Then
+                Me.MaximumSize = New System.Drawing.Size(240, 240)
+                Me.Size = New System.Drawing.Size(240, 240)
+                Me.MinimumSize = New System.Drawing.Size(240, 240)
+            End If
         End Set
     End Property
     Public Property TimeDecimalPlaces() As Integer
