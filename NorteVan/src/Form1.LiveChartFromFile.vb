@@ -104,7 +104,7 @@ Partial Public Class Form1
                             ' order, and count toward the first group, so one group can span two
                             ' files. This method always adds to and removes from both lists
                             ' together, so they keep the same length.
-                            If (VoltageCarryOver(Channel - 1).Count = 0) Or (CurrentCarryOver(Channel - 1).Count = 0) Then
+                            If (VoltageCarryOver(Channel - 1).Count = 0) Or (CurrentCarryOver(Channel - 1).Count = 0) Or (stream.Position > 0) Then
                                 If stream.Position + 4 <= stream.Length Then
                                     VVal = BinReader.ReadSingle
                                 End If
@@ -130,6 +130,7 @@ Partial Public Class Form1
                                     Else
                                         VoltageCarryOver(Channel - 1).Add(VVal)
                                         CurrentCarryOver(Channel - 1).Add(CVal)
+                                        Continue Do
                                     End If
                                 End If
                             Else
@@ -166,11 +167,10 @@ Partial Public Class Form1
                                 If CompVoltage < ChannelMinVoltage Then
                                     ChannelMinVoltage = CompVoltage
                                 End If
-                                ' Only the first CompValueCount - 1 slots are written. The last
-                                ' slot, and any slot no group reached, stay at X = 0 for the
-                                ' trimming below. Groups beyond that still widen the axis range
-                                ' but are not plotted.
-                                If CompValues < CompValueCount - 1 Then
+                                ' Only the first CompValueCount slots are written. Any slot no
+                                ' group reached stays at X = 0 for the trimming below. Groups
+                                ' beyond that still widen the axis range but are not plotted.
+                                If CompValues < CompValueCount Then
                                     ' X is the time of the group's last sample. Example:
                                     ' CompInterval 0.001 s (1000 samples/s), factor 50, 150
                                     ' samples from earlier files; the next group ends at sample
@@ -196,7 +196,7 @@ Partial Public Class Form1
                         CompAverageVoltage = 0
                         Do
                             LineCnt += 1
-                            If (VoltageCarryOver(Channel - 1).Count = 0) Or (CurrentCarryOver(Channel - 1).Count = 0) Then
+                            If (VoltageCarryOver(Channel - 1).Count = 0) Or (CurrentCarryOver(Channel - 1).Count = 0) Or (stream.Position > 0) Then
                                 If stream.Position + 4 <= stream.Length Then
                                     VVal = BinReader.ReadSingle
                                 End If
@@ -215,6 +215,7 @@ Partial Public Class Form1
                                     Else
                                         VoltageCarryOver(Channel - 1).Add(CDbl(VVal))
                                         CurrentCarryOver(Channel - 1).Add(CDbl(CVal))
+                                        Continue Do
                                     End If
                                 End If
                             Else
@@ -251,7 +252,7 @@ Partial Public Class Form1
                                     ChannelMinVoltage = CompAverageVoltage
                                 End If
 
-                                If CompValues < CompValueCount - 1 Then
+                                If CompValues < CompValueCount Then
                                     CurveCurrent.XArray(CompValues) = CompInterval * _PointCount(Channel - 1)
                                     CurveCurrent.YArray(CompValues) = CompAverageCurrent
 
@@ -273,7 +274,7 @@ Partial Public Class Form1
                         CompVoltage = -1.0E+10
                         Do
                             LineCnt += 1
-                            If (VoltageCarryOver(Channel - 1).Count = 0) Or (CurrentCarryOver(Channel - 1).Count = 0) Then
+                            If (VoltageCarryOver(Channel - 1).Count = 0) Or (CurrentCarryOver(Channel - 1).Count = 0) Or (stream.Position > 0) Then
                                 If stream.Position + 4 <= stream.Length Then
                                     VVal = BinReader.ReadSingle
                                 End If
@@ -289,6 +290,7 @@ Partial Public Class Form1
                                     Else
                                         VoltageCarryOver(Channel - 1).Add(CDbl(VVal))
                                         CurrentCarryOver(Channel - 1).Add(CDbl(CVal))
+                                        Continue Do
                                     End If
                                 End If
                             Else
@@ -324,7 +326,7 @@ Partial Public Class Form1
                                     ChannelMinVoltage = CompVoltage
                                 End If
 
-                                If CompValues < CompValueCount - 1 Then
+                                If CompValues < CompValueCount Then
                                     CurveCurrent.XArray(CompValues) = CompInterval * _PointCount(Channel - 1)
                                     CurveCurrent.YArray(CompValues) = CompCurrent
 
@@ -342,13 +344,13 @@ Partial Public Class Form1
                         Loop Until stream.Position >= (stream.Length - 7)
                 End Select
                 ' Drops unwritten trailing slots, recognized by X = 0; written slots have X > 0
-                ' while CompInterval is positive. If no slot was written, the array shrinks to
-                ' empty and the index -1 throws into the outer handler.
-                Do While CurveCurrent.XArray(CurveCurrent.XArray.Length - 1) = 0
+                ' while CompInterval is positive. If no slot was written, the arrays end up
+                ' empty.
+                Do While CurveCurrent.XArray.Length > 0 AndAlso CurveCurrent.XArray(CurveCurrent.XArray.Length - 1) = 0
                     ReDim Preserve CurveCurrent.XArray(CurveCurrent.XArray.Length - 2)
                     ReDim Preserve CurveCurrent.YArray(CurveCurrent.YArray.Length - 2)
                 Loop
-                Do While CurveVoltage.XArray(CurveVoltage.XArray.Length - 1) = 0
+                Do While CurveVoltage.XArray.Length > 0 AndAlso CurveVoltage.XArray(CurveVoltage.XArray.Length - 1) = 0
                     ReDim Preserve CurveVoltage.XArray(CurveVoltage.XArray.Length - 2)
                     ReDim Preserve CurveVoltage.YArray(CurveVoltage.YArray.Length - 2)
                 Loop
