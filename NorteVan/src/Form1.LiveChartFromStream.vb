@@ -66,7 +66,7 @@ Partial Public Class Form1
                         count1 += 1
                         ' "Or" evaluates both sides. The two lists are always added to and removed
                         ' from in pairs, so their counts stay equal.
-                        If VoltageCarryOver(Channel - 1).Count = 0 Or CurrentCarryOver(Channel - 1).Count = 0 Then 'no values are stored from last time
+                        If VoltageCarryOver(Channel - 1).Count = 0 Or CurrentCarryOver(Channel - 1).Count = 0 Or DataStream.Position > 0 Then 'no values are stored from last time
                             ' These guards stop a read past the end when the stream ends in a
                             ' partial record.
                             If DataStream.Position + 4 <= DataStream.Length Then UValue = LiveFlyReader.ReadSingle() 'get the latest values from the CASU stream, then determine the peak values from these
@@ -82,6 +82,7 @@ Partial Public Class Form1
                                 Else ' compression event is split by the end of the most recent data collection
                                     VoltageCarryOver(Channel - 1).Add(UValue)
                                     CurrentCarryOver(Channel - 1).Add(IValue)
+                                    Continue Do
                                 End If
                             End If
                         Else 'a peak value has been carried over from last time, compare it here.
@@ -107,9 +108,9 @@ Partial Public Class Form1
                             If CurrentStack < CurrentMin Then CurrentMin = CurrentStack
                             If VoltageStack > VoltageMax Then VoltageMax = VoltageStack
                             If VoltageStack < VoltageMin Then VoltageMin = VoltageStack
-                            ' The last slot of each trace is never written here. It stays at zero
-                            ' X and is removed by the trim loops below.
-                            If Pointer < PointNumber - 1 Then
+                            ' A slot left over after the last complete group stays at zero X and
+                            ' is removed by the trim loops below.
+                            If Pointer < PointNumber Then
                                 ' X is elapsed time in seconds. For example, a _PointCount of 2500
                                 ' at 1000 samples per second plots at 2.5 s.
                                 CurrentTrace.XArray(Pointer) = ChargeIncrement * _PointCount(Channel - 1)
@@ -126,7 +127,7 @@ Partial Public Class Form1
                     CurrentStack = 0 : VoltageStack = 0
                     Do
                         count1 += 1
-                        If VoltageCarryOver(Channel - 1).Count = 0 Or CurrentCarryOver(Channel - 1).Count = 0 Then 'no values are stored from last time
+                        If VoltageCarryOver(Channel - 1).Count = 0 Or CurrentCarryOver(Channel - 1).Count = 0 Or DataStream.Position > 0 Then 'no values are stored from last time
                             If DataStream.Position + 4 <= DataStream.Length Then UValue = LiveFlyReader.ReadSingle() 'get the latest values from the CASU stream
                             If DataStream.Position + 4 <= DataStream.Length Then
                                 IValue = LiveFlyReader.ReadSingle() 'get the latest values from the CASU stream
@@ -136,6 +137,7 @@ Partial Public Class Form1
                                 Else ' compression event is split by the end of the most recent data collection
                                     VoltageCarryOver(Channel - 1).Add(UValue)
                                     CurrentCarryOver(Channel - 1).Add(IValue)
+                                    Continue Do
                                 End If
                             End If
                         Else 'a value has been carried over from last time, add it here.
@@ -160,7 +162,7 @@ Partial Public Class Form1
                             If CurrentStack < CurrentMin Then CurrentMin = CurrentStack
                             If VoltageStack > VoltageMax Then VoltageMax = VoltageStack
                             If VoltageStack < VoltageMin Then VoltageMin = VoltageStack
-                            If Pointer < PointNumber - 1 Then
+                            If Pointer < PointNumber Then
                                 CurrentTrace.XArray(Pointer) = ChargeIncrement * _PointCount(Channel - 1)
                                 CurrentTrace.YArray(Pointer) = CurrentStack
                                 VoltageTrace.XArray(Pointer) = ChargeIncrement * _PointCount(Channel - 1)
@@ -175,7 +177,7 @@ Partial Public Class Form1
                     CurrentStack = -10000000000.0 : VoltageStack = -10000000000.0
                     Do
                         count1 += 1
-                        If VoltageCarryOver(Channel - 1).Count = 0 Or CurrentCarryOver(Channel - 1).Count = 0 Then 'no values are stored from last time
+                        If VoltageCarryOver(Channel - 1).Count = 0 Or CurrentCarryOver(Channel - 1).Count = 0 Or DataStream.Position > 0 Then 'no values are stored from last time
                             If DataStream.Position + 4 <= DataStream.Length Then UValue = LiveFlyReader.ReadSingle() 'get the latest values from the CASU stream, then determine the peak values from these
                             If DataStream.Position + 4 <= DataStream.Length Then
                                 IValue = LiveFlyReader.ReadSingle() 'get the latest values from the CASU stream, then determine the peak values from these
@@ -185,6 +187,7 @@ Partial Public Class Form1
                                 Else ' compression event is split by the end of the most recent data collection
                                     VoltageCarryOver(Channel - 1).Add(UValue)
                                     CurrentCarryOver(Channel - 1).Add(IValue)
+                                    Continue Do
                                 End If
                             End If
                         Else 'a peak value has been carried over from last time, compare it here.
@@ -204,7 +207,7 @@ Partial Public Class Form1
                             If CurrentStack < CurrentMin Then CurrentMin = CurrentStack
                             If VoltageStack > VoltageMax Then VoltageMax = VoltageStack
                             If VoltageStack < VoltageMin Then VoltageMin = VoltageStack
-                            If Pointer < PointNumber - 1 Then
+                            If Pointer < PointNumber Then
                                 CurrentTrace.XArray(Pointer) = ChargeIncrement * _PointCount(Channel - 1)
                                 CurrentTrace.YArray(Pointer) = CurrentStack
                                 VoltageTrace.XArray(Pointer) = ChargeIncrement * _PointCount(Channel - 1)
@@ -217,11 +220,11 @@ Partial Public Class Form1
             End Select
 
             'Perhaps the last point(s) have been excluded - if Length mod Compression factor <> 0 - in this case the arrays will have a zero value - they need shortening
-            Do Until CurrentTrace.XArray(CurrentTrace.XArray.Length - 1) <> 0
+            Do While CurrentTrace.XArray.Length > 0 AndAlso CurrentTrace.XArray(CurrentTrace.XArray.Length - 1) = 0
                 ReDim Preserve CurrentTrace.XArray(CurrentTrace.XArray.Length - 2)
                 ReDim Preserve CurrentTrace.YArray(CurrentTrace.YArray.Length - 2)
             Loop
-            Do Until VoltageTrace.XArray(VoltageTrace.XArray.Length - 1) <> 0
+            Do While VoltageTrace.XArray.Length > 0 AndAlso VoltageTrace.XArray(VoltageTrace.XArray.Length - 1) = 0
                 ReDim Preserve VoltageTrace.XArray(VoltageTrace.XArray.Length - 2)
                 ReDim Preserve VoltageTrace.YArray(VoltageTrace.YArray.Length - 2)
             Loop
@@ -341,7 +344,7 @@ Partial Public Class Form1
         Dim UValue As Single = 0, IValue As Single = 0
         Dim count1 As Integer = 0
         Dim SampleCounter As Integer = 0
-        Dim Counter As Integer
+        Dim Counter, CarriedIn As Integer
         Dim CurrentTrace, VoltageTrace As Curve
         Dim CurrentMax As Double = -10000000000.0, CurrentMin As Double = 10000000000.0, VoltageMax As Double = -10000000000.0, VoltageMin As Double = 10000000000.0
         Dim PointNumber As Integer
@@ -358,6 +361,8 @@ Partial Public Class Form1
             ' ConcurrentQueue.Count is a snapshot. Items enqueued during the loop are left for the
             ' next call.
             Counter = DataBuffer.Count 'find the number of datapoints in the queue
+            ' Only the pairs carried in from the last call are drained; pairs carried from this one wait.
+            CarriedIn = CurrentCarryOver(Channel - 1).Count
             ' Rounding here is half to even, as in the stream overload.
             PointNumber = CInt(Counter / LiveChartCompressionFactor)
 
@@ -375,7 +380,7 @@ Partial Public Class Form1
                     Do
                         count1 += 1 'Number of points processed so far in the current chart point
                         SampleCounter += 1 'Number of points processed so far in the entire dataset
-                        If VoltageCarryOver(Channel - 1).Count = 0 Or CurrentCarryOver(Channel - 1).Count = 0 Then 'no values are stored from last time
+                        If VoltageCarryOver(Channel - 1).Count = 0 Or CurrentCarryOver(Channel - 1).Count = 0 Or SampleCounter > CarriedIn Then 'no values are stored from last time
                             If SampleCounter <= Counter Then 'Datapoints Are available
                                 ' If another consumer empties the queue first, the method returns
                                 ' without drawing this batch. Statistics already updated for the
@@ -383,16 +388,16 @@ Partial Public Class Form1
                                 If Not DataBuffer.TryDequeue(ConcurrentSample) Then Exit Sub
                                 UValue = ConcurrentSample.Voltage
                                 IValue = ConcurrentSample.Current
-                                ' This compares against the whole batch size, not against what is
-                                ' left in the queue. With Counter 100 and a factor of 10, count1
-                                ' never exceeds 10, so nothing is carried over. Carry-over happens
-                                ' only when Counter is less than count1 plus the factor.
-                                If count1 + LiveChartCompressionFactor <= Counter Then 'there are enough values in the queue for a complete compression event without carrying some over to the next call
+                                ' This checks whether the samples still left in this batch can
+                                ' finish the current group. With Counter 15 and a factor of 10,
+                                ' the last five samples are carried over to the next call.
+                                If SampleCounter + LiveChartCompressionFactor - count1 <= Counter Then 'there are enough values in the queue for a complete compression event without carrying some over to the next call
                                     If IValue < 10.0 Then If IValue < CurrentStack Then CurrentStack = IValue 'current values over 10 A are considered erroneous and are discarded.
                                     If UValue < 30.0 Then If UValue < VoltageStack Then VoltageStack = UValue 'voltage values over 30 Volts are considered erroneous and are discarded.
                                 Else ' compression event is split by the end of the most recent data collection
                                     VoltageCarryOver(Channel - 1).Add(UValue)
                                     CurrentCarryOver(Channel - 1).Add(IValue)
+                                    Continue Do
                                 End If
                             End If
                         Else 'a peak value has been carried over from last time, compare it here.
@@ -415,8 +420,8 @@ Partial Public Class Form1
                             If CurrentStack < CurrentMin Then CurrentMin = CurrentStack
                             If VoltageStack > VoltageMax Then VoltageMax = VoltageStack
                             If VoltageStack < VoltageMin Then VoltageMin = VoltageStack
-                            ' The last slot stays unwritten and is trimmed below.
-                            If Pointer < PointNumber - 1 Then
+                            ' Any slot left unwritten is trimmed below.
+                            If Pointer < PointNumber Then
                                 ' Elapsed seconds equal _PointCount times the sample period.
                                 CurrentTrace.XArray(Pointer) = ChargeIncrement * _PointCount(Channel - 1)
                                 CurrentTrace.YArray(Pointer) = CurrentStack
@@ -432,17 +437,18 @@ Partial Public Class Form1
                     Do
                         count1 += 1
                         SampleCounter += 1
-                        If VoltageCarryOver(Channel - 1).Count = 0 Or CurrentCarryOver(Channel - 1).Count = 0 Then 'no values are stored from last time
+                        If VoltageCarryOver(Channel - 1).Count = 0 Or CurrentCarryOver(Channel - 1).Count = 0 Or SampleCounter > CarriedIn Then 'no values are stored from last time
                             If SampleCounter <= Counter Then 'Datapoints Are available
                                 If Not DataBuffer.TryDequeue(ConcurrentSample) Then Exit Sub
                                 UValue = ConcurrentSample.Voltage
                                 IValue = ConcurrentSample.Current
-                                If count1 + LiveChartCompressionFactor <= Counter Then 'there are enough values in the queue for a complete compression event without carrying some over to the next call
+                                If SampleCounter + LiveChartCompressionFactor - count1 <= Counter Then 'there are enough values in the queue for a complete compression event without carrying some over to the next call
                                     If IValue < 10.0 Then CurrentStack += IValue 'current values over 10 A are considered erroneous and are discarded.
                                     If UValue < 30.0 Then VoltageStack += UValue 'voltage values over 30 Volts are considered erroneous and are discarded.
                                 Else ' compression event is split by the end of the most recent data collection
                                     VoltageCarryOver(Channel - 1).Add(UValue)
                                     CurrentCarryOver(Channel - 1).Add(IValue)
+                                    Continue Do
                                 End If
                             End If
                         Else 'a value has been carried over from last time, add it here.
@@ -465,7 +471,7 @@ Partial Public Class Form1
                             If CurrentStack < CurrentMin Then CurrentMin = CurrentStack
                             If VoltageStack > VoltageMax Then VoltageMax = VoltageStack
                             If VoltageStack < VoltageMin Then VoltageMin = VoltageStack
-                            If Pointer < PointNumber - 1 Then
+                            If Pointer < PointNumber Then
                                 CurrentTrace.XArray(Pointer) = ChargeIncrement * _PointCount(Channel - 1)
                                 CurrentTrace.YArray(Pointer) = CurrentStack
                                 VoltageTrace.XArray(Pointer) = ChargeIncrement * _PointCount(Channel - 1)
@@ -482,17 +488,18 @@ Partial Public Class Form1
                     Do
                         count1 += 1 'Number of points processed so far in the current chart point
                         SampleCounter += 1 'Number of points processed so far in the entire dataset
-                        If VoltageCarryOver(Channel - 1).Count = 0 Or CurrentCarryOver(Channel - 1).Count = 0 Then 'no values are stored from last time
+                        If VoltageCarryOver(Channel - 1).Count = 0 Or CurrentCarryOver(Channel - 1).Count = 0 Or SampleCounter > CarriedIn Then 'no values are stored from last time
                             If SampleCounter <= Counter Then 'Datapoints Are available
                                 If Not DataBuffer.TryDequeue(ConcurrentSample) Then Exit Sub
                                 UValue = ConcurrentSample.Voltage
                                 IValue = ConcurrentSample.Current
-                                If count1 + LiveChartCompressionFactor <= Counter Then 'there are enough values in the queue for a complete compression event without carrying some over to the next call
+                                If SampleCounter + LiveChartCompressionFactor - count1 <= Counter Then 'there are enough values in the queue for a complete compression event without carrying some over to the next call
                                     If IValue < 10.0 Then If IValue > CurrentStack Then CurrentStack = IValue 'current values over 10 A are considered erroneous and are discarded.
                                     If UValue < 30.0 Then If UValue > VoltageStack Then VoltageStack = UValue 'voltage values over 30 Volts are considered erroneous and are discarded.
                                 Else ' compression event is split by the end of the most recent data collection
                                     VoltageCarryOver(Channel - 1).Add(UValue)
                                     CurrentCarryOver(Channel - 1).Add(IValue)
+                                    Continue Do
                                 End If
                             End If
                         Else 'a peak value has been carried over from last time, compare it here.
@@ -512,7 +519,7 @@ Partial Public Class Form1
                             If CurrentStack < CurrentMin Then CurrentMin = CurrentStack
                             If VoltageStack > VoltageMax Then VoltageMax = VoltageStack
                             If VoltageStack < VoltageMin Then VoltageMin = VoltageStack
-                            If Pointer < PointNumber - 1 Then
+                            If Pointer < PointNumber Then
                                 CurrentTrace.XArray(Pointer) = ChargeIncrement * _PointCount(Channel - 1)
                                 CurrentTrace.YArray(Pointer) = CurrentStack
                                 VoltageTrace.XArray(Pointer) = ChargeIncrement * _PointCount(Channel - 1)
@@ -525,11 +532,11 @@ Partial Public Class Form1
             End Select
 
             'Perhaps the last point(s) have been excluded - if Length mod Compression factor <> 0 - in this case the arrays will have a zero value - they need shortening
-            Do Until CurrentTrace.XArray(CurrentTrace.XArray.Length - 1) <> 0
+            Do While CurrentTrace.XArray.Length > 0 AndAlso CurrentTrace.XArray(CurrentTrace.XArray.Length - 1) = 0
                 ReDim Preserve CurrentTrace.XArray(CurrentTrace.XArray.Length - 2)
                 ReDim Preserve CurrentTrace.YArray(CurrentTrace.YArray.Length - 2)
             Loop
-            Do Until VoltageTrace.XArray(VoltageTrace.XArray.Length - 1) <> 0
+            Do While VoltageTrace.XArray.Length > 0 AndAlso VoltageTrace.XArray(VoltageTrace.XArray.Length - 1) = 0
                 ReDim Preserve VoltageTrace.XArray(VoltageTrace.XArray.Length - 2)
                 ReDim Preserve VoltageTrace.YArray(VoltageTrace.YArray.Length - 2)
             Loop
