@@ -141,12 +141,14 @@ Partial Public Class Form1
     Dim CBoxes() As CheckBox = {LoggingCh1CheckBox, LoggingCh2CheckBox}
     Dim LoggingTime As Double
     Dim MemStreams(1) As MemoryStream
+    Dim OwnsFlag As Boolean = False
 
     Try
       ' A call that arrives while another is downloading skips all instrument traffic, so queries
       ' are not mixed into a block transfer in progress. The duration check below still runs.
       If FLogDataOperationRunning = False Then
         FLogDataOperationRunning = True
+        OwnsFlag = True
 
         If NGx.IsOpen OrElse OpenVISA(NGx, TORNETRAResource, 1000) Then
 
@@ -203,8 +205,18 @@ Partial Public Class Form1
                   End If
                   ' Stopping and restarting a Windows Forms timer restarts its interval, so the
                   ' watchdog counts from the last download.
-                  WatchdogTimer.Stop()
-                  WatchdogTimer.Start()
+                  If InvokeRequired Then
+                    ' The restart is skipped when logging has stopped before it runs.
+                    BeginInvoke(New MethodInvoker(Sub()
+                                                    If FLogTimer.Enabled Then
+                                                      WatchdogTimer.Stop()
+                                                      WatchdogTimer.Start()
+                                                    End If
+                                                  End Sub))
+                  Else
+                    WatchdogTimer.Stop()
+                    WatchdogTimer.Start()
+                  End If
                   '-----------------------------------------------------
                 End If
               Next
@@ -237,7 +249,7 @@ Partial Public Class Form1
     End If
     '-------------------------------------------------------------
 
-    FLogDataOperationRunning = False
+    If OwnsFlag Then FLogDataOperationRunning = False
 
     Return LatestFLogFile
   End Function
@@ -310,7 +322,7 @@ Partial Public Class Form1
                       SCPIWriteNC(NGx, "INST " & Channel.ToString)
                       SCPIWriteNC(NGx, "FLOG:DATA?")
                       Do
-                        If VISARead(NGx, 2, Reply) = False Then Return
+                        If VISARead(NGx, 2, Reply) = False Then Exit Try
                       Loop Until Reply <> String.Empty
 
                       ' The FLOG:DATA? reply is an IEEE 488.2 definite-length block: "#", one
@@ -319,7 +331,7 @@ Partial Public Class Form1
                       ' 1600 data bytes follow.
                       If Reply.Substring(0, 1) = "#" Then
                         FieldLength = Val(Reply.Substring(1, 1))
-                        If VISARead(NGx, FieldLength, Reply) = False Then Return
+                        If VISARead(NGx, FieldLength, Reply) = False Then Exit Try
                         LenField = Val(Reply)
                         LenFieldLen = LenField
                       End If
@@ -331,6 +343,12 @@ Partial Public Class Form1
                       ' A new chart restarts the time axis at zero; otherwise the running count
                       ' carries on.
                       If RSRollingChart(Channel - 1).IsNew Then _PointCount(Channel - 1) = 0
+                      CurrentDataPoint = 0
+                      RecSetCounter = 0
+                      CMaximum = -10000000000.0#
+                      CMinimum = 10000000000.0#
+                      VMaximum = -10000000000.0#
+                      VMinimum = 10000000000.0#
                       ReDim CurrentTrace.XArray(FLogSets - 1)
                       ReDim CurrentTrace.YArray(FLogSets - 1)
                       ReDim VoltageTrace.XArray(FLogSets - 1)
@@ -468,11 +486,11 @@ Partial Public Class Form1
                       ' Slots that were never filled keep X = 0. Every written point has X > 0,
                       ' because _PointCount is at least 1 by then, so trimming trailing zeros
                       ' leaves only real points.
-                      Do While CurrentTrace.XArray(CurrentTrace.XArray.Length - 1) = 0.0#
+                      Do While CurrentTrace.XArray.Length > 0 AndAlso CurrentTrace.XArray(CurrentTrace.XArray.Length - 1) = 0.0#
                         ReDim Preserve CurrentTrace.XArray(CurrentTrace.XArray.Length - 2)
                         ReDim Preserve CurrentTrace.YArray(CurrentTrace.YArray.Length - 2)
                       Loop
-                      Do While VoltageTrace.XArray(VoltageTrace.XArray.Length - 1) = 0.0#
+                      Do While VoltageTrace.XArray.Length > 0 AndAlso VoltageTrace.XArray(VoltageTrace.XArray.Length - 1) = 0.0#
                         ReDim Preserve VoltageTrace.XArray(VoltageTrace.XArray.Length - 2)
                         ReDim Preserve VoltageTrace.YArray(VoltageTrace.YArray.Length - 2)
                       Loop
