@@ -207,13 +207,16 @@ Partial Public Class Form1
                 ' Opens with a 1000 ms timeout only if not already open. The connection is closed
                 ' after every command in either case.
                 If NGx.IsOpen = True OrElse OpenVISA(NGx, TORNETRAResource, 1000) Then
-                    If CommandComboBox.Text.EndsWith("?") Then
-                        SCPIQuery(NGx, CommandComboBox.Text, response)
-                        TORNETRAResponseTextBox.Text = response
-                    Else
-                        SCPIWrite(NGx, CommandComboBox.Text)
-                    End If
-                    VISAClose(NGx)
+                    Try
+                        If CommandComboBox.Text.EndsWith("?") Then
+                            SCPIQuery(NGx, CommandComboBox.Text, response)
+                            TORNETRAResponseTextBox.Text = response
+                        Else
+                            SCPIWrite(NGx, CommandComboBox.Text)
+                        End If
+                    Finally
+                        VISAClose(NGx)
+                    End Try
                     ' The command goes into the history only when it ran without an exception.
                     UpdateSCPICommands(CommandComboBox.Text)
                 Else
