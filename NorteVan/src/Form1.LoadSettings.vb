@@ -405,8 +405,8 @@ Partial Public Class Form1
                             End If
                         Loop
                     End If
-                    FileClose(33)
                 End If
+                FileClose(33)
             End If
         Catch ex As Exception
             ' File number 33 is closed here so that a failed read does not leave it open.
