@@ -30,15 +30,15 @@ Partial Public Class Form1
         Dim substrings() As String
         Dim value As Integer
 
-        Dim curMaxCurrent(3) As Double
-        Dim curMinCurrent(3) As Double
-        Dim arrMaxCurrent(3) As Curve
-        Dim curMaxVoltage(3) As Double
-        Dim curMinVoltage(3) As Double
-        Dim arrMaxVoltage(3) As Curve
-        Dim curMaxPower(3) As Double
-        Dim curMinPower(3) As Double
-        Dim arrMaxPower(3) As Curve
+        Dim curMaxCurrent(4) As Double
+        Dim curMinCurrent(4) As Double
+        Dim arrMaxCurrent(4) As Curve
+        Dim curMaxVoltage(4) As Double
+        Dim curMinVoltage(4) As Double
+        Dim arrMaxVoltage(4) As Curve
+        Dim curMaxPower(4) As Double
+        Dim curMinPower(4) As Double
+        Dim arrMaxPower(4) As Curve
         Dim k As Integer
 
         Dim Checkboxes() As CheckBox = {Ch1DataCheckBox, Ch2DataCheckBox, Ch3DataCheckBox, Ch4DataCheckBox, Ch5DataCheckBox}
@@ -292,9 +292,9 @@ Partial Public Class Form1
 
                 idx = 0
 
-                ' The Curve arrays have four elements (0 to 3). Arrays are only sized for
+                ' The Curve arrays have five elements (0 to 4). Arrays are only sized for
                 ' checked channels.
-                Do Until idx > 3
+                Do Until idx > 4
 
                     If Checkboxes(idx).Checked Then
 
@@ -377,7 +377,7 @@ Partial Public Class Form1
                     If FirstLineOfLogFile.Length > 13 Then
 
                         If FirstLineOfLogFile(13).Substring(1, 1) = "5" Then ' if column 14 = Ch5
-                            HorScaleMarks(4) = 10
+                            HorScaleMarks(4) = 13
                         End If
 
                         If Checkboxes(4).Checked Then
@@ -545,21 +545,27 @@ Partial Public Class Form1
 
                             ' Slots that were never written keep X = 0. Trailing ones are cut
                             ' off so the trace does not drop back to time zero at the end.
-                            While arrMaxCurrent(idx).XArray(arrMaxCurrent(idx).XArray.Length - 1) = 0.0
+                            While arrMaxCurrent(idx).XArray.Length > 1 AndAlso arrMaxCurrent(idx).XArray(arrMaxCurrent(idx).XArray.Length - 1) = 0.0
                                 ReDim Preserve arrMaxCurrent(idx).XArray(arrMaxCurrent(idx).XArray.Length - 2)
                                 ReDim Preserve arrMaxCurrent(idx).YArray(arrMaxCurrent(idx).YArray.Length - 2)
                             End While
 
-                            While arrMaxVoltage(idx).XArray(arrMaxVoltage(idx).XArray.Length - 1) = 0.0
+                            While arrMaxVoltage(idx).XArray.Length > 1 AndAlso arrMaxVoltage(idx).XArray(arrMaxVoltage(idx).XArray.Length - 1) = 0.0
                                 ReDim Preserve arrMaxVoltage(idx).XArray(arrMaxVoltage(idx).XArray.Length - 2)
                                 ReDim Preserve arrMaxVoltage(idx).YArray(arrMaxVoltage(idx).YArray.Length - 2)
                             End While
 
-                            While arrMaxPower(idx).XArray(arrMaxPower(idx).XArray.Length - 1) = 0.0
+                            While arrMaxPower(idx).XArray.Length > 1 AndAlso arrMaxPower(idx).XArray(arrMaxPower(idx).XArray.Length - 1) = 0.0
                                 ReDim Preserve arrMaxPower(idx).XArray(arrMaxPower(idx).XArray.Length - 2)
                                 ReDim Preserve arrMaxPower(idx).YArray(arrMaxPower(idx).YArray.Length - 2)
                             End While
 
+                        End If
+
+                        ' A trace needs two points for its spacing; a shorter log has no chart.
+                        If Checkboxes(idx).Checked And HorScaleMarks(idx) > -1 AndAlso arrMaxCurrent(idx).XArray.Length < 2 Then
+                            MessageBox.Show("No Data!", "Show Chart", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                            Exit Try
                         End If
 
                         idx += 1
@@ -712,7 +718,7 @@ Partial Public Class Form1
                             k = 0
 
                             ' One power chart holds at most two channels. The loop stops after
-                            ' two traces or after channel index 3, and idx is left at the next
+                            ' two traces or after channel index 4, and idx is left at the next
                             ' channel to check.
                             Do
 
@@ -737,18 +743,18 @@ Partial Public Class Form1
 
                                     k += 1
 
+                                    .WindowTitle = NewName & " Ch" & (idx + 1).ToString
+
                                 End If
 
                                 idx += 1
 
-                            Loop Until idx = 4 Or k = 2
+                            Loop Until idx = 5 Or k = 2
 
                             .SetPowerYAxis()
                             .SetXAxis()
 
-                            .WindowTitle = NewName & " Ch" & (idx + 1).ToString
-
-                            If Channels > 1 Or VoltageDataCheckBox.Checked Or CurrentDataCheckBox.Checked Then
+                            If VoltageDataCheckBox.Checked Or CurrentDataCheckBox.Checked Then
                                 RSLiveChartContainer.AddElement(CurrentChart)
                             Else
                                 .SectionVisible = True
@@ -757,11 +763,11 @@ Partial Public Class Form1
                         End With
 
                         ' if more than two channels are present 
-                        If idx < 4 Then
+                        If idx < 5 Then
 
                             Dim TraceNo As Integer
 
-                            For TraceNo = idx To 3
+                            For TraceNo = idx To 4
                                 PowerLastChannel = PowerLastChannel Or (Checkboxes(TraceNo).Checked And HorScaleMarks(TraceNo) > -1)
                             Next
 
@@ -811,18 +817,18 @@ Partial Public Class Form1
 
                                         k += 1
 
+                                        .WindowTitle = NewName & " Ch" & (idx + 1).ToString
+
                                     End If
                                     idx += 1
 
-                                Loop Until idx = 4 Or k = 2
+                                Loop Until idx = 5 Or k = 2
 
                                 .SetPowerYAxis()
                                 .SetXAxis()
 
-                                If Channels > 1 Then
+                                If VoltageDataCheckBox.Checked Or CurrentDataCheckBox.Checked Then
                                     RSLiveChartContainer.AddElement(CurrentChart)
-                                Else
-                                    .WindowTitle = NewName & " Ch" & (idx + 1).ToString
                                 End If
 
                             End With
