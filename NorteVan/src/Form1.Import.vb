@@ -215,7 +215,7 @@ Partial Public Class Form1
                                                 VCurve.YArray(ArrayIndex) = PeakVoltage
                                             End If
                                             ArrayIndex += 1
-                                            ImportProgressBar.Value = ArrayIndex
+                                            ImportProgressBar.Value = Math.Min(ArrayIndex, ImportProgressBar.Maximum)
                                             ValueIndex = 0
                                             PeakCurrent = 10000000000.0
                                             PeakVoltage = 10000000000.0
@@ -266,7 +266,7 @@ Partial Public Class Form1
                                                 VCurve.YArray(ArrayIndex) = PeakVoltage
                                             End If
                                             ArrayIndex += 1
-                                            ImportProgressBar.Value = ArrayIndex
+                                            ImportProgressBar.Value = Math.Min(ArrayIndex, ImportProgressBar.Maximum)
                                             ValueIndex = 0
                                             PeakCurrent = 0
                                             PeakVoltage = 0
@@ -313,7 +313,7 @@ Partial Public Class Form1
                                                 VCurve.YArray(ArrayIndex) = PeakVoltage
                                             End If
                                             ArrayIndex += 1
-                                            ImportProgressBar.Value = ArrayIndex
+                                            ImportProgressBar.Value = Math.Min(ArrayIndex, ImportProgressBar.Maximum)
                                             ValueIndex = 0
                                             PeakCurrent = -10000000000.0
                                             PeakVoltage = -10000000000.0
