@@ -48,6 +48,9 @@ Public Class IPConn
 
         Catch ex As Exception
             Form1.ProgramLogging(ex.ToString)
+            success = False
+            ValidityLabel.Text = "X Invalid"
+            ValidityLabel.ForeColor = Color.Red
         End Try
 
         ValidIPv4 = success
