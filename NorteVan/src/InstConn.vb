@@ -274,10 +274,15 @@ Public Class InstConn
 
         End Get
         Set(ByVal value As String)
-            ' Unlike the GPIB and USB setters, only an exact whole-item match selects; any other
-            ' value is added as a new item.
-            If ComboBox2.Items.Contains(value) Then
-                ComboBox2.SelectedItem = value
+            ' Only an item equal to value, or whose address part after "|" equals value, selects;
+            ' any other value is added as a new item.
+            Dim idx As Integer = -1
+            For i = 0 To ComboBox2.Items.Count - 1
+                Dim parts As String() = CStr(ComboBox2.Items(i)).Split("|")
+                If CStr(ComboBox2.Items(i)) = value OrElse parts(parts.Length - 1).Trim() = value Then idx = i
+            Next
+            If idx <> -1 Then
+                ComboBox2.SelectedIndex = idx
                 _Found = True
             Else
                 addTCPIP(value)
@@ -351,7 +356,7 @@ Public Class InstConn
 
     Sub addUSB(ByVal ident As String)
         ComboBox3.Items.Add(ident)
-        RadioButton3.Enabled = True
+        RadioButton4.Enabled = True
         ComboBox3.Enabled = True
         ComboBox3.SelectedIndex = ComboBox3.Items.Count - 1
     End Sub
