@@ -153,7 +153,9 @@ Public Class OperationModeEditor
     ' Delete row from context menu of DataGridView
     Private Sub DeleteRowToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DeleteRowToolStripMenuItem.Click
         OperationModesDataGridView.EndEdit()
-        _ModesDefinitionTable.Rows.RemoveAt(OperationModesDataGridView.CurrentRow.Index) ' Remove current row
+        If Not OperationModesDataGridView.CurrentRow.IsNewRow Then
+            _ModesDefinitionTable.Rows.Remove(DirectCast(OperationModesDataGridView.CurrentRow.DataBoundItem, DataRowView).Row) ' Remove current row
+        End If
     End Sub
 
     ' Save content of DataGridView table into XML file
