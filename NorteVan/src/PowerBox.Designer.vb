@@ -401,7 +401,7 @@ Partial Class PowerBox
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(20, 13)
         Me.Label12.TabIndex = 69
-        Me.Label12.Text = "Δ I"
+        Me.Label12.Text = "Δ P2"
         '
         'DeltaPower2TextBox
         '
@@ -419,7 +419,7 @@ Partial Class PowerBox
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(25, 13)
         Me.Label14.TabIndex = 65
-        Me.Label14.Text = "Δ U"
+        Me.Label14.Text = "Δ P1"
         '
         'DeltaPower1TextBox
         '
