@@ -143,7 +143,7 @@ Partial Public Class RSMeasurementChart
 
 
                                     ' ValueCount advances by two per data line, which is why the
-                                    ' progress value halves it.
+                                    ' loop limit doubles Values and the progress value quarters it.
                                     ValueCount += 1
 
                                     Delta = Convert.ToDateTime(LineParts(0)).Subtract(TimeStamp).TotalSeconds
@@ -175,12 +175,12 @@ Partial Public Class RSMeasurementChart
 
                                 ' The first pass fills the bar from 0 to Values/2 and the second
                                 ' pass fills it from Values/2 up to Values.
-                                ProgressWindow.ProgressValue = ValueCount / 2
+                                ProgressWindow.ProgressValue = ValueCount / 4
 
-                            Loop While ValueCount < Values And EOF(12) = False
+                            Loop While ValueCount < 2 * Values And EOF(12) = False
 
-                            FileClose(12)
                         End If
+                        FileClose(12)
 
 
                         ' The tiny addend keeps the step above zero when every reading is equal.
@@ -263,12 +263,12 @@ Partial Public Class RSMeasurementChart
 
                                 Line = LineInput(12)
 
-                                ProgressWindow.ProgressValue = (Values + ValueCount) / 2
+                                ProgressWindow.ProgressValue = (2 * Values + ValueCount) / 4
 
-                            Loop While ValueCount < Values And EOF(12) = False
+                            Loop While ValueCount < 2 * Values And EOF(12) = False
 
-                            FileClose(12)
                         End If
+                        FileClose(12)
 
 
                     Else
@@ -348,6 +348,7 @@ Partial Public Class RSMeasurementChart
                                 filename = CoreFileName & NextFile.ToString & ".raw"
 
                                 If System.IO.File.Exists(filename) = False Then
+                                    ProgressWindow.Hide()
                                     Return False
                                 End If
 
@@ -586,7 +587,7 @@ Partial Public Class RSMeasurementChart
                     Sum(ModeIndex) = 0
                     SumC(ModeIndex) = 0
                     SumE(ModeIndex) = 0
-                    PrevTime = 0
+                    PrevTime = LeftXValue
                 Next
 
                 If FileType.ToLower = "csv" Then
@@ -705,9 +706,8 @@ Partial Public Class RSMeasurementChart
 
                         Loop While ValueCount < Values And EOF(12) = False
 
-                        FileClose(12)
-
                     End If
+                    FileClose(12)
 
 
                 Else
