@@ -32,8 +32,8 @@ Partial Public Class RSMeasurementChart
             CS.Xmax = XViewMax
             CS.TimeDecimalPlaces = TimeDecimalPlaces
             ' Current and power share the primary axis. When both are shown, only Imin/Imax are
-            ' filled from the axis; PMin/PMax keep whatever the dialog starts with, yet they are
-            ' applied to PowerChart on OK.
+            ' filled from the axis; PMin/PMax read the same dialog fields, so PowerChart gets the
+            ' same range on OK.
             If _ShowCurrent Or _ShowPower Then
                 ''# set decimal places for primary axis
                 DecimalPlaces(0) = Convert.ToInt32(3 - Math.Round(Math.Log10(_YRange(0))))
@@ -261,6 +261,7 @@ Partial Public Class RSMeasurementChart
                     MinX = CenterX - 0.5 * _DefaultXRange
                 End If
             End If
+            PrimaryGuiCoordinateSystem.SetViewportX(MinX, MaxX)
 
             If _SectionVisible = True Then UpdateSection()
             MyChartDisplay.Invalidate()
