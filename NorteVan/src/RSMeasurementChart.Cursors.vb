@@ -198,6 +198,7 @@ Partial Public Class RSMeasurementChart
                 ShowLabelsButton.Enabled = XCursor.GetVisible
 
                 ShowOButton.BackColor = Color.FromKnownColor(KnownColor.Control)
+                ShowOToolStripMenuItem.Checked = False
             Else
 
 
@@ -438,6 +439,7 @@ Partial Public Class RSMeasurementChart
                 _XCursorPosition = NewEntry.Value
                 MyChartDisplay.Invalidate()
             End If
+            NewEntry.Dispose()
             NewEntry = Nothing
         Catch ex As Exception
             Form1.ProgramLogging(ex.ToString)
@@ -470,6 +472,7 @@ Partial Public Class RSMeasurementChart
                 _OCursorPosition = NewEntry.Value
                 MyChartDisplay.Invalidate()
             End If
+            NewEntry.Dispose()
             NewEntry = Nothing
         Catch ex As Exception
             Form1.ProgramLogging(ex.ToString)
