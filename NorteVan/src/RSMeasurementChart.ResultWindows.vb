@@ -66,13 +66,13 @@ Partial Public Class RSMeasurementChart
                         VB.OVoltage = OIValue
                     End If
                 End If
-                ' This block runs after the current and voltage blocks. When it runs, it
-                ' overwrites XIValue/OIValue and the XPower/OPower set above.
-                If _ShowPower Then
-                    XMarker1.GetSPMarkerExt.DisplayObject.GetPhysicalHotSpotPosition3D(0, Temp, XIValue, Temp)
-                    OMarker1.GetSPMarkerExt.DisplayObject.GetPhysicalHotSpotPosition3D(0, Temp, OIValue, Temp)
-                    VB.XPower = XIValue
-                    VB.OPower = OIValue
+                ' This block runs after the current and voltage blocks. With only one of them
+                ' shown, power is the second trace on Marker2; with both, the product above is kept.
+                If _ShowPower And Not (_ShowCurrent And _ShowVoltage) Then
+                    XMarker2.GetSPMarkerExt.DisplayObject.GetPhysicalHotSpotPosition3D(0, Temp, XUValue, Temp)
+                    OMarker2.GetSPMarkerExt.DisplayObject.GetPhysicalHotSpotPosition3D(0, Temp, OUValue, Temp)
+                    VB.XPower = XUValue
+                    VB.OPower = OUValue
                 End If
 
                 If VB.XCursorIsLeft Then
@@ -90,8 +90,8 @@ Partial Public Class RSMeasurementChart
                             VB.DeltaVoltage = OIValue - XIValue
                         End If
                     End If
-                    If _ShowPower Then
-                        VB.DeltaPower = OIValue - XIValue
+                    If _ShowPower And Not (_ShowCurrent And _ShowVoltage) Then
+                        VB.DeltaPower = OUValue - XUValue
                     End If
                 Else
                     VB.DeltaTime = XValue - OValue
@@ -104,8 +104,8 @@ Partial Public Class RSMeasurementChart
                             VB.DeltaVoltage = XIValue - OIValue
                         End If
                     End If
-                    If _ShowPower Then
-                        VB.DeltaPower = XIValue - OIValue
+                    If _ShowPower And Not (_ShowCurrent And _ShowVoltage) Then
+                        VB.DeltaPower = XUValue - OUValue
                     End If
                 End If
                 ' The statistics cover only the span between the cursors. When CalculateIU returns
@@ -226,6 +226,7 @@ Partial Public Class RSMeasurementChart
                 Form1.ShowCurrentHistogram, Form1.ShowVoltageHistogram, Form1.ShowPowerHistogram,
                 Form1.ShowPDF, Form1.ShowCDF, Form1.ShowCCDF, CursorMode)
         End If
+        SD.Dispose()
         SD = Nothing
     End Sub
 
