@@ -478,7 +478,7 @@ Partial Public Class RSMeasurementChart
 
             ' A new bitmap the size of the chart is made on each call, so the caller owns it.
             ' If drawing fails, the bitmap is still returned, left blank.
-            Dim screenRect As New System.Drawing.Rectangle(MyChartDisplay.Location, MyChartDisplay.Size)
+            Dim screenRect As New System.Drawing.Rectangle(System.Drawing.Point.Empty, MyChartDisplay.Size)
             Dim bitMapSize As New System.Drawing.Bitmap(MyChartDisplay.Width, MyChartDisplay.Height)
 
             Try
