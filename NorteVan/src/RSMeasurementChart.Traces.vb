@@ -65,9 +65,9 @@ Partial Public Class RSMeasurementChart
                     TColor = New DordeNia.CColor(DotNETColor.R, DotNETColor.G, DotNETColor.B, DotNETColor.A)
                     With Curve.GetSPCurveCartesian
                         StyleResource = New DordeNia.WP_StyleResource("CStyleResource", _
-                                         "VoltageStyle", MyChartDisplay)
+                                         "VoltageStyle" & (VoltTraceCount - 1).ToString, MyChartDisplay)
                         StyleResource.SetForeground(TColor)
-                        .SetLineStyleDefault("VoltageStyle")
+                        .SetLineStyleDefault(StyleResource.Id)
                     End With
 
                     VoltageChart.GetSPAxisLabel(DordeNia.FacScaleOrientation.FSO_VERTICAL).SetUnitLabelVAlign(DordeNia.UnitLabelAlignmentVertical.ULAV_BOTTOM)
@@ -125,9 +125,9 @@ Partial Public Class RSMeasurementChart
                     TColor = New DordeNia.CColor(DotNETColor.R, DotNETColor.G, DotNETColor.B, DotNETColor.A)
                     With Curve.GetSPCurveCartesian
                         StyleResource = New DordeNia.WP_StyleResource("CStyleResource", _
-                                         "CurrentStyle", MyChartDisplay)
+                                         "CurrentStyle" & (CurrentTraceCount - 1).ToString, MyChartDisplay)
                         StyleResource.SetForeground(TColor)
-                        .SetLineStyleDefault("CurrentStyle")
+                        .SetLineStyleDefault(StyleResource.Id)
                     End With
 
                     With HorizontalGrid(CurrentChart)
