@@ -803,6 +803,7 @@ Public Class Histogram
 
         For n = 0 To BinCount - 1
             _Incidence(n) = 0
+            _UpperBorders(n) = Lo + (n + 1) * _Interval
         Next
 
     End Sub
