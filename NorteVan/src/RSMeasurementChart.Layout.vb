@@ -304,7 +304,7 @@ Partial Public Class RSMeasurementChart
                 .GetSPHotSpotText(0).SetStyleResource("LabelStyle")
                 .SetText(0, "<y_value/>")
             End With
-            HCursor2Data = New WP_FacDataMarker(HCursor1Id, MyChartDisplay)
+            HCursor2Data = New WP_FacDataMarker(HCursor2Id, MyChartDisplay)
 
 
             ' This resource is used only through its Id, as the fill of the O markers' symbols.
@@ -406,7 +406,6 @@ Partial Public Class RSMeasurementChart
             ' 4096 chars = 32 x 32 pixels x 4 bytes. The loops below read exactly this many bytes,
             ' so the logo must be 32 x 32 with 4 bytes per pixel.
             Dim imageData(4095) As Char
-            Dim decoder As System.Text.UTF8Encoding = New System.Text.UTF8Encoding()
             Dim tempByteArray(0) As Byte
             For i As Integer = 0 To 31 'we loop all the pixels of the image
                 For j As Integer = 0 To 31
@@ -418,7 +417,7 @@ Partial Public Class RSMeasurementChart
                         ' 4 * (32 * 31) = 3968, and i = 31, j = 31, k = 3 lands at 4 * 31 + 3 =
                         ' 127. Every index stays within 0..4095.
                         imageData(4 * (32 * (31 - i) + j) + k) =
-                            decoder.GetChars(tempByteArray)(0)
+                            ChrW(tempByteArray(0))
                     Next
                 Next
             Next
@@ -428,8 +427,8 @@ Partial Public Class RSMeasurementChart
                 .SetFormat(False, ImageSourceFormat.ISF_ARGB32)
                 .SetSize(32, 32)
                 ' The char array is turned into one string for the image data; the length passed
-                ' is the full stream length, header included.
-                .SetData(New CMemoryPointer_char(New String(imageData), stream.Length))
+                ' is the pixel data length, header excluded.
+                .SetData(New CMemoryPointer_char(New String(imageData), imageData.Length))
             End With
 
             Dim Image As New WP_Image("CImage", "LogoImage", MyChartDisplay)
