@@ -291,7 +291,10 @@ Partial Public Class RSMeasurementChart
                                 Ymaximum(0) = 0.000000001
                                 YaxisMinimum(0) = 0
                             Else
-                                Ymaximum(0) = _YAxisMin * YNullPosMin(1)
+                                ' Both ranges lie below zero. The maximum rises to zero only when
+                                ' the voltage range ends at zero; otherwise it stays, and the step
+                                ' padding below aligns the zeros.
+                                Ymaximum(0) = Math.Max(_YAxisMax, _YAxisMin * _Y2AxisMax / _Y2AxisMin)
                                 YaxisMinimum(0) = _YAxisMin
                             End If
                             If (_Y2AxisMax = 0) And (_Y2AxisMin = 0) Then
@@ -316,7 +319,7 @@ Partial Public Class RSMeasurementChart
                                     End If
                                 End If
                             Else
-                                Ymaximum(1) = _Y2AxisMin * YNullPosMin(0)
+                                Ymaximum(1) = Math.Max(_Y2AxisMax, _Y2AxisMin * _YAxisMax / _YAxisMin)
                                 YaxisMinimum(1) = _Y2AxisMin
                             End If
                             If (_YAxisMax = 0) And (_YAxisMin = 0) Then
@@ -375,7 +378,7 @@ Partial Public Class RSMeasurementChart
                                 YaxisMinimum(1) = _Y2AxisMin
                             End If
                             Ymaximum(0) = -_YAxisMin
-                            YaxisMinimum(0) = _YAxisMax
+                            YaxisMinimum(0) = _YAxisMin
                         End If
                     ElseIf ZeroAlign(1) Then
                         If (YNullPosMin(0) > -1) Then
@@ -410,7 +413,7 @@ Partial Public Class RSMeasurementChart
                                 YaxisMinimum(0) = _YAxisMin
                             End If
                             Ymaximum(1) = -_Y2AxisMin
-                            YaxisMinimum(1) = _Y2AxisMax
+                            YaxisMinimum(1) = _Y2AxisMin
                         End If
 
                     Else
@@ -452,7 +455,7 @@ Partial Public Class RSMeasurementChart
                                     YaxisMinimum(1) = _Y2AxisMin
                                 Else
                                     Ymaximum(0) = _YAxisMin / YNullPosMin(1)
-                                    YaxisMinimum(0) = _YAxisMax
+                                    YaxisMinimum(0) = _YAxisMin
                                     Ymaximum(1) = _Y2AxisMax
                                     YaxisMinimum(1) = _Y2AxisMin
                                 End If
@@ -498,8 +501,8 @@ Partial Public Class RSMeasurementChart
                     ' Coarsens the axis with more divisions above zero until the two counts differ
                     ' by no more than 30% of the current axis count. NextInterval only ever
                     ' enlarges a step, so each pass lowers one count.
-                    While Math.Abs(YaxisDivision(0) - YaxisDivision(1)) > 0.3 * YaxisDivision(0)
-                        If YaxisDivision(0) > YaxisDivision(1) Then
+                    While Math.Abs(YaxisDivision(0) - YaxisDivision(1)) > 0.3 * Math.Abs(YaxisDivision(0))
+                        If Math.Abs(YaxisDivision(0)) > Math.Abs(YaxisDivision(1)) Then
                             Quantization(0) = NextInterval(Quantization(0))
                             YaxisMaximum(0) = NextHigher(Ymaximum(0), Quantization(0))
                             YaxisDivision(0) = Math.Round(YaxisMaximum(0) / Quantization(0))
