@@ -120,6 +120,8 @@ Partial Public Class RSMeasurementChart
 
                     If System.IO.File.Exists(CoreFileName) = False Then
                         ProgressWindow.Hide()
+                        _Rescanning = False
+                        _AutoYAxesEnabled = True
                         Exit Sub
                     End If
 
@@ -348,7 +350,7 @@ Partial Public Class RSMeasurementChart
                                                 If ShowTrace(Index) = True And TraceChannel(Index) > -1 Then
                                                     If Rescans < TotalCount - 1 Then
                                                         CurvesToZero(Index).XArray(Rescans) = StartTime
-                                                        If Mins(Index) > -10000000000.0 Then
+                                                        If Mins(Index) < 10000000000.0 Then
                                                             If Mins(Index) > Max2 Then Max2 = Mins(Index)
                                                             If Mins(Index) < Min2 Then Min2 = Mins(Index)
 
@@ -359,7 +361,7 @@ Partial Public Class RSMeasurementChart
                                                         End If
 
                                                         CurvesToSample(Index).XArray(Rescans) = StartTime
-                                                        If Volts(Index) > -10000000000.0 Then
+                                                        If Volts(Index) < 10000000000.0 Then
                                                             If Volts(Index) > Max Then Max = Volts(Index)
                                                             If Volts(Index) < Min Then Min = Volts(Index)
 
@@ -370,7 +372,7 @@ Partial Public Class RSMeasurementChart
                                                         End If
 
                                                         Curves(Index).XArray(Rescans) = StartTime
-                                                        If TotalPower(Index) > -10000000000.0 Then
+                                                        If TotalPower(Index) < 10000000000.0 Then
                                                             If TotalPower(Index) > MaxPower Then MaxPower = TotalPower(Index)
                                                             If TotalPower(Index) < MinPower Then MinPower = TotalPower(Index)
 
@@ -519,9 +521,11 @@ Partial Public Class RSMeasurementChart
                     End If
                     If System.IO.File.Exists(CurrentFile) = False Then
                         ProgressWindow.Hide()
+                        _Rescanning = False
+                        _AutoYAxesEnabled = True
                         Exit Sub
                     End If
-                    FS = New System.IO.FileStream(CurrentFile, System.IO.FileMode.Open)
+                    FS = New System.IO.FileStream(CurrentFile, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
                     BR = New System.IO.BinaryReader(FS)
                     ' Each record is 8 bytes: a Single voltage followed by a Single current.
                     ' Offset 500000 becomes byte 4000000.
@@ -591,9 +595,9 @@ Partial Public Class RSMeasurementChart
                                     FileNo += 1
                                     CurrentFile = CoreFileName & FileNo.ToString & ".raw"
                                     If System.IO.File.Exists(CurrentFile) = False Then
-                                        Exit Sub
+                                        Exit Do
                                     End If
-                                    FS = New System.IO.FileStream(CurrentFile, System.IO.FileMode.Open)
+                                    FS = New System.IO.FileStream(CurrentFile, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
                                     BR = New System.IO.BinaryReader(FS)
                                     FS.Position = 0
                                 End If
@@ -620,7 +624,7 @@ Partial Public Class RSMeasurementChart
                                 If Count = Points Then
                                     If Rescans < TotalCount - 1 Then
                                         CurvesToZero(0).XArray(Rescans) = LeftXValue + Period * Points * Rescans
-                                        If Mins(0) > -10000000000.0 Then
+                                        If Mins(0) < 10000000000.0 Then
                                             If Mins(0) > Max2 Then Max2 = Mins(0)
                                             If Mins(0) < Min2 Then Min2 = Mins(0)
 
@@ -630,7 +634,7 @@ Partial Public Class RSMeasurementChart
                                         Else : CurvesToZero(0).YArray(Rescans) = 0
                                         End If
                                         CurvesToSample(0).XArray(Rescans) = LeftXValue + Period * Points * Rescans
-                                        If Volts(0) > -10000000000.0 Then
+                                        If Volts(0) < 10000000000.0 Then
                                             If Volts(0) > Max Then Max = Volts(0)
                                             If Volts(0) < Min Then Min = Volts(0)
 
@@ -656,9 +660,9 @@ Partial Public Class RSMeasurementChart
                                     FileNo += 1
                                     CurrentFile = CoreFileName & FileNo.ToString & ".raw"
                                     If System.IO.File.Exists(CurrentFile) = False Then
-                                        Exit Sub
+                                        Exit Do
                                     End If
-                                    FS = New System.IO.FileStream(CurrentFile, System.IO.FileMode.Open)
+                                    FS = New System.IO.FileStream(CurrentFile, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
                                     BR = New System.IO.BinaryReader(FS)
                                     FS.Position = 0
                                 End If
@@ -720,12 +724,12 @@ Partial Public Class RSMeasurementChart
                                     FileNo += 1
                                     CurrentFile = CoreFileName & FileNo.ToString & ".raw"
                                     If System.IO.File.Exists(CurrentFile) = False Then
-                                        ' Unlike the other two modes, a missing next file here
+                                        ' As in the other two modes, a missing next file here
                                         ' leaves only the loop, so the points gathered so far are
                                         ' still drawn.
                                         Exit Do
                                     End If
-                                    FS = New System.IO.FileStream(CurrentFile, System.IO.FileMode.Open)
+                                    FS = New System.IO.FileStream(CurrentFile, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
                                     BR = New System.IO.BinaryReader(FS)
                                     FS.Position = 0
                                 End If
@@ -737,46 +741,52 @@ Partial Public Class RSMeasurementChart
                         If _ShowCurrent Then
                             ' Unfilled slots at the end have X = 0 and are cut off so they are not
                             ' drawn as a drop to time zero.
-                            Do While CurvesToZero(I).XArray(CurvesToZero(I).XArray.Length - 1) = 0
+                            Do While CurvesToZero(I).XArray.Length > 0 AndAlso CurvesToZero(I).XArray(CurvesToZero(I).XArray.Length - 1) = 0
                                 ReDim Preserve CurvesToZero(I).XArray(CurvesToZero(I).XArray.Length - 2)
                                 ReDim Preserve CurvesToZero(I).YArray(CurvesToZero(I).YArray.Length - 2)
                             Loop
-                            ' Current and power both set the primary axis. When both are shown,
-                            ' the power range set later takes its place.
-                            _YAxisMax = Max2
-                            ' A flat trace is given a 1% span so the axis range is not zero. For
-                            ' example, 2.0 gives 1.98. A flat trace at 0 still has no span.
-                            If Min2 = Max2 Then
-                                Min2 = Max2 - 0.01 * Math.Abs(Max2)
+                            If CurvesToZero(I).XArray.Length > 0 Then
+                                ' Current and power both set the primary axis. When both are shown,
+                                ' the power range set later takes its place.
+                                _YAxisMax = Max2
+                                ' A flat trace is given a 1% span so the axis range is not zero. For
+                                ' example, 2.0 gives 1.98. A flat trace at 0 still has no span.
+                                If Min2 = Max2 Then
+                                    Min2 = Max2 - 0.01 * Math.Abs(Max2)
+                                End If
+                                YAxisMin = Min2
+                                ' The second argument chooses the trace: 0 current, 1 voltage, 2
+                                ' power.
+                                UpdateTrace(CurvesToZero(I), 0)
                             End If
-                            YAxisMin = Min2
-                            ' The second argument chooses the trace: 0 current, 1 voltage, 2
-                            ' power.
-                            UpdateTrace(CurvesToZero(I), 0)
                         End If
                         If _ShowVoltage Then
-                            Do While CurvesToSample(I).XArray(CurvesToSample(I).XArray.Length - 1) = 0
+                            Do While CurvesToSample(I).XArray.Length > 0 AndAlso CurvesToSample(I).XArray(CurvesToSample(I).XArray.Length - 1) = 0
                                 ReDim Preserve CurvesToSample(I).XArray(CurvesToSample(I).XArray.Length - 2)
                                 ReDim Preserve CurvesToSample(I).YArray(CurvesToSample(I).YArray.Length - 2)
                             Loop
-                            _Y2AxisMax = Max
-                            If Min = Max Then
-                                Min = Max - 0.01 * Math.Abs(Max)
+                            If CurvesToSample(I).XArray.Length > 0 Then
+                                _Y2AxisMax = Max
+                                If Min = Max Then
+                                    Min = Max - 0.01 * Math.Abs(Max)
+                                End If
+                                Y2AxisMin = Min
+                                UpdateTrace(CurvesToSample(I), 1)
                             End If
-                            Y2AxisMin = Min
-                            UpdateTrace(CurvesToSample(I), 1)
                         End If
                         If _ShowPower Then
-                            Do While Curves(I).XArray(Curves(I).XArray.Length - 1) = 0
+                            Do While Curves(I).XArray.Length > 0 AndAlso Curves(I).XArray(Curves(I).XArray.Length - 1) = 0
                                 ReDim Preserve Curves(I).XArray(Curves(I).XArray.Length - 2)
                                 ReDim Preserve Curves(I).YArray(Curves(I).YArray.Length - 2)
                             Loop
-                            _YAxisMax = MaxPower
-                            If MinPower = MaxPower Then
-                                MinPower = MaxPower - 0.01 * Math.Abs(MaxPower)
+                            If Curves(I).XArray.Length > 0 Then
+                                _YAxisMax = MaxPower
+                                If MinPower = MaxPower Then
+                                    MinPower = MaxPower - 0.01 * Math.Abs(MaxPower)
+                                End If
+                                YAxisMin = MinPower
+                                UpdateTrace(Curves(I), 2)
                             End If
-                            YAxisMin = MinPower
-                            UpdateTrace(Curves(I), 2)
                         End If
                     End If
                 Next
