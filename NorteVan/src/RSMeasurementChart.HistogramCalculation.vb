@@ -147,7 +147,6 @@ Partial Public Class RSMeasurementChart
                                 sArr = sNextLine.Split(_ValueSeparator)
                                 VPNow = VPNow + 1
                                 CurrentTime = System.Convert.ToDateTime(sArr(0)).Subtract(StartTimeOfLine).TotalSeconds
-                                VPNow = VPNow + 1
 
                                 ' Each channel takes three adjacent columns: voltage at
                                 ' ChannelIndex, current at +1 and power at +2. A channel missing
@@ -184,8 +183,8 @@ Partial Public Class RSMeasurementChart
                             sNextLine = LineInput(12)
                             ProgressWindow.ProgressValue = VPNow
                         Loop While VPNow < ValuesToCalculate And Not EOF(12)
-                        FileClose(12)
                     End If
+                    FileClose(12)
                 Else
                     '*****************************************************
                     '*****************************************************
@@ -265,6 +264,7 @@ Partial Public Class RSMeasurementChart
                             CurrentFileNumber = CurrentFileNumber + 1
                             CurrentFilePath = CoreFileName & CurrentFileNumber.ToString() & ".raw"
                             If Not System.IO.File.Exists(CurrentFilePath) Then
+                                ProgressWindow.Hide()
                                 Return False
                             End If
                             fs = New System.IO.FileStream(CurrentFilePath, FileMode.Open)
@@ -355,7 +355,6 @@ Partial Public Class RSMeasurementChart
                                 VPNow = VPNow + 1
                                 CurrentTime = System.Convert.ToDateTime(sArr(0)).Subtract(StartTimeOfLine).TotalSeconds
 
-                                VPNow = VPNow + 1
                                 If Not sArr(ChannelIndex(_ChannelNumber)).ToLower.StartsWith("nan") And VoltageHist.Valid Then
                                     v = Val(sArr(ChannelIndex(_ChannelNumber)))
                                     VoltageHist.ValueCount += 1
@@ -385,8 +384,8 @@ Partial Public Class RSMeasurementChart
                             ' where the first pass stopped.
                             ProgressWindow.ProgressValue = ValuesToCalculate + VPNow
                         Loop While VPNow < ValuesToCalculate And Not EOF(12)
-                        FileClose(12)
                     End If
+                    FileClose(12)
                 Else
                     '******************************
                     ValuesPerFile = CInt(_ValueCount / _FileCount)
