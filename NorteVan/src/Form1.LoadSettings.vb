@@ -326,14 +326,14 @@ Partial Public Class Form1
                                     End If
                                     Text = LineInput(1)
                                     DoubleValue = Val(Text)
-                                    ' A threshold outside 0.000002 to 0.03 is ignored, and the
+                                    ' A threshold outside 0.000002 to 0.13 is ignored, and the
                                     ' value set by DefaultAutorangeSettings stays.
-                                    If DoubleValue >= 0.000002 And DoubleValue <= 0.03 Then
+                                    If DoubleValue >= 0.000002 And DoubleValue <= 0.13 Then
                                         .UpshiftThreshold = DoubleValue
                                     End If
                                     Text = LineInput(1)
                                     DoubleValue = Val(Text)
-                                    If DoubleValue >= 0.000002 And DoubleValue <= 0.03 Then
+                                    If DoubleValue >= 0.000002 And DoubleValue <= 0.13 Then
                                         .DownshiftThreshold = DoubleValue
                                     End If
                                     Text = LineInput(1)

@@ -70,8 +70,7 @@ Public Class RangingSettings
         Set(value As Double)
             SettingValues = True
 
-            ' Same 2 µs .. 130 ms limits as the upshift threshold, although the ms field for
-            ' downshift only goes up to 30 and LoadSettings accepts at most 0.03 s.
+            ' Same 2 µs .. 130 ms limits as the upshift threshold.
             If value < 0.13 Then
                 If value > 0.000002 Then
                     _AllSettings.DownshiftThreshold = value
@@ -285,8 +284,8 @@ Public Class RangingSettings
                     DownThresholdNumericUpDown.DecimalPlaces = 3
                     DownThresholdNumericUpDown.Increment = 0.1
                     DownThresholdNumericUpDown.Value = DownThresholdNumericUpDown.Minimum
-                    ' Downshift in ms stops at 30 (30 ms), unlike the 130 used for upshift.
-                    DownThresholdNumericUpDown.Maximum = 30
+                    ' Downshift in ms stops at 130 (130 ms), the same as upshift.
+                    DownThresholdNumericUpDown.Maximum = 130
                     DownThresholdNumericUpDown.Value = DownThresholdNumericUpDown.Maximum
                     DownThresholdNumericUpDown.Minimum = 0.002
                     DownThresholdNumericUpDown.Value = 1000 * _AllSettings.DownshiftThreshold
@@ -296,7 +295,7 @@ Public Class RangingSettings
                     DownThresholdNumericUpDown.Value = DownThresholdNumericUpDown.Maximum
                     DownThresholdNumericUpDown.Minimum = 0.000002
                     DownThresholdNumericUpDown.Value = DownThresholdNumericUpDown.Minimum
-                    DownThresholdNumericUpDown.Maximum = 0.03
+                    DownThresholdNumericUpDown.Maximum = 0.13
                     DownThresholdNumericUpDown.Value = _AllSettings.DownshiftThreshold
             End Select
         Catch ex As Exception
@@ -429,7 +428,7 @@ Public Class RangingSettings
                         ' downshift threshold
                         Inputstring = LineInput(1)
                         validator = Val(Inputstring)
-                        If validator >= 0.000002 And validator <= 0.03 Then
+                        If validator >= 0.000002 And validator <= 0.13 Then
                             Settings.DownshiftThreshold = validator
                         End If
 
