@@ -64,8 +64,8 @@ Public Class ValueBox
             Else
                 Offset = 0
             End If
-            ' ToString uses the current culture's decimal separator, while Val in the getters only
-            ' accepts a period.
+            ' ToString uses the current culture's decimal separator, which Val in the getters reads
+            ' with the same culture.
             ESV = (aValue.ToString(BasisValuestring(Offset))) & " " & Unit(EngExponent + 6)
         Catch ex As Exception
             Form1.ProgramLogging(ex.ToString)
@@ -73,11 +73,25 @@ Public Class ValueBox
         Return ESV
     End Function
 
+    ''' <summary>
+    ''' Reads text written by Engineeringstring back as a number, applying the SI prefix. Text that
+    ''' is not in that form, such as "#####", gives 0.
+    ''' </summary>
+    Private Function Val(ByVal Text As String) As Double
+        Dim Parts() As String = Text.Split(" "c)
+        Dim Mantissa As Double
+        If Parts.Length <> 2 OrElse Not Double.TryParse(Parts(0), Globalization.NumberStyles.Float, Globalization.CultureInfo.CurrentCulture, Mantissa) Then Return 0
+        Dim Prefix As Integer = If(Parts(1).Length > 0, "afpnµm kMGT".IndexOf(Parts(1)(0)), -1)
+        If Prefix < 0 Then Prefix = 6
+        Return Mantissa * 10 ^ (3 * (Prefix - 6))
+    End Function
+
     Private _XCursorIsLeft As Boolean = True
     Private _ShowCursors As Boolean = True
+    Private _ShowCursorsAnchors() As AnchorStyles
     ''' <summary>
     ''' Setting False hides the time row, pins the lower controls to the bottom and shrinks the form
-    ''' to 242. Setting True only sets the height to 350.
+    ''' to 242. Setting True sets the height to 350, shows the time row and restores the anchors.
     ''' </summary>
     Public Property ShowCursors() As Boolean
         Get
@@ -87,7 +101,30 @@ Public Class ValueBox
             _ShowCursors = Value
             If _ShowCursors Then
                 Me.Size = New Size(Me.Width, 350)
+                If _ShowCursorsAnchors IsNot Nothing Then
+                    MinimumGroupBox.Anchor = _ShowCursorsAnchors(0)
+                    MaximumGroupBox.Anchor = _ShowCursorsAnchors(1)
+                    AverageGroupBox.Anchor = _ShowCursorsAnchors(2)
+                    RMSGroupBox.Anchor = _ShowCursorsAnchors(3)
+                    AcRMSGroupBox.Anchor = _ShowCursorsAnchors(4)
+                    ELabel.Anchor = _ShowCursorsAnchors(5)
+                    QLabel.Anchor = _ShowCursorsAnchors(6)
+                    EnergyTextBox.Anchor = _ShowCursorsAnchors(7)
+                    ChargeTextBox.Anchor = _ShowCursorsAnchors(8)
+                    _ShowCursorsAnchors = Nothing
+                End If
+                LeftTimeLabel.Visible = True
+                LeftTimeTextBox.Visible = True
+                DeltaTimeLabel.Visible = True
+                DeltaTimeTextBox.Visible = True
+                RightTimeLabel.Visible = True
+                RightTimeTextBox.Visible = True
             Else
+                If _ShowCursorsAnchors Is Nothing Then
+                    _ShowCursorsAnchors = {MinimumGroupBox.Anchor, MaximumGroupBox.Anchor, AverageGroupBox.Anchor,
+                        RMSGroupBox.Anchor, AcRMSGroupBox.Anchor, ELabel.Anchor, QLabel.Anchor,
+                        EnergyTextBox.Anchor, ChargeTextBox.Anchor}
+                End If
                 ' The anchors must be set before the resize. A Bottom anchor makes these controls
                 ' move up with the bottom edge when the height shrinks.
                 MinimumGroupBox.Anchor = AnchorStyles.Bottom
@@ -170,8 +207,8 @@ Public Class ValueBox
 
     Public Property LeftTime() As Double
         Get
-            ' Val stops at the space, so the getter returns the mantissa without the prefix.
-            ' "1.2340 kV" reads back as 1.234, and "#####" reads back as 0.
+            ' Val applies the prefix, so "1.2340 kV" reads back as 1234, and "#####" reads back
+            ' as 0.
             LeftTime = Val(LeftTimeTextBox.Text)
         End Get
         Set(ByVal Value As Double)
