@@ -131,7 +131,7 @@ Partial Public Class Form1
 
                         RawFileName = BaseName & FileCount.ToString & ".raw"
 
-                        MyStream = New FileStream(RawFileName, FileMode.Open)
+                        MyStream = New FileStream(RawFileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                         MyReader = New BinaryReader(MyStream)
                         MyStream.Position = 0
 
@@ -472,7 +472,7 @@ Partial Public Class Form1
                 FileClose(33)
             End If
 
-            MyStream = New FileStream(PathName, FileMode.Open)
+            MyStream = New FileStream(PathName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
             MyReader = New BinaryReader(MyStream)
             MyStream.Position = 0
 

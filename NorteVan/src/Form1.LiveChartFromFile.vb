@@ -73,7 +73,7 @@ Partial Public Class Form1
                     FileClose(33)
                 End If
 
-                stream = New FileStream(PathName, FileMode.Open)
+                stream = New FileStream(PathName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                 BinReader = New BinaryReader(stream)
                 stream.Position = 0
                 ' Each sample is 8 bytes: a voltage Single followed by a current Single. A

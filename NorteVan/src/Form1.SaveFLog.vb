@@ -287,7 +287,7 @@ Partial Public Class Form1
 
                     'Open data file
                     CurrentFlogFile = BaseName.Remove(BaseName.LastIndexOf("_") + 1) + i.ToString + ".raw"
-                    FStream = New FileStream(CurrentFlogFile, FileMode.Open)
+                    FStream = New FileStream(CurrentFlogFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                     FReader = New BinaryReader(FStream)
                     FStream.Position = 0
 

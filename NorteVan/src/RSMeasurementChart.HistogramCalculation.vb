@@ -210,7 +210,7 @@ Partial Public Class RSMeasurementChart
                         ProgressWindow.Hide()
                         Return False
                     End If
-                    fs = New System.IO.FileStream(CurrentFilePath, FileMode.Open)
+                    fs = New System.IO.FileStream(CurrentFilePath, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                     br = New System.IO.BinaryReader(fs)
                     ' Each record is 8 bytes: a 4-byte Single voltage and then a 4-byte Single
                     ' current. A record index therefore maps to byte offset index * 8.
@@ -267,7 +267,7 @@ Partial Public Class RSMeasurementChart
                                 ProgressWindow.Hide()
                                 Return False
                             End If
-                            fs = New System.IO.FileStream(CurrentFilePath, FileMode.Open)
+                            fs = New System.IO.FileStream(CurrentFilePath, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                             br = New System.IO.BinaryReader(fs)
                             fs.Position = 0
                         End If
@@ -400,7 +400,7 @@ Partial Public Class RSMeasurementChart
                         ProgressWindow.Hide()
                         Return False
                     End If
-                    fs = New System.IO.FileStream(CurrentFilePath, FileMode.Open)
+                    fs = New System.IO.FileStream(CurrentFilePath, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                     br = New System.IO.BinaryReader(fs)
                     fs.Position = IndexInSelectedFile * 8
                     Do
@@ -439,7 +439,7 @@ Partial Public Class RSMeasurementChart
                             If Not System.IO.File.Exists(CurrentFilePath) Then
                                 Return False
                             End If
-                            fs = New System.IO.FileStream(CurrentFilePath, FileMode.Open)
+                            fs = New System.IO.FileStream(CurrentFilePath, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                             br = New System.IO.BinaryReader(fs)
                             fs.Position = 0
                         End If

@@ -300,7 +300,7 @@ Partial Public Class RSMeasurementChart
 
                         ' Each raw record is 8 bytes, a Single voltage followed by a Single
                         ' current, so a value index times 8 gives the byte offset.
-                        fileData = New FileStream(filename, FileMode.Open)
+                        fileData = New FileStream(filename, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                         BinaryRead = New BinaryReader(fileData)
 
                         ' set streamposition to actual grid value minus offset if necessary
@@ -352,7 +352,7 @@ Partial Public Class RSMeasurementChart
                                     Return False
                                 End If
 
-                                fileData = New FileStream(filename, FileMode.Open)
+                                fileData = New FileStream(filename, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                                 BinaryRead = New BinaryReader(fileData)
                                 fileData.Position = 0
                             End If
@@ -386,7 +386,7 @@ Partial Public Class RSMeasurementChart
                             filename = CoreFileName & ".raw"
                         End If
 
-                        fileData = New FileStream(filename, FileMode.Open)
+                        fileData = New FileStream(filename, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                         BinaryRead = New BinaryReader(fileData)
 
                         ' set streamposition to actual grid value minus offset if necessary
@@ -429,7 +429,7 @@ Partial Public Class RSMeasurementChart
                                     Return False
                                 End If
 
-                                fileData = New FileStream(filename, FileMode.Open)
+                                fileData = New FileStream(filename, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                                 BinaryRead = New BinaryReader(fileData)
                                 fileData.Position = 0
                             End If
@@ -739,7 +739,7 @@ Partial Public Class RSMeasurementChart
                         filename = CoreFileName & ".raw"
                     End If
 
-                    fileData = New FileStream(filename, FileMode.Open)
+                    fileData = New FileStream(filename, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                     BinaryRead = New BinaryReader(fileData)
 
                     ' set streamposition to actual grid value minus offset if necessary
@@ -800,7 +800,7 @@ Partial Public Class RSMeasurementChart
                                 Return False
                             End If
 
-                            fileData = New FileStream(filename, FileMode.Open)
+                            fileData = New FileStream(filename, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                             BinaryRead = New BinaryReader(fileData)
                             fileData.Position = 0
                         End If

@@ -170,7 +170,7 @@ Partial Public Class RSMeasurementChart
                             ProgressWindow.Hide()
                             Return (False)
                         End If
-                        InputStr = New FileStream(FilePath, FileMode.Open)
+                        InputStr = New FileStream(FilePath, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                         InputBin = New BinaryReader(InputStr)
                         ' Each sample is two 4-byte Singles, voltage then current, so sample n
                         ' starts at byte n * 8.
@@ -223,7 +223,7 @@ Partial Public Class RSMeasurementChart
                                 If File.Exists(FilePath) = False Then
                                     Return (False)
                                 End If
-                                InputStr = New FileStream(FilePath, FileMode.Open)
+                                InputStr = New FileStream(FilePath, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                                 InputBin = New BinaryReader(InputStr)
                                 InputStr.Position = 0
                             End If
@@ -383,7 +383,7 @@ Partial Public Class RSMeasurementChart
                             ProgressWindow.Hide()
                             Return (False)
                         End If
-                        InputStr = New FileStream(FilePath, FileMode.Open)
+                        InputStr = New FileStream(FilePath, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                         InputBin = New BinaryReader(InputStr)
                         ' Uses 8 bytes per sample: a voltage Single followed by a current Single.
                         InputStr.Position = Left * 8
@@ -413,7 +413,7 @@ Partial Public Class RSMeasurementChart
                                 If File.Exists(FilePath) = False Then
                                     Return (False)
                                 End If
-                                InputStr = New FileStream(FilePath, FileMode.Open)
+                                InputStr = New FileStream(FilePath, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                                 InputBin = New BinaryReader(InputStr)
                                 InputStr.Position = 0
                             End If
