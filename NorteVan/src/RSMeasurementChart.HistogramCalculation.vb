@@ -437,6 +437,7 @@ Partial Public Class RSMeasurementChart
                             CurrentFileNumber = CurrentFileNumber + 1
                             CurrentFilePath = CoreFileName & CurrentFileNumber.ToString() & ".raw"
                             If Not System.IO.File.Exists(CurrentFilePath) Then
+                                ProgressWindow.Hide()
                                 Return False
                             End If
                             fs = New System.IO.FileStream(CurrentFilePath, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)

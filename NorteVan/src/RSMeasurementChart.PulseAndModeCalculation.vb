@@ -426,6 +426,7 @@ Partial Public Class RSMeasurementChart
                                 filename = CoreFileName & NextFile.ToString & ".raw"
 
                                 If System.IO.File.Exists(filename) = False Then
+                                    ProgressWindow.Hide()
                                     Return False
                                 End If
 
@@ -797,6 +798,7 @@ Partial Public Class RSMeasurementChart
                             filename = CoreFileName & NextFile.ToString & ".raw"
 
                             If System.IO.File.Exists(filename) = False Then
+                                ProgressWindow.Hide()
                                 Return False
                             End If
 
