@@ -36,7 +36,7 @@ Partial Public Class RSMeasurementChart
         Dim sNextLine As String = ""
         Dim sArr() As String
         Dim StartTimeOfLine As Date
-        Dim ChannelIndex() As Integer = {-1, -1, -1, -1}
+        Dim ChannelIndex() As Integer = {-1, -1, -1, -1, -1}
         Dim HeaderInfoFound As Boolean = False
         '****
         Dim VoltageBinNo As Integer
@@ -85,7 +85,7 @@ Partial Public Class RSMeasurementChart
                         sArr = sNextLine.Split(_ValueSeparator)
                         If sArr.Length > 1 Then
                             ' The channel is read from the second character of header fields 1, 4,
-                            ' 7 and 10. A field shorter than two characters throws and ends in the
+                            ' 7, 10 and 13. A field shorter than two characters throws and ends in the
                             ' Catch.
                             If sArr(1).Substring(1, 1) = "1" Then
                                 ChannelIndex(0) = 1
@@ -106,6 +106,11 @@ Partial Public Class RSMeasurementChart
                             If sArr.Length > 10 Then
                                 If sArr(10).Substring(1, 1) = "4" Then
                                     ChannelIndex(3) = 10
+                                End If
+                            End If
+                            If sArr.Length > 13 Then
+                                If sArr(13).Substring(1, 1) = "5" Then
+                                    ChannelIndex(4) = 13
                                 End If
                             End If
                         End If
@@ -321,6 +326,11 @@ Partial Public Class RSMeasurementChart
                             If sArr.Length > 10 Then
                                 If sArr(10).Substring(1, 1) = "4" Then
                                     ChannelIndex(3) = 10
+                                End If
+                            End If
+                            If sArr.Length > 13 Then
+                                If sArr(13).Substring(1, 1) = "5" Then
+                                    ChannelIndex(4) = 13
                                 End If
                             End If
                         End If

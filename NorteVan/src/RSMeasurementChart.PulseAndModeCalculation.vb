@@ -22,7 +22,7 @@ Partial Public Class RSMeasurementChart
         Dim Delta As Double
         Dim Line As String = "" 'data line
         Dim LineParts() As String
-        Dim StartIndexes() As Integer = {-1, -1, -1, -1}
+        Dim StartIndexes() As Integer = {-1, -1, -1, -1, -1}
         Dim MemoryRead As Boolean
         Dim VBins(15) As Double
         Dim IBins(15) As Double
@@ -86,7 +86,7 @@ Partial Public Class RSMeasurementChart
                             LineParts = Line.Split(_ValueSeparator)
                             If LineParts.Length > 1 Then
                                 ' The first line after the "#" header holds the column names. The
-                                ' second character of columns 1, 4, 7 and 10 gives the channel
+                                ' second character of columns 1, 4, 7, 10 and 13 gives the channel
                                 ' digit. An entry left at -1 means that channel's columns were not
                                 ' found.
                                 If LineParts(1).Substring(1, 1) = "1" Then StartIndexes(0) = 1
@@ -102,6 +102,10 @@ Partial Public Class RSMeasurementChart
 
                                 If LineParts.Length > 10 Then
                                     If LineParts(10).Substring(1, 1) = "4" Then StartIndexes(3) = 10
+                                End If
+
+                                If LineParts.Length > 13 Then
+                                    If LineParts(13).Substring(1, 1) = "5" Then StartIndexes(4) = 13
                                 End If
                             End If
                         End If
@@ -544,7 +548,7 @@ Partial Public Class RSMeasurementChart
         Dim Delta As Double
         Dim Line As String = "" 'data line
         Dim LineParts() As String
-        Dim StartIndexes() As Integer = {-1, -1, -1, -1}
+        Dim StartIndexes() As Integer = {-1, -1, -1, -1, -1}
         Dim ModeIndex As Integer
         Dim ModeRow As TableCollection.OperationModeResultsRow
         Dim Cmin(Modes.Rows.Count - 1) As Double
@@ -623,6 +627,10 @@ Partial Public Class RSMeasurementChart
 
                             If LineParts.Length > 10 Then
                                 If LineParts(10).Substring(1, 1) = "4" Then StartIndexes(3) = 10
+                            End If
+
+                            If LineParts.Length > 13 Then
+                                If LineParts(13).Substring(1, 1) = "5" Then StartIndexes(4) = 13
                             End If
                         End If
                     End If

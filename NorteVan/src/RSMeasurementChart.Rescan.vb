@@ -17,11 +17,11 @@ Partial Public Class RSMeasurementChart
         Dim ValuesPerFile As Integer
         Dim K As Integer
         Dim CurrentValue As Double = 0
-        ' One entry per channel 0 to 3. CurvesToZero carries the current trace, CurvesToSample the
+        ' One entry per channel 0 to 4. CurvesToZero carries the current trace, CurvesToSample the
         ' voltage trace and Curves the power trace, as the drawing loop shows.
-        Dim CurvesToZero(3) As Form1.Curve
-        Dim CurvesToSample(3) As Form1.Curve
-        Dim Curves(3) As Form1.Curve
+        Dim CurvesToZero(4) As Form1.Curve
+        Dim CurvesToSample(4) As Form1.Curve
+        Dim Curves(4) As Form1.Curve
         Dim I As Integer
         Dim Rescans As Integer = 0
         Dim CurrentFile As String
@@ -34,33 +34,37 @@ Partial Public Class RSMeasurementChart
         Dim Min2 As Double = 1.0E+10
         Dim MaxPower As Double = -1.0E+10
         Dim MinPower As Double = 1.0E+10
-        Dim Mins(3) As Double
-        Dim Volts(3) As Double
-        Dim TotalPower(3) As Double
+        Dim Mins(4) As Double
+        Dim Volts(4) As Double
+        Dim TotalPower(4) As Double
         Dim Tempstr As String = ""
         Dim StringSplit() As String
-        Dim TraceChannel(3) As Integer
-        Dim ShowTrace(3) As Boolean
+        Dim TraceChannel(4) As Integer
+        Dim ShowTrace(4) As Boolean
         ' -1.0E+10 marks an empty accumulator. At plot time a value equal to it is not drawn; the
         ' previous point is repeated instead.
         Mins(0) = -1.0E+10
         Mins(1) = -1.0E+10
         Mins(2) = -1.0E+10
         Mins(3) = -1.0E+10
+        Mins(4) = -1.0E+10
         Volts(0) = -1.0E+10
         Volts(1) = -1.0E+10
         Volts(2) = -1.0E+10
         Volts(3) = -1.0E+10
+        Volts(4) = -1.0E+10
         TotalPower(0) = -1.0E+10
         TotalPower(1) = -1.0E+10
         TotalPower(2) = -1.0E+10
         TotalPower(3) = -1.0E+10
+        TotalPower(4) = -1.0E+10
         ' -1 means the header did not assign a column to that channel, so the channel is skipped
         ' even when its trace is shown.
         TraceChannel(0) = -1
         TraceChannel(1) = -1
         TraceChannel(2) = -1
         TraceChannel(3) = -1
+        TraceChannel(4) = -1
 
         Try
             ' _Rescanning blocks re-entry. Application.DoEvents inside the read loops lets UI
@@ -110,7 +114,7 @@ Partial Public Class RSMeasurementChart
                     Dim FirstDate As Date
 
                     ' Current and voltage come from the selected channel. Each power trace adds
-                    ' its own channel. Channel numbers must be 0 to 3.
+                    ' its own channel. Channel numbers must be 0 to 4.
                     If _ShowCurrent Or _ShowVoltage Then ShowTrace(_ChannelNumber) = True
                     If _ShowPower = True Then
                         For I = 0 To PowerTraceCount - 1
@@ -150,6 +154,9 @@ Partial Public Class RSMeasurementChart
                             If StringSplit.Length > 10 Then
                                 If StringSplit(10).Substring(1, 1) = "4" Then TraceChannel(3) = 10
                             End If
+                            If StringSplit.Length > 13 Then
+                                If StringSplit(13).Substring(1, 1) = "5" Then TraceChannel(4) = 13
+                            End If
                         End If
                     End If
                     ' The first data row's timestamp becomes time zero. Every X value is seconds
@@ -164,7 +171,7 @@ Partial Public Class RSMeasurementChart
                     End If
                     ' Arrays are allocated only for shown traces. Hidden traces keep Nothing and
                     ' are never touched, because every later access is gated by ShowTrace.
-                    For Index = 0 To 3
+                    For Index = 0 To 4
                         If ShowTrace(Index) = True Then
                             ReDim Curves(Index).XArray(TotalCount - 1)
                             ReDim Curves(Index).YArray(TotalCount - 1)
@@ -195,7 +202,7 @@ Partial Public Class RSMeasurementChart
                     'Plot the values.
                     Select Case Form1.DataCompression
                         Case Form1.CompressionMode.Average
-                            For Index = 0 To 3
+                            For Index = 0 To 4
                                 ' The average starts from 0 only for channels that are both shown
                                 ' and present in the header.
                                 If ShowTrace(Index) = True And TraceChannel(Index) > -1 Then
@@ -216,7 +223,7 @@ Partial Public Class RSMeasurementChart
                                         TempSpan = TempDate.Subtract(FirstDate)
                                         StartTime = TempSpan.TotalSeconds
 
-                                        For Index = 0 To 3
+                                        For Index = 0 To 4
                                             If ShowTrace(Index) = True And TraceChannel(Index) > -1 Then
                                                 ' Column TraceChannel feeds the voltage trace, +1
                                                 ' the current trace and +2 the power trace. Val
@@ -238,7 +245,7 @@ Partial Public Class RSMeasurementChart
                                         ' The block is complete. For example, with Points 4 and
                                         ' currents 1, 2, 3 and 4 the plotted value is 2.5.
                                         If Count = Points Then
-                                            For Index = 0 To 3
+                                            For Index = 0 To 4
                                                 If ShowTrace(Index) = True And TraceChannel(Index) > -1 Then
                                                     Mins(Index) = Mins(Index) / Points
                                                     Volts(Index) = Volts(Index) / Points
@@ -311,7 +318,7 @@ Partial Public Class RSMeasurementChart
                             End If
                         ' The minimum search starts at +1.0E+10 so any accepted reading is lower.
                         Case Form1.CompressionMode.NegPeak
-                            For Index = 0 To 3
+                            For Index = 0 To 4
                                 Mins(Index) = 1.0E+10
                                 Volts(Index) = 1.0E+10
                                 TotalPower(Index) = 1.0E+10
@@ -328,7 +335,7 @@ Partial Public Class RSMeasurementChart
                                         TempSpan = TempDate.Subtract(FirstDate)
                                         StartTime = TempSpan.TotalSeconds
 
-                                        For Index = 0 To 3
+                                        For Index = 0 To 4
                                             If ShowTrace(Index) = True And TraceChannel(Index) > -1 Then
                                                 Value1 = Val(StringSplit(TraceChannel(Index)))
                                                 Value2 = Val(StringSplit(TraceChannel(Index) + 1))
@@ -346,7 +353,7 @@ Partial Public Class RSMeasurementChart
                                         Next
 
                                         If Count = Points Then
-                                            For Index = 0 To 3
+                                            For Index = 0 To 4
                                                 If ShowTrace(Index) = True And TraceChannel(Index) > -1 Then
                                                     If Rescans < TotalCount - 1 Then
                                                         CurvesToZero(Index).XArray(Rescans) = StartTime
@@ -401,7 +408,7 @@ Partial Public Class RSMeasurementChart
                         ' Any mode other than Average or NegPeak takes the block maximum, starting
                         ' from the -1.0E+10 sentinel.
                         Case Else
-                            For Index = 0 To 3
+                            For Index = 0 To 4
                                 Mins(Index) = -1.0E+10
                                 Volts(Index) = -1.0E+10
                                 TotalPower(Index) = -1.0E+10
@@ -418,7 +425,7 @@ Partial Public Class RSMeasurementChart
                                         TempSpan = TempDate.Subtract(FirstDate)
                                         StartTime = TempSpan.TotalSeconds
 
-                                        For Index = 0 To 3
+                                        For Index = 0 To 4
                                             If ShowTrace(Index) = True And TraceChannel(Index) > -1 Then
                                                 Value1 = Val(StringSplit(TraceChannel(Index)))
                                                 Value2 = Val(StringSplit(TraceChannel(Index) + 1))
@@ -436,7 +443,7 @@ Partial Public Class RSMeasurementChart
                                         Next
 
                                         If Count = Points Then
-                                            For Index = 0 To 3
+                                            For Index = 0 To 4
                                                 If ShowTrace(Index) = True And TraceChannel(Index) > -1 Then
                                                     If Rescans < TotalCount - 1 Then
                                                         CurvesToZero(Index).XArray(Rescans) = StartTime
@@ -736,7 +743,7 @@ Partial Public Class RSMeasurementChart
                             Loop While Rescans < TotalCount
                     End Select
                 End If
-                For I = 0 To 3
+                For I = 0 To 4
                     If ShowTrace(I) = True Then
                         If _ShowCurrent Then
                             ' Unfilled slots at the end have X = 0 and are cut off so they are not

@@ -27,7 +27,7 @@ Partial Public Class RSMeasurementChart
         Dim T_Label As Double
         Dim Line As String = ""
         Dim Values() As String
-        Dim ValueIndices() As Integer = {-1, -1, -1, -1}
+        Dim ValueIndices() As Integer = {-1, -1, -1, -1, -1}
         Dim Start_Time As DateTime
 
         '''''''''''''''''''
@@ -66,7 +66,7 @@ Partial Public Class RSMeasurementChart
                             ' Determine column number(s) for current / voltage
                             If (Values.Length > 1) Then
                                 ' Header cells are checked by their second character. Channel
-                                ' blocks start at columns 1, 4, 7 and 10, with three columns each:
+                                ' blocks start at columns 1, 4, 7, 10 and 13, with three columns each:
                                 ' voltage, current and power at offsets 0, 1 and 2. A header cell
                                 ' shorter than two characters throws, and the method then returns
                                 ' False. -1 marks a channel that was not found.
@@ -81,6 +81,9 @@ Partial Public Class RSMeasurementChart
                             End If
                             If (Values.Length > 10) Then
                                 If Values(10).Substring(1, 1) = "4" Then ValueIndices(3) = 10
+                            End If
+                            If (Values.Length > 13) Then
+                                If Values(13).Substring(1, 1) = "5" Then ValueIndices(4) = 13
                             End If
                         End If
                         ' The first data row sets Start_Time, and every later timestamp becomes
