@@ -119,6 +119,35 @@ Public Class ChartToolTests
         Assert.False(CType(Member(Chart, "ProgressWindow"), Form).Visible)
     End Sub
 
+    <Fact>
+    Public Sub RestoreIntervalShowsTheDefaultRangeAroundTheViewsCentre()
+        Dim Chart As RSMeasurementChart = RampChart()
+        Chart.DefaultXRange = 6.0
+        Chart.ChangeViewport(4.0, 5.0, False)
+        Chart.RestoreIntervalButton.PerformClick()
+        Assert.Equal(1.5, Chart.XViewMin, 9)
+        Assert.Equal(7.5, Chart.XViewMax, 9)
+    End Sub
+
+    <Fact>
+    Public Sub RescanOfAnAveragedRangePastTheRecordingsEndDrawsWhatItFoundAndAllowsTheNextRescan()
+        Dim BaseName As String = Path.Combine(Folder, "avg")
+        Using Writer As New BinaryWriter(File.Create(BaseName & ".raw"))
+            For n As Integer = 0 To 999
+                Writer.Write(5.0F) : Writer.Write(CSng(n * 0.001))
+            Next
+        End Using
+        NorteVan.My.MyProject.Forms.Form1.DataCompression = Form1.CompressionMode.Average
+        Dim Chart As RSMeasurementChart = RampChart()
+        Chart.FileType = "raw" : Chart.CoreFileName = BaseName : Chart.FileCount = 1
+        Chart.ValueCount = 1000 : Chart.Period = 0.01
+        Chart.Rescan(8.0, 12.0)
+        Assert.False(CBool(Member(Chart, "_Rescanning")))
+        Assert.False(CType(Member(Chart, "ProgressWindow"), Form).Visible)
+        Chart.Rescan(2.0, 4.0)
+        Assert.Equal(2.0, New DordeNia.WP_DataEquidistantD("CurrentXData0", Chart.MyChartDisplay).GetStart, 9)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each OpenForm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             OpenForm.Close()

@@ -354,6 +354,30 @@ Public Class LoggingTests
     End Sub
 
     <Fact>
+    Public Sub FastLog_LiveChart_BatchEndingMidGroup_CarriesItsTailToTheNextBatch()
+        ' Two batches of 25 pairs at a compression factor of 10, as the acquisition thread queues them.
+        Main = New Form1()
+        Dim Chart As New RSMeasurementChart
+        Chart.HideControls() : Chart.Live = True : Chart.ClearTraces() : Chart.Show()
+        CType(GetField("RSRollingChart"), RSMeasurementChart())(0) = Chart
+        CType(GetField("CurrentCarryOver"), List(Of Double)())(0) = New List(Of Double)
+        CType(GetField("VoltageCarryOver"), List(Of Double)())(0) = New List(Of Double)
+        SetField("LiveChartCompressionFactor", 10)
+        SetField("SampleRate", 1000)
+        Dim Queue As New Concurrent.ConcurrentQueue(Of Form1.SamplePair)
+        For Batch As Integer = 1 To 2
+            For n As Integer = 1 To 25
+                Queue.Enqueue(New Form1.SamplePair With {.Voltage = 5.0F, .Current = 0.5F})
+            Next
+            CallPrivate("UpdateLiveChart", CByte(1), Queue, False)
+        Next
+        ' Groups 1 .. 4 are charted, each pair counted once; the next five wait as carry-over, five in the queue.
+        Assert.Equal(40L, CType(GetField("_PointCount"), Long())(0))
+        Assert.Equal(5, CType(GetField("CurrentCarryOver"), List(Of Double)())(0).Count)
+        Assert.Equal(5, Queue.Count)
+    End Sub
+
+    <Fact>
     Public Sub DataCollection_LiveChart_GetsTheCollectedValues()
         Start()
         SetCollection(3)
