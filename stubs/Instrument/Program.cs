@@ -1,5 +1,5 @@
 // Stand-in for the instrument: a TORNETRA-family 4-channel bench power supply that the program reaches through
-// VISA with SCPI commands (see ../../../shared/gaps/instrument.md and README.md in this folder).
+// VISA with SCPI commands (see README.md in this folder).
 // A plain TCP server on 127.0.0.1 (line-based SCPI, commands and replies end with LF); several clients may be
 // connected at once and share one instrument state. Values are computed from time and from what was set.
 //
