@@ -69,22 +69,10 @@ Public Class PowerBox
     End Function
 
     ''' <summary>
-    ''' Reads back text written by Engineeringstring, in the same culture, applying the prefix that
-    ''' follows the space.
+    ''' Reads back text written by Engineeringstring, which has the same form as ValueBox's.
     ''' </summary>
-    Private Function Val(ByVal Expression As String) As Double
-        Dim Parts() As String = Expression.Trim().Split(" "c)
-        Dim EngineSuffixes() As String = {"a", "f", "p", "n", "µ", "m", "", "k", "M", "G", "T"}
-        Dim Result As Double
-        Double.TryParse(Parts(0), Globalization.NumberStyles.Float, Globalization.CultureInfo.CurrentCulture, Result)
-        If Parts.Length > 1 Then
-            For i As Integer = 0 To EngineSuffixes.Length - 1
-                If EngineSuffixes(i) <> "" AndAlso Parts(1).StartsWith(EngineSuffixes(i), StringComparison.Ordinal) Then
-                    Result = Result * 10 ^ (3 * (i - 6))
-                End If
-            Next
-        End If
-        Return Result
+    Private Shared Function Val(ByVal Text As String) As Double
+        Return ValueBox.Val(Text)
     End Function
 
     Public Property Title As String

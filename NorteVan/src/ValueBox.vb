@@ -77,7 +77,7 @@ Public Class ValueBox
     ''' Reads text written by Engineeringstring back as a number, applying the SI prefix. Text that
     ''' is not in that form, such as "#####", gives 0.
     ''' </summary>
-    Private Function Val(ByVal Text As String) As Double
+    Friend Shared Function Val(ByVal Text As String) As Double
         Dim Parts() As String = Text.Split(" "c)
         Dim Mantissa As Double
         If Parts.Length <> 2 OrElse Not Double.TryParse(Parts(0), Globalization.NumberStyles.Float, Globalization.CultureInfo.CurrentCulture, Mantissa) Then Return 0
