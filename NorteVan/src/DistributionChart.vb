@@ -256,14 +256,14 @@ Public Class DistributionChart
     Default Public Property LegendText(ByVal Index As Byte) As String
         Get
             If (Index >= 0) And (Index <= (Me.Chart1.Series.Count - 1)) Then
-                Return Me.Chart1.Series(Index).Legend
+                Return Me.Chart1.Series(Index).LegendText
             End If
             Return String.Empty
         End Get
 
         Set(ByVal Value As String)
             If (Index >= 0) And (Index <= (Me.Chart1.Series.Count - 1)) Then
-                Me.Chart1.Series(Index).Legend = Value
+                Me.Chart1.Series(Index).LegendText = Value
             End If
         End Set
     End Property
@@ -707,14 +707,18 @@ Public Class DistributionChart
     Public Sub DeleteHistogramPlot(ByVal LegendText As String)
         Dim SeriesToRemove As Integer = 0
         Do
-            ' Prefix match: removing "Run1" also removes "Run10". The index advances only when
-            ' nothing was removed, because RemoveAt shifts later series down.
-            If Me.Chart1.Series(SeriesToRemove).Name.StartsWith(LegendText) Then
+            ' The index advances only when nothing was removed, because RemoveAt shifts later
+            ' series down.
+            If Me.Chart1.Series(SeriesToRemove).Name = LegendText Then
                 Me.Chart1.Series.RemoveAt(SeriesToRemove)
             Else
                 SeriesToRemove += 1
             End If
         Loop While SeriesToRemove <> Me.Chart1.Series.Count
+        ' The deleted curve leaves the saved data too.
+        Dim Kept() As Integer = Enumerable.Range(0, _HistogramName.Length).Where(Function(n) _HistogramName(n) <> LegendText).ToArray()
+        _HistogramData = Kept.Select(Function(n) _HistogramData(n)).ToArray()
+        _HistogramName = Kept.Select(Function(n) _HistogramName(n)).ToArray()
     End Sub
 
     Public Sub ClearPlots()
@@ -727,6 +731,8 @@ Public Class DistributionChart
         _DummySeries.Legend = "Legend2"
         _DummySeries.Color = Color.Transparent
         Me.Chart1.Series.Add(_DummySeries)
+        ReDim _HistogramData(-1)
+        ReDim _HistogramName(-1)
         ' Colour cycling restarts with the next curve.
         PlotCount = 0
     End Sub

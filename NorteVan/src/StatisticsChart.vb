@@ -270,14 +270,14 @@ Public Class StatisticsChart
     Default Public Property LegendText(ByVal Index As Byte) As String
         Get
             If Index >= 0 And Index <= Chart1.Series.Count - 1 Then
-                LegendText = Chart1.Series(Index).Legend
+                LegendText = Chart1.Series(Index).LegendText
             Else
                 LegendText = String.Empty
             End If
         End Get
         Set(ByVal value As String)
             If Index >= 0 And Index <= Chart1.Series.Count - 1 Then
-                Chart1.Series(Index).Legend = value
+                Chart1.Series(Index).LegendText = value
             End If
         End Set
     End Property
@@ -682,8 +682,8 @@ Public Class StatisticsChart
         If CurveToPlot.Interval <> XMajorInterval Then
             Throw New Exception("Interval of histogram plot does not match interval of histogram graph.")
         Else
-            ' Appended to only here; ClearPlots and DeleteHistogramPlot leave these arrays alone,
-            ' and SaveData exports every entry.
+            ' ClearPlots and DeleteHistogramPlot take entries out again, and SaveData exports
+            ' every entry.
             ReDim Preserve _HistogramData(UBound(_HistogramData) + 1)
             _HistogramData(UBound(_HistogramData)) = CurveToPlot
             ReDim Preserve _HistogramName(UBound(_HistogramName) + 1)
@@ -761,14 +761,18 @@ Public Class StatisticsChart
         i = 0
         ' The body runs before the first test, so Chart1.Series must not be empty.
         Do
-            ' Matches by prefix, so "A" also removes "A2". The index stays put after a removal so
-            ' that the series moved into slot i is checked too.
-            If Chart1.Series(i).Name.StartsWith(LegendText) Then
+            ' The index stays put after a removal so that the series moved into slot i is checked
+            ' too.
+            If Chart1.Series(i).Name = LegendText Then
                 Chart1.Series.RemoveAt(i)
             Else
                 i += 1
             End If
         Loop Until i = Chart1.Series.Count
+        ' The deleted curve leaves the saved data too.
+        Dim Kept() As Integer = Enumerable.Range(0, _HistogramName.Length).Where(Function(n) _HistogramName(n) <> LegendText).ToArray()
+        _HistogramData = Kept.Select(Function(n) _HistogramData(n)).ToArray()
+        _HistogramName = Kept.Select(Function(n) _HistogramName(n)).ToArray()
     End Sub
 
     Public Sub ClearPlots()
@@ -779,6 +783,8 @@ Public Class StatisticsChart
         _DummySeries.Legend = "Legend2"
         _DummySeries.Color = Color.Transparent
         Chart1.Series.Add(_DummySeries)
+        ReDim _HistogramData(-1)
+        ReDim _HistogramName(-1)
         ' Colors restart from the first palette entry; _YMax and the X range are kept.
         PlotCount = 0
     End Sub

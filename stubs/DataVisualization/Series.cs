@@ -64,6 +64,7 @@ namespace System.Windows.Forms.DataVisualization.Charting
         public string ChartArea { get; set; } = string.Empty;
         public SeriesChartType ChartType { get; set; } = SeriesChartType.Column;
         public string Legend { get; set; } = string.Empty;
+        public string LegendText { get; set; } = string.Empty;
         public Color Color { get; set; } = Color.Empty;
         public Color BorderColor { get; set; } = Color.Empty;
         public string CustomProperties { get; set; } = string.Empty;

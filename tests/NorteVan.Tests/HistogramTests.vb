@@ -432,6 +432,33 @@ Public Class HistogramTests
         Assert.False(Chart.Chart1.Series(0).Enabled)
     End Sub
 
+    ''' <summary>Save Histogram Data as ... CSV; the curve names the saved file holds.</summary>
+    Private Shared Function SavedCurveNames(Dialog As SaveFileDialog, SaveItem As ToolStripItem, FileName As String) As String()
+        AnswerFileDialog(Dialog, FileName)
+        SaveItem.PerformClick()
+        Dim Lines() As String = File.ReadAllLines(FileName)
+        Return Lines.Where(Function(l, k) k + 1 < Lines.Length AndAlso Lines(k + 1).StartsWith("From")).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub DeletedAndClearedCurvesLeaveTheChartAndTheSavedData()
+        Dim H As Histogram = MakeHistogram(Recording())
+        Dim Pdf As StatisticsChart = OpenPdfChart(H)
+        Dim Cdf As DistributionChart = OpenDistributionChart(H, False)
+        For Each Opened As (Chart As Object, Curves As SeriesCollection, Dialog As SaveFileDialog, SaveItem As ToolStripItem) In
+                {(CObj(Pdf), Pdf.Chart1.Series, Pdf.SaveFileDialog1, CType(Pdf.SaveHistogramDataAsToolStripMenuItem, ToolStripItem)),
+                 (CObj(Cdf), Cdf.Chart1.Series, Cdf.SaveFileDialog1, CType(Cdf.SaveHistogramDataAsToolStripMenuItem, ToolStripItem))}
+            Opened.Chart.XMajorInterval = H.Interval
+            Opened.Chart.AddHistogramPlot(H, "Current2")
+            ' Deleting "Current" leaves "Current2", on the chart and in the data.
+            Opened.Chart.DeleteHistogramPlot("Current")
+            Assert.Equal(1, Opened.Curves.Cast(Of Series)().Count(Function(c) c.Name.StartsWith("Current")))
+            Assert.Equal({"Current2"}, SavedCurveNames(Opened.Dialog, Opened.SaveItem, Path.Combine(WorkFolder, "deleted.csv")))
+            Opened.Chart.ClearPlots()
+            Assert.Empty(SavedCurveNames(Opened.Dialog, Opened.SaveItem, Path.Combine(WorkFolder, "cleared.csv")))
+        Next
+    End Sub
+
     <Fact>
     Public Sub CdfScreenshots_HoldTheChart()
         Dim Chart As DistributionChart = OpenDistributionChart(MakeHistogram(Recording()), False)
