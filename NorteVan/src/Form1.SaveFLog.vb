@@ -58,12 +58,13 @@ Partial Public Class Form1
             Dim SavedString As String
 
             ' Header lookup order: base name, then base name cut at the last "-", then cut at the
-            ' last "_", so "log_3" falls back to "log.meta".
+            ' last "_", so "log_3" falls back to "log.meta". A cut is tried only where the name
+            ' has that character.
             Dim MeaFilename As String = BaseName + ".meta"
-            If Not IO.File.Exists(MeaFilename) Then
+            If Not IO.File.Exists(MeaFilename) AndAlso BaseName.Contains("-") Then
                 MeaFilename = BaseName.Remove(BaseName.LastIndexOf("-")) + ".meta"
             End If
-            If Not IO.File.Exists(MeaFilename) Then
+            If Not IO.File.Exists(MeaFilename) AndAlso BaseName.Contains("_") Then
                 MeaFilename = BaseName.Remove(BaseName.LastIndexOf("_")) + ".meta"
             End If
 
@@ -106,10 +107,10 @@ Partial Public Class Form1
             Else
 
                 MeaFilename = BaseName + ".inf"
-                If Not IO.File.Exists(MeaFilename) Then
+                If Not IO.File.Exists(MeaFilename) AndAlso BaseName.Contains("-") Then
                     MeaFilename = BaseName.Remove(BaseName.LastIndexOf("-")) + ".inf"
                 End If
-                If Not IO.File.Exists(MeaFilename) Then
+                If Not IO.File.Exists(MeaFilename) AndAlso BaseName.Contains("_") Then
                     MeaFilename = BaseName.Remove(BaseName.LastIndexOf("_")) + ".inf"
                 End If
 

@@ -267,7 +267,7 @@ Partial Public Class Form1
                 PrintLine(2, "0")
             End If
             With AutorangeSettings
-                ' Any approach other than Percentage is saved as 1.
+                ' Top is saved as 0 and Stepwise as 1, as LoadSettings reads them.
                 Select Case .UpshiftApproach
                     Case NGUUpshiftApproach.Top
                         PrintLine(2, "0")

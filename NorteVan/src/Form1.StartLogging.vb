@@ -488,17 +488,8 @@ Partial Public Class Form1
                         If TriggeredLoggingCheckBox.Checked Then
                             WaitForLogTrigger()
                         End If
-                        If Not UnlimitedModeRadioButton.Checked Then
-                            LogStartTime = Date.Now
-                            ' One second of margin over the expected duration, e.g. 60 s gives
-                            ' 61000 ms. Unlimited mode starts neither timer.
-                            WatchdogTimer.Interval = 1000 * (LogDuration + 1.0)
-                            WatchdogTimer.Start()
-                            LogTimer.Start()
-                        End If
-                        ' Here the wait dialog follows LOG ON and the timer starts, and
-                        ' LogStartTime was already taken; in the data-collection path the wait
-                        ' comes before the file and timer are started.
+                        ' Here the wait dialog follows LOG ON; as in the data-collection path,
+                        ' LogStartTime is taken and the timers start only after the wait.
                         If SpanModeRadioButton.Checked Then
                             ' We want logging to begin at some time in the future.
                             Dim WaitingForStart As New WaitingForStart
@@ -515,6 +506,14 @@ Partial Public Class Form1
                                     Throw New AbortException("Cancelled by user.")
                                 End If
                             End With
+                        End If
+                        If Not UnlimitedModeRadioButton.Checked Then
+                            LogStartTime = Date.Now
+                            ' One second of margin over the expected duration, e.g. 60 s gives
+                            ' 61000 ms. Unlimited mode starts neither timer.
+                            WatchdogTimer.Interval = 1000 * (LogDuration + 1.0)
+                            WatchdogTimer.Start()
+                            LogTimer.Start()
                         End If
                     End If
                 End If

@@ -307,6 +307,19 @@ Public Class LoggingTests
     End Sub
 
     <Fact>
+    Public Sub Export_WithoutHeaderFile_WritesTheRecords()
+        ' No .meta or .inf lies beside plain.raw, and its name has neither "-" nor "_".
+        Dim RawFile As String = Path.Combine(DataFolder, "plain.raw")
+        File.WriteAllBytes(RawFile, BitConverter.GetBytes(2.0F).Concat(BitConverter.GetBytes(0.5F)).ToArray())
+        Main = New Form1()
+        Main.Show()
+        Dim Answering = AnswerMessageBoxes()
+        Assert.True(CBool(CallPrivate("SaveFlog", RawFile, Path.Combine(DataFolder, "plain.csv"), False)))
+        Answering.Stop()
+        Assert.Equal(2.0, Number(File.ReadAllLines(Path.Combine(DataFolder, "plain.csv"))(3).Split(","c)(1)))
+    End Sub
+
+    <Fact>
     Public Sub FastLog_LiveChartAndLiveStatistics_FollowTheRecords()
         Start()
         Main.LiveChartCheckBox.Checked = True
@@ -667,6 +680,36 @@ Public Class LoggingTests
         Answering.Stop()
         Assert.Contains("has already passed", Messages.Single())
         Assert.Equal("0", Instrument.Query("LOG?"))
+    End Sub
+
+    <Fact>
+    Public Sub StandardLog_SpanAhead_ProgressAndPollingBeginAtTheStartTime()
+        Start()
+        Main.StandardSpeedRadioButton.Checked = True
+        Main.SpanModeRadioButton.Checked = True
+        Main.LoggingDurationNumericUpDown.Value = 2D
+        Dim StartAt As DateTime = DateTime.Now.AddSeconds(4)
+        Main.LoggingDatePicker.Value = StartAt.Date
+        Main.LoggingTimePicker.Value = StartAt
+        Dim Answering = AnswerMessageBoxes()
+        Click(Main.LoggingSetButton)
+        ' While WaitingForStart shows, the log is neither polled nor shown as progressing.
+        Dim RanWhileWaiting As Boolean = False
+        Dim Watch As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler Watch.Tick,
+            Sub()
+                If Application.OpenForms.OfType(Of WaitingForStart)().Any(Function(w) w.Visible) Then
+                    RanWhileWaiting = RanWhileWaiting Or Main.LogTimer.Enabled Or Main.LoggingProgressBar.Value > 0
+                End If
+            End Sub
+        Watch.Start()
+        Click(Main.LoggingStartButton)
+        Watch.Stop()
+        Assert.False(RanWhileWaiting)
+        Assert.True(Main.LogTimer.Enabled)
+        Assert.True(WaitFor(Function() Not Main.LogTimer.Enabled, 15000), "span logging did not end")
+        Answering.Stop()
+        Assert.Empty(Messages)
     End Sub
 
     <Fact>
