@@ -1311,7 +1311,7 @@ namespace DordeNia {
 	
 	/// <summary>
 	/// Ids that do not match, or a timer that is not running, are ignored. The timer object is
-	/// stopped but kept for the next AddTimer.
+	/// stopped and its handler taken off, but the object is kept for the next AddTimer.
 	/// </summary>
 	internal void RemoveTimer(int iTimerId) 
 	{
@@ -1322,6 +1322,7 @@ namespace DordeNia {
 			{
 				m_bTimerRunning = false;
 				pTimerHandle.Stop();
+				pTimerHandle.Tick -= m_MyTimerHandler;
 			}
 		}
 	}

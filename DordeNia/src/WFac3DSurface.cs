@@ -810,7 +810,6 @@ namespace DordeNia
         {
             // Returns null for an empty sequence. Callers treat that as an unsupported type.
             IEnumerator et = Data.GetEnumerator();
-            et.Reset();
             if (et.MoveNext())
             {
                 return et.Current.GetType();

@@ -893,7 +893,8 @@ namespace DordeNia
             ref WObsCollectionToArray LocalWObsCollectionToArray = ref m_CollArrayForX;
             
             // Combined properties take precedence: DataX is skipped while DataXY is set, DataY
-            // while DataXY or DataYY2 is set, and DataY2 while DataYY2 is set.
+            // while DataXY or DataYY2 is set, and DataY2 while DataYY2 is set. A skipped property
+            // leaves every wrapper as it is.
             if (PropName == "DataX" && DataXY == null)
             {
                 LocalEnumerable = DataX;
@@ -926,6 +927,8 @@ namespace DordeNia
                 CmdIndex = (int)FacTupleDataAxes.FTDA_YY2;
                 LocalWObsCollectionToArray = ref m_CollArrayForY2;
             }
+            else
+                return;
             WObsCollectionToArray LocalWOCA1 = LocalWObsCollectionToArray;
             // The old wrapper for this axis is reset before the new source is bound, also when the
             // new source is null.
@@ -979,7 +982,6 @@ namespace DordeNia
                     // select the list setter. An empty sequence, or any other element type such as
                     // boxed int, sends nothing.
                     IEnumerator LocalIEnumerator = LocalEnumerable.GetEnumerator();
-                    LocalIEnumerator.Reset();
                     if (LocalIEnumerator.MoveNext())
                     {
                         if (typeof(double).IsAssignableFrom(LocalIEnumerator.Current.GetType()))
