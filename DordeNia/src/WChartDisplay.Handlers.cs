@@ -184,8 +184,6 @@ namespace DordeNia {
 			int iTimerId = m_iTimerId;
 			if (!m_bTimerIsPeriodic)
 			{
-				if (m_myTimer != null)
-					m_myTimer.Tick -= m_MyTimerHandler;
 				RemoveTimer(iTimerId);
 			}
 			SupplierTimerEvent(iTimerId);
