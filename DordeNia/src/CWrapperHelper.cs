@@ -222,7 +222,7 @@ public partial class CWrapperHelper : IDisposable
     }
     /// <summary>
     /// Strips trailing '*' and counts them: "char**" gives level 2 and base "char", and "int" gives
-    /// level 0 and base "int".
+    /// level 0 and base "int". Spaces before a star go too, so "char *" gives base "char".
     /// </summary>
     private void AnalyzeUnmanagedTypeName(string TypeName, ref int PointerLevel, ref string BaseTypeName)
     {
@@ -235,7 +235,7 @@ public partial class CWrapperHelper : IDisposable
             do
             {
                 PointerLevel++;
-                NewName = BaseTypeName.Substring(0, BaseTypeName.Length-1);
+                NewName = BaseTypeName.Substring(0, BaseTypeName.Length-1).TrimEnd();
                 BaseTypeName = NewName;
             } while (NewName.EndsWith("*"));
         }
@@ -463,7 +463,7 @@ public partial class CWrapperHelper : IDisposable
                         IntPtr locVal = Marshal.AllocHGlobal(Marshal.SizeOf(ParamType));
                         SpPtr = locVal;
                         m_GlobalMemory.Add(locVal);
-                        Marshal.StructureToPtr(Args[i], locVal, true);
+                        Marshal.StructureToPtr(Args[i], locVal, false);
                         IntPtr tmpInd = MakeIndirection(locVal, TargetPointerLevel-1);
                         outArgs.Add(tmpInd);
                     }

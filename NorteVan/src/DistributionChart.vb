@@ -813,18 +813,18 @@ Public Class DistributionChart
         Me.Chart1.DrawToBitmap(ChartImage, Me.Chart1.Bounds)
 
         'save image
-        Select Case Extension
-            ' Case-sensitive match on the last three characters of the name; "png" or the "PEG" of
-            ' a ".jpeg" name saves nothing.
+        Select Case UCase(Extension)
+            ' Matches the last three characters of the name in any case; a ".jpeg" or ".tiff" name
+            ' ends in PEG or IFF.
             Case "PNG"
                 ChartImage.Save(ImageFileName, Imaging.ImageFormat.Png)
             Case "BMP"
                 ChartImage.Save(ImageFileName, Imaging.ImageFormat.Bmp)
-            Case "JPG"
+            Case "JPG", "PEG"
                 ChartImage.Save(ImageFileName, Imaging.ImageFormat.Jpeg)
             Case "GIF"
                 ChartImage.Save(ImageFileName, Imaging.ImageFormat.Gif)
-            Case "TIF"
+            Case "TIF", "IFF"
                 ChartImage.Save(ImageFileName, Imaging.ImageFormat.Tiff)
             Case "WMF"
                 ChartImage.Save(ImageFileName, Imaging.ImageFormat.Wmf)
@@ -927,7 +927,7 @@ Public Class DistributionChart
                     End If
 
                     ' File number 19 is fixed. FileClose sits after the Try, so it still runs when
-                    ' writing fails, because the Catch only logs.
+                    ' writing fails and the Catch has logged it and told the user.
                     FileOpen(19, .FileName, OpenMode.Output)
                     PrintLine(19, "LORBENEX Histogram Data")
                     For SeriesIndex = 0 To _HistogramData.Length - 1
@@ -944,6 +944,7 @@ Public Class DistributionChart
             End With
         Catch ex As Exception
             Form1.ProgramLogging(ex.ToString)
+            MessageBox.Show("Error while saving the histogram data.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         FileClose(19)
     End Sub

@@ -261,14 +261,14 @@ Partial Public Class Form1
 
                 End If
 
-                'Copy meta data file 
+                'Copy meta data file (an inf header found instead keeps its .inf extension)
                 If System.IO.File.Exists(MeaFilename) Then
 
-                    If System.IO.File.Exists(SavePathName.Remove(SavePathName.LastIndexOf("."c) + 1) + "meta") Then
-                        System.IO.File.Delete(SavePathName.Remove(SavePathName.LastIndexOf("."c) + 1) + "meta")
+                    If System.IO.File.Exists(SavePathName.Remove(SavePathName.LastIndexOf("."c)) + IO.Path.GetExtension(MeaFilename)) Then
+                        System.IO.File.Delete(SavePathName.Remove(SavePathName.LastIndexOf("."c)) + IO.Path.GetExtension(MeaFilename))
                     End If
 
-                    System.IO.File.Copy(MeaFilename, SavePathName.Remove(SavePathName.LastIndexOf("."c) + 1) + "meta")
+                    System.IO.File.Copy(MeaFilename, SavePathName.Remove(SavePathName.LastIndexOf("."c)) + IO.Path.GetExtension(MeaFilename))
 
                 End If
 

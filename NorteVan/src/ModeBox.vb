@@ -106,17 +106,17 @@ Public Class ModeBox
             gr.ReleaseHdc(hMemDC)
             For Each Part As Control In Me.Controls : Part.DrawToBitmap(Image, Part.Bounds) : Next
 
-            ' An extension not listed here writes no file.
+            ' An extension not listed here writes no file; ".jpeg" and ".tiff" end in PEG and IFF.
             Select Case UCase(Extension)
                 Case "PNG"
                     Image.Save(ImageFileName, System.Drawing.Imaging.ImageFormat.Png)
                 Case "BMP"
                     Image.Save(ImageFileName, System.Drawing.Imaging.ImageFormat.Bmp)
-                Case "JPG"
+                Case "JPG", "PEG"
                     Image.Save(ImageFileName, System.Drawing.Imaging.ImageFormat.Jpeg)
                 Case "GIF"
                     Image.Save(ImageFileName, System.Drawing.Imaging.ImageFormat.Gif)
-                Case "TIF"
+                Case "TIF", "IFF"
                     Image.Save(ImageFileName, System.Drawing.Imaging.ImageFormat.Tiff)
                 Case "WMF"
                     Image.Save(ImageFileName, System.Drawing.Imaging.ImageFormat.Wmf)

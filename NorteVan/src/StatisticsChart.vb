@@ -570,8 +570,8 @@ Public Class StatisticsChart
             ' logarithmic axis has no zero.
             Chart1.ChartAreas(0).AxisY.Crossing = Double.MinValue
             ' Gives the lowest label, Maximum / 10000, exactly its decimals: E10 = 2 needs F2 for
-            ' 0.01.
-            NumberFormat = "F" & (4 - E10).ToString
+            ' 0.01, and from E10 = 4 on no decimals are needed.
+            NumberFormat = "F" & Math.Max(0, 4 - E10).ToString
             Chart1.ChartAreas(0).AxisY.LabelStyle.Format = NumberFormat
             Chart1.ChartAreas(0).AxisY.LabelStyle.Interval = 1.0
             Chart1.ChartAreas(0).AxisY.IsLogarithmic = True
@@ -713,6 +713,8 @@ Public Class StatisticsChart
                         ' 37. _YMax is never lowered here, so deleting plots keeps the scale.
                         If (CurveToPlot(iHistogramPoint) + 1 > _YMax) Then _YMax = CurveToPlot(iHistogramPoint) + 1
                     End If
+                    ' A logarithmic axis cannot show zero, so an empty bin is an empty point.
+                    DataPoint.IsEmpty = (CurveToPlot(iHistogramPoint) = 0)
                     .Points.Add(DataPoint)
                 Next iHistogramPoint
             End With
@@ -859,17 +861,18 @@ Public Class StatisticsChart
         memorygraph.ReleaseHdc(hDestDC)
         Chart1.DrawToBitmap(ChartImage, Chart1.Bounds)
 
-        ' Matches upper-case three-letter endings only; any other extension writes no file.
-        Select Case Extension
+        ' Matches the last three letters in any case (".jpeg" and ".tiff" end in PEG and IFF); any
+        ' other extension writes no file.
+        Select Case UCase(Extension)
             Case "PNG"
                 ChartImage.Save(ImageFileName, ImageFormat.Png)
             Case "BMP"
                 ChartImage.Save(ImageFileName, ImageFormat.Bmp)
-            Case "JPG"
+            Case "JPG", "PEG"
                 ChartImage.Save(ImageFileName, ImageFormat.Jpeg)
             Case "GIF"
                 ChartImage.Save(ImageFileName, ImageFormat.Gif)
-            Case "TIF"
+            Case "TIF", "IFF"
                 ChartImage.Save(ImageFileName, ImageFormat.Tiff)
             Case "WMF"
                 ChartImage.Save(ImageFileName, ImageFormat.Wmf)
@@ -988,6 +991,7 @@ Public Class StatisticsChart
             End With
         Catch ex As Exception
             Form1.ProgramLogging(ex.ToString)
+            MessageBox.Show("Error while saving the histogram data.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         ' Outside the Try so the file number is released after a failure too.
         FileClose(19)

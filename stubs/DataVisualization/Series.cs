@@ -21,6 +21,7 @@ namespace System.Windows.Forms.DataVisualization.Charting
         public double XValue { get; set; }
         public double[] YValues { get; set; } = new double[] { 0.0 };
         public string AxisLabel { get; set; } = string.Empty;
+        public bool IsEmpty { get; set; }
     }
 
     public class DataPointCollection : Collection<DataPoint>

@@ -185,8 +185,9 @@ Public Class HistogramTests
         Poll.Start()
     End Sub
 
-    ''' <summary>Presses OK on the next message box, as a user would.</summary>
-    Private Shared Sub AnswerMessageBox()
+    ''' <summary>Presses OK on the next message box, as a user would; the list gets its caption.</summary>
+    Private Shared Function AnswerMessageBox() As List(Of String)
+        Dim Answered As New List(Of String)
         Dim Ticks As Integer = 0
         Dim Poll As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler Poll.Tick,
@@ -195,6 +196,7 @@ Public Class HistogramTests
                 For Each OpenForm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
                     If OpenForm.GetType().Name.Contains("MessageBox") Then
                         Poll.Stop()
+                        Answered.Add(OpenForm.Text)
                         OpenForm.DialogResult = DialogResult.OK
                         OpenForm.Close()
                         Return
@@ -203,7 +205,8 @@ Public Class HistogramTests
                 If Ticks > 200 Then Poll.Stop()
             End Sub
         Poll.Start()
-    End Sub
+        Return Answered
+    End Function
 
     ''' <summary>The histogram rows a window saved: one (from, to, count) per bin, as parsed back.</summary>
     Private Shared Function ReadHistogramFile(FileName As String, Separator As Char, ByRef Header As String, ByRef Name As String) As List(Of Double())
@@ -270,6 +273,12 @@ Public Class HistogramTests
         Chart.SaveHistogramDataAsToolStripMenuItem.PerformClick()
         Rows = ReadHistogramFile(TxtFile, ControlChars.Tab, Header, Name)
         Assert.Equal(CDbl(Values.Length), Rows.Sum(Function(r) r(2)))
+
+        ' A file that cannot be written is reported.
+        Dim Told As List(Of String) = AnswerMessageBox()
+        AnswerFileDialog(Chart.SaveFileDialog1, "/proc/pdf.csv")
+        Chart.SaveHistogramDataAsToolStripMenuItem.PerformClick()
+        Assert.Single(Told)
     End Sub
 
     <Fact>
@@ -313,6 +322,13 @@ Public Class HistogramTests
         Dim Top As Double = Chart.Chart1.ChartAreas(0).AxisY.Maximum
         Assert.Equal(Top / 10000.0, Chart.Chart1.ChartAreas(0).AxisY.Minimum, 12)
         Assert.True(Top >= Chart.Chart1.Series("Current").Points.Max(Function(p) p.YValues(0)))
+
+        ' Counts instead of shares: a bin of 40000 lifts the top to 1E5, whose labels need no decimals.
+        Dim Tall As Histogram = MakeHistogram(Enumerable.Repeat(1.0, 40000).ToArray())
+        Chart.ShowPct = False
+        Chart.XMajorInterval = Tall.Interval
+        Chart.AddHistogramPlot(Tall, "Counts")
+        Assert.Equal("100000", (100000.0).ToString(Chart.Chart1.ChartAreas(0).AxisY.LabelStyle.Format))
     End Sub
 
     <Fact>
@@ -348,6 +364,10 @@ Public Class HistogramTests
         ' Restored to the screen colors afterwards.
         AssertColor(ScreenColor, Chart.Chart1.BackColor)
         AssertColor(Color.Black, Chart.Chart1.ChartAreas(0).BackColor)
+        ' A name typed in lower case is saved too.
+        AnswerFileDialog(Chart.SaveFileDialog1, Path.Combine(WorkFolder, "lower.png"))
+        Chart.SaveScreenshotAsToolStripMenuItem.PerformClick()
+        Assert.True(File.Exists(Path.Combine(WorkFolder, "lower.png")), "no lower-case screenshot written")
 
         ' Copy Screenshot puts a picture on the clipboard (Mono's clipboard does not give it back).
         CopyToClipboard(Chart.CopyScreenshotToolStripMenuItem)
@@ -391,6 +411,11 @@ Public Class HistogramTests
         Assert.Equal("Current", Name)
         Assert.Equal(BinCount, Rows.Count)
         Assert.Equal(CDbl(Values.Length), Rows.Sum(Function(r) r(2)))
+
+        Dim Told As List(Of String) = AnswerMessageBox()
+        AnswerFileDialog(Chart.SaveFileDialog1, "/proc/cdf.csv")
+        Chart.SaveHistogramDataAsToolStripMenuItem.PerformClick()
+        Assert.Single(Told)
     End Sub
 
     <Fact>
@@ -474,6 +499,10 @@ Public Class HistogramTests
             AssertColor(Color.FromKnownColor(KnownColor.ControlLightLight), Picture.GetPixel(1, 1))
         End Using
         AssertColor(ScreenColor, Chart.Chart1.BackColor)
+        ' A four-letter extension typed in lower case is saved too.
+        AnswerFileDialog(Chart.SaveFileDialog1, Path.Combine(WorkFolder, "cdf.jpeg"))
+        Chart.SaveScreenshotAsToolStripMenuItem.PerformClick()
+        Assert.True(ImageFormat.Jpeg.Equals(Image.FromFile(Path.Combine(WorkFolder, "cdf.jpeg")).RawFormat), "no jpeg screenshot written")
 
         CopyToClipboard(Chart.CopyScreenshotToolStripMenuItem)
 

@@ -304,6 +304,13 @@ Public Class LoggingTests
         Assert.Empty(Messages)
         Assert.Equal({1.0, 2.0, 3.0}, File.ReadAllLines(Path.Combine(Folder, "all.csv")).Skip(3).Select(Function(l) Number(l.Split(","c)(1))))
         Assert.Equal(AllRecords, File.ReadAllBytes(Path.Combine(Folder, "all.raw")))
+
+        ' With an inf header instead, the combined file gets an inf header with the record count.
+        File.Delete(Path.Combine(Folder, "log.meta"))
+        File.WriteAllLines(Path.Combine(Folder, "log.inf"), {"RS_FLOG", "1000", "12:00:00"})
+        Assert.True(CBool(CallPrivate("SaveFlog", Path.Combine(Folder, "log_3.raw"), Path.Combine(Folder, "inf.raw"), True)))
+        Assert.Equal({"RS_FLOG", "1000", "12:00:00", "6"}, File.ReadAllLines(Path.Combine(Folder, "inf.inf")))
+        Assert.False(File.Exists(Path.Combine(Folder, "inf.meta")))
     End Sub
 
     <Fact>
